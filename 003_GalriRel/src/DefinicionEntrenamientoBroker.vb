@@ -1,0 +1,226 @@
+Imports System.Data.OleDb
+Imports System.Text
+Imports System.Runtime.CompilerServices
+Imports System.Data.SqlClient
+Imports System.IO
+
+''' <summary>
+''' Persists DefinicionEntrenamiento objects in DefinicionesEntrenamiento. The database generates
+''' idDefinicion, and the training scheme is kept as XML text in the Esquema column. Parameters bind
+''' by position, as in EntrenamientoBroker.
+''' </summary>
+Public Class DefinicionEntrenamientoBroker
+    Inherits Broker
+
+    ''' <summary>
+    ''' Compares obj.oid with the numeric idDefinicion. Exactly one row must match, or an exception
+    ''' is raised.
+    ''' </summary>
+    Protected Overrides Sub TablaAObjeto(ByVal obj As ObjetoPersistente)
+        Dim pDefinicion As DefinicionEntrenamiento
+
+        pDefinicion = CType(obj, DefinicionEntrenamiento)
+        Dim command As OleDbCommand = New OleDbCommand
+        Dim sql As StringBuilder = New StringBuilder
+
+        command.Connection = ManagerBD.GetInstance.GetCONEXION
+
+        sql.Append("SELECT * FROM DefinicionesEntrenamiento WHERE idDefinicion = @idDefinicion ")
+        command.CommandText = sql.ToString
+        command.Parameters.Add("@idDefinicion", pDefinicion.oid)
+
+        Dim table As DataTable = New DataTable
+        Dim adapter As New OleDbDataAdapter(command)
+        adapter.Fill(table)
+
+        If table.Rows.Count = 1 Then
+            RowToObjeto(table.Rows(0), pDefinicion)
+        Else
+            Throw New Exception("La definición no se encuentra")
+        End If
+    End Sub
+
+    Public Overrides Function ExisteEnBD(ByVal obj As ObjetoPersistente) As Boolean
+        Dim pDefinicion As DefinicionEntrenamiento
+
+        pDefinicion = CType(obj, DefinicionEntrenamiento)
+        Dim existe As Boolean = False
+        ' creo el command
+        Dim cmd As New OleDbCommand
+        ' asigno la conexion y el command texto
+        cmd.Connection = ManagerBD.GetInstance.GetCONEXION()
+        ' Names must be unique across all definitions, active or not. A saved definition leaves
+        ' its own id out of the count, so a rename is checked only against the others.
+        cmd.Parameters.Add("@Nombre", pDefinicion.Nombre)
+        cmd.Parameters.Add("@idDefinicion", pDefinicion.oid)
+        If pDefinicion.oid = "Indefinido" Then
+            cmd.CommandText = "SELECT COUNT(*) FROM DefinicionesEntrenamiento WHERE Nombre = @Nombre"
+        Else
+            cmd.CommandText = "SELECT COUNT(*) FROM DefinicionesEntrenamiento WHERE Nombre = @Nombre and idDefinicion <> @idDefinicion "
+        End If
+        Dim c As Integer = CType(cmd.ExecuteScalar, Integer)
+        If c >= 1 Then
+            existe = True
+        End If
+        Return existe
+    End Function
+
+    ''' <summary>
+    ''' Deletes by idDefinicion, not by oid. Returns False when no row had that id.
+    ''' </summary>
+    Protected Overrides Function DeleteObjetoDeTabla(ByVal obj As ObjetoPersistente) As Boolean
+        Dim pDefinicionEntrenamiento As DefinicionEntrenamiento
+        pDefinicionEntrenamiento = CType(obj, DefinicionEntrenamiento)
+        Dim command As New OleDbCommand
+
+        command.Connection = ManagerBD.GetInstance.GetCONEXION
+        command.CommandText = "DELETE FROM DefinicionesEntrenamiento WHERE idDefinicion = @idDefinicion "
+        command.Parameters.Clear()
+        command.Parameters.Add("@idDefinicion", pDefinicionEntrenamiento.idDefinicion)
+
+        If command.ExecuteNonQuery > 0 Then Return True
+
+        Return False
+    End Function
+
+    Protected Overrides Sub InsertObjetoEnTabla(ByRef obj As ObjetoPersistente)
+        Dim pDefinicion As DefinicionEntrenamiento
+
+        pDefinicion = CType(obj, DefinicionEntrenamiento)
+        Dim command As New OleDbCommand
+        Dim sql As New StringBuilder
+
+        command.Connection = ManagerBD.GetInstance.GetCONEXION()
+
+        sql.Append("INSERT INTO DefinicionesEntrenamiento ")
+        sql.Append("          ( nombre , descripcion , esquema, activo ) ")
+        sql.Append("VALUES    (  @nombre, @descripcion, @esquema, @activo)")
+
+        command.CommandText = sql.ToString
+
+        Try
+            ' The scheme is written to an in-memory XML string so it fits one text parameter, and
+            ' RowToObjeto rebuilds it with ReadXml. Esquema must be set, or the insert fails with
+            ' the wrapped error.
+            Dim sbEsquema As New StringBuilder()
+            Dim swEsquema As New StringWriter(sbEsquema)
+            pDefinicion.Esquema.WriteXml(swEsquema)
+
+            command.Parameters.Add("@nombre", pDefinicion.Nombre)
+            command.Parameters.Add("@descripcion", pDefinicion.Descripcion)
+            command.Parameters.Add("@esquema", sbEsquema.ToString())
+            command.Parameters.Add("@activo", pDefinicion.EstaActivo)
+            command.ExecuteNonQuery()
+
+            ' On this same connection, @@identity returns the number generated by the insert just
+            ' run, so it must follow that insert directly. An id of 15 leaves oid as "15".
+            command.CommandText = "SELECT @@identity;"
+            Dim id As Object = command.ExecuteScalar
+            pDefinicion.oid = CType(id, Integer).ToString
+        Catch ex As Exception
+            Throw New Exception("Problemas al guardar Definición: " + ex.Message, ex)
+        End Try
+    End Sub
+
+    Protected Overrides Sub UpdateObjetoEnTabla(ByVal obj As ObjetoPersistente)
+        Dim pDefinicion As DefinicionEntrenamiento
+
+        pDefinicion = CType(obj, DefinicionEntrenamiento)
+        Dim command As New OleDbCommand
+        Dim sql As New StringBuilder
+
+        command.Connection = ManagerBD.GetInstance.GetCONEXION()
+
+        sql.Append("UPDATE [DefinicionesEntrenamiento] ")
+        sql.Append("SET    [nombre] = @nombre, [descripcion] = @descripcion, [esquema] = @esquema, [activo] = @activo ")
+        sql.Append("WHERE [idDefinicion] = @idDefinicion ")
+
+        command.CommandText = sql.ToString
+        command.CommandType = CommandType.Text
+
+        Try
+            Dim sbEsquema As New StringBuilder()
+            Dim swEsquema As New StringWriter(sbEsquema)
+            pDefinicion.Esquema.WriteXml(swEsquema)
+
+            command.Parameters.Add("@nombre", pDefinicion.Nombre)
+            command.Parameters.Add("@descripcion", pDefinicion.Descripcion)
+            command.Parameters.Add("@esquema", sbEsquema.ToString())
+            command.Parameters.Add("@activo", pDefinicion.EstaActivo)
+            ' Bound last to match the WHERE placeholder, which follows the four SET placeholders.
+            command.Parameters.Add("@idDefinicion", pDefinicion.idDefinicion)
+            command.ExecuteNonQuery()
+        Catch ex As Exception
+            Throw New Exception("Problemas al modificar Definición: " + ex.Message, ex)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Every column read here must be non-NULL, and Esquema must hold XML that ReadXml accepts.
+    ''' </summary>
+    Private Sub RowToObjeto(ByVal pRow As DataRow, ByRef pDefinicion As DefinicionEntrenamiento)
+        pDefinicion.idDefinicion = CType(pRow("idDefinicion"), Integer)
+        pDefinicion.Descripcion = CType(pRow("Descripcion"), String)
+        pDefinicion.Nombre = CType(pRow("Nombre"), String)
+        pDefinicion.EstaActivo = CType(pRow("Activo"), Boolean)
+
+        Dim esquema As New EsquemaEntrenamiento
+        Dim StringReader As New StringReader(CType(pRow("Esquema"), String))
+        esquema.ReadXml(StringReader)
+
+        pDefinicion.Esquema = esquema
+    End Sub
+
+    Public Function Leer(ByVal filtro As MGFiltro) As Collection
+        Dim col As New Collection
+        Dim pDefinicion As DefinicionEntrenamiento
+        Dim cmd As New OleDbCommand
+        Dim adapter As New OleDbDataAdapter
+        Dim table As New DataTable
+        Dim row As DataRow
+        cmd.Connection = ManagerBD.GetInstance.GetCONEXION()
+        ' Only the unfiltered list is sorted by name. A filter replaces the ORDER BY with its own
+        ' WHERE text.
+        If (filtro Is Nothing) Then
+            cmd.CommandText = "SELECT * FROM DefinicionesEntrenamiento ORDER BY Nombre ASC"
+        Else
+            cmd.CommandText = "SELECT * FROM DefinicionesEntrenamiento " & filtro.GetSentenciaWHERE
+        End If
+        adapter.SelectCommand = cmd
+        adapter.Fill(table)
+        For Each row In table.Rows
+            pDefinicion = New DefinicionEntrenamiento
+            RowToObjeto(row, pDefinicion)
+            ' The integer id becomes the string key, so 7 gives "7". A repeated id makes Add raise
+            ' an error.
+            col.Add(pDefinicion, pDefinicion.idDefinicion)
+        Next
+        Return col
+    End Function
+
+    Public Function LeerDefinicionesCombo(ByVal filtro As MGFiltro) As DataTable
+        Dim cmd As New OleDbCommand
+        Dim adapter As New OleDbDataAdapter
+        Dim table As New DataTable
+        Dim nullRow As DataRow
+
+        cmd.Connection = ManagerBD.GetInstance.GetCONEXION()
+        If (filtro Is Nothing) Then
+            cmd.CommandText = "SELECT idDefinicion, Nombre FROM DefinicionesEntrenamiento ORDER BY Nombre ASC"
+        Else
+            cmd.CommandText = "SELECT idDefinicion, Nombre FROM DefinicionesEntrenamiento " & filtro.GetSentenciaWHERE()
+        End If
+
+        adapter.SelectCommand = cmd
+        adapter.Fill(table)
+        ' A first row with id -1 and an empty name lets a combo offer no definition, and -1 is the
+        ' value the training broker stores as NULL. This row is added even when the query finds
+        ' nothing, so the table is never empty.
+        nullRow = table.NewRow
+        nullRow.Item("idDefinicion") = -1
+        nullRow.Item("Nombre") = ""
+        table.Rows.InsertAt(nullRow, 0)
+        Return table
+    End Function
+
+End Class
