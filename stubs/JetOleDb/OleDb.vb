@@ -1,0 +1,3 @@
+' Placeholder: filled in by the database work.
+Public Module OleDb
+End Module
