@@ -86,7 +86,7 @@ Public Class PrintingEstablos
                 ' Centre the widest row on the page: half the margin width minus half the row
                 ' width. Assigning to an Integer rounds the result.
                 offsetX = marginLeft + ev.MarginBounds.Width / 2 - ((tamRect.Width * maxBoxes) + (maxBoxes * 5)) / 2
-                If (currentEstablo.Disposicion = Establo.TipoDeDisposicion.EjeX) Then
+                If (currentEstablo.Disposicion = Establo.TipoDeDisposicion.Layout_1_1_1_1) Then
                     ' EjeX spreads three rows with four equal gaps, measured on the full
                     ' margin height. With a height of 700 and rows of 105, each gap is (700 -
                     ' 315) / 4, which rounds to 96.
@@ -94,14 +94,14 @@ Public Class PrintingEstablos
                     arrHileras(0) = separacion
                     arrHileras(1) = arrHileras(0) + separacion + tamRect.Height
                     arrHileras(2) = arrHileras(1) + separacion + tamRect.Height
-                ElseIf (currentEstablo.Disposicion = Establo.TipoDeDisposicion.Asimetrica) Then
+                ElseIf (currentEstablo.Disposicion = Establo.TipoDeDisposicion.Layout_1_2_1) Then
                     ' Asimetrica places rows 2 and 3 back to back, with gaps only above row 1
                     ' and between rows 1 and 2.
                     separacion = (r.Height - (3 * tamRect.Height)) / 3
                     arrHileras(0) = separacion
                     arrHileras(1) = arrHileras(0) + separacion + tamRect.Height
                     arrHileras(2) = arrHileras(1) + tamRect.Height
-                ElseIf (currentEstablo.Disposicion = Establo.TipoDeDisposicion.Simetrica) Then
+                ElseIf (currentEstablo.Disposicion = Establo.TipoDeDisposicion.Layout_2_2) Then
                     ' Simetrica places rows 1 and 2 back to back, with the one inner gap
                     ' before row 3.
                     separacion = (r.Height - (3 * tamRect.Height)) / 3
@@ -117,13 +117,13 @@ Public Class PrintingEstablos
                     tamRect.Width = tamRect.Width - 1
                 End While
                 offsetX = marginLeft + ev.MarginBounds.Width / 2 - ((tamRect.Width * maxBoxes) + (maxBoxes * 5)) / 2
-                If (currentEstablo.Disposicion = Establo.TipoDeDisposicion.EjeX) Then
+                If (currentEstablo.Disposicion = Establo.TipoDeDisposicion.Layout_1_1_1_1) Then
                     separacion = (r.Height - (4 * tamRect.Height)) / 5
                     arrHileras(0) = separacion
                     arrHileras(1) = arrHileras(0) + separacion + tamRect.Height
                     arrHileras(2) = arrHileras(1) + separacion + tamRect.Height
                     arrHileras(3) = arrHileras(2) + separacion + tamRect.Height
-                ElseIf (currentEstablo.Disposicion = Establo.TipoDeDisposicion.Simetrica) Then
+                ElseIf (currentEstablo.Disposicion = Establo.TipoDeDisposicion.Layout_2_2) Then
                     ' Four rows: 1 and 2 are back to back, then one gap, then 3 and 4 back to
                     ' back.
                     separacion = (r.Height - (4 * tamRect.Height)) / 3
@@ -131,7 +131,7 @@ Public Class PrintingEstablos
                     arrHileras(1) = arrHileras(0) + tamRect.Height
                     arrHileras(2) = arrHileras(1) + tamRect.Height + separacion
                     arrHileras(3) = arrHileras(2) + tamRect.Height
-                ElseIf (currentEstablo.Disposicion = Establo.TipoDeDisposicion.Asimetrica) Then
+                ElseIf (currentEstablo.Disposicion = Establo.TipoDeDisposicion.Layout_1_2_1) Then
                     ' Four rows alternate: a gap before 1, a gap between 2 and 3, and rows 1-2
                     ' and 3-4 touching.
                     separacion = (r.Height - (4 * tamRect.Height)) / 4
@@ -152,7 +152,7 @@ Public Class PrintingEstablos
             If (currentEstablo.CantidadHileras = 1) Then
                 arrHileras(0) = r.Height / 2 - (tamRect.Width / 2)
             Else
-                If currentEstablo.Disposicion = Establo.TipoDeDisposicion.Asimetrica Then
+                If currentEstablo.Disposicion = Establo.TipoDeDisposicion.Layout_1_2_1 Then
                     ' Two asymmetric rows sit back to back, meeting at the vertical middle of
                     ' r.
                     arrHileras(0) = (r.Height / 2) - tamRect.Height
@@ -196,8 +196,8 @@ Public Class PrintingEstablos
         For hileraActual = 1 To currentEstablo.CantidadHileras
             Dim filtro As New MGFiltro
             ' Integer.Parse throws if the stable oid is not numeric text.
-            filtro.agregarCondicion("idEstablo", MGFiltro.Operador.IgualQue, Integer.Parse(currentEstablo.oid))
-            filtro.agregarCondicion("NumeroHilera", MGFiltro.Operador.IgualQue, hileraActual)
+            filtro.agregarCondicion("idEstablo", MGFiltro.Operador.Igual, Integer.Parse(currentEstablo.oid))
+            filtro.agregarCondicion("NumeroHilera", MGFiltro.Operador.Igual, hileraActual)
             ' Ordering by NumeroBox is what puts the boxes left to right in a row.
             filtro.ordenarPor("NumeroBox")
 

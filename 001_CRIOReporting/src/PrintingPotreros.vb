@@ -270,7 +270,7 @@ Public Class PrintingPotreros
 
         ' Pasture uses the Malo/Bueno/Medio texts, while water and shade use the
         ' Mala/Buena/Media texts. A grade outside these three values prints nothing.
-        If _potrero.NivelDePastura = Potrero.Grado.Malo Then
+        If _potrero.NivelDePastura = Potrero.Grado.Bajo Then
             g.DrawString(intlMalo, fuenteNombreVaca, Brushes.DarkGreen, datosGral, formatoCentrado)
         ElseIf _potrero.NivelDePastura = Potrero.Grado.Bueno Then
             g.DrawString(intlBueno, fuenteNombreVaca, Brushes.DarkGreen, datosGral, formatoCentrado)
@@ -281,7 +281,7 @@ Public Class PrintingPotreros
         ' Moves one cell plus the double gap to the right, so the grade text lines up under
         ' the matching icon.
         datosGral.Offset(anchoCelda + (x_Pasto * 2), 0)
-        If _potrero.NivelDeAgua = Potrero.Grado.Malo Then
+        If _potrero.NivelDeAgua = Potrero.Grado.Bajo Then
             g.DrawString(intlMala, fuenteNombreVaca, Brushes.DarkGreen, datosGral, formatoCentrado)
         ElseIf _potrero.NivelDeAgua = Potrero.Grado.Bueno Then
             g.DrawString(intlBuena, fuenteNombreVaca, Brushes.DarkGreen, datosGral, formatoCentrado)
@@ -290,7 +290,7 @@ Public Class PrintingPotreros
         End If
 
         datosGral.Offset(anchoCelda + (x_Pasto * 2), 0)
-        If _potrero.NivelDeSombra = Potrero.Grado.Malo Then
+        If _potrero.NivelDeSombra = Potrero.Grado.Bajo Then
             g.DrawString(intlMala, fuenteNombreVaca, Brushes.DarkGreen, datosGral, formatoCentrado)
         ElseIf _potrero.NivelDeSombra = Potrero.Grado.Bueno Then
             g.DrawString(intlBuena, fuenteNombreVaca, Brushes.DarkGreen, datosGral, formatoCentrado)
@@ -488,7 +488,7 @@ Public Class PrintingPotreros
         ev.Graphics.DrawImage(_iconoArbol, New RectangleF(celdaArea.X + (anchoColumna * 2) + (anchoColumna / 2) - 12, celdaArea.Y, 24, 24))
 
         Dim celdaPasto As New RectangleF(celdaArea.X, celdaArea.Y + 25, anchoColumna, 20)
-        If currentPotrero.NivelDePastura = Potrero.Grado.Malo Then
+        If currentPotrero.NivelDePastura = Potrero.Grado.Bajo Then
             ev.Graphics.DrawString(Me.intlMalo, fontListadoTituloCabecera, Brushes.DarkGreen, celdaPasto, formatoCentrado)
         ElseIf currentPotrero.NivelDePastura = Potrero.Grado.Bueno Then
             ev.Graphics.DrawString(Me.intlBueno, fontListadoTituloCabecera, Brushes.DarkGreen, celdaPasto, formatoCentrado)
@@ -498,7 +498,7 @@ Public Class PrintingPotreros
 
         celdaPasto.Offset(anchoColumna, 0)
 
-        If currentPotrero.NivelDeAgua = Potrero.Grado.Malo Then
+        If currentPotrero.NivelDeAgua = Potrero.Grado.Bajo Then
             ev.Graphics.DrawString(Me.intlMala, fontListadoTituloCabecera, Brushes.DarkGreen, celdaPasto, formatoCentrado)
         ElseIf currentPotrero.NivelDeAgua = Potrero.Grado.Bueno Then
             ev.Graphics.DrawString(Me.intlBuena, fontListadoTituloCabecera, Brushes.DarkGreen, celdaPasto, formatoCentrado)
@@ -508,7 +508,7 @@ Public Class PrintingPotreros
 
         celdaPasto.Offset(anchoColumna, 0)
 
-        If currentPotrero.NivelDeSombra = Potrero.Grado.Malo Then
+        If currentPotrero.NivelDeSombra = Potrero.Grado.Bajo Then
             ev.Graphics.DrawString(Me.intlMala, fontListadoTituloCabecera, Brushes.DarkGreen, celdaPasto, formatoCentrado)
         ElseIf currentPotrero.NivelDeSombra = Potrero.Grado.Bueno Then
             ev.Graphics.DrawString(Me.intlBuena, fontListadoTituloCabecera, Brushes.DarkGreen, celdaPasto, formatoCentrado)

@@ -832,12 +832,12 @@ Public Class PrintingReproduction : Inherits PrintingBase
                         ' Escribo el numero de Dosis
                         ev.Graphics.DrawString(nroPajilla.ToString, f_Normal, Brushes.Black, New RectangleF(xSubIzq, yDosisAux + (altOBSPajilla * (nroPajilla - 1)), xEstado - xSubIzq, altOBSPajilla), formatoCentrado)
                         ' Coloco el estado disponible, enviada o descartada
-                        If currentPajilla.Estado = Pajilla.EstadoPajilla.eEnviada Then
+                        If currentPajilla.Estado = Pajilla.EstadoPajilla.Enviada Then
                             ' A status outside the three known values leaves the cell blank.
                             ev.Graphics.DrawString(intlEnviada, f_Normal, Brushes.Black, New RectangleF(xEstado, yDosisAux + (altOBSPajilla * (nroPajilla - 1)), xEnviada - xEstado, altOBSPajilla), formatoCentrado)
-                        ElseIf currentPajilla.Estado = Pajilla.EstadoPajilla.eDisponible Then
+                        ElseIf currentPajilla.Estado = Pajilla.EstadoPajilla.Disponible Then
                             ev.Graphics.DrawString(intlDisponible, f_Normal, Brushes.Black, New RectangleF(xEstado, yDosisAux + (altOBSPajilla * (nroPajilla - 1)), xEnviada - xEstado, altOBSPajilla), formatoCentrado)
-                        ElseIf currentPajilla.Estado = Pajilla.EstadoPajilla.eDescartada Then
+                        ElseIf currentPajilla.Estado = Pajilla.EstadoPajilla.Descartada Then
                             ev.Graphics.DrawString(intlDescartada, f_Normal, Brushes.Black, New RectangleF(xEstado, yDosisAux + (altOBSPajilla * (nroPajilla - 1)), xEnviada - xEstado, altOBSPajilla), formatoCentrado)
                         End If
                         ' Coloco la fecha de envio de la dosis

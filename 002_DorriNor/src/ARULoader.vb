@@ -23,7 +23,7 @@ Public Class ARULoader
             Dim limiteCaballosDeVersion As Integer = CType(MetodosShared.DatosComprador.TipoDeVersion, Integer)
             ' Blocks only when the stored count is above the limit, not equal to it.
             If CCaballo.GetCantidadDeCaballos() > limiteCaballosDeVersion Then
-                Dim msg As New InfoMessage(300, "CRIO", String.Format(MetodosShared.Traductor.GetTextFor("_intl_LimiteCantCaballosAlcanzado_"), limiteCaballosDeVersion.ToString()), CommonUI.InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
+                Dim msg As New InfoMessage(300, "CRIO", String.Format(MetodosShared.Traductor.GetTextFor("_intl_LimiteCantCaballosAlcanzado_"), limiteCaballosDeVersion.ToString()), InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
                 btnComenzar.Enabled = False
             End If
         End If

@@ -176,7 +176,7 @@ Public Class DBUpdateScripts
             sb2.Append("SELECT oidCaballo, Señas FROM Caballos")
             cmd.CommandText = sb2.ToString()
             Dim dataCaballos As New System.Data.DataTable
-            Dim adapterCaballos As New System.Data.OleDb.OleDbDataAdapter(cmd)
+            Dim adapterCaballos As New OleDbDataAdapter(cmd)
             adapterCaballos.Fill(dataCaballos)
 
             For Each row As DataRow In dataCaballos.Rows

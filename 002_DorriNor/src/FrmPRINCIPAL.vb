@@ -214,7 +214,7 @@ Public Class FrmPRINCIPAL
             If archivoCRIOC <> "" Then
                 If ThreadSplash IsNot Nothing AndAlso ThreadSplash.IsAlive Then ThreadSplash.Abort()
                 'Cargo los caballos del archivo .CRIOC
-                If DatosComprador.TipoDeVersion <> TiposDeVersion.FULL Then
+                If DatosComprador.TipoDeVersion <> CustomMediaData.UserInfo.VersionDorriNor.BRAVETRO_FULL Then
                     Dim maxCaballos As Integer = CType(DatosComprador.TipoDeVersion, Integer)
                     If CCaballo.GetCantidadDeCaballos > maxCaballos Then
                         Dim msg As New InfoMessage(300, "CRIO", String.Format(Traductor.GetTextFor("_intl_LimiteCantCaballosAlcanzado_"), maxCaballos.ToString), InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
@@ -786,7 +786,7 @@ Public Class FrmPRINCIPAL
 
         Dim rectTitulo As Rectangle = recDescripcion
         rectTitulo.Height = 30
-        CRIOReporting.PrintingLogicCommon.DrawFilledHalfRoundedRect(pevent.Graphics, Pens.Sienna, recDescripcion.X, recDescripcion.Y, recDescripcion.Width - 1, recDescripcion.Height - 1, 15, Color.WhiteSmoke, Color.Transparent, Drawing.Drawing2D.LinearGradientMode.Vertical, CRIOReporting.PrintingLogicCommon.TipoDeRectangulo.Completo)
+        CRIOReporting.PrintingLogicCommon.DrawFilledHalfRoundedRect(pevent.Graphics, Pens.Sienna, recDescripcion.X, recDescripcion.Y, recDescripcion.Width - 1, recDescripcion.Height - 1, 15, Color.WhiteSmoke, Color.Transparent, Drawing.Drawing2D.LinearGradientMode.Vertical, CRIOReporting.PrintingLogicCommon.TipoDeRectangulo.Redondeado)
         Dim rectTituloTexto As New RectangleF(rectTitulo.X, rectTitulo.Y, rectTitulo.Width - 20, rectTitulo.Height - 10)
         rectTituloTexto.Offset(10, 5)
 
@@ -840,7 +840,7 @@ Public Class FrmPRINCIPAL
         ' tareasProximas and PanelTareasPendientes. On a Monday it covers Monday through Sunday,
         ' so a task due today shows in both the today list and the upcoming list.
         filtroHoy.agregarCondicion("Realizada", MGFiltro.Operador.Igual, False)
-        filtroHoy.agregarCondicion("Fecha", MGFiltro.Operador.MayorOIgual, Date.Today)
+        filtroHoy.agregarCondicion("Fecha", MGFiltro.Operador.MayorIgual, Date.Today)
         filtroHoy.agregarCondicion("Fecha", MGFiltro.Operador.Menor, Date.Today.AddDays(7))
 
         ' Strictly before today, so today's tasks are never counted as overdue.

@@ -54,7 +54,7 @@ Public Class frmSeleccionarPotrero
     Private Sub CargarArbolPotreros()
         Dim FiltroPotreros As New MGFiltro()
         ' Excludes the paddock the caller passed as current.
-        FiltroPotreros.agregarCondicion("idPotrero", MGFiltro.Operador.differentFrom, _idPotreroActual)
+        FiltroPotreros.agregarCondicion("idPotrero", MGFiltro.Operador.Distinto, _idPotreroActual)
         Dim colPotreros As Collection
         colPotreros = GetPotreros(FiltroPotreros)
 

@@ -124,19 +124,19 @@ Public Class HostServices
     Public Function GetImagenesDeUnCaballos(ByVal pIdCaballo As String) As DataSet Implements PluginInterfaces.IPluginHost.GetImagenesDeUnCaballos
         Dim pFiltro As New MGFiltro
         ' The same oidC filter is used for images, competitions and trainings.
-        pFiltro.agregarCondicion("oidC", MGFiltro.Operador.Igual_, pIdCaballo)
+        pFiltro.agregarCondicion("oidC", MGFiltro.Operador.Igual, pIdCaballo)
         Return CImagen.GetDSImagenes(pFiltro)
     End Function
 
     Public Function GetCompetencias(ByVal pIdCaballo As String) As DataSet Implements PluginInterfaces.IPluginHost.GetCompetencias
         Dim pFiltro As New MGFiltro
-        pFiltro.agregarCondicion("oidC", MGFiltro.Operador.Igual_, pIdCaballo)
+        pFiltro.agregarCondicion("oidC", MGFiltro.Operador.Igual, pIdCaballo)
         Return CCompetencia.GetDatasetCompetencias(pFiltro)
     End Function
 
     Public Function GetEntrenamientos(ByVal pIdCaballo As String) As DataSet Implements PluginInterfaces.IPluginHost.GetEntrenamientos
         Dim pFiltro As New MGFiltro
-        pFiltro.agregarCondicion("oidC", MGFiltro.Operador.Igual_, pIdCaballo)
+        pFiltro.agregarCondicion("oidC", MGFiltro.Operador.Igual, pIdCaballo)
         Return CEntrenamiento.GetDSEntrenamientos(pFiltro)
     End Function
 

@@ -134,9 +134,9 @@ Public Class MGOpcionesBusqueda
             _like = _like.Replace("*", "%")
             ' Negation applies only to the name condition.
             If Me.CheckNegacion.Checked Then
-                filtro.agregarCondicion("Nombre", MGFiltro.Operador.NotLike, _like & "%")
+                filtro.agregarCondicion("Nombre", MGFiltro.Operador.OperadorNOTLike, _like & "%")
             Else
-                filtro.agregarCondicion("Nombre", MGFiltro.Operador.Like, _like & "%")
+                filtro.agregarCondicion("Nombre", MGFiltro.Operador.OperadorLike, _like & "%")
             End If
         End If
 
@@ -144,7 +144,7 @@ Public Class MGOpcionesBusqueda
         Dim tBU As String
         If Me.tbBU.Text.Trim <> "" Then
             tBU = Me.tbBU.Text.Replace("'", "''")
-            filtro.agregarCondicion("BU", MGFiltro.Operador.Like, tBU & "%")
+            filtro.agregarCondicion("BU", MGFiltro.Operador.OperadorLike, tBU & "%")
         End If
 
         Dim tRP As Integer
@@ -152,13 +152,13 @@ Public Class MGOpcionesBusqueda
             ' CInt throws on non-numeric text, and leading zeros are lost: "007" becomes 7, so the
             ' match is "7%".
             tRP = CInt(Me.tbRP.Text.Trim)
-            filtro.agregarCondicion("RP", MGFiltro.Operador.Like, tRP & "%")
+            filtro.agregarCondicion("RP", MGFiltro.Operador.OperadorLike, tRP & "%")
         End If
 
         Dim _cabaña As String
         If Me.tbCriadero.Text.Trim <> "" Then
             _cabaña = Me.tbCriadero.Text.Trim.Replace("'", "''")
-            filtro.agregarCondicion("Cabaña", MGFiltro.Operador.Like, _cabaña & "%")
+            filtro.agregarCondicion("Cabaña", MGFiltro.Operador.OperadorLike, _cabaña & "%")
         End If
         ''''''''''''
         '''Combos
@@ -179,7 +179,7 @@ Public Class MGOpcionesBusqueda
         ''''''''''''''''''''''''
         If Me.tbPelo.Text.Trim <> "" Then
             ' Coat is a substring match (% on both sides), unlike the prefix matches above.
-            filtro.agregarCondicion("Pelo", MGFiltro.Operador.Like, "%" & Me.tbPelo.Text.Replace("'", "''") & "%")
+            filtro.agregarCondicion("Pelo", MGFiltro.Operador.OperadorLike, "%" & Me.tbPelo.Text.Replace("'", "''") & "%")
         End If
 
         Dim criador As CCriador

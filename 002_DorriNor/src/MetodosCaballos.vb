@@ -178,7 +178,7 @@ Public Class ImportacionCRIOC
 			avance.btnSalir.Enabled = False
 			avance.ShowDialog()
 		End If
-        XMLMngr.getInstancia().BorrarDataSET()
+        ComponentXML.getInstancia().BorrarDataSET()
 		Me.listaCaballosImportados = Nothing
 		Me.dsImportacion.Clear()
 

@@ -368,7 +368,7 @@ Module MetodosLoader
 
                 Dim unaSenia As New Senia
                 unaSenia.Nombre = unCab.SeñasPatas
-                unaSenia.Tipo = Senia.TipoSenia.Extremidades
+                unaSenia.Tipo = Senia.TipoSenia.Patas
                 If Not Senia.ExisteSenia(unaSenia) Then
                     unaSenia.CrearActualizarRegistro()
 
@@ -691,7 +691,7 @@ Module MetodosLoader
                 Throw New Exception("No fue posible abrir el archivo.")
             End If
 
-            XMLMngr.getInstancia.ReadXML(strRutaTemporal)
+            ComponentXML.getInstancia.ReadXML(strRutaTemporal)
             ImportacionSELVELIN = New ImportacionCRIOC(ds)
             ' Paso a String el archivo de xml
             ImportacionSELVELIN.dataSet_TO_Lista()

@@ -196,7 +196,7 @@ Public Class NodoArbolGenealogico
         filtro.agregarCondicion("oidCaballo", MGFiltro.Operador.distinto, caballoHijo.oidCaballo)
         ' A Date equal to Nothing is the default value, treated here as no birth date.
         If Not caballoHijo.Nacimiento = Nothing Then
-            filtro.agregarCondicion("Nacimiento", MGFiltro.Operador.MenorOIgualQue, caballoHijo.Nacimiento)
+            filtro.agregarCondicion("Nacimiento", MGFiltro.Operador.MenorIgual, caballoHijo.Nacimiento)
         End If
 
         Dim ingresoRapido As New frmSeleccCaballo(filtro, True, _sexo)

@@ -198,7 +198,7 @@ Public Class NodoEstablo
         If frmSeleccCaballo.Seleccionado IsNot Nothing Then
 
             Dim filtro As New GalriRel.MGFiltro
-            filtro.agregarCondicion("oidCaballo", GalriRel.MGFiltro.Operador.mgIgual, frmSeleccCaballo.Seleccionado.oid)
+            filtro.agregarCondicion("oidCaballo", GalriRel.MGFiltro.Operador.Igual, frmSeleccCaballo.Seleccionado.oid)
 
             ' A horse may occupy only one stall. It is assigned only when no stall record already
             ' holds its oid.
@@ -281,9 +281,9 @@ Public Class NodoEstablo
         If _clicking Then
             ' The 3 px red pen needs extra inset (Width-2, Height-3) so its stroke is not clipped
             ' at the right and bottom edges. The 1 px pen below needs only Width-1, Height-1.
-            DrawFilledHalfRoundedRect(e.Graphics, New Pen(Color.Red, 3), layoutRectangle.X, layoutRectangle.Y, layoutRectangle.Width - 2, layoutRectangle.Height - 3, arcChico, _ColorInicialClicked, _ColorFinalClicked, LinearGradientMode.ForwardDiagonal, TipoDeRectangulo.RectanguloCompleto)
+            DrawFilledHalfRoundedRect(e.Graphics, New Pen(Color.Red, 3), layoutRectangle.X, layoutRectangle.Y, layoutRectangle.Width - 2, layoutRectangle.Height - 3, arcChico, _ColorInicialClicked, _ColorFinalClicked, LinearGradientMode.ForwardDiagonal, TipoDeRectangulo.Redondeado)
         Else
-            DrawFilledHalfRoundedRect(e.Graphics, Pens.Sienna, layoutRectangle.X, layoutRectangle.Y, layoutRectangle.Width - 1, layoutRectangle.Height - 1, arcChico, _ColorInicial, _ColorFinal, LinearGradientMode.ForwardDiagonal, TipoDeRectangulo.RectanguloCompleto)
+            DrawFilledHalfRoundedRect(e.Graphics, Pens.Sienna, layoutRectangle.X, layoutRectangle.Y, layoutRectangle.Width - 1, layoutRectangle.Height - 1, arcChico, _ColorInicial, _ColorFinal, LinearGradientMode.ForwardDiagonal, TipoDeRectangulo.Redondeado)
         End If
 
         Dim sf As New StringFormat
@@ -300,7 +300,7 @@ Public Class NodoEstablo
                 If _currentCaballeriza.TieneOtraFuncion Then
                     'DIBJUAMOS el texto o la imagen
 
-                    DrawFilledHalfRoundedRect(e.Graphics, Pens.Sienna, layoutRectangle.X, layoutRectangle.Y, layoutRectangle.Width - 1, layoutRectangle.Height - 1, arcChico, Color.Wheat, Color.Wheat, LinearGradientMode.ForwardDiagonal, TipoDeRectangulo.RectanguloCompleto)
+                    DrawFilledHalfRoundedRect(e.Graphics, Pens.Sienna, layoutRectangle.X, layoutRectangle.Y, layoutRectangle.Width - 1, layoutRectangle.Height - 1, arcChico, Color.Wheat, Color.Wheat, LinearGradientMode.ForwardDiagonal, TipoDeRectangulo.Redondeado)
 
                     Dim lyout As New RectangleF(layoutRectangle.X, layoutRectangle.Y, layoutRectangle.Width, layoutRectangle.Height)
 
@@ -316,7 +316,7 @@ Public Class NodoEstablo
                 ' Short tiles show only the name band, Height-30 tall, leaving the bottom 30 px
                 ' for the number circle. For example, Height 100 gives a 70 px band.
                 If Me.Height < 110 Then
-                    DrawFilledHalfRoundedRect(e.Graphics, Pens.Sienna, layoutRectangle.X, layoutRectangle.Y, layoutRectangle.Width - 1, Me.Height - 30, arcChico, colorGrisInicio, colorGrisFin, LinearGradientMode.ForwardDiagonal, TipoDeRectangulo.RectanguloInferior)
+                    DrawFilledHalfRoundedRect(e.Graphics, Pens.Sienna, layoutRectangle.X, layoutRectangle.Y, layoutRectangle.Width - 1, Me.Height - 30, arcChico, colorGrisInicio, colorGrisFin, LinearGradientMode.ForwardDiagonal, TipoDeRectangulo.Arriba)
                     e.Graphics.DrawString(_caballoActual.Nombre.ToUpper(), New Font(Me.Font, FontStyle.Bold), Brushes.Black, New RectangleF(layoutRectangle.X, layoutRectangle.Y, layoutRectangle.Width - 1, Me.Height - 30), sf)
                 Else
                     ' X is the 20 px icon column. Row text starts after it, and its width is
@@ -325,7 +325,7 @@ Public Class NodoEstablo
                     Dim inicio As Integer
 
                     'Draw the top rectangle with the name of the horsie
-                    DrawFilledHalfRoundedRect(e.Graphics, Pens.Sienna, layoutRectangle.X, layoutRectangle.Y, layoutRectangle.Width - 1, 40, arcChico, colorGrisInicio, colorGrisFin, LinearGradientMode.ForwardDiagonal, TipoDeRectangulo.RectanguloInferior)
+                    DrawFilledHalfRoundedRect(e.Graphics, Pens.Sienna, layoutRectangle.X, layoutRectangle.Y, layoutRectangle.Width - 1, 40, arcChico, colorGrisInicio, colorGrisFin, LinearGradientMode.ForwardDiagonal, TipoDeRectangulo.Arriba)
                     e.Graphics.DrawString(_caballoActual.Nombre.ToUpper, New Font(Me.Font, FontStyle.Bold), Brushes.Black, New RectangleF(layoutRectangle.X, layoutRectangle.Y, layoutRectangle.Width - 1, 40), sf)
                     ' Rows are 20 px tall and placed every 23 px below the 40 px name band, at 43,
                     ' 66, 89 and 112. The last row ends at 132, clear of the number circle at
@@ -333,25 +333,25 @@ Public Class NodoEstablo
                     inicio = 43
 
                     'Draw Entrada
-                    DrawFilledHalfRoundedRect(e.Graphics, Pens.Sienna, layoutRectangle.X + 3, layoutRectangle.Y + inicio, layoutRectangle.Width - 7, 20, 5, colorGrisFin, colorGrisFin, LinearGradientMode.ForwardDiagonal, TipoDeRectangulo.Cuadrado)
+                    DrawFilledHalfRoundedRect(e.Graphics, Pens.Sienna, layoutRectangle.X + 3, layoutRectangle.Y + inicio, layoutRectangle.Width - 7, 20, 5, colorGrisFin, colorGrisFin, LinearGradientMode.ForwardDiagonal, TipoDeRectangulo.Redondeado)
                     e.Graphics.DrawString(_currentCaballeriza.FechaDeEntrada.ToString(userConfigSettings.FormatoFecha), Me.Font, Brushes.Black, New RectangleF(layoutRectangle.X + 3 + X, layoutRectangle.Y + inicio, layoutRectangle.Width - 7 - X, 20), sf)
                     e.Graphics.DrawImage(_iconoEntrada, layoutRectangle.X + 5, layoutRectangle.Y + inicio + 1, 20, 20)
                     inicio = inicio + 23
 
                     'Draw Salida
                     If _currentCaballeriza.FechaDeSalida < Date.Today Then 'Already leaves
-                        DrawFilledHalfRoundedRect(e.Graphics, Pens.Sienna, layoutRectangle.X + 3, layoutRectangle.Y + inicio, layoutRectangle.Width - 7, 20, 5, Color.Red, colorGrisFin, LinearGradientMode.ForwardDiagonal, TipoDeRectangulo.Cuadrado)
+                        DrawFilledHalfRoundedRect(e.Graphics, Pens.Sienna, layoutRectangle.X + 3, layoutRectangle.Y + inicio, layoutRectangle.Width - 7, 20, 5, Color.Red, colorGrisFin, LinearGradientMode.ForwardDiagonal, TipoDeRectangulo.Redondeado)
                         e.Graphics.DrawImage(_iconoSalida, layoutRectangle.X + 5, layoutRectangle.Y + inicio + 1, 20, 20)
                         e.Graphics.DrawImage(_iconoWarning, layoutRectangle.X + 28, layoutRectangle.Y + inicio + 5, 12, 12)
                     Else
-                        DrawFilledHalfRoundedRect(e.Graphics, Pens.Sienna, layoutRectangle.X + 3, layoutRectangle.Y + inicio, layoutRectangle.Width - 7, 20, 5, colorGrisFin, colorGrisFin, LinearGradientMode.ForwardDiagonal, TipoDeRectangulo.Cuadrado)
+                        DrawFilledHalfRoundedRect(e.Graphics, Pens.Sienna, layoutRectangle.X + 3, layoutRectangle.Y + inicio, layoutRectangle.Width - 7, 20, 5, colorGrisFin, colorGrisFin, LinearGradientMode.ForwardDiagonal, TipoDeRectangulo.Redondeado)
                         e.Graphics.DrawImage(_iconoSalida, layoutRectangle.X + 5, layoutRectangle.Y + inicio + 1, 20, 20)
                     End If
                     e.Graphics.DrawString(_currentCaballeriza.FechaDeSalida.ToString(userConfigSettings.FormatoFecha), Me.Font, Brushes.Black, New RectangleF(layoutRectangle.X + 3 + X, layoutRectangle.Y + inicio, layoutRectangle.Width - 7 - X, 20), sf)
                     inicio = inicio + 23
 
                     'Draw Responsable name
-                    DrawFilledHalfRoundedRect(e.Graphics, Pens.Sienna, layoutRectangle.X + 3, layoutRectangle.Y + inicio, layoutRectangle.Width - 7, 20, 5, colorGrisFin, colorGrisFin, LinearGradientMode.ForwardDiagonal, TipoDeRectangulo.Cuadrado)
+                    DrawFilledHalfRoundedRect(e.Graphics, Pens.Sienna, layoutRectangle.X + 3, layoutRectangle.Y + inicio, layoutRectangle.Width - 7, 20, 5, colorGrisFin, colorGrisFin, LinearGradientMode.ForwardDiagonal, TipoDeRectangulo.Redondeado)
                     Dim nombre As String = _currentCaballeriza.Responsable
                     ' Names over 19 characters are cut to 18 characters plus "...", 21 in all. A
                     ' name of exactly 19 characters is kept whole.
@@ -364,7 +364,7 @@ Public Class NodoEstablo
                     inicio = inicio + 23
 
                     'Draw Alimentacion
-                    DrawFilledHalfRoundedRect(e.Graphics, Pens.Sienna, layoutRectangle.X + 3, layoutRectangle.Y + inicio, layoutRectangle.Width - 7, 20, 5, colorGrisFin, colorGrisFin, LinearGradientMode.ForwardDiagonal, TipoDeRectangulo.Cuadrado)
+                    DrawFilledHalfRoundedRect(e.Graphics, Pens.Sienna, layoutRectangle.X + 3, layoutRectangle.Y + inicio, layoutRectangle.Width - 7, 20, 5, colorGrisFin, colorGrisFin, LinearGradientMode.ForwardDiagonal, TipoDeRectangulo.Redondeado)
                     ' -1 means the horse has no feed assigned. The row then shows only the icon.
                     Dim idAlim As Integer = _caballoActual.GetIDAlimentacion
                     If idAlim <> -1 Then

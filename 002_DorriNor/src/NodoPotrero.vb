@@ -167,9 +167,9 @@ Public Class NodoPotrero
         Dim colorOtroTransp As Color = Color.FromArgb(200, Color.Wheat)
 
         If _clicking = True Then
-            PrintingLogicCommon.DrawFilledHalfRoundedRect(e.Graphics, New Pen(Color.Sienna, 1), recControl.X, recControl.Y, recControl.Width - 1, recControl.Height - 1, 10, _ColorInicialClicked, _ColorFinalClicked, Drawing2D.LinearGradientMode.ForwardDiagonal, PrintingLogicCommon.TipoDeRectangulo.Normal)
+            PrintingLogicCommon.DrawFilledHalfRoundedRect(e.Graphics, New Pen(Color.Sienna, 1), recControl.X, recControl.Y, recControl.Width - 1, recControl.Height - 1, 10, _ColorInicialClicked, _ColorFinalClicked, Drawing2D.LinearGradientMode.ForwardDiagonal, PrintingLogicCommon.TipoDeRectangulo.Redondeado)
         Else
-            PrintingLogicCommon.DrawFilledHalfRoundedRect(e.Graphics, Pens.Sienna, recControl.X, recControl.Y, recControl.Width - 1, recControl.Height - 1, 10, _ColorInicial, _ColorFinal, Drawing2D.LinearGradientMode.ForwardDiagonal, PrintingLogicCommon.TipoDeRectangulo.Normal)
+            PrintingLogicCommon.DrawFilledHalfRoundedRect(e.Graphics, Pens.Sienna, recControl.X, recControl.Y, recControl.Width - 1, recControl.Height - 1, 10, _ColorInicial, _ColorFinal, Drawing2D.LinearGradientMode.ForwardDiagonal, PrintingLogicCommon.TipoDeRectangulo.Redondeado)
         End If
         Dim SF As New StringFormat
         SF.Alignment = StringAlignment.Center
@@ -187,13 +187,13 @@ Public Class NodoPotrero
         ' The header is 25 px tall. The footer bar and the population box height below depend on
         ' this same value.
         Dim altoCabecera As Single = 25.0F
-        PrintingLogicCommon.DrawFilledHalfRoundedRect(e.Graphics, Pens.DarkGreen, recControl.X, recControl.Y, recControl.Width - 1, altoCabecera, 10, _ColorInicial, _ColorFinal, Drawing2D.LinearGradientMode.Vertical, PrintingLogicCommon.TipoDeRectangulo.SuperiorRedondeado)
+        PrintingLogicCommon.DrawFilledHalfRoundedRect(e.Graphics, Pens.DarkGreen, recControl.X, recControl.Y, recControl.Width - 1, altoCabecera, 10, _ColorInicial, _ColorFinal, Drawing2D.LinearGradientMode.Vertical, PrintingLogicCommon.TipoDeRectangulo.Arriba)
         'nueva letra para cada control, de modo de ajustar el nombre entero
         Dim f1 As Font = PrintingLogicCommon.GetBestFitFont(_potrero.Nombre, Me.Font, recControl.Width - 7, e.Graphics)
         e.Graphics.DrawString(_potrero.Nombre, f1, Brushes.White, New RectangleF(recControl.X + 3, recControl.Y + 2, recControl.Width - 7, 20), SF)
 
         ' The gradient colors are swapped compared with the header so the footer mirrors it.
-        PrintingLogicCommon.DrawFilledHalfRoundedRect(e.Graphics, Pens.DarkGreen, recControl.X, recControl.Y + recControl.Height - altoCabecera, recControl.Width - 1, altoCabecera - 1, 10, _ColorFinal, _ColorInicial, Drawing2D.LinearGradientMode.Vertical, PrintingLogicCommon.TipoDeRectangulo.InferiorRedondeado)
+        PrintingLogicCommon.DrawFilledHalfRoundedRect(e.Graphics, Pens.DarkGreen, recControl.X, recControl.Y + recControl.Height - altoCabecera, recControl.Width - 1, altoCabecera - 1, 10, _ColorFinal, _ColorInicial, Drawing2D.LinearGradientMode.Vertical, PrintingLogicCommon.TipoDeRectangulo.Abajo)
 
         ' For the designer size of 150x170, the indicator width is 50 - 15 = 35, the height is
         ' (170 - 50 - 15) / 2.5 = 42 and the margin is 7.5. Columns step by 35 + 15 = 50, so three

@@ -165,7 +165,7 @@ Partial Class frmABMAsociaciones
         '
         'MgSeparador1
         '
-        Me.MgSeparador1.AlineacionColores = CommonUI.MGSeparador.AlineacionSeparador.CenterCenter
+        Me.MgSeparador1.AlineacionColores = CommonUI.MGSeparador.AlineacionSeparador.Centro
         Me.MgSeparador1.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.MgSeparador1.BackColor = System.Drawing.Color.Transparent
         Me.MgSeparador1.ColorDeshabilitado = System.Drawing.Color.Gainsboro

@@ -121,7 +121,7 @@ Partial Class frmABMEstablos
         '
         'MgSeparador1
         '
-        Me.MgSeparador1.AlineacionColores = CommonUI.MGSeparador.AlineacionSeparador.Izquierda_Derecha
+        Me.MgSeparador1.AlineacionColores = CommonUI.MGSeparador.AlineacionSeparador.Izquierda
         Me.MgSeparador1.BackColor = System.Drawing.Color.Transparent
         Me.MgSeparador1.ColorDeshabilitado = System.Drawing.Color.Gainsboro
         Me.MgSeparador1.ColorSeparador = System.Drawing.Color.Peru
@@ -290,7 +290,7 @@ Partial Class frmABMEstablos
         '
         'MgSeparador2
         '
-        Me.MgSeparador2.AlineacionColores = CommonUI.MGSeparador.AlineacionSeparador.Derecha_Izquierda
+        Me.MgSeparador2.AlineacionColores = CommonUI.MGSeparador.AlineacionSeparador.Derecha
         Me.MgSeparador2.BackColor = System.Drawing.Color.Transparent
         Me.MgSeparador2.ColorDeshabilitado = System.Drawing.Color.Gainsboro
         Me.MgSeparador2.ColorSeparador = System.Drawing.Color.Peru

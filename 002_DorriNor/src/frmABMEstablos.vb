@@ -91,7 +91,7 @@ Public Class frmABMEstablos
 
     Private Sub pnlEjemplo_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles pnlEjemplo.Paint
         e.Graphics.SmoothingMode = Drawing2D.SmoothingMode.AntiAlias
-        CRIOReporting.PrintingLogicCommon.DrawFilledHalfRoundedRect(e.Graphics, Pens.Brown, 0, 0, Me.pnlEjemplo.Width - 1, Me.pnlEjemplo.Height - 1, 10, Color.WhiteSmoke, Color.LightSalmon, System.Drawing.Drawing2D.LinearGradientMode.ForwardDiagonal, CRIOReporting.PrintingLogicCommon.TipoDeRectangulo.Provisto)
+        CRIOReporting.PrintingLogicCommon.DrawFilledHalfRoundedRect(e.Graphics, Pens.Brown, 0, 0, Me.pnlEjemplo.Width - 1, Me.pnlEjemplo.Height - 1, 10, Color.WhiteSmoke, Color.LightSalmon, System.Drawing.Drawing2D.LinearGradientMode.ForwardDiagonal, CRIOReporting.PrintingLogicCommon.TipoDeRectangulo.Redondeado)
 
         ' The background is always drawn, but stalls are drawn only while a stable is being
         ' edited.
@@ -251,11 +251,11 @@ Public Class frmABMEstablos
             .CantidadHileras = numCantHileras.Value
             .TienePosicionHorizontal = rbHorizontal.Checked
             If rb_1_1_1_1.Checked Then
-                .Disposicion = GalriRel.Establo.TipoDeDisposicion.Opcion1_Igual
+                .Disposicion = GalriRel.Establo.TipoDeDisposicion.Layout_1_1_1_1
             ElseIf rb_2_2.Checked Then
-                .Disposicion = GalriRel.Establo.TipoDeDisposicion.Opcion2_InverEquidistantes
+                .Disposicion = GalriRel.Establo.TipoDeDisposicion.Layout_2_2
             ElseIf rb_1_2_1.Checked Then
-                .Disposicion = GalriRel.Establo.TipoDeDisposicion.Opcion1_Inversa
+                .Disposicion = GalriRel.Establo.TipoDeDisposicion.Layout_1_2_1
             End If
 
         End With
@@ -283,11 +283,11 @@ Public Class frmABMEstablos
                 numCant3.Value = currentEstablo.BoxesHilera3
                 numCant4.Value = currentEstablo.BoxesHilera4
 
-                If currentEstablo.Disposicion = GalriRel.Establo.TipoDeDisposicion.Opcion1_Igual Then
+                If currentEstablo.Disposicion = GalriRel.Establo.TipoDeDisposicion.Layout_1_1_1_1 Then
                     rb_1_1_1_1.Checked = True
-                ElseIf currentEstablo.Disposicion = GalriRel.Establo.TipoDeDisposicion.Opcion1_Inversa Then
+                ElseIf currentEstablo.Disposicion = GalriRel.Establo.TipoDeDisposicion.Layout_1_2_1 Then
                     rb_1_2_1.Checked = True
-                ElseIf currentEstablo.Disposicion = GalriRel.Establo.TipoDeDisposicion.Opcion2_InverEquidistantes Then
+                ElseIf currentEstablo.Disposicion = GalriRel.Establo.TipoDeDisposicion.Layout_2_2 Then
                     rb_2_2.Checked = True
                 End If
 
@@ -404,11 +404,11 @@ Public Class frmABMEstablos
             Me.numCant3.Value = currentEstablo.BoxesHilera3
             Me.numCant4.Value = currentEstablo.BoxesHilera4
 
-            If currentEstablo.Disposicion = GalriRel.Establo.TipoDeDisposicion.Opcion1_Igual Then
+            If currentEstablo.Disposicion = GalriRel.Establo.TipoDeDisposicion.Layout_1_1_1_1 Then
                 rb_1_1_1_1.Checked = True
-            ElseIf currentEstablo.Disposicion = GalriRel.Establo.TipoDeDisposicion.Opcion1_Inversa Then
+            ElseIf currentEstablo.Disposicion = GalriRel.Establo.TipoDeDisposicion.Layout_1_2_1 Then
                 rb_1_2_1.Checked = True
-            ElseIf currentEstablo.Disposicion = GalriRel.Establo.TipoDeDisposicion.Opcion2_InverEquidistantes Then
+            ElseIf currentEstablo.Disposicion = GalriRel.Establo.TipoDeDisposicion.Layout_2_2 Then
                 rb_2_2.Checked = True
             End If
 
@@ -439,11 +439,11 @@ Public Class frmABMEstablos
         Me.numCant3.Value = currentEstablo.BoxesHilera3
         Me.numCant4.Value = currentEstablo.BoxesHilera4
 
-        If currentEstablo.Disposicion = GalriRel.Establo.TipoDeDisposicion.Opcion1_Igual Then
+        If currentEstablo.Disposicion = GalriRel.Establo.TipoDeDisposicion.Layout_1_1_1_1 Then
             rb_1_1_1_1.Checked = True
-        ElseIf currentEstablo.Disposicion = GalriRel.Establo.TipoDeDisposicion.Opcion1_Inversa Then
+        ElseIf currentEstablo.Disposicion = GalriRel.Establo.TipoDeDisposicion.Layout_1_2_1 Then
             rb_1_2_1.Checked = True
-        ElseIf currentEstablo.Disposicion = GalriRel.Establo.TipoDeDisposicion.Opcion2_InverEquidistantes Then
+        ElseIf currentEstablo.Disposicion = GalriRel.Establo.TipoDeDisposicion.Layout_2_2 Then
             rb_2_2.Checked = True
         End If
 

@@ -96,7 +96,7 @@ Partial Public Class frmABMRazas
         '
         'MgSeparador2
         '
-        Me.MgSeparador2.AlineacionColores = CommonUI.MGSeparador.AlineacionSeparador.Right
+        Me.MgSeparador2.AlineacionColores = CommonUI.MGSeparador.AlineacionSeparador.Derecha
         Me.MgSeparador2.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
         Me.MgSeparador2.BackColor = System.Drawing.Color.Transparent
         Me.MgSeparador2.ColorDeshabilitado = System.Drawing.Color.Gainsboro
@@ -192,7 +192,7 @@ Partial Public Class frmABMRazas
         '
         'MgSeparador1
         '
-        Me.MgSeparador1.AlineacionColores = CommonUI.MGSeparador.AlineacionSeparador.Right
+        Me.MgSeparador1.AlineacionColores = CommonUI.MGSeparador.AlineacionSeparador.Derecha
         Me.MgSeparador1.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
         Me.MgSeparador1.BackColor = System.Drawing.Color.Transparent
         Me.MgSeparador1.ColorDeshabilitado = System.Drawing.Color.Gainsboro

@@ -188,7 +188,7 @@ Partial Class frmAddAsiento
         '
         'MgSeparador1
         '
-        Me.MgSeparador1.AlineacionColores = CommonUI.MGSeparador.AlineacionSeparador.KnownColor
+        Me.MgSeparador1.AlineacionColores = CommonUI.MGSeparador.AlineacionSeparador.Centro
         Me.MgSeparador1.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
         Me.MgSeparador1.BackColor = System.Drawing.Color.Transparent
         Me.MgSeparador1.ColorDeshabilitado = System.Drawing.Color.Gainsboro

@@ -1217,7 +1217,7 @@ Partial Public Class frmAgregarCaballo
         '
         'MgSeparador2
         '
-        Me.MgSeparador2.AlineacionColores = CommonUI.MGSeparador.AlineacionSeparador.TD_BT
+        Me.MgSeparador2.AlineacionColores = CommonUI.MGSeparador.AlineacionSeparador.Vertical
         Me.MgSeparador2.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
         Me.MgSeparador2.BackColor = System.Drawing.Color.Transparent
         Me.BalloonToolTip1.SetBalloonText(Me.MgSeparador2, Nothing)
@@ -1230,7 +1230,7 @@ Partial Public Class frmAgregarCaballo
         '
         'MgSeparador1
         '
-        Me.MgSeparador1.AlineacionColores = CommonUI.MGSeparador.AlineacionSeparador.DR_IZ
+        Me.MgSeparador1.AlineacionColores = CommonUI.MGSeparador.AlineacionSeparador.Derecha
         Me.MgSeparador1.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
         Me.MgSeparador1.BackColor = System.Drawing.Color.Transparent
         Me.BalloonToolTip1.SetBalloonText(Me.MgSeparador1, Nothing)

@@ -70,7 +70,7 @@ Partial Public Class frmAgregarCaballo
         Dim f As New MGFiltro()
         ' Quotes were doubled above. The appended % makes this a prefix match, so "Lu*a" becomes
         ' Nombre LIKE 'Lu%a%'.
-        f.agregarCondicion("Nombre", MGFiltro.Operador.Like_, pFiltroWildcard & "%")
+        f.agregarCondicion("Nombre", MGFiltro.Operador.OperadorLike, pFiltroWildcard & "%")
         Dim pCaballos As Collection = CCaballo.GetCaballos(f)
 
 

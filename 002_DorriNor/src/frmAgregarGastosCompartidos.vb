@@ -151,7 +151,7 @@ Public Class frmAgregarGastosCompartidos
         Dim cab As GalriRel.CCaballo
         If Me.rbActivos.Checked Then
             f = New MGFiltro
-            f.agregarCondicion("Activo", MGFiltro.Operador.es, True)
+            f.agregarCondicion("Activo", MGFiltro.Operador.Igual, True)
             colCaballos = CCaballo.GetCaballos(f)
             hashCaballos = New Hashtable
             For Each cab In colCaballos

@@ -130,7 +130,7 @@ Partial Public Class frmAgregarModificarAdjunto
         '
         'MgSeparador1
         '
-        Me.MgSeparador1.AlineacionColores = CommonUI.MGSeparador.AlineacionSeparador.Inferior
+        Me.MgSeparador1.AlineacionColores = CommonUI.MGSeparador.AlineacionSeparador.Vertical
         Me.MgSeparador1.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.MgSeparador1.BackColor = System.Drawing.Color.Transparent
         Me.MgSeparador1.ColorDeshabilitado = System.Drawing.Color.Gainsboro

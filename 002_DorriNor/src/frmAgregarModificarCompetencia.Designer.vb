@@ -178,7 +178,7 @@ Partial Class frmAgregarModificarCompetencia
         '
         'MgSeparador1
         '
-        Me.MgSeparador1.AlineacionColores = CommonUI.MGSeparador.AlineacionSeparador.Left
+        Me.MgSeparador1.AlineacionColores = CommonUI.MGSeparador.AlineacionSeparador.Izquierda
         Me.MgSeparador1.Anchor = System.Windows.Forms.AnchorStyles.Bottom
         Me.MgSeparador1.BackColor = System.Drawing.Color.Transparent
         Me.MgSeparador1.ColorDeshabilitado = System.Drawing.Color.Gainsboro
@@ -190,7 +190,7 @@ Partial Class frmAgregarModificarCompetencia
         '
         'MgSeparador3
         '
-        Me.MgSeparador3.AlineacionColores = CommonUI.MGSeparador.AlineacionSeparador.Left
+        Me.MgSeparador3.AlineacionColores = CommonUI.MGSeparador.AlineacionSeparador.Izquierda
         Me.MgSeparador3.Anchor = System.Windows.Forms.AnchorStyles.Bottom
         Me.MgSeparador3.BackColor = System.Drawing.Color.Transparent
         Me.MgSeparador3.ColorDeshabilitado = System.Drawing.Color.Gainsboro

@@ -44,7 +44,7 @@ Partial Public Class frmAgregarModificarTipoCompetencia
 
         ' Whitespace-only input counts as empty, and the trimmed text is what gets saved.
         If txbTipoCompetencia.Text.Trim.Length = 0 Then
-            Dim infoMessage As New CommonUI.InfoMessage(300, "CRIO", Traductor.GetTextFor("_intl_Config_DebeIngresarUnTipoDeCompetencia_"), CommonUI.InfoMessage.ImagenAMostrar.Information, False, True)
+            Dim infoMessage As New InfoMessage(300, "CRIO", Traductor.GetTextFor("_intl_Config_DebeIngresarUnTipoDeCompetencia_"), InfoMessage.ImagenAMostrar.Information, False, True)
             txbTipoCompetencia.SelectAll()
         Else
             tipo.Nombre = txbTipoCompetencia.Text.Trim
@@ -55,7 +55,7 @@ Partial Public Class frmAgregarModificarTipoCompetencia
                 Me.ultimoTipo = tipo.Nombre
                 Me.Close()
             Else
-                Dim infoMessage As New CommonUI.InfoMessage(300, "CRIO", String.Format(Traductor.GetTextFor("_intl_Config_YaExisteElTipoDeCompetencia_"), tipo.Nombre), CommonUI.InfoMessage.ImagenAMostrar.Information, False, True)
+                Dim infoMessage As New InfoMessage(300, "CRIO", String.Format(Traductor.GetTextFor("_intl_Config_YaExisteElTipoDeCompetencia_"), tipo.Nombre), InfoMessage.ImagenAMostrar.Information, False, True)
                 txbTipoCompetencia.SelectAll()
             End If
 

@@ -14,7 +14,7 @@ Public Class frmAlimentacionDelCaballo
         currentHorse = pCaballo
         Dim filtroBoxes As New GalriRel.MGFiltro()
         Dim cajasCaballo As Collection
-        filtroBoxes.agregarCondicion("oidCaballo", GalriRel.MGFiltro.Operador.oIgual, currentHorse.oidCaballo)
+        filtroBoxes.agregarCondicion("oidCaballo", GalriRel.MGFiltro.Operador.Igual, currentHorse.oidCaballo)
         cajasCaballo = GalriRel.Caballeriza.GetCaballerizas(filtroBoxes)
         ' With no box, horseBox stays Nothing and the link is hidden so it cannot be clicked.
         If cajasCaballo.Count = 0 Then

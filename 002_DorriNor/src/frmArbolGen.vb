@@ -306,10 +306,10 @@ Public Class frmArbolGen
         If fr.Tag <> "0" Then
 
             If fr.Tag = "1" Then
-                pr = New PrintingLogic(PrintingLogic.TipoImpresion.Pedigree, col)
+                pr = New PrintingLogic(PrintingLogic.TipoImpresion.ArbolGenealogico, col)
                 pr.UsarColoresDeFondo = fr.usarColores
             ElseIf fr.Tag = "2" Then
-                pr = New PrintingLogic(PrintingLogic.TipoImpresion.PuroArbolContorno, col)
+                pr = New PrintingLogic(PrintingLogic.TipoImpresion.ArbolGenealogicoExtendido, col)
                 pr.UsarColoresDeFondo = fr.usarColores
 
             End If
@@ -358,7 +358,7 @@ Public Class frmArbolGen
         Dim pHorse As New PrintingHorse(caballoActual)
         Dim col As New Collection
         col.Add(pHorse)
-        Dim pr As New PrintingLogic(PrintingLogic.TipoImpresion.FichaMiniInfo, col)
+        Dim pr As New PrintingLogic(PrintingLogic.TipoImpresion.Ficha, col)
 
         If PrinterSettings.InstalledPrinters.Count > 0 Then
             'Set document of dialog to our stored document printing
@@ -502,7 +502,7 @@ Public Class frmArbolGen
         Dim pHorse As New PrintingHorse(caballoActual)
         Dim col As New Collection
         col.Add(pHorse)
-        Dim pr As New PrintingLogic(PrintingLogic.TipoImagen.Arbol, col)
+        Dim pr As New PrintingLogic(PrintingLogic.TipoImagen.ArbolGenealogico, col)
 
         Dim frmConfigExportImage As New frmConfigExportImagen(pr)
         Dim dockW As Single

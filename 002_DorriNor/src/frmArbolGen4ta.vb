@@ -450,10 +450,10 @@ Public Class frmArbolGen4ta
         ' genealogy and "2" prints the pedigree selection layout.
         If selTipo.Tag <> "0" Then
             If selTipo.Tag = "1" Then
-                m = New CRIOReporting.PrintingLogic(CRIOReporting.PrintingLogic.TipoImpresion.Genealogy, c)
+                m = New CRIOReporting.PrintingLogic(CRIOReporting.PrintingLogic.TipoImpresion.ArbolGenealogico, c)
                 m.UsarColoresDeFondo = selTipo.usarColores
             ElseIf selTipo.Tag = "2" Then
-                m = New CRIOReporting.PrintingLogic(CRIOReporting.PrintingLogic.TipoImpresion.PedigreeSelectForm, c)
+                m = New CRIOReporting.PrintingLogic(CRIOReporting.PrintingLogic.TipoImpresion.ArbolGenealogicoExtendido, c)
                 m.UsarColoresDeFondo = selTipo.usarColores
             End If
             'Creo el printerObject con el que se hará la impresión
@@ -494,7 +494,7 @@ Public Class frmArbolGen4ta
         Dim c As New Collection
         c.Add(caballoAImprimir)
         'Creo el printerObject con el que se hará la impresión
-        Dim m As New CRIOReporting.PrintingLogic(CRIOReporting.PrintingLogic.TipoImpresion.caballo, c)
+        Dim m As New CRIOReporting.PrintingLogic(CRIOReporting.PrintingLogic.TipoImpresion.Ficha, c)
 
         If System.Drawing.Printing.PrinterSettings.InstalledPrinters.Count > 0 Then
             'Si existe al menos una impresora, puedo imprimir
@@ -624,7 +624,7 @@ Public Class frmArbolGen4ta
 
 
         'Muestro las opciones de impresión de Genealogy
-        Dim m As New CRIOReporting.PrintingLogic(CRIOReporting.PrintingLogic.TipoImagen.Pedigree, c)
+        Dim m As New CRIOReporting.PrintingLogic(CRIOReporting.PrintingLogic.TipoImagen.ArbolGenealogico, c)
         Dim selTipo As New frmConfigExportImagen(m)
         If selTipo.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
             'Pregunto donde quiere guardar la imagen

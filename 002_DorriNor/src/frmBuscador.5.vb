@@ -113,7 +113,7 @@ Partial Public Class frmBuscador
             coleccionCaballos.Add(caballoImprimir)
         Next
 
-        ImpresionGeneral = New PrintingLogic(PrintingLogic.TipoImpresion.ListadoCatalogo, coleccionCaballos)
+        ImpresionGeneral = New PrintingLogic(PrintingLogic.TipoImpresion.Listado, coleccionCaballos)
         'verificamos que existan impresoras
         If System.Drawing.Printing.PrinterSettings.InstalledPrinters.Count > 0 Then
             Dim frmConfig As New frmConfigListados(ImpresionGeneral)
@@ -136,7 +136,7 @@ Partial Public Class frmBuscador
                 End If
             End If
         Else
-            Dim msjError As New InfoMessage(300, Traductor.GetTextFor("_intl_dorriNor-ErrorEnImpresora_"), Traductor.GetTextFor("_intl_ErrorEnImpresora_"), InfoMessage.ImagenAMostrar.SomethingWrong, False)
+            Dim msjError As New InfoMessage(300, Traductor.GetTextFor("_intl_dorriNor-ErrorEnImpresora_"), Traductor.GetTextFor("_intl_ErrorEnImpresora_"), InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
         End If
 
     End Sub
@@ -153,7 +153,7 @@ Partial Public Class frmBuscador
             coleccionCaballos.Add(caballoImprimir)
         Next
 
-        ImpresionGeneral = New PrintingLogic(PrintingLogic.TipoImpresion.ListadoCatalogoConPadres, coleccionCaballos)
+        ImpresionGeneral = New PrintingLogic(PrintingLogic.TipoImpresion.ListadoConPadres, coleccionCaballos)
         ' Unlike the plain listing, the configuration form here is created before the printer
         ' check.
         frmConfig = New frmConfigListados(ImpresionGeneral)
@@ -174,7 +174,7 @@ Partial Public Class frmBuscador
                 End If
             End If
         Else
-            Dim msjError As New InfoMessage(300, Traductor.GetTextFor("_intl_dorriNor-ErrorEnImpresora_"), Traductor.GetTextFor("_intl_ErrorEnImpresora_"), InfoMessage.ImagenAMostrar.SomethingWrong, False)
+            Dim msjError As New InfoMessage(300, Traductor.GetTextFor("_intl_dorriNor-ErrorEnImpresora_"), Traductor.GetTextFor("_intl_ErrorEnImpresora_"), InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
         End If
 
     End Sub
@@ -243,16 +243,16 @@ Partial Public Class frmBuscador
                 ' The XML is written once, after every checked horse has been added, so one file
                 ' holds them all. It is then cleared so the next export does not carry these
                 ' records.
-                XMLMngr.getInstancia.WriteXML(strNombre)
-                XMLMngr.getInstancia.BorrarDataSET()
+                ComponentXML.getInstancia.WriteXML(strNombre)
+                ComponentXML.getInstancia.BorrarDataSET()
             End If
             exportado = ComprimirArchivo(strNombre)
         End If
         Me.Cursor = Cursors.Default
         If exportado Then
-            Dim fin As New InfoMessage(300, "CRIO", Traductor.GetTextFor("_intl_CaballosExportadosExitosamente_"), InfoMessage.ImagenAMostrar.OK, False)
+            Dim fin As New InfoMessage(300, "CRIO", Traductor.GetTextFor("_intl_CaballosExportadosExitosamente_"), InfoMessage.ImagenAMostrar.OK, False, True)
         Else
-            Dim fin As New InfoMessage(300, "CRIO", Traductor.GetTextFor("_intl_CaballosNoExportados-Error_"), InfoMessage.ImagenAMostrar.SomethingWrong, False)
+            Dim fin As New InfoMessage(300, "CRIO", Traductor.GetTextFor("_intl_CaballosNoExportados-Error_"), InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
         End If
     End Sub
 
@@ -270,7 +270,7 @@ Partial Public Class frmBuscador
                 coleccionCaballos.Add(caballoImprimir)
             Next
 
-            Dim ImpresionGeneral As New PrintingLogic(PrintingLogic.TipoImagen.Pedigree, coleccionCaballos)
+            Dim ImpresionGeneral As New PrintingLogic(PrintingLogic.TipoImagen.ArbolGenealogico, coleccionCaballos)
 
             Dim frmConfig As New frmConfigExportImagen(ImpresionGeneral)
             If frmConfig.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
@@ -315,9 +315,9 @@ Partial Public Class frmBuscador
                             indice += 1
 
                         Next
-                        Dim info As New InfoMessage(300, "CRIO", Traductor.GetTextFor("_intl_ImagenesExportadasExitosamente_"), InfoMessage.ImagenAMostrar.OK, False)
+                        Dim info As New InfoMessage(300, "CRIO", Traductor.GetTextFor("_intl_ImagenesExportadasExitosamente_"), InfoMessage.ImagenAMostrar.OK, False, True)
                     Catch ex As Exception
-                        Dim info As New InfoMessage(300, "CRIO", Traductor.GetTextFor("_intl_ErrorExportandoImagenes_"), InfoMessage.ImagenAMostrar.SomethingWrong, False)
+                        Dim info As New InfoMessage(300, "CRIO", Traductor.GetTextFor("_intl_ErrorExportandoImagenes_"), InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
                         Me.Cursor = Cursors.Default
                     End Try
                 End If
@@ -417,7 +417,7 @@ Partial Public Class frmBuscador
 
             Dim miBox As New InfoMessage(300, Traductor.GetTextFor("_intl_dorriNor-EliminarCaballo_"), _
                                          String.Format(Traductor.GetTextFor("_intl_DeseaEliminarElCaballo_"), Caballo.Nombre), _
-                                         InfoMessage.ImagenAMostrar.Question, True)
+                                         InfoMessage.ImagenAMostrar.Question, True, True)
             If miBox.DialogResult = DialogResult.Yes Then
                 ' The record is deleted first and the row removed afterwards, so a failing delete
                 ' leaves the row in place. Only a Yes answer deletes.
@@ -454,12 +454,12 @@ Partial Public Class frmBuscador
                     ExportoArbol(unCaballo, New Stack)
                     ' As in the bulk export, writing and clearing the XML must follow
                     ' ExportoArbol, and the cleared data set keeps the next export separate.
-                    XMLMngr.getInstancia.WriteXML(strNombre)
-                    XMLMngr.getInstancia.BorrarDataSET()
+                    ComponentXML.getInstancia.WriteXML(strNombre)
+                    ComponentXML.getInstancia.BorrarDataSET()
                     If Not ComprimirArchivo(strNombre) Then
-                        Dim fin As New InfoMessage(300, "CRIO : Error", Traductor.GetTextFor("_intl_CaballosNoExportados-Error_"), InfoMessage.ImagenAMostrar.SomethingWrong, False)
+                        Dim fin As New InfoMessage(300, "CRIO : Error", Traductor.GetTextFor("_intl_CaballosNoExportados-Error_"), InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
                     Else
-                        Dim fin As New InfoMessage(300, "CRIO", Traductor.GetTextFor("_intl_EXPORTACION_Finalizado_"), InfoMessage.ImagenAMostrar.OK, False)
+                        Dim fin As New InfoMessage(300, "CRIO", Traductor.GetTextFor("_intl_EXPORTACION_Finalizado_"), InfoMessage.ImagenAMostrar.OK, False, True)
                     End If
 
                 End If
@@ -514,7 +514,7 @@ Partial Public Class frmBuscador
                 ListaHermanos.ShowDialog(Me)
                 ListaHermanos.Dispose()
             Else
-                Dim info As New InfoMessage(300, "CRIO", Traductor.GetTextFor("_intl_MSG_NoSePuedenBuscarHermanos_"), InfoMessage.ImagenAMostrar.Information, False)
+                Dim info As New InfoMessage(300, "CRIO", Traductor.GetTextFor("_intl_MSG_NoSePuedenBuscarHermanos_"), InfoMessage.ImagenAMostrar.Information, False, True)
             End If
         End If
     End Sub

@@ -114,7 +114,7 @@ Partial Public Class frmCompetencias
         '
         'MgSeparador1
         '
-        Me.MgSeparador1.AlineacionColores = CommonUI.MGSeparador.AlineacionSeparador.HorizontalUp
+        Me.MgSeparador1.AlineacionColores = CommonUI.MGSeparador.AlineacionSeparador.Horizontal
         Me.MgSeparador1.Anchor = ((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left) _
                     Or System.Windows.Forms.AnchorStyles.Right)
         Me.MgSeparador1.BackColor = System.Drawing.Color.Transparent
@@ -127,7 +127,7 @@ Partial Public Class frmCompetencias
         '
         'MgSeparador2
         '
-        Me.MgSeparador2.AlineacionColores = CommonUI.MGSeparador.AlineacionSeparador.HorizontalUp
+        Me.MgSeparador2.AlineacionColores = CommonUI.MGSeparador.AlineacionSeparador.Horizontal
         Me.MgSeparador2.Anchor = ((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
                     Or System.Windows.Forms.AnchorStyles.Right)
         Me.MgSeparador2.BackColor = System.Drawing.Color.Transparent

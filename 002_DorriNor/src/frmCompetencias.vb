@@ -158,7 +158,7 @@ Partial Public Class frmCompetencias
                 ' Printing starts only if at least one printer is installed, and the warning is
                 ' shown otherwise.
                 If PrinterSettings.InstalledPrinters.Count > 0 Then
-                    Dim PrintingClass As New CRIOReporting.PrintingLogic(CRIOReporting.PrintingLogic.TipoImpresion.competencias, New Collection)
+                    Dim PrintingClass As New CRIOReporting.PrintingLogic(CRIOReporting.PrintingLogic.TipoImpresion.ListadoCompetenciasCaballo, New Collection)
                     PrintingClass.CaballoEncabezadoDeListado = caballo
                     Me.PageSetupDialog1.Document = PrintingClass.PrintingDocument
                     ' Orientation is fixed to portrait, and the user cannot change it.

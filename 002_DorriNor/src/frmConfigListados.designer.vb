@@ -86,7 +86,7 @@ Partial Class frmConfigListados
         '
         'MgSeparador1
         '
-        Me.MgSeparador1.AlineacionColores = CommonUI.MGSeparador.AlineacionSeparador.Right
+        Me.MgSeparador1.AlineacionColores = CommonUI.MGSeparador.AlineacionSeparador.Derecha
         Me.MgSeparador1.BackColor = System.Drawing.Color.Transparent
         Me.MgSeparador1.ColorDeshabilitado = System.Drawing.Color.Gainsboro
         Me.MgSeparador1.ColorSeparador = System.Drawing.Color.Peru
@@ -119,7 +119,7 @@ Partial Class frmConfigListados
         '
         'MgSeparador2
         '
-        Me.MgSeparador2.AlineacionColores = CommonUI.MGSeparador.AlineacionSeparador.Right
+        Me.MgSeparador2.AlineacionColores = CommonUI.MGSeparador.AlineacionSeparador.Derecha
         Me.MgSeparador2.BackColor = System.Drawing.Color.Transparent
         Me.MgSeparador2.ColorDeshabilitado = System.Drawing.Color.Gainsboro
         Me.MgSeparador2.ColorSeparador = System.Drawing.Color.Peru

@@ -43,21 +43,21 @@ Public Class frmCrearPotrero
             current.Nombre = Me.txtNombre.Text.Trim
             ' If no button in a group is checked, the stored level is left unchanged.
             If Me.rbAguaAlto.Checked Then
-                current.NivelDeAgua = GalriRel.Potrero.Grado.Alto
+                current.NivelDeAgua = GalriRel.Potrero.Grado.Bueno
             ElseIf Me.rbAguaMedio.Checked Then
                 current.NivelDeAgua = GalriRel.Potrero.Grado.Medio
             ElseIf Me.rbAguaBajo.Checked Then
                 current.NivelDeAgua = GalriRel.Potrero.Grado.Bajo
             End If
             If Me.rbSombraAlto.Checked Then
-                current.NivelDeSombra = GalriRel.Potrero.Grado.Alto
+                current.NivelDeSombra = GalriRel.Potrero.Grado.Bueno
             ElseIf Me.rbSombraMedio.Checked Then
                 current.NivelDeSombra = GalriRel.Potrero.Grado.Medio
             ElseIf Me.rbSombraBajo.Checked Then
                 current.NivelDeSombra = GalriRel.Potrero.Grado.Bajo
             End If
             If Me.rbPasturaAlto.Checked Then
-                current.NivelDePastura = GalriRel.Potrero.Grado.Alto
+                current.NivelDePastura = GalriRel.Potrero.Grado.Bueno
             ElseIf Me.rbPasturaMedio.Checked Then
                 current.NivelDePastura = GalriRel.Potrero.Grado.Medio
             ElseIf Me.rbPasturaBajo.Checked Then
@@ -110,21 +110,21 @@ Public Class frmCrearPotrero
             ' Any level other than Bajo or Alto is shown as Medio.
             If currentPotrero.NivelDeAgua = GalriRel.Potrero.Grado.Bajo Then
                 Me.rbAguaBajo.Checked = True
-            ElseIf currentPotrero.NivelDeAgua = GalriRel.Potrero.Grado.Alto Then
+            ElseIf currentPotrero.NivelDeAgua = GalriRel.Potrero.Grado.Bueno Then
                 Me.rbAguaAlto.Checked = True
             Else
                 Me.rbAguaMedio.Checked = True
             End If
             If currentPotrero.NivelDeSombra = GalriRel.Potrero.Grado.Bajo Then
                 Me.rbSombraBajo.Checked = True
-            ElseIf currentPotrero.NivelDeSombra = GalriRel.Potrero.Grado.Alto Then
+            ElseIf currentPotrero.NivelDeSombra = GalriRel.Potrero.Grado.Bueno Then
                 Me.rbSombraAlto.Checked = True
             Else
                 Me.rbSombraMedio.Checked = True
             End If
             If currentPotrero.NivelDePastura = GalriRel.Potrero.Grado.Bajo Then
                 Me.rbPasturaBajo.Checked = True
-            ElseIf currentPotrero.NivelDePastura = GalriRel.Potrero.Grado.Alto Then
+            ElseIf currentPotrero.NivelDePastura = GalriRel.Potrero.Grado.Bueno Then
                 Me.rbPasturaAlto.Checked = True
             Else
                 Me.rbPasturaMedio.Checked = True

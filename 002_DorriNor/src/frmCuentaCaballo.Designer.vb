@@ -106,7 +106,7 @@ Partial Class frmCuentaCaballo
         '
         'MgSeparador1
         '
-        Me.MgSeparador1.AlineacionColores = CommonUI.MGSeparador.AlineacionSeparador.Centrado
+        Me.MgSeparador1.AlineacionColores = CommonUI.MGSeparador.AlineacionSeparador.Centro
         Me.MgSeparador1.BackColor = System.Drawing.Color.Transparent
         Me.MgSeparador1.ColorDeshabilitado = System.Drawing.Color.Gainsboro
         Me.MgSeparador1.ColorSeparador = System.Drawing.Color.Peru
@@ -379,7 +379,7 @@ Partial Class frmCuentaCaballo
         '
         'MgSeparador2
         '
-        Me.MgSeparador2.AlineacionColores = CommonUI.MGSeparador.AlineacionSeparador.Centrado
+        Me.MgSeparador2.AlineacionColores = CommonUI.MGSeparador.AlineacionSeparador.Centro
         Me.MgSeparador2.BackColor = System.Drawing.Color.Transparent
         Me.MgSeparador2.ColorDeshabilitado = System.Drawing.Color.Gainsboro
         Me.MgSeparador2.ColorSeparador = System.Drawing.Color.Peru
@@ -435,7 +435,7 @@ Partial Class frmCuentaCaballo
         '
         'MgSeparador3
         '
-        Me.MgSeparador3.AlineacionColores = CommonUI.MGSeparador.AlineacionSeparador.Centrado
+        Me.MgSeparador3.AlineacionColores = CommonUI.MGSeparador.AlineacionSeparador.Centro
         Me.MgSeparador3.BackColor = System.Drawing.Color.Transparent
         Me.MgSeparador3.ColorDeshabilitado = System.Drawing.Color.Gainsboro
         Me.MgSeparador3.ColorSeparador = System.Drawing.Color.Peru
@@ -446,7 +446,7 @@ Partial Class frmCuentaCaballo
         '
         'MgSeparador4
         '
-        Me.MgSeparador4.AlineacionColores = CommonUI.MGSeparador.AlineacionSeparador.Centrado
+        Me.MgSeparador4.AlineacionColores = CommonUI.MGSeparador.AlineacionSeparador.Centro
         Me.MgSeparador4.BackColor = System.Drawing.Color.Transparent
         Me.MgSeparador4.ColorDeshabilitado = System.Drawing.Color.Gainsboro
         Me.MgSeparador4.ColorSeparador = System.Drawing.Color.Peru
@@ -457,7 +457,7 @@ Partial Class frmCuentaCaballo
         '
         'MgSeparador5
         '
-        Me.MgSeparador5.AlineacionColores = CommonUI.MGSeparador.AlineacionSeparador.Centrado
+        Me.MgSeparador5.AlineacionColores = CommonUI.MGSeparador.AlineacionSeparador.Centro
         Me.MgSeparador5.BackColor = System.Drawing.Color.Transparent
         Me.MgSeparador5.ColorDeshabilitado = System.Drawing.Color.Gainsboro
         Me.MgSeparador5.ColorSeparador = System.Drawing.Color.Peru
@@ -490,7 +490,7 @@ Partial Class frmCuentaCaballo
         '
         'MgSeparador6
         '
-        Me.MgSeparador6.AlineacionColores = CommonUI.MGSeparador.AlineacionSeparador.Centrado
+        Me.MgSeparador6.AlineacionColores = CommonUI.MGSeparador.AlineacionSeparador.Centro
         Me.MgSeparador6.BackColor = System.Drawing.Color.Transparent
         Me.MgSeparador6.ColorDeshabilitado = System.Drawing.Color.Gainsboro
         Me.MgSeparador6.ColorSeparador = System.Drawing.Color.Peru

@@ -157,7 +157,7 @@ Public Class frmCuentaCaballo
         Dim rubroSeleccionado As String = cbRubros.Text
         ' A blank category means no category filter, and it prints as "all".
         If rubroSeleccionado.Trim = "" Then rubroSeleccionado = Traductor.GetTextFor("_intl_TODOS_")
-        Dim miImpresion As CRIOReporting.PrintingLogic = New CRIOReporting.PrintingLogic(CRIOReporting.PrintingLogic.TipoImpresion._3_Lineas, filtroUsado, rubroSeleccionado, dtpDesde.Value, dtpHasta.Value)
+        Dim miImpresion As CRIOReporting.PrintingLogic = New CRIOReporting.PrintingLogic(CRIOReporting.PrintingLogic.TipoImpresion.ResumenDeCuenta, filtroUsado, rubroSeleccionado, dtpDesde.Value, dtpHasta.Value)
         miImpresion.CaballoEncabezadoDeListado = caballoActual
 
         ' Without an installed printer, only a message is shown.

@@ -81,7 +81,7 @@ Partial Public Class frmCuentaEstablecimiento
         '
         'MgSeparador1
         '
-        Me.MgSeparador1.AlineacionColores = CommonUI.MGSeparador.AlineacionSeparador.Centrado
+        Me.MgSeparador1.AlineacionColores = CommonUI.MGSeparador.AlineacionSeparador.Centro
         Me.MgSeparador1.BackColor = System.Drawing.Color.Transparent
         Me.MgSeparador1.ColorDeshabilitado = System.Drawing.Color.Gainsboro
         Me.MgSeparador1.ColorSeparador = System.Drawing.Color.Peru
@@ -311,7 +311,7 @@ Partial Public Class frmCuentaEstablecimiento
         '
         'MgSeparador4
         '
-        Me.MgSeparador4.AlineacionColores = CommonUI.MGSeparador.AlineacionSeparador.Centrado
+        Me.MgSeparador4.AlineacionColores = CommonUI.MGSeparador.AlineacionSeparador.Centro
         Me.MgSeparador4.BackColor = System.Drawing.Color.Transparent
         Me.MgSeparador4.ColorDeshabilitado = System.Drawing.Color.Gainsboro
         Me.MgSeparador4.ColorSeparador = System.Drawing.Color.Peru
@@ -344,7 +344,7 @@ Partial Public Class frmCuentaEstablecimiento
         '
         'MgSeparador6
         '
-        Me.MgSeparador6.AlineacionColores = CommonUI.MGSeparador.AlineacionSeparador.Centrado
+        Me.MgSeparador6.AlineacionColores = CommonUI.MGSeparador.AlineacionSeparador.Centro
         Me.MgSeparador6.BackColor = System.Drawing.Color.Transparent
         Me.MgSeparador6.ColorDeshabilitado = System.Drawing.Color.Gainsboro
         Me.MgSeparador6.ColorSeparador = System.Drawing.Color.Peru

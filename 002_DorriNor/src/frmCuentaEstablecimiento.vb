@@ -111,8 +111,8 @@ Partial Public Class frmCuentaEstablecimiento
         ' last loaded filter rather than the current pickers.
         filtroUsado = New GalriRel.MGFiltro
         filtroUsado.agregarCondicion("oidCaballo", oidCaballo)
-        filtroUsado.agregarCondicion("Fecha", GalriRel.MGFiltro.Operador.Mayor_o_Igual, Me.dtpDesde.Value.Date)
-        filtroUsado.agregarCondicion("Fecha", GalriRel.MGFiltro.Operador.Menor_o_Igual, Me.dtpHasta.Value.Date)
+        filtroUsado.agregarCondicion("Fecha", GalriRel.MGFiltro.Operador.MayorIgual, Me.dtpDesde.Value.Date)
+        filtroUsado.agregarCondicion("Fecha", GalriRel.MGFiltro.Operador.MenorIgual, Me.dtpHasta.Value.Date)
         ' -1 is the blank row from CargarComboRubros; it adds no category condition.
         If Me.cbRubros.SelectedValue <> -1 Then
             filtroUsado.agregarCondicion("idRubro", GalriRel.MGFiltro.Operador.Igual, Me.cbRubros.SelectedValue)
@@ -172,8 +172,8 @@ Partial Public Class frmCuentaEstablecimiento
         ' unlike the list filter, until the next reload.
         filtroUsado = New GalriRel.MGFiltro
         filtroUsado.agregarCondicion("Asientos.oidCaballo", oidCaballo)
-        filtroUsado.agregarCondicion("Asientos.Fecha", GalriRel.MGFiltro.Operador.Mayor_o_Igual, Me.dtpDesde.Value.Date)
-        filtroUsado.agregarCondicion("Asientos.Fecha", GalriRel.MGFiltro.Operador.Menor_o_Igual, Me.dtpHasta.Value.Date)
+        filtroUsado.agregarCondicion("Asientos.Fecha", GalriRel.MGFiltro.Operador.MayorIgual, Me.dtpDesde.Value.Date)
+        filtroUsado.agregarCondicion("Asientos.Fecha", GalriRel.MGFiltro.Operador.MenorIgual, Me.dtpHasta.Value.Date)
         If Me.cbRubros.SelectedValue <> -1 Then
             filtroUsado.agregarCondicion("Rubros.idRubro", GalriRel.MGFiltro.Operador.Igual, Me.cbRubros.SelectedValue)
         End If
@@ -238,7 +238,7 @@ Partial Public Class frmCuentaEstablecimiento
         If rubro = "" Then
             rubro = MetodosShared.Traductor.GetTextFor("_intl_TODOS_")
         End If
-        Dim lp As New CRIOReporting.PrintingLogic(CRIOReporting.PrintingLogic.TipoImpresion.CuentaDelEstablecimiento, Me.filtroUsado, rubro, CDate(Me.dtpDesde.Value.ToString(MetodosShared.userConfigSettings.FormatoFecha)), CDate(Me.dtpHasta.Value.ToString(MetodosShared.userConfigSettings.FormatoFecha)))
+        Dim lp As New CRIOReporting.PrintingLogic(CRIOReporting.PrintingLogic.TipoImpresion.ResumenDeCuenta, Me.filtroUsado, rubro, CDate(Me.dtpDesde.Value.ToString(MetodosShared.userConfigSettings.FormatoFecha)), CDate(Me.dtpHasta.Value.ToString(MetodosShared.userConfigSettings.FormatoFecha)))
         ' With no installed printer, the page setup and preview are skipped and only an error is
         ' shown.
         If System.Drawing.Printing.PrinterSettings.InstalledPrinters.Count > 0 Then

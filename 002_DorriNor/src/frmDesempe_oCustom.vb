@@ -107,11 +107,11 @@ Public Class frmDesempeñoCustom
         Next
         tvEjercicios.ExpandAll()
     End Sub
-    Private Sub ConfiguroMenu(ByVal sender As ZedGraph.ZedGraphControl, ByVal menu As System.Windows.Forms.ContextMenu, ByVal mousePt As Point, ByVal objState As ZedGraph.ZedGraphControl.ContextMenuObjectState)
+    Private Sub ConfiguroMenu(ByVal sender As ZedGraph.ZedGraphControl, ByVal menu As System.Windows.Forms.ContextMenuStrip, ByVal mousePt As Point, ByVal objState As ZedGraph.ZedGraphControl.ContextMenuObjectState)
         Dim i As Integer
-        Dim item As MenuItem
-        For i = 0 To menu.MenuItems.Count - 1
-            item = menu.MenuItems.Item(i)
+        Dim item As ToolStripItem
+        For i = 0 To menu.Items.Count - 1
+            item = menu.Items.Item(i)
             ' Each ZedGraph menu text becomes a lookup key, for example "Copy" becomes
             ' "_intl_ZGCM_Copy_".
             item.Text = Traductor.GetTextFor("_intl_ZGCM_" & item.Text & "_")

@@ -138,16 +138,16 @@ Public Class frmDesempeñoResistencia
 #Region "Grafico"
 
     Private Sub ConfiguroMenu(ByVal sender As ZedGraphControl, _
-                              ByVal menu As System.Windows.Forms.ContextMenu, _
+                              ByVal menu As System.Windows.Forms.ContextMenuStrip, _
                               ByVal mousePt As Point, _
                               ByVal objState As ZedGraph.ZedGraphControl.ContextMenuObjectState)
 
 
         Dim i As Integer
-        For i = 0 To menu.MenuItems.Count - 1
+        For i = 0 To menu.Items.Count - 1
             ' Each item is looked up by the key "_intl_ZGCM_" plus its current text plus "_". Only
             ' top-level items are renamed, not submenus.
-            menu.MenuItems(i).Text = MetodosShared.Traductor.GetTextFor(String.Format("_intl_ZGCM_{0}_", menu.MenuItems(i).Text))
+            menu.Items(i).Text = MetodosShared.Traductor.GetTextFor(String.Format("_intl_ZGCM_{0}_", menu.Items(i).Text))
         Next
 
     End Sub

@@ -221,7 +221,7 @@ Partial Class frmDetalleBox
         '
         'MgSeparador1
         '
-        Me.MgSeparador1.AlineacionColores = CommonUI.MGSeparador.AlineacionSeparador.Right
+        Me.MgSeparador1.AlineacionColores = CommonUI.MGSeparador.AlineacionSeparador.Derecha
         Me.MgSeparador1.BackColor = System.Drawing.Color.Transparent
         Me.MgSeparador1.ColorDeshabilitado = System.Drawing.Color.Gainsboro
         Me.MgSeparador1.ColorSeparador = System.Drawing.Color.Peru
@@ -261,7 +261,7 @@ Partial Class frmDetalleBox
         '
         'MgSeparador2
         '
-        Me.MgSeparador2.AlineacionColores = CommonUI.MGSeparador.AlineacionSeparador.Left
+        Me.MgSeparador2.AlineacionColores = CommonUI.MGSeparador.AlineacionSeparador.Izquierda
         Me.MgSeparador2.BackColor = System.Drawing.Color.Transparent
         Me.MgSeparador2.ColorDeshabilitado = System.Drawing.Color.Gainsboro
         Me.MgSeparador2.ColorSeparador = System.Drawing.Color.Peru

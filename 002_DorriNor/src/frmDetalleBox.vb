@@ -177,7 +177,7 @@ Public Class frmDetalleBox
     End Sub
 
     Private Sub btnImprimirDetalle_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnImprimirDetalle.Click
-        Dim pl As New PrintingLogic(PrintingLogic.TipoImpresion.FichaCaballo, Me._caballo, Me._caballeriza, Me._numCab)
+        Dim pl As New PrintingLogic(PrintingLogic.TipoImpresion.DetalleCaballeriza, Me._caballo, Me._caballeriza, Me._numCab)
 
 
         If Printing.PrinterSettings.InstalledPrinters.Count > 0 Then

@@ -74,7 +74,7 @@ Public Class frmDetallePotrero
         ' Any level other than Bajo or Alto is shown as Medio.
         If _currentPotrero.NivelDeAgua = Grado.Bajo Then
             Me.rbAguaBajo.Checked = True
-        ElseIf _currentPotrero.NivelDeAgua = Grado.Alto Then
+        ElseIf _currentPotrero.NivelDeAgua = Grado.Bueno Then
             Me.rbAguaAlto.Checked = True
         Else
             Me.rbAguaMedio.Checked = True
@@ -82,7 +82,7 @@ Public Class frmDetallePotrero
 
         If _currentPotrero.NivelDeSombra = Grado.Bajo Then
             Me.rbSombraBajo.Checked = True
-        ElseIf _currentPotrero.NivelDeSombra = Grado.Alto Then
+        ElseIf _currentPotrero.NivelDeSombra = Grado.Bueno Then
             Me.rbSombraAlto.Checked = True
         Else
             Me.rbSombraMedio.Checked = True
@@ -90,7 +90,7 @@ Public Class frmDetallePotrero
 
         If _currentPotrero.NivelDePastura = Grado.Bajo Then
             Me.rbPasturaBajo.Checked = True
-        ElseIf _currentPotrero.NivelDePastura = Grado.Alto Then
+        ElseIf _currentPotrero.NivelDePastura = Grado.Bueno Then
             Me.rbPasturaAlto.Checked = True
         Else
             Me.rbPasturaMedio.Checked = True
@@ -312,7 +312,7 @@ Public Class frmDetallePotrero
 
         ' If no radio button in a group is checked, that level keeps its previous value.
         If Me.rbAguaAlto.Checked Then
-            _currentPotreroMod.NivelDeAgua = Grado.Alto
+            _currentPotreroMod.NivelDeAgua = Grado.Bueno
         ElseIf Me.rbAguaMedio.Checked Then
             _currentPotreroMod.NivelDeAgua = Grado.Medio
         ElseIf Me.rbAguaBajo.Checked Then
@@ -320,7 +320,7 @@ Public Class frmDetallePotrero
         End If
 
         If Me.rbSombraAlto.Checked Then
-            _currentPotreroMod.NivelDeSombra = Grado.Alto
+            _currentPotreroMod.NivelDeSombra = Grado.Bueno
         ElseIf Me.rbSombraMedio.Checked Then
             _currentPotreroMod.NivelDeSombra = Grado.Medio
         ElseIf Me.rbSombraBajo.Checked Then
@@ -328,7 +328,7 @@ Public Class frmDetallePotrero
         End If
 
         If Me.rbPasturaAlto.Checked Then
-            _currentPotreroMod.NivelDePastura = Grado.Alto
+            _currentPotreroMod.NivelDePastura = Grado.Bueno
         ElseIf Me.rbPasturaMedio.Checked Then
             _currentPotreroMod.NivelDePastura = Grado.Medio
         ElseIf Me.rbPasturaBajo.Checked Then
@@ -343,7 +343,7 @@ Public Class frmDetallePotrero
 
     Private Sub btnImprimir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnImprimir.Click
 
-        Dim Printlogic As New CRIOReporting.PrintingLogic(CRIOReporting.PrintingLogic.TipoImpresion.Potrero, _currentPotrero)
+        Dim Printlogic As New CRIOReporting.PrintingLogic(CRIOReporting.PrintingLogic.TipoImpresion.PotrerosDetalle, _currentPotrero)
 
         ' Without an installed printer, only an error message is shown and no dialog opens.
         If System.Drawing.Printing.PrinterSettings.InstalledPrinters.Count > 0 Then

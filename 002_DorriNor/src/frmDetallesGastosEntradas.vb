@@ -117,14 +117,14 @@ Partial Public Class frmDetallesGastosEntradas
         filtroUsado = New MGFiltro
         If (Me.tbNombre.Text.Trim.Length > 0) Then
             ' The value passed ends in "%", so the name only has to begin with the typed text.
-            filtroUsado.agregarCondicion("Caballos.Nombre", MGFiltro.Operador.Comienza_con, Me.tbNombre.Text & "%")
+            filtroUsado.agregarCondicion("Caballos.Nombre", MGFiltro.Operador.OperadorLike, Me.tbNombre.Text & "%")
         End If
         ' agrega el filtro de fechas
-        filtroUsado.agregarCondicion("Asientos.Fecha", MGFiltro.Operador.Mayor_o_Igual, Me.dtpDesde.Value.Date)
+        filtroUsado.agregarCondicion("Asientos.Fecha", MGFiltro.Operador.MayorIgual, Me.dtpDesde.Value.Date)
         ' Both bounds use .Date, so the range covers whole days at each end.
-        filtroUsado.agregarCondicion("Asientos.Fecha", MGFiltro.Operador.Menor_o_Igual, Me.dtpHasta.Value.Date)
+        filtroUsado.agregarCondicion("Asientos.Fecha", MGFiltro.Operador.MenorIgual, Me.dtpHasta.Value.Date)
         If (Me.cbRubros.SelectedValue <> -1) Then
-            filtroUsado.agregarCondicion("Rubros.idRubro", MGFiltro.Operador.Igual_a, CInt(Me.cbRubros.SelectedValue))
+            filtroUsado.agregarCondicion("Rubros.idRubro", MGFiltro.Operador.Igual, CInt(Me.cbRubros.SelectedValue))
         End If
         ' carga tabla con los datos
         Dim dt As DataTable = Asiento.GetDetallesAsientos(filtroUsado)
@@ -175,13 +175,13 @@ Partial Public Class frmDetallesGastosEntradas
         ' in at export.
         filtroUsado = New MGFiltro()
         If (Me.tbNombre.Text.Trim.Length > 0) Then
-            filtroUsado.agregarCondicion("Caballos.Nombre", MGFiltro.Operador.Comienza_con, (Me.tbNombre.Text & "%"))
+            filtroUsado.agregarCondicion("Caballos.Nombre", MGFiltro.Operador.OperadorLike, (Me.tbNombre.Text & "%"))
         End If
         ' agrega el filtro de fechas
-        filtroUsado.agregarCondicion("Asientos.Fecha", MGFiltro.Operador.Mayor_o_Igual, Me.dtpDesde.Value.Date)
-        filtroUsado.agregarCondicion("Asientos.Fecha", MGFiltro.Operador.Menor_o_Igual, Me.dtpHasta.Value.Date)
+        filtroUsado.agregarCondicion("Asientos.Fecha", MGFiltro.Operador.MayorIgual, Me.dtpDesde.Value.Date)
+        filtroUsado.agregarCondicion("Asientos.Fecha", MGFiltro.Operador.MenorIgual, Me.dtpHasta.Value.Date)
         If (Me.cbRubros.SelectedValue <> -1) Then
-            filtroUsado.agregarCondicion("Rubros.idRubro", MGFiltro.Operador.Igual_a, CInt(Me.cbRubros.SelectedValue))
+            filtroUsado.agregarCondicion("Rubros.idRubro", MGFiltro.Operador.Igual, CInt(Me.cbRubros.SelectedValue))
         End If
         ' carga tabla con los datos
         Dim dt As DataTable = Asiento.GetDetallesAsientos(filtroUsado)
@@ -223,7 +223,7 @@ Partial Public Class frmDetallesGastosEntradas
             nombreRubro = MetodosShared.Traductor.GetTextFor("_intl_TODOS_")
         End If
 
-        oPl = New CRIOReporting.PrintingLogic(Global.CRIOReporting.PrintingLogic.TipoImpresion.DetalleGastosEntradasCaballos, Me.filtroUsado, nombreRubro, CDate(Me.dtpDesde.Value.ToString(userConfigSettings.FormatoFecha)), CDate(Me.dtpHasta.Value.ToString(userConfigSettings.FormatoFecha)))
+        oPl = New CRIOReporting.PrintingLogic(Global.CRIOReporting.PrintingLogic.TipoImpresion.DetalleTodasLasCuentas, Me.filtroUsado, nombreRubro, CDate(Me.dtpDesde.Value.ToString(userConfigSettings.FormatoFecha)), CDate(Me.dtpHasta.Value.ToString(userConfigSettings.FormatoFecha)))
         ' Page setup and preview are offered only when at least one printer is installed.
         If System.Drawing.Printing.PrinterSettings.InstalledPrinters.Count > 0 Then
             'esto es para ver si tiene impresora instalada.

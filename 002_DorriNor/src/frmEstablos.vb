@@ -94,7 +94,7 @@ Public Class frmEstablos
                     sizeNodos.Height = 90
                 End If
 
-                If (establoActual.Disposicion = Establo.TipoDeDisposicion.Enfrentados) Then
+                If (establoActual.Disposicion = Establo.TipoDeDisposicion.Layout_1_1_1_1) Then
 
                     If (establoActual.CantidadHileras = 3) Then
                         ' Enfrentados spaces every row equally. With a 462 high panel and three
@@ -114,7 +114,7 @@ Public Class frmEstablos
                         NivelHilera(3) = NivelHilera(2) + alturaPrimFila + sizeNodos.Height
                     End If
 
-                ElseIf (establoActual.Disposicion = Establo.TipoDeDisposicion.Confrontados) Then
+                ElseIf (establoActual.Disposicion = Establo.TipoDeDisposicion.Layout_2_2) Then
 
                     If (establoActual.CantidadHileras = 3) Then
                         ' Confrontados puts rows 0 and 1 back to back with one gap before the
@@ -134,7 +134,7 @@ Public Class frmEstablos
                     End If
 
 
-                ElseIf (establoActual.Disposicion = Establo.TipoDeDisposicion.Separados) Then
+                ElseIf (establoActual.Disposicion = Establo.TipoDeDisposicion.Layout_1_2_1) Then
 
                     If (establoActual.CantidadHileras = 3) Then
                         ' Separados leaves a gap after row 0 and keeps rows 1 and 2 together. With
@@ -163,7 +163,7 @@ Public Class frmEstablos
                 If (establoActual.CantidadHileras = 1) Then
                     NivelHilera(0) = CType((Me.pnlContenedor.Height / 2) - (sizeNodos.Width / 2), Integer)
                 Else
-                    If (establoActual.Disposicion = Establo.TipoDeDisposicion.Separados) Then
+                    If (establoActual.Disposicion = Establo.TipoDeDisposicion.Layout_1_2_1) Then
                         ' Two Separados rows meet at the panel's middle: 231 - 190 = 41 and 231.
                         NivelHilera(0) = CType((Me.pnlContenedor.Height / 2) - (sizeNodos.Height), Integer)
                         NivelHilera(1) = CType((Me.pnlContenedor.Height / 2), Integer)
@@ -265,7 +265,7 @@ Public Class frmEstablos
     Private Sub btnImprimir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnImprimir.Click
         Dim establoActual As New Establo(CType(Me.cbEstablos.SelectedValue, Integer))
         establoActual.LeerRegistro()
-        Dim CapturePrinter As New PrintingLogic(PrintingLogic.TipoImpresion.EstabloListado, establoActual)
+        Dim CapturePrinter As New PrintingLogic(PrintingLogic.TipoImpresion.LayoutEstablo, establoActual)
         ' The page setup and preview dialogs are shown only when at least one printer is
         ' installed.
         If PrinterSettings.InstalledPrinters.Count > 0 Then

@@ -27,7 +27,7 @@ Partial Public Class frmEstadoActual
 
     ' This runs before Load, so the user-defined custom state names set in Load override the
     ' translated label text.
-    HelperFunctions.MetodosShared.Traductor.TranslateForm(Me)
+    MetodosShared.Traductor.TranslateForm(Me)
 
   End Sub
 
@@ -53,26 +53,26 @@ Partial Public Class frmEstadoActual
       ComboPropietario.Text = GalriRel.CCriador.GetCriadorDeOID(caballo.Propietario).Nombre
     End If
 
-    pbAyuda.Image = HelperFunctions.MetodosShared.GetEmbeddedImage("Question.png", 30, 30)
-    pbCastrado.Image = HelperFunctions.MetodosShared.GetEmbeddedImage("MachoCastrado.png")
-    pbVendido.Image = HelperFunctions.MetodosShared.GetEmbeddedImage("precio_2.png")
-    pbMuerto.Image = HelperFunctions.MetodosShared.GetEmbeddedImage("muerte.png")
-    btnGuardarEstado.IconoBoton = HelperFunctions.MetodosShared.GetEmbeddedImage("ok.png", 30, 30)
-    btnSalir.IconoBoton = HelperFunctions.MetodosShared.GetEmbeddedImage("PuertaExit.png", 30, 30)
+    pbAyuda.Image = MetodosShared.GetEmbeddedImage("Question.png", 30, 30)
+    pbCastrado.Image = MetodosShared.GetEmbeddedImage("MachoCastrado.png")
+    pbVendido.Image = MetodosShared.GetEmbeddedImage("precio_2.png")
+    pbMuerto.Image = MetodosShared.GetEmbeddedImage("muerte.png")
+    btnGuardarEstado.IconoBoton = MetodosShared.GetEmbeddedImage("ok.png", 30, 30)
+    btnSalir.IconoBoton = MetodosShared.GetEmbeddedImage("PuertaExit.png", 30, 30)
 
     ' A blank or whitespace name keeps the translated default label.
-    If HelperFunctions.MetodosShared.userConfigSettings.NombreEstadoCustom1.Trim() <> "" Then
-      lblCustom1.Text = HelperFunctions.MetodosShared.userConfigSettings.NombreEstadoCustom1
+    If MetodosShared.userConfigSettings.NombreEstadoCustom1.Trim() <> "" Then
+      lblCustom1.Text = MetodosShared.userConfigSettings.NombreEstadoCustom1
     End If
-    If HelperFunctions.MetodosShared.userConfigSettings.NombreEstadoCustom2.Trim() <> "" Then
-      lblCustom2.Text = HelperFunctions.MetodosShared.userConfigSettings.NombreEstadoCustom2
+    If MetodosShared.userConfigSettings.NombreEstadoCustom2.Trim() <> "" Then
+      lblCustom2.Text = MetodosShared.userConfigSettings.NombreEstadoCustom2
     End If
 
     ' The designer sets Format to Custom, which is what makes CustomFormat take effect.
-    fechaCustom1.CustomFormat = HelperFunctions.MetodosShared.userConfigSettings.FormatoFecha
-    fechaCustom2.CustomFormat = HelperFunctions.MetodosShared.userConfigSettings.FormatoFecha
-    fechaMuerto.CustomFormat = HelperFunctions.MetodosShared.userConfigSettings.FormatoFecha
-    fechaVendido.CustomFormat = HelperFunctions.MetodosShared.userConfigSettings.FormatoFecha
+    fechaCustom1.CustomFormat = MetodosShared.userConfigSettings.FormatoFecha
+    fechaCustom2.CustomFormat = MetodosShared.userConfigSettings.FormatoFecha
+    fechaMuerto.CustomFormat = MetodosShared.userConfigSettings.FormatoFecha
+    fechaVendido.CustomFormat = MetodosShared.userConfigSettings.FormatoFecha
 
   End Sub
 

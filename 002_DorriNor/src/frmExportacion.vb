@@ -150,8 +150,8 @@ Public Class frmExportacion
 
                     ' Written only when not cancelled. The data set is cleared afterwards on both
                     ' branches, so the next export starts empty.
-                    XMLMngr.getInstancia.WriteXML(myFilename)
-                    XMLMngr.getInstancia.BorrarDataSET()
+                    ComponentXML.getInstancia.WriteXML(myFilename)
+                    ComponentXML.getInstancia.BorrarDataSET()
 
                     If ComprimirArchivo(myFilename) Then
                         MgBar2.ColorInicial = Color.SeaGreen
@@ -163,7 +163,7 @@ Public Class frmExportacion
                         MgBar2.Text = Traductor.GetTextFor("_intl_CaballosNoExportados-Error_")
                     End If
                 Else 'El usuario Canceló la exportación
-                    XMLMngr.getInstancia.BorrarDataSET()
+                    ComponentXML.getInstancia.BorrarDataSET()
                     btnSalir.Enabled = True
                     MgBar2.ColorInicial = Color.Yellow
                     MgBar2.ColorFinal = Color.Orange

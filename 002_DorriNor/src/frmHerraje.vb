@@ -175,7 +175,7 @@ Public Class frmHerraje
                 ' With no installed printer a message is shown instead of opening the setup
                 ' dialog. Any exception during printing shows the same message.
                 If PrinterSettings.InstalledPrinters.Count > 0 Then
-                    Dim wImpresion As New CRIOReporting.PrintingLogic(CRIOReporting.PrintingLogic.TipoImpresion.Herrajes, New Collection)
+                    Dim wImpresion As New CRIOReporting.PrintingLogic(CRIOReporting.PrintingLogic.TipoImpresion.Herrajes_ListaHerrajes, New Collection)
                     wImpresion.CaballoEncabezadoDeListado = Me.currentCaballo
 
                     PageSetupDialog1.Document = wImpresion.PrintingDocument

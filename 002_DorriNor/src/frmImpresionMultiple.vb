@@ -41,8 +41,8 @@ Public Class frmImpresionMultiple
                 filtroLista.agregarCondicion("oidCaballo", GalriRel.MGFiltro.Operador.igual, caballo.oidCaballo)
                 ' Value.Date drops the time of day, so both bounds compare on whole days and each
                 ' range includes its end day.
-                filtroLista.agregarCondicion("Fecha", GalriRel.MGFiltro.Operador.mayorIgualQue, dtpListaEsperaFechaDesde.Value.Date)
-                filtroLista.agregarCondicion("Fecha", GalriRel.MGFiltro.Operador.menorIgualQue, dtpListaEsperaFechaHasta.Value.Date)
+                filtroLista.agregarCondicion("Fecha", GalriRel.MGFiltro.Operador.MayorIgual, dtpListaEsperaFechaDesde.Value.Date)
+                filtroLista.agregarCondicion("Fecha", GalriRel.MGFiltro.Operador.MenorIgual, dtpListaEsperaFechaHasta.Value.Date)
                 filtroLista.ordenarPor("Fecha ASC")
                 parameters.FiltroCuentas = filtroLista.Clone
             End If
@@ -61,8 +61,8 @@ Public Class frmImpresionMultiple
                 parameters.ImprimirCuenta = checkCuenta.Checked
                 Dim filtroCuentas As New GalriRel.MGFiltro
                 filtroCuentas.agregarCondicion("oidCaballo", GalriRel.MGFiltro.Operador.igual, caballo.oidCaballo)
-                filtroCuentas.agregarCondicion("Fecha", GalriRel.MGFiltro.Operador.mayorIgualQue, dtpCuentaFechaDesde.Value.Date)
-                filtroCuentas.agregarCondicion("Fecha", GalriRel.MGFiltro.Operador.menorIgualQue, dtpCuentaFechaHasta.Value.Date)
+                filtroCuentas.agregarCondicion("Fecha", GalriRel.MGFiltro.Operador.MayorIgual, dtpCuentaFechaDesde.Value.Date)
+                filtroCuentas.agregarCondicion("Fecha", GalriRel.MGFiltro.Operador.MenorIgual, dtpCuentaFechaHasta.Value.Date)
                 filtroCuentas.ordenarPor("Fecha ASC")
                 parameters.FiltroCuentas = filtroCuentas.Clone
             End If
@@ -70,8 +70,8 @@ Public Class frmImpresionMultiple
                 parameters.ImprimirSanidad = checkSanidad.Checked
                 Dim filtroSanidad As New GalriRel.MGFiltro
                 filtroSanidad.agregarCondicion("oidC", GalriRel.MGFiltro.Operador.igual, caballo.oidCaballo)
-                filtroSanidad.agregarCondicion("Fecha", GalriRel.MGFiltro.Operador.mayorIgualQue, dtpSanidadFechaDesde.Value.Date)
-                filtroSanidad.agregarCondicion("Fecha", GalriRel.MGFiltro.Operador.menorIgualQue, dtpSanidadFechaHasta.Value.Date)
+                filtroSanidad.agregarCondicion("Fecha", GalriRel.MGFiltro.Operador.MayorIgual, dtpSanidadFechaDesde.Value.Date)
+                filtroSanidad.agregarCondicion("Fecha", GalriRel.MGFiltro.Operador.MenorIgual, dtpSanidadFechaHasta.Value.Date)
                 filtroSanidad.ordenarPor("Fecha ASC")
                 parameters.FiltroSanidad = filtroSanidad.Clone
             End If

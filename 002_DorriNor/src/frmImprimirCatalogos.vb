@@ -209,7 +209,7 @@ Public Class frmImprimirCatalogos
         If Me.mItemPrintFichas.IsSelected Then
             ' The PrintingLogic is created before the printer check, so it is built even when no
             ' printer is installed.
-            logicaImpresora = New CRIOReporting.PrintingLogic(CRIOReporting.PrintingLogic.TipoImpresion.crioFicha, Me.GetSelectedHorsesToPrint)
+            logicaImpresora = New CRIOReporting.PrintingLogic(CRIOReporting.PrintingLogic.TipoImpresion.Catalogo1x, Me.GetSelectedHorsesToPrint)
             'Chequear si hay alguna impresora instalada
             If Printing.PrinterSettings.InstalledPrinters.Count > 0 Then
                 ' The page setup edits the same document that the preview shows and Print sends,
@@ -235,7 +235,7 @@ Public Class frmImprimirCatalogos
                                           MetodosShared.Traductor.GetTextFor("_intl_ErrorEnImpresora_"), InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
             End If
         ElseIf Me.mItemPrintFichasX2.IsSelected Then
-            logicaImpresora = New CRIOReporting.PrintingLogic(CRIOReporting.PrintingLogic.TipoImpresion.crioFichaDoble, Me.GetSelectedHorsesToPrint)
+            logicaImpresora = New CRIOReporting.PrintingLogic(CRIOReporting.PrintingLogic.TipoImpresion.Catalogo2x, Me.GetSelectedHorsesToPrint)
             'Chequear si hay alguna impresora instalada
             If Printing.PrinterSettings.InstalledPrinters.Count > 0 Then
                 Me.PageSetupDialog1.Document = logicaImpresora.PrintingDocument
@@ -255,7 +255,7 @@ Public Class frmImprimirCatalogos
                                           MetodosShared.Traductor.GetTextFor("_intl_ErrorEnImpresora_"), InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
             End If
         ElseIf Me.mItemPrintPictures.IsSelected Then
-            logicaImpresora = New CRIOReporting.PrintingLogic(CRIOReporting.PrintingLogic.TipoImpresion.CRIOImagenes, Me.GetSelectedHorsesToPrint)
+            logicaImpresora = New CRIOReporting.PrintingLogic(CRIOReporting.PrintingLogic.TipoImpresion.ListaDeImagenes, Me.GetSelectedHorsesToPrint)
             'Chequear si hay alguna impresora instalada
             If Printing.PrinterSettings.InstalledPrinters.Count > 0 Then
                 ' The pictures format asks for extra settings first. If that dialog is cancelled,
@@ -286,9 +286,9 @@ Public Class frmImprimirCatalogos
             ' "1" means three generations and "2" means five generations.
             If f.Tag <> "0" Then
                 If f.Tag = "1" Then
-                    logicaImpresora = New CRIOReporting.PrintingLogic(CRIOReporting.PrintingLogic.TipoImpresion.crioArbol3, Me.GetSelectedHorsesToPrint)
+                    logicaImpresora = New CRIOReporting.PrintingLogic(CRIOReporting.PrintingLogic.TipoImpresion.ArbolGenealogico, Me.GetSelectedHorsesToPrint)
                 ElseIf f.Tag = "2" Then
-                    logicaImpresora = New CRIOReporting.PrintingLogic(CRIOReporting.PrintingLogic.TipoImpresion.crioArbol5, Me.GetSelectedHorsesToPrint)
+                    logicaImpresora = New CRIOReporting.PrintingLogic(CRIOReporting.PrintingLogic.TipoImpresion.ArbolGenealogicoExtendido, Me.GetSelectedHorsesToPrint)
                 End If
                 'Chequear si hay alguna impresora instalada
                 If Printing.PrinterSettings.InstalledPrinters.Count > 0 Then

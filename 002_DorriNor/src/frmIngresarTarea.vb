@@ -163,7 +163,7 @@ Public Class frmIngresarTarea
 
         Dim filtro As MGFiltro = New MGFiltro
         ' The trailing "%" makes this a prefix match on the horse name.
-        filtro.agregarCondicion("Nombre", MGFiltro.Operador.Like, TBBusqueda.Text & "%")
+        filtro.agregarCondicion("Nombre", MGFiltro.Operador.OperadorLike, TBBusqueda.Text & "%")
         caballos = CCaballo.GetCaballos(filtro)
 
         CheckedListBox1.Items.Clear()

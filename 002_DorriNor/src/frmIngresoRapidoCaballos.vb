@@ -315,7 +315,7 @@ Public Class frmIngresoRapidoCaballos
             Dim caballos As Collection
 
             Dim oFiltro As New GalriRel.MGFiltro
-            oFiltro.agregarCondicion("Nombre", GalriRel.MGFiltro.Operador.Empieza_Con, txtNombre & "%")
+            oFiltro.agregarCondicion("Nombre", GalriRel.MGFiltro.Operador.OperadorLike, txtNombre & "%")
 
             caballos = GalriRel.CCaballo.GetCaballos(oFiltro)
 

@@ -77,11 +77,11 @@ Public Class frmListaHermanos
                 If Not (caballo.Padre Is Nothing) And Not (caballo.Madre Is Nothing) Then
                     ' The parentheses keep the OR apart from the condition that excludes the horse
                     ' itself.
-                    f.agregarParentesis(MGFiltro.Parentesis.Apertura)
+                    f.agregarParentesis(MGFiltro.Parentesis.ANDAbre)
                     f.agregarCondicion("oidPadre", MGFiltro.Operador.Igual, caballo.Padre.oidCaballo)
                     f.agregarOR()
                     f.agregarCondicion("oidMadre", MGFiltro.Operador.Igual, caballo.Madre.oidCaballo)
-                    f.agregarParentesis(MGFiltro.Parentesis.Cierre)
+                    f.agregarParentesis(MGFiltro.Parentesis.Cierra)
                 Else
                     If Not (caballo.Padre Is Nothing) Then f.agregarCondicion("oidPadre", MGFiltro.Operador.Igual, caballo.Padre.oidCaballo)
                     If Not (caballo.Madre Is Nothing) Then f.agregarCondicion("oidMadre", MGFiltro.Operador.Igual, caballo.Madre.oidCaballo)
@@ -173,7 +173,7 @@ Public Class frmListaHermanos
         If ListaHijos.Items.Count > 0 Then
             Try
                 If (Printing.PrinterSettings.InstalledPrinters.Count > 0) Then
-                    Dim Printing As New PrintingLogic(PrintingLogic.TipoImpresion.HorseDetail, GetListaHijos)
+                    Dim Printing As New PrintingLogic(PrintingLogic.TipoImpresion.ListadoHermanosCaballo, GetListaHijos)
                     Printing.CaballoEncabezadoDeListado = caballo
                     PageSetupDialog1.Document = Printing.PrintingDocument
                     ' The list is laid out for portrait only, so orientation is fixed and cannot

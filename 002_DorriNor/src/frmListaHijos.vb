@@ -119,7 +119,7 @@ Public Class frmListaHijos
         If Me.ListaHijos.Items.Count > 0 Then
             Try
                 If System.Drawing.Printing.PrinterSettings.InstalledPrinters.Count > 0 Then
-                    i = New CRIOReporting.PrintingLogic(CRIOReporting.PrintingLogic.TipoImpresion.ListadoVisual, Me.GetListaHijos())
+                    i = New CRIOReporting.PrintingLogic(CRIOReporting.PrintingLogic.TipoImpresion.ListadoHijosCaballo, Me.GetListaHijos())
                     i.CaballoEncabezadoDeListado = caballo
                     ' The document is attached before PageSettings is touched, so the portrait
                     ' setting and the locked orientation apply to this document.

@@ -179,7 +179,7 @@ Public Class frmMedidas
                 ' appears.
                 If System.Drawing.Printing.PrinterSettings.InstalledPrinters.Count > 0 Then
                     Dim combCaballos As New Collection
-                    Dim objPrinter As New CRIOReporting.PrintingLogic(CRIOReporting.PrintingLogic.TipoImpresion.Medidas, combCaballos)
+                    Dim objPrinter As New CRIOReporting.PrintingLogic(CRIOReporting.PrintingLogic.TipoImpresion.Medidas_EvolucionMedias, combCaballos)
                     objPrinter.CaballoEncabezadoDeListado = _caballo
                     'Establecer el documento a "Imprimir"- PRIMERO para q quede en PageSetupDialog1.Document.PrinterSettings.PrinterName la impresora configurada
                     Me.PageSetupDialog1.Document = objPrinter.PrintingDocument

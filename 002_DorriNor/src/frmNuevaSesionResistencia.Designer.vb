@@ -177,7 +177,7 @@ Partial Public Class frmNuevaSesionResistencia
         '
         'MgSeparador1
         '
-        Me.MgSeparador1.AlineacionColores = CommonUI.MGSeparador.AlineacionSeparador.Center
+        Me.MgSeparador1.AlineacionColores = CommonUI.MGSeparador.AlineacionSeparador.Centro
         Me.MgSeparador1.BackColor = System.Drawing.Color.Transparent
         Me.MgSeparador1.ColorDeshabilitado = System.Drawing.Color.Gainsboro
         Me.MgSeparador1.ColorSeparador = System.Drawing.Color.MidnightBlue
@@ -188,7 +188,7 @@ Partial Public Class frmNuevaSesionResistencia
         '
         'MgSeparador2
         '
-        Me.MgSeparador2.AlineacionColores = CommonUI.MGSeparador.AlineacionSeparador.Center
+        Me.MgSeparador2.AlineacionColores = CommonUI.MGSeparador.AlineacionSeparador.Centro
         Me.MgSeparador2.BackColor = System.Drawing.Color.Transparent
         Me.MgSeparador2.ColorDeshabilitado = System.Drawing.Color.Gainsboro
         Me.MgSeparador2.ColorSeparador = System.Drawing.Color.MidnightBlue
@@ -199,7 +199,7 @@ Partial Public Class frmNuevaSesionResistencia
         '
         'MgSeparador3
         '
-        Me.MgSeparador3.AlineacionColores = CommonUI.MGSeparador.AlineacionSeparador.Center
+        Me.MgSeparador3.AlineacionColores = CommonUI.MGSeparador.AlineacionSeparador.Centro
         Me.MgSeparador3.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
         Me.MgSeparador3.BackColor = System.Drawing.Color.Transparent
         Me.MgSeparador3.ColorDeshabilitado = System.Drawing.Color.Gainsboro
@@ -268,7 +268,7 @@ Partial Public Class frmNuevaSesionResistencia
         '
         'MgSeparador4
         '
-        Me.MgSeparador4.AlineacionColores = CommonUI.MGSeparador.AlineacionSeparador.Center
+        Me.MgSeparador4.AlineacionColores = CommonUI.MGSeparador.AlineacionSeparador.Centro
         Me.MgSeparador4.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
         Me.MgSeparador4.BackColor = System.Drawing.Color.Transparent
         Me.MgSeparador4.ColorDeshabilitado = System.Drawing.Color.Gainsboro
@@ -326,7 +326,7 @@ Partial Public Class frmNuevaSesionResistencia
         '
         'MgSeparador5
         '
-        Me.MgSeparador5.AlineacionColores = CommonUI.MGSeparador.AlineacionSeparador.Center
+        Me.MgSeparador5.AlineacionColores = CommonUI.MGSeparador.AlineacionSeparador.Centro
         Me.MgSeparador5.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
         Me.MgSeparador5.BackColor = System.Drawing.Color.Transparent
         Me.MgSeparador5.ColorDeshabilitado = System.Drawing.Color.Gainsboro
@@ -397,7 +397,7 @@ Partial Public Class frmNuevaSesionResistencia
         '
         'MgSeparador6
         '
-        Me.MgSeparador6.AlineacionColores = CommonUI.MGSeparador.AlineacionSeparador.Center
+        Me.MgSeparador6.AlineacionColores = CommonUI.MGSeparador.AlineacionSeparador.Centro
         Me.MgSeparador6.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
         Me.MgSeparador6.BackColor = System.Drawing.Color.Transparent
         Me.MgSeparador6.ColorDeshabilitado = System.Drawing.Color.Gainsboro
@@ -816,7 +816,7 @@ Partial Public Class frmNuevaSesionResistencia
         '
         'MgSeparador7
         '
-        Me.MgSeparador7.AlineacionColores = CommonUI.MGSeparador.AlineacionSeparador.Center
+        Me.MgSeparador7.AlineacionColores = CommonUI.MGSeparador.AlineacionSeparador.Centro
         Me.MgSeparador7.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
         Me.MgSeparador7.BackColor = System.Drawing.Color.Transparent
         Me.MgSeparador7.ColorDeshabilitado = System.Drawing.Color.Gainsboro

@@ -119,9 +119,9 @@ Public Class frmNuevoEntrenamiento
         Else
             ' A type matching neither value leaves both buttons unchecked and the panel empty,
             ' with the choice still locked below.
-            If currentTraining.TipoDeEntrenamiento = CEntrenamiento.TipoEntrenamiento.entrenamientoCustom Then
+            If currentTraining.TipoDeEntrenamiento = CEntrenamiento.TipoEntrenamiento.Personalizado Then
                 rbCustom.Checked = True
-            ElseIf currentTraining.TipoDeEntrenamiento = CEntrenamiento.TipoEntrenamiento.entrenamientoResistencia Then
+            ElseIf currentTraining.TipoDeEntrenamiento = CEntrenamiento.TipoEntrenamiento.Resistencia Then
                 rbResistencia.Checked = True
             End If
             ' When editing, the training type cannot be changed.

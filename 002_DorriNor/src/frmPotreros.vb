@@ -165,7 +165,7 @@ Public Class frmPotreros
 
     Private Sub btnImprimirResumen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnImprimirResumen.Click
         Dim filtro As New MGFiltro
-        Dim pl As New CRIOReporting.PrintingLogic(CRIOReporting.PrintingLogic.TipoImpresion.ResumenPotreros, filtro)
+        Dim pl As New CRIOReporting.PrintingLogic(CRIOReporting.PrintingLogic.TipoImpresion.PotrerosResumen, filtro)
 
         ' Page setup and printing need an installed printer; without one, only the notice is
         ' shown.

@@ -205,7 +205,7 @@ Partial Class frmPreferenciasDeUsuario
         '
         'MgSeparador1
         '
-        Me.MgSeparador1.AlineacionColores = CommonUI.MGSeparador.AlineacionSeparador.Centrado
+        Me.MgSeparador1.AlineacionColores = CommonUI.MGSeparador.AlineacionSeparador.Centro
         Me.MgSeparador1.BackColor = System.Drawing.Color.Transparent
         Me.MgSeparador1.ColorDeshabilitado = System.Drawing.Color.Gainsboro
         Me.MgSeparador1.ColorSeparador = System.Drawing.Color.Peru
@@ -216,7 +216,7 @@ Partial Class frmPreferenciasDeUsuario
         '
         'MgSeparador3
         '
-        Me.MgSeparador3.AlineacionColores = CommonUI.MGSeparador.AlineacionSeparador.Centrado
+        Me.MgSeparador3.AlineacionColores = CommonUI.MGSeparador.AlineacionSeparador.Centro
         Me.MgSeparador3.BackColor = System.Drawing.Color.Transparent
         Me.MgSeparador3.ColorDeshabilitado = System.Drawing.Color.Gainsboro
         Me.MgSeparador3.ColorSeparador = System.Drawing.Color.Peru
@@ -239,7 +239,7 @@ Partial Class frmPreferenciasDeUsuario
         '
         'MgSeparador4
         '
-        Me.MgSeparador4.AlineacionColores = CommonUI.MGSeparador.AlineacionSeparador.Centrado
+        Me.MgSeparador4.AlineacionColores = CommonUI.MGSeparador.AlineacionSeparador.Centro
         Me.MgSeparador4.BackColor = System.Drawing.Color.Transparent
         Me.MgSeparador4.ColorDeshabilitado = System.Drawing.Color.Gainsboro
         Me.MgSeparador4.ColorSeparador = System.Drawing.Color.Peru
@@ -280,7 +280,7 @@ Partial Class frmPreferenciasDeUsuario
         '
         'MgSeparador5
         '
-        Me.MgSeparador5.AlineacionColores = CommonUI.MGSeparador.AlineacionSeparador.Centrado
+        Me.MgSeparador5.AlineacionColores = CommonUI.MGSeparador.AlineacionSeparador.Centro
         Me.MgSeparador5.BackColor = System.Drawing.Color.Transparent
         Me.MgSeparador5.ColorDeshabilitado = System.Drawing.Color.Gainsboro
         Me.MgSeparador5.ColorSeparador = System.Drawing.Color.Peru
@@ -368,7 +368,7 @@ Partial Class frmPreferenciasDeUsuario
         '
         'MgSeparador6
         '
-        Me.MgSeparador6.AlineacionColores = CommonUI.MGSeparador.AlineacionSeparador.Centrado
+        Me.MgSeparador6.AlineacionColores = CommonUI.MGSeparador.AlineacionSeparador.Centro
         Me.MgSeparador6.BackColor = System.Drawing.Color.Transparent
         Me.MgSeparador6.ColorDeshabilitado = System.Drawing.Color.Gainsboro
         Me.MgSeparador6.ColorSeparador = System.Drawing.Color.Peru
@@ -508,7 +508,7 @@ Partial Class frmPreferenciasDeUsuario
         '
         'MgSeparador8
         '
-        Me.MgSeparador8.AlineacionColores = CommonUI.MGSeparador.AlineacionSeparador.Centrado
+        Me.MgSeparador8.AlineacionColores = CommonUI.MGSeparador.AlineacionSeparador.Centro
         Me.MgSeparador8.BackColor = System.Drawing.Color.Transparent
         Me.MgSeparador8.ColorDeshabilitado = System.Drawing.Color.Gainsboro
         Me.MgSeparador8.ColorSeparador = System.Drawing.Color.Peru
@@ -604,7 +604,7 @@ Partial Class frmPreferenciasDeUsuario
         '
         'MgSeparador2
         '
-        Me.MgSeparador2.AlineacionColores = CommonUI.MGSeparador.AlineacionSeparador.Centrado
+        Me.MgSeparador2.AlineacionColores = CommonUI.MGSeparador.AlineacionSeparador.Centro
         Me.MgSeparador2.BackColor = System.Drawing.Color.Transparent
         Me.MgSeparador2.ColorDeshabilitado = System.Drawing.Color.Gainsboro
         Me.MgSeparador2.ColorSeparador = System.Drawing.Color.Peru
@@ -670,7 +670,7 @@ Partial Class frmPreferenciasDeUsuario
         '
         'MgSeparador7
         '
-        Me.MgSeparador7.AlineacionColores = CommonUI.MGSeparador.AlineacionSeparador.Centrado
+        Me.MgSeparador7.AlineacionColores = CommonUI.MGSeparador.AlineacionSeparador.Centro
         Me.MgSeparador7.BackColor = System.Drawing.Color.Transparent
         Me.MgSeparador7.ColorDeshabilitado = System.Drawing.Color.Gainsboro
         Me.MgSeparador7.ColorSeparador = System.Drawing.Color.Peru

@@ -28,12 +28,12 @@ Public Class frmPreferenciasDeUsuario
         ' These literals must match the values that cargoComboIdiomas loads into the combo.
         ' Otherwise no branch runs and the language stays unchanged.
         If ddlIdioma.SelectedValue = "Español" Then
-            MetodosShared.Traductor.CurrentLanguage = Translator.Language.Spanish
+            MetodosShared.Traductor.CurrentLanguage = Translator.Language.Español
             idiomaASetear = "Español"
 
 
         ElseIf ddlIdioma.SelectedValue = "Ingles" Then
-            MetodosShared.Traductor.CurrentLanguage = Translator.Language.English
+            MetodosShared.Traductor.CurrentLanguage = Translator.Language.Ingles
             idiomaASetear = "Ingles"
 
         ElseIf ddlIdioma.SelectedValue = "Portugues" Then

@@ -114,8 +114,8 @@ Public Class frmReporteGastosEntradas
         ' "Asientos.Fecha", "Fecha"). A condition copied from one method to another must take that
         ' method's name. Both ends are inclusive and compare against the picked dates with the
         ' time stripped.
-        filtro.agregarCondicion(" a.Fecha", MGFiltro.Operador.mayorIgualQue, dtpDesde.Value.Date)
-        filtro.agregarCondicion(" a.Fecha", MGFiltro.Operador.menorIgualQue, dtpHasta.Value.Date)
+        filtro.agregarCondicion(" a.Fecha", MGFiltro.Operador.MayorIgual, dtpDesde.Value.Date)
+        filtro.agregarCondicion(" a.Fecha", MGFiltro.Operador.MenorIgual, dtpHasta.Value.Date)
         Dim dt As DataTable = GalriRel.Rubro.GetTotalesPorRubros(filtro)
 
         Me.lvMontoXRubro.Items.Clear()
@@ -138,8 +138,8 @@ Public Class frmReporteGastosEntradas
     Private Sub CargoTotalesPorCaballo()
 
         Dim filtro As New MGFiltro()
-        filtro.agregarCondicion("Asientos.Fecha", GalriRel.MGFiltro.Operador.mayorIgualQue, dtpDesde.Value.Date)
-        filtro.agregarCondicion("Asientos.Fecha", GalriRel.MGFiltro.Operador.menorIgualQue, dtpHasta.Value.Date)
+        filtro.agregarCondicion("Asientos.Fecha", GalriRel.MGFiltro.Operador.MayorIgual, dtpDesde.Value.Date)
+        filtro.agregarCondicion("Asientos.Fecha", GalriRel.MGFiltro.Operador.MenorIgual, dtpHasta.Value.Date)
         Dim dt As DataTable = GalriRel.Asiento.GetTotalesPorCaballo(filtro)
 
         Me.lvMontoXCaballo.Items.Clear()
@@ -173,8 +173,8 @@ Public Class frmReporteGastosEntradas
     Private Sub ExportoTotalesPorCaballo(ByVal archivo As String)
         Me.Cursor = Cursors.WaitCursor
         Dim filtro As New MGFiltro()
-        filtro.agregarCondicion("Asientos.Fecha", GalriRel.MGFiltro.Operador.mayorIgualQue, dtpDesde.Value.Date)
-        filtro.agregarCondicion("Asientos.Fecha", GalriRel.MGFiltro.Operador.menorIgualQue, dtpHasta.Value.Date)
+        filtro.agregarCondicion("Asientos.Fecha", GalriRel.MGFiltro.Operador.MayorIgual, dtpDesde.Value.Date)
+        filtro.agregarCondicion("Asientos.Fecha", GalriRel.MGFiltro.Operador.MenorIgual, dtpHasta.Value.Date)
         Dim dt As DataTable = GalriRel.Asiento.GetTotalesPorCaballo(filtro)
         ' The id column is dropped so that only the name and amount columns reach the spreadsheet.
         dt.Columns.Remove(dt.Columns("oidCaballo"))
@@ -206,22 +206,22 @@ Public Class frmReporteGastosEntradas
         Dim filtroSalidas As New MGFiltro()
         Dim filtroTotal As New MGFiltro()
 
-        filtroEntradas.agregarCondicion("Monto", MGFiltro.Operador.mayorQue, 0)
-        filtroEntradas.agregarCondicion("Fecha", MGFiltro.Operador.mayorIgualQue, dtpDesde.Value.Date)
-        filtroEntradas.agregarCondicion("Fecha", MGFiltro.Operador.menorIgualQue, dtpHasta.Value.Date)
+        filtroEntradas.agregarCondicion("Monto", MGFiltro.Operador.Mayor, 0)
+        filtroEntradas.agregarCondicion("Fecha", MGFiltro.Operador.MayorIgual, dtpDesde.Value.Date)
+        filtroEntradas.agregarCondicion("Fecha", MGFiltro.Operador.MenorIgual, dtpHasta.Value.Date)
 
         ' Income is only the rows with Monto > 0, and expenses only those with Monto < 0.
         ' Zero-amount rows fall in neither, but they add nothing to the total, so total = income +
         ' expenses. For example, 500 + (-200) = 300.
         Dim montoEntradas As Double = GalriRel.Asiento.GetTotales(filtroEntradas)
 
-        filtroSalidas.agregarCondicion("Monto", MGFiltro.Operador.menorQue, 0)
-        filtroSalidas.agregarCondicion("Fecha", MGFiltro.Operador.mayorIgualQue, dtpDesde.Value.Date)
-        filtroSalidas.agregarCondicion("Fecha", MGFiltro.Operador.menorIgualQue, dtpHasta.Value.Date)
+        filtroSalidas.agregarCondicion("Monto", MGFiltro.Operador.Menor, 0)
+        filtroSalidas.agregarCondicion("Fecha", MGFiltro.Operador.MayorIgual, dtpDesde.Value.Date)
+        filtroSalidas.agregarCondicion("Fecha", MGFiltro.Operador.MenorIgual, dtpHasta.Value.Date)
         Dim montoSalidas As Double = GalriRel.Asiento.GetTotales(filtroSalidas)
 
-        filtroTotal.agregarCondicion("Fecha", MGFiltro.Operador.mayorIgualQue, dtpDesde.Value.Date)
-        filtroTotal.agregarCondicion("Fecha", MGFiltro.Operador.menorIgualQue, dtpHasta.Value.Date)
+        filtroTotal.agregarCondicion("Fecha", MGFiltro.Operador.MayorIgual, dtpDesde.Value.Date)
+        filtroTotal.agregarCondicion("Fecha", MGFiltro.Operador.MenorIgual, dtpHasta.Value.Date)
         Dim montoTotal As Double = GalriRel.Asiento.GetTotales(filtroTotal)
 
         lblEntradas.Text = MetodosShared.userConfigSettings.SimboloMoneda + montoEntradas.ToString(System.Globalization.NumberFormatInfo.InvariantInfo)
@@ -252,15 +252,15 @@ Public Class frmReporteGastosEntradas
             For i As Integer = 0 To 11
                 cantMeses(i) = " " + CStr(i + 1)
                 Dim filtroEntradas As New MGFiltro()
-                filtroEntradas.agregarCondicion("Monto", MGFiltro.Operador.mayorQue, 0)
-                filtroEntradas.agregarCondicion("Fecha", MGFiltro.Operador.mayorIgualQue, New Date(CInt(Me.ComboAños.SelectedItem), i + 1, 1).Date)
+                filtroEntradas.agregarCondicion("Monto", MGFiltro.Operador.Mayor, 0)
+                filtroEntradas.agregarCondicion("Fecha", MGFiltro.Operador.MayorIgual, New Date(CInt(Me.ComboAños.SelectedItem), i + 1, 1).Date)
                 ' December has no month 13, because New Date(year, 13, 1) throws. Its upper bound
                 ' is 1 January of the next year instead. Each month is the half-open range [1st of
                 ' month, 1st of next month), so no day falls in two bars.
                 If i = 11 Then
-                    filtroEntradas.agregarCondicion("Fecha", MGFiltro.Operador.menorQue, New Date(CInt(Me.ComboAños.SelectedItem + 1), 1, 1).Date)
+                    filtroEntradas.agregarCondicion("Fecha", MGFiltro.Operador.Menor, New Date(CInt(Me.ComboAños.SelectedItem + 1), 1, 1).Date)
                 Else
-                    filtroEntradas.agregarCondicion("Fecha", MGFiltro.Operador.menorQue, New Date(CInt(Me.ComboAños.SelectedItem), i + 1 + 1, 1).Date)
+                    filtroEntradas.agregarCondicion("Fecha", MGFiltro.Operador.Menor, New Date(CInt(Me.ComboAños.SelectedItem), i + 1 + 1, 1).Date)
                 End If
                 Dim moEntrada As Double = CDbl(GalriRel.Asiento.GetTotales(filtroEntradas))
                 montoEntradas(i) = moEntrada
@@ -269,12 +269,12 @@ Public Class frmReporteGastosEntradas
             For i As Integer = 0 To 11
 
                 Dim filtroSalidas As New MGFiltro()
-                filtroSalidas.agregarCondicion("Monto", MGFiltro.Operador.menorQue, 0)
-                filtroSalidas.agregarCondicion("Fecha", MGFiltro.Operador.mayorIgualQue, New Date(CInt(Me.ComboAños.SelectedItem), i + 1, 1).Date)
+                filtroSalidas.agregarCondicion("Monto", MGFiltro.Operador.Menor, 0)
+                filtroSalidas.agregarCondicion("Fecha", MGFiltro.Operador.MayorIgual, New Date(CInt(Me.ComboAños.SelectedItem), i + 1, 1).Date)
                 If i = 11 Then
-                    filtroSalidas.agregarCondicion("Fecha", MGFiltro.Operador.menorQue, New Date(CInt(Me.ComboAños.SelectedItem + 1), 1, 1).Date)
+                    filtroSalidas.agregarCondicion("Fecha", MGFiltro.Operador.Menor, New Date(CInt(Me.ComboAños.SelectedItem + 1), 1, 1).Date)
                 Else
-                    filtroSalidas.agregarCondicion("Fecha", MGFiltro.Operador.menorQue, New Date(CInt(Me.ComboAños.SelectedItem), i + 1 + 1, 1).Date)
+                    filtroSalidas.agregarCondicion("Fecha", MGFiltro.Operador.Menor, New Date(CInt(Me.ComboAños.SelectedItem), i + 1 + 1, 1).Date)
                 End If
 
                 Dim montoSalida As Double = CDbl(GalriRel.Asiento.GetTotales(filtroSalidas))
@@ -314,12 +314,12 @@ Public Class frmReporteGastosEntradas
         myPane.Chart.Fill = New Fill(Color.Transparent)
         Return myPane
     End Function
-    Private Sub ConfiguroMenu(ByVal sender As ZedGraph.ZedGraphControl, ByVal menu As ContextMenu, ByVal mousePt As Point, ByVal objState As ZedGraph.ZedGraphControl.ContextMenuObjectState)
+    Private Sub ConfiguroMenu(ByVal sender As ZedGraph.ZedGraphControl, ByVal menu As ContextMenuStrip, ByVal mousePt As Point, ByVal objState As ZedGraph.ZedGraphControl.ContextMenuObjectState)
         Dim i As Integer
-        For i = 0 To menu.MenuItems.Count - 1
+        For i = 0 To menu.Items.Count - 1
             ' Each ZedGraph menu text becomes a lookup key, so "Copy" is looked up as
             ' "_intl_ZGCM_Copy_". This runs every time the context menu is built.
-            menu.MenuItems(i).Text = MetodosShared.Traductor.GetTextFor(String.Format("_intl_ZGCM_{0}_", menu.MenuItems(i).Text))
+            menu.Items(i).Text = MetodosShared.Traductor.GetTextFor(String.Format("_intl_ZGCM_{0}_", menu.Items(i).Text))
         Next
     End Sub
 

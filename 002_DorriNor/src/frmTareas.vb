@@ -63,14 +63,14 @@ Public Class frmTareas
             ' today.
             filtroEspecial.agregarCondicion("Realizada", MGFiltro.Operador.Igual, False)
             'y que la fecha sea menor a la fecha de hoy
-            filtroEspecial.agregarCondicion("Fecha", MGFiltro.Operador.Menor_que, Now.Date)
+            filtroEspecial.agregarCondicion("Fecha", MGFiltro.Operador.Menor, Now.Date)
 
         ElseIf RadioB_Pendientes.Checked = True Then
             'el filtro debe ser que no esten realizadas
             filtroEspecial = New MGFiltro
             filtroEspecial.agregarCondicion("Realizada", MGFiltro.Operador.Igual, False)
             'y que la fecha sea mayor o igual a la fecha de hoy
-            filtroEspecial.agregarCondicion("Fecha", MGFiltro.Operador.Mayor_o_Igual_que, Now.Date)
+            filtroEspecial.agregarCondicion("Fecha", MGFiltro.Operador.MayorIgual, Now.Date)
         ElseIf RadioB_Realizadas.Checked = True Then
             filtroEspecial = New MGFiltro
             'el filtro debe ser que esten realizadas

@@ -231,7 +231,7 @@ Partial Public Class ucColectasReproductor
                 'hay impresora instalada?
                 If PrinterSettings.InstalledPrinters.Count > 0 Then
                     Dim printingLogic As CRIOReporting.PrintingLogic
-                    printingLogic = New CRIOReporting.PrintingLogic(CRIOReporting.PrintingLogic.TipoImpresion.ColectasReporductor, f)
+                    printingLogic = New CRIOReporting.PrintingLogic(CRIOReporting.PrintingLogic.TipoImpresion.Reproduccion_ColectasSemen, f)
                     printingLogic.CaballoEncabezadoDeListado = Me.Caballo
                     'Mostrar dialogo de impresion
                     Me.PageSetupDialog1.Document = printingLogic.PrintingDocument

@@ -158,7 +158,7 @@ Public Class ucControlReproductivo
             Try
                 ' Printers are checked before any report document is built.
                 If System.Drawing.Printing.PrinterSettings.InstalledPrinters.Count > 0 Then
-                    Dim logic As New CRIOReporting.PrintingLogic(CRIOReporting.PrintingLogic.TipoImpresion.printControlReproduction, filtro)
+                    Dim logic As New CRIOReporting.PrintingLogic(CRIOReporting.PrintingLogic.TipoImpresion.Reproduccion_RevisionesReproductivas, filtro)
                     logic.CaballoEncabezadoDeListado = Me.Caballo
 
                     PageSetupDialog1.Document = logic.PrintingDocument

@@ -61,16 +61,16 @@ Public Class ucListaDeEsperaReproductor
     Private Sub CargarListaDeEspera()
 
         Dim tFiltro As New MGFiltro()
-        tFiltro.agregarCondicion("oidC", MGFiltro.Operador.OpIgualQue, Me._currentCaballo.oidCaballo)
+        tFiltro.agregarCondicion("oidC", MGFiltro.Operador.Igual, Me._currentCaballo.oidCaballo)
         tFiltro.ordenarPor("Fecha DESC")
 
 
         ' Listas means EnEspera False (done) and Pendientes means EnEspera True. Todas adds no
         ' condition, so every entry is shown.
         If Me.rbListas.Checked Then
-            tFiltro.agregarCondicion("EnEspera", MGFiltro.Operador.OpIgualQue, False)
+            tFiltro.agregarCondicion("EnEspera", MGFiltro.Operador.Igual, False)
         ElseIf Me.rbPendientes.Checked Then
-            tFiltro.agregarCondicion("EnEspera", MGFiltro.Operador.OpIgualQue, True)
+            tFiltro.agregarCondicion("EnEspera", MGFiltro.Operador.Igual, True)
         End If
 
         Me.lvListaEspera.Items.Clear()
@@ -181,11 +181,11 @@ Public Class ucListaDeEsperaReproductor
             ' same rows in the same order as the list. A change to either one must be made in
             ' both.
             Dim tFiltro As New MGFiltro()
-            tFiltro.agregarCondicion("oidC", MGFiltro.Operador.OpIgualQue, Me._currentCaballo.oidCaballo)
+            tFiltro.agregarCondicion("oidC", MGFiltro.Operador.Igual, Me._currentCaballo.oidCaballo)
             If Me.rbListas.Checked Then
-                tFiltro.agregarCondicion("EnEspera", MGFiltro.Operador.OpIgualQue, False)
+                tFiltro.agregarCondicion("EnEspera", MGFiltro.Operador.Igual, False)
             ElseIf Me.rbPendientes.Checked Then
-                tFiltro.agregarCondicion("EnEspera", MGFiltro.Operador.OpIgualQue, True)
+                tFiltro.agregarCondicion("EnEspera", MGFiltro.Operador.Igual, True)
             End If
             tFiltro.ordenarPor("Fecha DESC")
 
@@ -193,7 +193,7 @@ Public Class ucListaDeEsperaReproductor
                 ' With no printer installed, a message is shown instead of the page setup dialog.
                 If System.Drawing.Printing.PrinterSettings.InstalledPrinters.Count > 0 Then
 
-                    Dim listaDeEsperaReproductor As New PrintingLogic(PrintingLogic.TipoImpresion.ListaDeEspera, tFiltro)
+                    Dim listaDeEsperaReproductor As New PrintingLogic(PrintingLogic.TipoImpresion.Reproduccion_ListaEsperaReproductor, tFiltro)
                     listaDeEsperaReproductor.CaballoEncabezadoDeListado = Me.Caballo
                     Me.PageSetupDialog1.Document = listaDeEsperaReproductor.PrintingDocument
                     ' Printing is always portrait, and the user cannot change it.

@@ -80,7 +80,7 @@ Public Class ucNodoEntrenamientoCustom
 
         ' One is taken off the width and height so the right and bottom border stay inside the
         ' control; 10 is the corner radius.
-        DrawFilledHalfRoundedRect(e.Graphics, Pens.DarkBlue, r.X, r.Y, r.Width - 1, r.Height - 1, 10, _ColorInicial, _ColorFinal, LinearGradientMode.ForwardDiagonal, TipoDeRectangulo.Completo)
+        DrawFilledHalfRoundedRect(e.Graphics, Pens.DarkBlue, r.X, r.Y, r.Width - 1, r.Height - 1, 10, _ColorInicial, _ColorFinal, LinearGradientMode.ForwardDiagonal, TipoDeRectangulo.Redondeado)
     End Sub
 
     Private Sub MGBar_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize

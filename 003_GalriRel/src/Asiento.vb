@@ -105,7 +105,7 @@ Public Class Asiento
         End Set
     End Property
 
-    Protected Overrides Function GetBroker() As BrokerPersistencia.Broker
+    Protected Overrides Function GetBroker() As Broker
         Return BrokerMgr.GetInstance().BrokerAsiento
     End Function
 

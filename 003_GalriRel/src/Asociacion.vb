@@ -37,7 +37,7 @@ Public Class Asociacion
         End Set
     End Property
 
-    Protected Overrides Function GetBroker() As BrokerPersistencia.Broker
+    Protected Overrides Function GetBroker() As Broker
         Return BrokerMgr.GetInstance.BrokerAsociacion
     End Function
 

@@ -715,22 +715,22 @@ Public Class CCaballo
 
 
     Public Shared Function GetCaballos(ByVal pFiltro As MGFiltro) As Collection
-        Dim broker As BrokerCaballo = BrokerMgr.GetInstance.BrokerCaballo
+        Dim broker As CaballoBroker = BrokerMgr.GetInstance.BrokerCaballo
         Return broker.LeerCaballos(pFiltro)
     End Function
 
     Public Shared Function GetCaballosFiltrados(ByVal pFiltro As MGFiltro, ByVal pOidList As String) As Collection
-        Dim broker As BrokerCaballo = BrokerMgr.GetInstance.BrokerCaballo
+        Dim broker As CaballoBroker = BrokerMgr.GetInstance.BrokerCaballo
         Return broker.LeerCaballosFiltrados(pFiltro, pOidList)
     End Function
 
     Public Shared Function GetCaballosFromOidString(ByVal pOidList As String) As Collection
-        Dim broker As BrokerCaballo = BrokerMgr.GetInstance.BrokerCaballo
+        Dim broker As CaballoBroker = BrokerMgr.GetInstance.BrokerCaballo
         Return broker.GetCaballosFromOidString(pOidList)
     End Function
 
     Public Shared Function GetDatasetCaballos(ByVal pFiltro As MGFiltro) As Data.DataSet
-        Dim broker As BrokerCaballo = BrokerMgr.GetInstance.BrokerCaballo
+        Dim broker As CaballoBroker = BrokerMgr.GetInstance.BrokerCaballo
         Return broker.GetDSCaballos(pFiltro)
     End Function
 
@@ -739,32 +739,32 @@ Public Class CCaballo
     ''' GetDSCaballos.
     ''' </summary>
     Public Shared Function GetDatasetCaballos(ByVal pFiltro As String) As Data.DataSet
-        Dim broker As BrokerCaballo = BrokerMgr.GetInstance.BrokerCaballo
+        Dim broker As CaballoBroker = BrokerMgr.GetInstance.BrokerCaballo
         Return broker.GetDSCaballosPlugin(pFiltro)
     End Function
 
     Public Shared Function GetCaballoDeOID(ByVal pOidCaballo As String) As CCaballo
-        Dim broker As BrokerCaballo = BrokerMgr.GetInstance.BrokerCaballo
+        Dim broker As CaballoBroker = BrokerMgr.GetInstance.BrokerCaballo
         Return broker.GetCaballoDeOID(pOidCaballo)
     End Function
 
     Public Shared Function GetCaballoDeBU(ByVal pBUCaballo As String) As CCaballo
-        Dim broker As BrokerCaballo = BrokerMgr.GetInstance.BrokerCaballo
+        Dim broker As CaballoBroker = BrokerMgr.GetInstance.BrokerCaballo
         Return broker.GetCaballoDeBU(pBUCaballo)
     End Function
 
 
     Public Shared Function GetCaballosEnEntrenamiento(ByVal pActivos As Boolean) As DataSet
-        Dim broker As BrokerCaballo = BrokerMgr.GetInstance.BrokerCaballo
+        Dim broker As CaballoBroker = BrokerMgr.GetInstance.BrokerCaballo
         Return broker.GetCaballosEnEntrenamiento(pActivos)
     End Function
     Public Shared Function GetCaballosYaEntrenados(ByVal fechaInicial As Date, ByVal fechaFinal As Date) As DataSet
-        Dim broker As BrokerCaballo = BrokerMgr.GetInstance.BrokerCaballo
+        Dim broker As CaballoBroker = BrokerMgr.GetInstance.BrokerCaballo
         Return broker.GetCaballosConEntrenamientoFinalizado(fechaInicial, fechaFinal)
     End Function
 
     Public Shared Function ExisteCaballoDeBU(ByVal pBUCaballo As String, ByVal pRaza As String) As Boolean
-        Dim broker As BrokerCaballo = BrokerMgr.GetInstance.BrokerCaballo
+        Dim broker As CaballoBroker = BrokerMgr.GetInstance.BrokerCaballo
         Return broker.ExisteCaballoDeBU(pBUCaballo, pRaza)
     End Function
 
@@ -774,22 +774,22 @@ Public Class CCaballo
 
 
     Public Shared Sub QuitarReferenciaAlCriador(ByVal pOidCriador As String)
-        Dim broker As BrokerCaballo = BrokerMgr.GetInstance.BrokerCaballo
+        Dim broker As CaballoBroker = BrokerMgr.GetInstance.BrokerCaballo
         broker.QuitarReferenciaAlCriador(pOidCriador)
     End Sub
 
     Public Shared Function UpdatePadresCaballo(ByVal pBU As String, ByVal pOidPadre As String, ByVal pOidMadre As String) As Boolean
-        Dim broker As BrokerCaballo = BrokerMgr.GetInstance.BrokerCaballo
+        Dim broker As CaballoBroker = BrokerMgr.GetInstance.BrokerCaballo
         Return broker.UpdatePadresCaballo(pBU, pOidPadre, pOidMadre)
     End Function
 
     Public Shared Function EliminoReferenciasACaballoEliminado(ByVal pCaballo As CCaballo) As Boolean
-        Dim broker As BrokerCaballo = BrokerMgr.GetInstance.BrokerCaballo
+        Dim broker As CaballoBroker = BrokerMgr.GetInstance.BrokerCaballo
         Return broker.EliminoReferenciasACaballoEliminado(pCaballo)
     End Function
 
     Public Shared Function GetCantidadDeCaballos() As Integer
-        Dim broker As BrokerCaballo = BrokerMgr.GetInstance.BrokerCaballo
+        Dim broker As CaballoBroker = BrokerMgr.GetInstance.BrokerCaballo
         Return broker.GetCantidadCaballos
     End Function
 
@@ -798,21 +798,21 @@ Public Class CCaballo
     ''' GetIDAlimentacion reads it back through BrokerCaballo.
     ''' </summary>
     Public Sub AsignarAlimentacion(ByVal idAlimentacion As Integer)
-        Dim broker As BrokerAlimentacion = BrokerMgr.GetInstance.BrokerAlimentacion
+        Dim broker As AlimentacionBroker = BrokerMgr.GetInstance.BrokerAlimentacion
         broker.AsignarAlimentacion(idAlimentacion, Me.oid)
     End Sub
     Public Function GetIDAlimentacion() As Integer
-        Dim broker As BrokerCaballo = BrokerMgr.GetInstance.BrokerCaballo
+        Dim broker As CaballoBroker = BrokerMgr.GetInstance.BrokerCaballo
         Return broker.GetIDAlimentacion(Me.oid)
     End Function
 
     Public Shared Function GetCaballosConAlimentacion(ByVal idAlimentacion As Integer) As Collection
-        Dim broker As BrokerCaballo = BrokerMgr.GetInstance.BrokerCaballo
+        Dim broker As CaballoBroker = BrokerMgr.GetInstance.BrokerCaballo
         Return broker.GetCaballosConAlimentacion(idAlimentacion)
     End Function
 
     Public Shared Function GetCaballosDelGrupo(ByVal pIdGrupo As Integer) As Collection
-        Dim broker As BrokerCaballo = BrokerMgr.GetInstance.BrokerCaballo
+        Dim broker As CaballoBroker = BrokerMgr.GetInstance.BrokerCaballo
         Return broker.GetCaballosDelGrupo(pIdGrupo)
     End Function
 

@@ -172,11 +172,11 @@ Public Class CCompetencia
     End Function
 
     Public Shared Function GetCompetencias(ByVal pFiltro As MGFiltro) As Collection
-        Dim broker As BrokerCompetencia = BrokerMgr.GetInstance.BrokerCompetencia
+        Dim broker As CompetenciaBroker = BrokerMgr.GetInstance.BrokerCompetencia
         Return broker.Leer(pFiltro)
     End Function
     Public Shared Function GetDatasetCompetencias(ByVal pFiltro As MGFiltro) As Data.DataSet
-        Dim broker As BrokerCompetencia = BrokerMgr.GetInstance.BrokerCompetencia
+        Dim broker As CompetenciaBroker = BrokerMgr.GetInstance.BrokerCompetencia
         Return broker.GetDSCompetencias(pFiltro)
     End Function
 #End Region

@@ -176,17 +176,17 @@ Public Class CCriador
     End Function
 
     Public Shared Function GetCriadorDeOID(ByVal pOidCriador As String) As CCriador
-        Dim broker As BrokerCriador = BrokerMgr.GetInstance.BrokerCriador
+        Dim broker As CriadorBroker = BrokerMgr.GetInstance.BrokerCriador
         Return broker.GetCriadorDeOID(pOidCriador)
     End Function
 
     Public Shared Function GetCriadorDeNombre(ByVal pNombreCriador As String) As CCriador
-        Dim broker As BrokerCriador = BrokerMgr.GetInstance.BrokerCriador
+        Dim broker As CriadorBroker = BrokerMgr.GetInstance.BrokerCriador
         Return broker.GetCriadorDeNombre(pNombreCriador)
     End Function
 
     Public Shared Function GetCriadores(ByVal pFiltro As MGFiltro) As Collection
-        Dim broker As BrokerCriador = BrokerMgr.GetInstance.BrokerCriador
+        Dim broker As CriadorBroker = BrokerMgr.GetInstance.BrokerCriador
         Return broker.Leer(pFiltro)
     End Function
 #End Region

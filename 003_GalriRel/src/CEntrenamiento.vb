@@ -191,12 +191,12 @@ Public Class CEntrenamiento
     ''' takes the same kind of filter but returns a DataSet instead of a Collection.
     ''' </summary>
     Public Shared Function GetEntrenamientos(ByVal pFiltro As MGFiltro) As Collection
-        Dim broker As BrokerEntrenamiento = BrokerMgr.GetInstance.BrokerEntrenamiento
+        Dim broker As EntrenamientoBroker = BrokerMgr.GetInstance.BrokerEntrenamiento
         Return broker.Leer(pFiltro)
     End Function
 
     Public Shared Function GetDSEntrenamientos(ByVal pFiltro As MGFiltro) As Data.DataSet
-        Dim broker As BrokerEntrenamiento = BrokerMgr.GetInstance.BrokerEntrenamiento
+        Dim broker As EntrenamientoBroker = BrokerMgr.GetInstance.BrokerEntrenamiento
         Return broker.GetDSEntrenamientos(pFiltro)
     End Function
 

@@ -60,7 +60,7 @@ Public Class Categoria
         End Set
     End Property
 
-    Protected Overrides Function GetBroker() As BrokerPersistencia.Broker
+    Protected Overrides Function GetBroker() As Broker
         Return BrokerMgr.GetInstance.BrokerCategoria
     End Function
 

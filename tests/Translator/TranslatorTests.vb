@@ -1,0 +1,63 @@
+Imports System.IO
+Imports System.Linq
+Imports System.Xml
+Imports FormTranslator
+
+Public Class TranslatorTests
+
+	''' <summary>
+	''' A fresh data folder holding a copy of the dictionary the program ships.
+	''' </summary>
+	Private Shared Function CarpetaConDiccionario() As String
+		Dim dir As New DirectoryInfo(AppDomain.CurrentDomain.BaseDirectory)
+		Do Until File.Exists(Path.Combine(dir.FullName, "006_FormTranslator", "src", "dorriNorLang.xml"))
+			dir = dir.Parent
+		Loop
+		Dim carpeta As String = Path.Combine(Path.GetTempPath(), "dorriNorLang_" & Guid.NewGuid().ToString("N"))
+		Directory.CreateDirectory(carpeta)
+		File.Copy(Path.Combine(dir.FullName, "006_FormTranslator", "src", "dorriNorLang.xml"), Path.Combine(carpeta, "dorriNorLang.xml"))
+		Return carpeta
+	End Function
+
+	<Fact>
+	Public Sub KnownToken_GivesTheTextOfTheCurrentLanguage()
+		Dim carpeta As String = CarpetaConDiccionario()
+		Dim archivo As String = Path.Combine(carpeta, "dorriNorLang.xml")
+		Dim doc As New XmlDocument
+		doc.Load(archivo)
+		Dim token As XmlElement = doc.CreateElement("token")
+		token.SetAttribute("id", "Guardar")
+		For Each par As String() In {New String() {"esp", "Guardar"}, New String() {"eng", "Save\nnow"}, New String() {"ptg", "Salvar"}}
+			token.AppendChild(doc.CreateElement(par(0))).InnerText = par(1)
+		Next
+		doc.SelectSingleNode("/root/tokens").AppendChild(token)
+		doc.Save(archivo)
+
+		Dim traductor As New Translator(Translator.Language.Ingles, carpeta)
+		Assert.Equal("Save" & Environment.NewLine & "now", traductor.GetTextFor("_intl_Guardar_"))
+		traductor.CurrentLanguage = Translator.Language.Portugues
+		Assert.Equal("Salvar", traductor.GetTextFor("_intl_Guardar_"))
+		Assert.Equal("texto llano", traductor.GetTextFor("texto llano"))
+		Assert.Equal("_Español_Ingles_Portugues", traductor.GetAvailableLanguages())
+	End Sub
+
+	<Fact>
+	Public Sub UnknownToken_IsAddedToTheDictionaryFile()
+		Dim carpeta As String = CarpetaConDiccionario()
+		Dim traductor As New Translator(Translator.Language.Español, carpeta)
+		Assert.Equal("_Nuevo_", traductor.GetTextFor("_intl_Nuevo_"))
+
+		Dim doc As New XmlDocument
+		doc.Load(Path.Combine(carpeta, "dorriNorLang.xml"))
+		Dim token As XmlNode = doc.SelectSingleNode("/root/tokens/token[@id='Nuevo']")
+		Assert.NotNull(token)
+		Assert.Equal(New String() {"esp", "eng", "ptg"}, token.ChildNodes.Cast(Of XmlNode)().Select(Function(n) n.Name).ToArray())
+
+		' A second start finds the entry, still blank, and does not add it again.
+		Dim otro As New Translator(Translator.Language.Ingles, carpeta)
+		Assert.Equal("_Nuevo_", otro.GetTextFor("_intl_Nuevo_"))
+		doc.Load(Path.Combine(carpeta, "dorriNorLang.xml"))
+		Assert.Equal(1, doc.SelectNodes("/root/tokens/token").Count)
+	End Sub
+
+End Class
