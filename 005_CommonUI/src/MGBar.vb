@@ -42,7 +42,7 @@ Public Class MGBar
 	System.ComponentModel.DefaultValue("")> _
 	Overrides Property [Text]() As String
 		Get
-			Return _text
+			Return _text & ""
 		End Get
 		Set(ByVal Value As String)
 			_text = Value

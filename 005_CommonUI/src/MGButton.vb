@@ -66,7 +66,7 @@ Partial Public Class MGButton
   <DesignerSerializationVisibility(DesignerSerializationVisibility.Visible)> _
   Public Overrides Property Text() As String
     Get
-      Return _Texto
+      Return _Texto & ""
     End Get
     Set(ByVal Value As String)
       _Texto = Value

@@ -154,6 +154,8 @@ Public Module OleDb
                     n += 1
                 End If
                 If TypeOf value Is Boolean Then value = If(CBool(value), -1, 0)
+                ' OLE DB passes dates as OLE Automation dates, where Date.MinValue is day 0.
+                If TypeOf value Is DateTime AndAlso CDate(value) = DateTime.MinValue Then value = DateTime.FromOADate(0)
                 If value Is Nothing Then value = DBNull.Value
                 cmd.Parameters.Add(New SqliteParameter("@p" & i, value))
             Next

@@ -56,9 +56,13 @@ Namespace ControlVault.MenuSuite
 
         ''' <summary>Repaints the forms whose main menu holds drawn items.</summary>
         Public Sub RefreshBar()
+            Dim forms As New HashSet(Of Form)
             For Each item As MenuItem In m_index.Keys
                 Dim mm As MainMenu = item.GetMainMenu()
-                If mm IsNot Nothing AndAlso mm.GetForm() IsNot Nothing Then mm.GetForm().Refresh()
+                If mm IsNot Nothing AndAlso mm.GetForm() IsNot Nothing Then forms.Add(mm.GetForm())
+            Next
+            For Each f As Form In forms
+                f.Refresh()
             Next
         End Sub
 

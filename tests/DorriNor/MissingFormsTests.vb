@@ -1,0 +1,230 @@
+Imports System.Collections.Generic
+Imports System.IO
+Imports CommonUI
+Imports DorriNor
+Imports GalriRel
+
+''' <summary>
+''' The forms issue 9 adds, driven as a user drives them: through their buttons, on a database made
+''' from the schema. Dialogs a button opens are answered by a timer that runs inside their modal
+''' loop.
+''' </summary>
+Public Class MissingFormsTests
+
+	Private Shared _contador As Integer
+
+	Private Shared Sub Preparar()
+		TestDatabase.Create()
+		If MetodosShared.userConfigSettings Is Nothing Then MetodosShared.userConfigSettings = New dorriNorSettings()
+		If MetodosShared.Traductor Is Nothing Then
+			' The dictionary the program ships, read from a copy in a fresh folder.
+			Dim dir As New DirectoryInfo(AppDomain.CurrentDomain.BaseDirectory)
+			Do Until File.Exists(Path.Combine(dir.FullName, "006_FormTranslator", "src", "dorriNorLang.xml"))
+				dir = dir.Parent
+			Loop
+			Dim carpeta As String = Path.Combine(Path.GetTempPath(), "dorriNorLang_" & Guid.NewGuid().ToString("N"))
+			Directory.CreateDirectory(carpeta)
+			File.Copy(Path.Combine(dir.FullName, "006_FormTranslator", "src", "dorriNorLang.xml"), Path.Combine(carpeta, "dorriNorLang.xml"))
+			MetodosShared.Traductor = New FormTranslator.Translator(FormTranslator.Translator.Language.Español, carpeta)
+		End If
+	End Sub
+
+	Private Shared Function NuevoCaballo(ByVal nombre As String, ByVal sexo As String) As CCaballo
+		_contador += 1
+		Dim c As New CCaballo
+		c.Nombre = nombre
+		c.Sexo = sexo
+		c.BU = "BU" & _contador.ToString
+		c.RP = "RP" & _contador.ToString
+		c.Raza = "Criolla"
+		c.Pelo = "Zaino"
+		Assert.True(c.CrearActualizarRegistro())
+		Return c
+	End Function
+
+	Private Shared Function Buscar(Of T As Control)(ByVal padre As Control, ByVal nombre As String) As T
+		Dim hallados As Control() = padre.Controls.Find(nombre, True)
+		Assert.NotEmpty(hallados)
+		Return CType(hallados(0), T)
+	End Function
+
+	Private Shared Sub Clic(ByVal padre As Control, ByVal boton As String)
+		Buscar(Of MGButton)(padre, boton).PerformClick()
+	End Sub
+
+	''' <summary>
+	''' Runs accion on the first visible T form once it is open (the next modal dialog), then stops.
+	''' A failing accion closes the dialog so the test does not hang.
+	''' </summary>
+	Private Shared Sub AlAbrirse(Of T As Form)(ByVal accion As Action(Of T))
+		Dim timer As New System.Windows.Forms.Timer()
+		timer.Interval = 50
+		AddHandler timer.Tick, Sub(s As Object, e As EventArgs)
+								   Dim abiertos As New List(Of Form)
+								   For Each f As Form In Application.OpenForms
+									   abiertos.Add(f)
+								   Next
+								   For Each f As Form In abiertos
+									   If TypeOf f Is T AndAlso f.Visible Then
+										   timer.Stop()
+										   timer.Dispose()
+										   Try
+											   accion(CType(f, T))
+										   Catch
+											   If f.Visible Then f.Close()
+											   Throw
+										   End Try
+										   Exit For
+									   End If
+								   Next
+							   End Sub
+		timer.Start()
+	End Sub
+
+	<Fact>
+	Public Sub Picker_ListsOnlyTheGivenSex_AndReturnsTheHorseChosen()
+		Preparar()
+		NuevoCaballo("Zorzal", "Macho")
+		Dim yegua As CCaballo = NuevoCaballo("Zafira", "Hembra")
+		NuevoCaballo("Alondra", "Hembra")
+
+		Using frm As New frmSeleccCaballo(New MGFiltro, True, "Hembra")
+			frm.Show()
+			Dim lista As ListView = Buscar(Of ListView)(frm, "lvCaballos")
+			Assert.Equal(2, lista.Items.Count)
+			For Each item As ListViewItem In lista.Items
+				Assert.Equal("Hembra", CType(item.Tag, CCaballo).Sexo)
+			Next
+			Buscar(Of TextBox)(frm, "txtBuscar").Text = "Za"
+			Assert.Equal(1, lista.Items.Count)
+			lista.Items(0).Selected = True
+			Clic(frm, "btnAceptar")
+
+			Assert.Equal(DialogResult.OK, frm.DialogResult)
+			Assert.Equal(yegua.oid, frm.Seleccionado.oid)
+			Assert.Equal(1, frm.ListaSeleccionados.Count)
+		End Using
+	End Sub
+
+	<Fact>
+	Public Sub FullRecord_StepsToTheNextHorseOfTheCallersList()
+		Preparar()
+		Dim primero As CCaballo = NuevoCaballo("Primero", "Macho")
+		Dim segundo As CCaballo = NuevoCaballo("Segundo", "Hembra")
+		Dim lv As New ListView
+		lv.Items.Add(New ListViewItem(primero.Nombre)).Tag = primero
+		lv.Items.Add(New ListViewItem(segundo.Nombre)).Tag = segundo
+
+		Using frm As New frmDatosCompletos(primero)
+			frm.listaDeCaballos.AddRange(lv.Items)
+			frm.indiceDelCaballo = 0
+			frm.Show()
+			Dim datos As ucDatosCaballo = Buscar(Of ucDatosCaballo)(frm, "UcDatosCaballo1")
+			Assert.Equal(primero.oid, CType(datos.CaballoAMostrar, CCaballo).oid)
+			Clic(frm, "btnSiguiente")
+			Assert.Equal(segundo.oid, CType(datos.CaballoAMostrar, CCaballo).oid)
+			Assert.Equal(1, frm.indiceDelCaballo)
+			Assert.False(Buscar(Of MGButton)(frm, "btnSiguiente").Enabled)
+		End Using
+	End Sub
+
+	<Fact>
+	Public Sub Photos_AddedThroughTheForm_AreListed()
+		Preparar()
+		Dim caballo As CCaballo = NuevoCaballo("Retratado", "Macho")
+		Directory.CreateDirectory(MetodosShared.DIR_IMG)
+		Dim archivo As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".png")
+		Using bmp As New Bitmap(40, 30)
+			bmp.Save(archivo, Imaging.ImageFormat.Png)
+		End Using
+
+		Using frm As New frmImagenes(caballo)
+			frm.Show()
+			AlAbrirse(Of frmAgregarModificarImagen)(Sub(d)
+														Buscar(Of TextBox)(d, "tbRutaImagen").Text = archivo
+														Buscar(Of TextBox)(d, "tbNombre").Text = "Perfil"
+														Clic(d, "btnGuardar")
+													End Sub)
+			Clic(frm, "btnNueva")
+
+			Dim lista As ListView = Buscar(Of ListView)(frm, "lvImagenes")
+			Assert.Equal(1, lista.Items.Count)
+			Assert.Equal("Perfil", lista.Items(0).Text)
+		End Using
+		Dim filtro As New MGFiltro
+		filtro.agregarCondicion("oidC", MGFiltro.Operador.Igual, caballo.oidCaballo)
+		Assert.Equal(1, CImagen.GetImagenes(filtro).Count)
+	End Sub
+
+	<Fact>
+	Public Sub HealthRecord_AddedThroughTheForm_IsListed()
+		Preparar()
+		Dim caballo As CCaballo = NuevoCaballo("Vacunado", "Hembra")
+
+		Using frm As New frmSanidad(caballo)
+			frm.Show()
+			AlAbrirse(Of frmAgregarModificarSanidad)(Sub(d)
+														 Buscar(Of ComboBox)(d, "cbTipoAntecedente").SelectedIndex = 0
+														 Buscar(Of TextBox)(d, "txtDescripcion").Text = "Vacuna antigripal"
+														 ' Saving asks whether to record a cost: no.
+														 AlAbrirse(Of InfoMessage)(Sub(m)
+																					   m.DialogResult = DialogResult.No
+																					   m.Close()
+																				   End Sub)
+														 Clic(d, "btnGuardarModificar")
+													 End Sub)
+			Clic(frm, "btnNueva")
+
+			Dim lista As ListView = Buscar(Of ListView)(frm, "lvSanidad")
+			Assert.Equal(1, lista.Items.Count)
+			Assert.Equal("Vacuna antigripal", lista.Items(0).SubItems(5).Text)
+		End Using
+	End Sub
+
+	<Fact>
+	Public Sub CoatColour_AddedThroughTheForm_IsListed()
+		Preparar()
+		Using frm As New frmABMPelos()
+			frm.Show()
+			AlAbrirse(Of frmAgregarModificarPelo)(Sub(d)
+													  Buscar(Of TextBox)(d, "txbPelo").Text = "Tostado"
+													  Clic(d, "btnAceptar")
+												  End Sub)
+			Clic(frm, "btnNueva")
+
+			Dim nombres As New List(Of String)
+			For Each item As ListViewItem In Buscar(Of ListView)(frm, "lvPelos").Items
+				nombres.Add(item.Text)
+			Next
+			Assert.Contains("Tostado", nombres)
+		End Using
+	End Sub
+
+	<Fact>
+	Public Sub ResistanceTraining_IsSaved()
+		Preparar()
+		Dim caballo As CCaballo = NuevoCaballo("Fondista", "Macho")
+
+		Using host As New Form()
+			Dim uc As New ucNuevoEntrenamientoResistencia()
+			uc.Caballo = caballo
+			host.Controls.Add(uc)
+			host.Show()
+			Buscar(Of TextBox)(uc, "tbEntrenador").Text = "Pérez"
+			Buscar(Of NumericUpDown)(uc, "nupDistancia").Value = 80
+			Buscar(Of NumericUpDown)(uc, "nupPulsaciones").Value = 64
+			Clic(uc, "btnNuevoEntrenamiento")
+		End Using
+
+		Dim filtro As New MGFiltro
+		filtro.agregarCondicion("oidC", MGFiltro.Operador.Igual, caballo.oidCaballo)
+		Dim entrenamientos As Collection = CEntrenamiento.GetEntrenamientos(filtro)
+		Assert.Equal(1, entrenamientos.Count)
+		Dim e As CEntrenamiento = CType(entrenamientos(1), CEntrenamiento)
+		Assert.Equal(CEntrenamiento.TipoEntrenamiento.Resistencia, e.TipoDeEntrenamiento)
+		Assert.Equal("Pérez", e.Entrenador)
+		Assert.Equal(80.0, e.Distancia)
+		Assert.True(e.EstaActivo)
+	End Sub
+
+End Class

@@ -1,0 +1,80 @@
+Imports System.Diagnostics
+Imports System.IO
+Imports System.Text.RegularExpressions
+Imports DorriNor
+
+''' <summary>
+''' The README's start command (scripts/start.sh) run as a new user: HOME is a fresh folder, so the
+''' settings and the registry that keeps the trial counter are that user's own. The program's
+''' windows are found by their text on the test's X display with xdotool, and clicked the same way.
+''' </summary>
+Public Class StartTests
+
+	Private Shared Function Raiz() As String
+		Dim dir As New DirectoryInfo(AppDomain.CurrentDomain.BaseDirectory)
+		Do Until File.Exists(Path.Combine(dir.FullName, "scripts", "start.sh"))
+			dir = dir.Parent
+		Loop
+		Return dir.FullName
+	End Function
+
+	Private Shared Function Xdotool(ByVal argumentos As String) As String
+		Dim inicio As New ProcessStartInfo("xdotool", argumentos)
+		inicio.UseShellExecute = False
+		inicio.RedirectStandardOutput = True
+		Using p As Process = Process.Start(inicio)
+			Dim salida As String = p.StandardOutput.ReadToEnd()
+			p.WaitForExit()
+			Return salida.Trim()
+		End Using
+	End Function
+
+	''' <summary>The first visible window whose text starts with texto, waited for up to segundos.</summary>
+	Private Shared Function Esperar(ByVal texto As String, ByVal segundos As Integer) As String
+		For i As Integer = 1 To segundos * 2
+			Dim ventanas As String = Xdotool("search --onlyvisible --name ""^" & Regex.Escape(texto) & """")
+			If ventanas <> "" Then Return ventanas.Split(ControlChars.Lf)(0)
+			Threading.Thread.Sleep(500)
+		Next
+		Return Nothing
+	End Function
+
+	<Fact>
+	Public Sub Start_AsNewUser_ShowsTheTrialWith30RunsLeftThenTheMainWindow()
+		Dim home As String = Path.Combine(Path.GetTempPath(), "home_" & Guid.NewGuid().ToString("N"))
+		Directory.CreateDirectory(home)
+		Dim inicio As New ProcessStartInfo("bash", """" & Path.Combine(Raiz(), "scripts", "start.sh") & """")
+		inicio.UseShellExecute = False
+		inicio.EnvironmentVariables("HOME") = home
+		Dim programa As Process = Process.Start(inicio)
+		Try
+			' The texts the program shows, read through a copy of the dictionary the start lays in the
+			' data folder (GetTextFor writes unknown keys back into its file).
+			Dim diccionario As String = Path.Combine(CStr(MetodosShared.GetBaseFolder()), "dorriNorLang.xml")
+			For i As Integer = 1 To 60
+				If File.Exists(diccionario) Then Exit For
+				Threading.Thread.Sleep(500)
+			Next
+			File.Copy(diccionario, Path.Combine(home, "dorriNorLang.xml"))
+			Dim traductor As New FormTranslator.Translator(FormTranslator.Translator.Language.Español, home)
+
+			' The trial screen, and a new user's counter: this run counted 30 and left 29.
+			Assert.NotNull(Esperar(String.Format(traductor.GetTextFor("_intl_TrialRestanXEjecucionesDeY_"), 30, 30), 60))
+			Dim salir As String = Esperar(traductor.GetTextFor("_intl_TrialSALIR_"), 5)
+			Assert.NotNull(salir)
+			Assert.Contains(">29<", File.ReadAllText(Path.Combine(home, ".mono/registry/CurrentUser/software/mirerocc60/values.xml")))
+
+			' Its exit button is enabled after TiempoTrialForm seconds; then the main window is left.
+			Threading.Thread.Sleep(4000)
+			Xdotool("mousemove --window " & salir & " 10 10 click 1")
+			Assert.NotNull(Esperar(traductor.GetTextFor("_intl_MAIN_Buscador_"), 30))
+			Assert.NotNull(Esperar(traductor.GetTextFor("_intl_MainTitle_"), 5))
+			Assert.Null(Esperar(traductor.GetTextFor("_intl_TrialSALIR_"), 1))
+		Finally
+			If Not programa.HasExited Then programa.Kill()
+			programa.WaitForExit()
+			Directory.Delete(home, True)
+		End Try
+	End Sub
+
+End Class
