@@ -43,7 +43,7 @@ Public Module MetodosShared ' Duplicado en VentasPlugin
     ''' These folders sit under GetBaseFolder and keep a trailing backslash, so callers can append a
     ''' file name directly.
     ''' </summary>
-    Public DIR_IMG As String = Path.Combine(CType(GetBaseFolder(), String), "Imagenes\")
+    Public DIR_IMG As String = Path.Combine(CType(GetBaseFolder(), String), "Imagenes") & Path.DirectorySeparatorChar
     Public DIR_ADJUNTOS As String = Path.Combine(CType(GetBaseFolder(), String), "Adjuntos\")
     Public DIR_PLUGINS As String = Path.Combine(CType(GetBaseFolder(), String), "Plugins\")
     Public DIR_RESPALDOS As String = Path.Combine(CType(GetBaseFolder(), String), "Respaldos\")

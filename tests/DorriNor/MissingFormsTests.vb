@@ -15,6 +15,7 @@ Public Class MissingFormsTests
 
 	Private Shared Sub Preparar()
 		TestDatabase.Create()
+		_fallos.Clear()
 		If MetodosShared.userConfigSettings Is Nothing Then MetodosShared.userConfigSettings = New dorriNorSettings()
 		If MetodosShared.Traductor Is Nothing Then
 			' The dictionary the program ships, read from a copy in a fresh folder.
@@ -53,32 +54,48 @@ Public Class MissingFormsTests
 	End Sub
 
 	''' <summary>
-	''' Runs accion on the first visible T form once it is open (the next modal dialog), then stops.
-	''' A failing accion closes the dialog so the test does not hang.
+	''' Runs accion on the first visible T form once it is open (the next modal dialog). A dialog
+	''' still open two seconds later is closed and, like an exception in accion, recorded in _fallos
+	''' so the test fails instead of hanging.
 	''' </summary>
 	Private Shared Sub AlAbrirse(Of T As Form)(ByVal accion As Action(Of T))
 		Dim timer As New System.Windows.Forms.Timer()
 		timer.Interval = 50
 		AddHandler timer.Tick, Sub(s As Object, e As EventArgs)
-								   Dim abiertos As New List(Of Form)
+								   Dim dialogo As T = Nothing
 								   For Each f As Form In Application.OpenForms
-									   abiertos.Add(f)
+									   If TypeOf f Is T AndAlso f.Visible Then dialogo = CType(f, T)
 								   Next
-								   For Each f As Form In abiertos
-									   If TypeOf f Is T AndAlso f.Visible Then
-										   timer.Stop()
-										   timer.Dispose()
-										   Try
-											   accion(CType(f, T))
-										   Catch
-											   If f.Visible Then f.Close()
-											   Throw
-										   End Try
-										   Exit For
-									   End If
-								   Next
+								   If dialogo Is Nothing Then Exit Sub
+								   timer.Stop()
+								   timer.Dispose()
+								   Try
+									   accion(dialogo)
+								   Catch ex As Exception
+									   _fallos.Add(ex.ToString())
+								   End Try
+								   ' A dialog closes on the next turn of its loop, so it is checked a little later.
+								   Dim control As New System.Windows.Forms.Timer()
+								   control.Interval = 2000
+								   AddHandler control.Tick, Sub(s2 As Object, e2 As EventArgs)
+																control.Stop()
+																control.Dispose()
+																If Not dialogo.IsDisposed AndAlso dialogo.Visible Then
+																	_fallos.Add(GetType(T).Name & " stayed open")
+																	dialogo.Close()
+																End If
+															End Sub
+								   control.Start()
 							   End Sub
 		timer.Start()
+	End Sub
+
+	Private Shared _fallos As New List(Of String)
+
+	Private Shared Sub SinFallos()
+		Dim fallos As String = String.Join(Environment.NewLine, _fallos.ToArray())
+		_fallos.Clear()
+		Assert.Equal("", fallos)
 	End Sub
 
 	<Fact>
@@ -131,7 +148,8 @@ Public Class MissingFormsTests
 	<Fact>
 	Public Sub Photos_AddedThroughTheForm_AreListed()
 		Preparar()
-		Dim caballo As CCaballo = NuevoCaballo("Retratado", "Macho")
+		' A name of its own: the copy in the image folder is named after the horse.
+		Dim caballo As CCaballo = NuevoCaballo("Retratado" & Guid.NewGuid().ToString("N"), "Macho")
 		Directory.CreateDirectory(MetodosShared.DIR_IMG)
 		Dim archivo As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".png")
 		Using bmp As New Bitmap(40, 30)
@@ -146,6 +164,7 @@ Public Class MissingFormsTests
 														Clic(d, "btnGuardar")
 													End Sub)
 			Clic(frm, "btnNueva")
+			SinFallos()
 
 			Dim lista As ListView = Buscar(Of ListView)(frm, "lvImagenes")
 			Assert.Equal(1, lista.Items.Count)
@@ -153,7 +172,10 @@ Public Class MissingFormsTests
 		End Using
 		Dim filtro As New MGFiltro
 		filtro.agregarCondicion("oidC", MGFiltro.Operador.Igual, caballo.oidCaballo)
-		Assert.Equal(1, CImagen.GetImagenes(filtro).Count)
+		Dim guardadas As Collection = CImagen.GetImagenes(filtro)
+		Assert.Equal(1, guardadas.Count)
+		File.Delete(MetodosShared.DIR_IMG & CType(guardadas(1), CImagen).Ubicacion)
+		File.Delete(archivo)
 	End Sub
 
 	<Fact>
@@ -164,7 +186,7 @@ Public Class MissingFormsTests
 		Using frm As New frmSanidad(caballo)
 			frm.Show()
 			AlAbrirse(Of frmAgregarModificarSanidad)(Sub(d)
-														 Buscar(Of ComboBox)(d, "cbTipoAntecedente").SelectedIndex = 0
+														 Buscar(Of ComboBox)(d, "cbTipoAntecedente").SelectedIndex = 1 ' row 0 is the empty -1 entry
 														 Buscar(Of TextBox)(d, "txtDescripcion").Text = "Vacuna antigripal"
 														 ' Saving asks whether to record a cost: no.
 														 AlAbrirse(Of InfoMessage)(Sub(m)
@@ -174,6 +196,7 @@ Public Class MissingFormsTests
 														 Clic(d, "btnGuardarModificar")
 													 End Sub)
 			Clic(frm, "btnNueva")
+			SinFallos()
 
 			Dim lista As ListView = Buscar(Of ListView)(frm, "lvSanidad")
 			Assert.Equal(1, lista.Items.Count)
@@ -191,6 +214,7 @@ Public Class MissingFormsTests
 													  Clic(d, "btnAceptar")
 												  End Sub)
 			Clic(frm, "btnNueva")
+			SinFallos()
 
 			Dim nombres As New List(Of String)
 			For Each item As ListViewItem In Buscar(Of ListView)(frm, "lvPelos").Items
