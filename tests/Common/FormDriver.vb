@@ -1,0 +1,76 @@
+Imports System.Collections.Generic
+Imports System.IO
+
+''' <summary>
+''' Drives the program's windows as a user does, for the tests of every job: Buscar/Clic find a control by name and click
+''' it; AlAbrirse(Of T)(accion) answers the next T dialog (modal ones too) from a timer that runs
+''' inside its loop; SinFallos() fails the test with what went wrong inside those dialogs (a dialog
+''' left open two seconds after its action is closed and counted). Types are taken by name so this
+''' file compiles with any TestParts.
+''' </summary>
+Public Module FormDriver
+
+    Friend ReadOnly _fallos As New List(Of String)
+
+    ''' <summary>The checkout's root folder (the one that holds 006_FormTranslator).</summary>
+    Public Function RaizDelProyecto() As String
+        Dim dir As New DirectoryInfo(AppDomain.CurrentDomain.BaseDirectory)
+        Do Until Directory.Exists(Path.Combine(dir.FullName, "006_FormTranslator"))
+            dir = dir.Parent
+        Loop
+        Return dir.FullName
+    End Function
+
+    Public Function Buscar(Of T As Control)(ByVal padre As Control, ByVal nombre As String) As T
+        Dim hallados As Control() = padre.Controls.Find(nombre, True)
+        Assert.NotEmpty(hallados)
+        Return CType(hallados(0), T)
+    End Function
+
+    ''' <summary>Clicks the named button (a Button or the program's MGButton) as a user would.</summary>
+    Public Sub Clic(ByVal padre As Control, ByVal boton As String)
+        Dim control As Control = Buscar(Of Control)(padre, boton)
+        control.GetType().GetMethod("PerformClick").Invoke(control, Nothing)
+    End Sub
+
+    Public Sub AlAbrirse(Of T As Form)(ByVal accion As Action(Of T))
+        Dim timer As New Timer()
+        timer.Interval = 50
+        AddHandler timer.Tick,
+            Sub(s As Object, e As EventArgs)
+                Dim dialogo As T = Nothing
+                For Each f As Form In Application.OpenForms
+                    If TypeOf f Is T AndAlso f.Visible Then dialogo = CType(f, T)
+                Next
+                If dialogo Is Nothing Then Exit Sub
+                timer.Stop()
+                timer.Dispose()
+                Try
+                    accion(dialogo)
+                Catch ex As Exception
+                    _fallos.Add(ex.ToString())
+                End Try
+                ' A dialog closes on the next turn of its loop, so it is checked a little later.
+                Dim control As New Timer()
+                control.Interval = 2000
+                AddHandler control.Tick,
+                    Sub(s2 As Object, e2 As EventArgs)
+                        control.Stop()
+                        control.Dispose()
+                        If Not dialogo.IsDisposed AndAlso dialogo.Visible Then
+                            _fallos.Add(GetType(T).Name & " stayed open")
+                            dialogo.Close()
+                        End If
+                    End Sub
+                control.Start()
+            End Sub
+        timer.Start()
+    End Sub
+
+    Public Sub SinFallos()
+        Dim fallos As String = String.Join(Environment.NewLine, _fallos.ToArray())
+        _fallos.Clear()
+        Assert.Equal("", fallos)
+    End Sub
+
+End Module
