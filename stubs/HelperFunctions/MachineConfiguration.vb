@@ -1,22 +1,14 @@
 ' Stand-in for HelperFunctions.MachineConfiguration (part of the HelperFunctions library), written
 ' from its callers: this machine's CPU, disk, board and network identifiers, as this system
-' exposes them (WMI on Windows; /proc, /sys and /dev on Linux), and all four as one XML text.
+' exposes them (/proc, /sys and /dev on Linux), and all four as one XML text.
 ' An identifier the system does not expose is the empty string.
-Imports System.Management
 Imports System.Net.NetworkInformation
 
 Namespace HelperFunctions
 
     Public Class MachineConfiguration
 
-        Private Shared ReadOnly Property OnWindows() As Boolean
-            Get
-                Return Environment.OSVersion.Platform = PlatformID.Win32NT
-            End Get
-        End Property
-
         Public Function GetCPUId() As String
-            If OnWindows Then Return Wmi("Win32_Processor", "ProcessorId")
             If Not File.Exists("/proc/cpuinfo") Then Return ""
             ' The first processor's signature: vendor, family, model and stepping (or its serial).
             Dim values As New Dictionary(Of String, String)
@@ -34,7 +26,6 @@ Namespace HelperFunctions
         End Function
 
         Public Function GetDiskSerialNumber() As String
-            If OnWindows Then Return Wmi("Win32_PhysicalMedia", "SerialNumber")
             ' The first whole disk named by its model and serial.
             If Directory.Exists("/dev/disk/by-id") Then
                 Dim names As New List(Of String)
@@ -49,7 +40,6 @@ Namespace HelperFunctions
         End Function
 
         Public Function GetMotherBoardSerialNumber() As String
-            If OnWindows Then Return Wmi("Win32_BaseBoard", "SerialNumber")
             Try
                 Return File.ReadAllText("/sys/class/dmi/id/board_serial").Trim()
             Catch ex As Exception When TypeOf ex Is IOException OrElse TypeOf ex Is UnauthorizedAccessException
@@ -78,17 +68,6 @@ Namespace HelperFunctions
             root.AppendChild(doc.CreateElement("idB")).InnerText = GetMotherBoardSerialNumber()
             root.AppendChild(doc.CreateElement("idM")).InnerText = GetMACAddress()
             Return doc.OuterXml
-        End Function
-
-        ' The first non-empty value of a WMI class property.
-        Private Shared Function Wmi(ByVal className As String, ByVal prop As String) As String
-            Using searcher As New ManagementObjectSearcher("SELECT " & prop & " FROM " & className)
-                For Each o As ManagementObject In searcher.Get()
-                    Dim v As Object = o(prop)
-                    If v IsNot Nothing AndAlso v.ToString().Trim().Length > 0 Then Return v.ToString().Trim()
-                Next
-            End Using
-            Return ""
         End Function
     End Class
 

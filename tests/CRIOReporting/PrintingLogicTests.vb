@@ -11,7 +11,8 @@ Public Class PrintingLogicTests
 
     ''' <summary>
     ''' Stands in for DorriNor's assembly: every embedded image it is asked for is a small blank
-    ''' PNG, so the reports that draw icons can run before the real images exist.
+    ''' PNG, so the reports that draw icons run without DorriNor, which this part's tests don't
+    ''' reference.
     ''' </summary>
     Private Class ImagenesEnBlanco
         Inherits [Assembly]
