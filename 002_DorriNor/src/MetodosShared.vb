@@ -44,7 +44,7 @@ Public Module MetodosShared ' Duplicado en VentasPlugin
     ''' file name directly.
     ''' </summary>
     Public DIR_IMG As String = Path.Combine(CType(GetBaseFolder(), String), "Imagenes") & Path.DirectorySeparatorChar
-    Public DIR_ADJUNTOS As String = Path.Combine(CType(GetBaseFolder(), String), "Adjuntos\")
+    Public DIR_ADJUNTOS As String = Path.Combine(CType(GetBaseFolder(), String), "Adjuntos") & Path.DirectorySeparatorChar
     Public DIR_PLUGINS As String = Path.Combine(CType(GetBaseFolder(), String), "Plugins\")
     Public DIR_RESPALDOS As String = Path.Combine(CType(GetBaseFolder(), String), "Respaldos\")
     Private currentAssembly As System.Reflection.Assembly = System.Reflection.Assembly.GetExecutingAssembly

@@ -34,7 +34,7 @@ Public Class frmAgregarModificarCompetencia
             With compAMod
                 .Actuacion = TBActuacion.Text.Trim
                 .Descripcion = TBDescr.Text.Trim
-                .Fecha = CDate(Me.DateTimePicker1.Text)
+                .Fecha = Me.DateTimePicker1.Value.Date
                 ' The type is stored by its name, not its id, because the combo is bound to a
                 ' DataTable and editing later finds the type by this name.
                 .Tipo = CStr(CType(cbTipoCompetencia.SelectedItem, DataRowView).Item("Nombre"))

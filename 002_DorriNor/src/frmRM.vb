@@ -62,8 +62,9 @@ Public Class frmRM
             CargoRegistrosDeMeritos()
 
             NumericUpDown1.Text = 1
-            ' "Pais" matches no item, which clears the selection, so the next save waits for a
-            ' country to be picked.
+            ' The selection is cleared (setting Text alone keeps it under Mono) and "Pais" shown, so
+            ' the next save waits for a country to be picked.
+            ComboBox1.SelectedIndex = -1
             ComboBox1.Text = "Pais"
             ' Cleared so the next save builds a new record instead of overwriting this one, and so
             ' delete does nothing until a row is selected again.
@@ -109,6 +110,7 @@ Public Class frmRM
                 RegMeritoActual = Nothing
 
                 NumericUpDown1.Text = 1
+                ComboBox1.SelectedIndex = -1
                 ComboBox1.Text = "Pais"
 
                 CargoRegistrosDeMeritos()
