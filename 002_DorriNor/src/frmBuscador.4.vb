@@ -570,8 +570,8 @@ Partial Public Class frmBuscador
 
         For Each lvi In ListaCaballos.CheckedItems
             c = CType(lvi.Tag, CCaballo)
-            ' Horses are keyed by BU. Collection.Add throws when a key repeats.
-            ElegirTarea.listaCaballos.Add(c, c.BU)
+            ' Horses are keyed by oid, as frmIngresarTarea looks them up and removes them.
+            ElegirTarea.listaCaballos.Add(c, c.oidCaballo)
         Next
         ElegirTarea.ShowDialog(Me)
         ElegirTarea.Dispose()

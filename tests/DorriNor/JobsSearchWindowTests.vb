@@ -1,0 +1,158 @@
+Imports System.Drawing.Printing
+Imports CommonUI
+Imports CRIOReporting
+Imports DorriNor
+Imports GalriRel
+
+''' <summary>
+''' The search window's per-horse jobs (JOBS.md section D), driven through the windows that
+''' frmBuscador opens. The print tests need a printer queue (scripts/printer.sh).
+''' </summary>
+Public Class JobsSearchWindowTests
+
+	Private Shared Function Hijo(ByVal nombre As String, ByVal padre As CCaballo, ByVal madre As CCaballo) As CCaballo
+		Dim c As CCaballo = NuevoCaballo(nombre, "Macho")
+		c.Padre = padre
+		c.Madre = madre
+		Assert.True(c.CrearActualizarRegistro())
+		Return c
+	End Function
+
+	Private Shared Function Leer(ByVal oid As String) As CCaballo
+		Dim f As New MGFiltro
+		f.agregarCondicion("oidCaballo", MGFiltro.Operador.igual, oid)
+		Dim c As CCaballo = CType(CCaballo.GetCaballos(f)(1), CCaballo)
+		c.LeerRef()
+		Return c
+	End Function
+
+	<Fact>
+	Public Sub Modify_RefusesAnEmptyName_AndSavesNothing()
+		Preparar()
+		Dim c As CCaballo = NuevoCaballo("Moro", "Macho")
+		Using frm As New frmModificarCaballo(c)
+			frm.Show()
+			Buscar(Of TextBox)(frm, "TBNombre").Text = ""
+			Assert.False(frm.guardoCaballo())
+		End Using
+		For i As Integer = Application.OpenForms.Count - 1 To 0 Step -1
+			If TypeOf Application.OpenForms(i) Is InfoMessage Then Application.OpenForms(i).Close()
+		Next
+		Assert.Equal("Moro", Leer(c.oidCaballo).Nombre)
+	End Sub
+
+	<Fact>
+	Public Sub Delete_LeavesTheOffspringWithoutThatParent()
+		Preparar()
+		Dim padre As CCaballo = NuevoCaballo("Borrado", "Macho")
+		Dim madre As CCaballo = NuevoCaballo("Queda", "Hembra")
+		Dim potro As CCaballo = Hijo("Potro", padre, madre)
+		CCaballo.EliminoReferenciasACaballoEliminado(padre)
+		padre.EliminarRegistro()
+		Dim leido As CCaballo = Leer(potro.oidCaballo)
+		Assert.Null(leido.Padre)
+		Assert.Equal(madre.oidCaballo, leido.Madre.oidCaballo)
+	End Sub
+
+	<Fact>
+	Public Sub Task_ForTwoUnregisteredHorses_HandsBothOnKeyedByOid()
+		Preparar()
+		NuevoCaballo("SinBuUno", "Macho")
+		NuevoCaballo("SinBuDos", "Hembra")
+		Using frm As New frmBuscador()
+			frm.Show()
+			Dim lista As ListView = Buscar(Of ListView)(frm, "ListaCaballos")
+			lista.CheckBoxes = True
+			For Each item As ListViewItem In lista.Items
+				' Unregistered horses all carry the BU "NO".
+				CType(item.Tag, CCaballo).BU = "NO"
+				item.Checked = True
+			Next
+			Dim recibidos As Collection = Nothing
+			AlAbrirse(Of frmElegirTarea)(Sub(d)
+											 recibidos = d.listaCaballos
+											 d.Close()
+										 End Sub)
+			Clic(frm, "btnTareas")
+			SinFallos()
+			Assert.Equal(2, recibidos.Count)
+			Dim primero As CCaballo = CType(lista.Items(0).Tag, CCaballo)
+			recibidos.Remove(primero.oidCaballo)
+			Assert.Equal(1, recibidos.Count)
+		End Using
+	End Sub
+
+	<Fact>
+	Public Sub Tree_ShowsTheParents_AndASelectedGrandmotherFillsHerTile()
+		Preparar()
+		Dim abuela As CCaballo = NuevoCaballo("Abuela", "Hembra")
+		Dim padre As CCaballo = NuevoCaballo("Padrillo", "Macho")
+		Dim potro As CCaballo = Hijo("Nieto", padre, Nothing)
+		Using frm As New frmArbolGen(Leer(potro.oidCaballo))
+			frm.Show()
+			Dim nodoPadre As NodoArbolGenealogico = Buscar(Of NodoArbolGenealogico)(frm, "UCPadre")
+			Assert.Equal(padre.oidCaballo, nodoPadre.caballoArbol.oidCaballo)
+			Dim nodo As NodoArbolGenealogico = Buscar(Of NodoArbolGenealogico)(frm, "UCAbuelaP")
+			Assert.Null(nodo.caballoArbol)
+			AlAbrirse(Of frmSeleccCaballo)(Sub(d)
+											   Dim lista As ListView = Buscar(Of ListView)(d, "lvCaballos")
+											   lista.Items(0).Selected = True
+											   Clic(d, "btnAceptar")
+										   End Sub)
+			Clic(nodo, "btnSeleccionar")
+			SinFallos()
+			Assert.Equal(abuela.oidCaballo, nodo.caballoArbol.oidCaballo)
+		End Using
+		Assert.Equal(abuela.oidCaballo, Leer(padre.oidCaballo).Madre.oidCaballo)
+	End Sub
+
+	<Fact>
+	Public Sub FamilyLists_OffspringAndEachKindOfSibling()
+		Preparar()
+		Dim padre As CCaballo = NuevoCaballo("Semental", "Macho")
+		Dim madre As CCaballo = NuevoCaballo("Madre", "Hembra")
+		Dim otra As CCaballo = NuevoCaballo("Otra", "Hembra")
+		Dim potro As CCaballo = Hijo("Uno", padre, madre)
+		Hijo("Entero", padre, madre)
+		Hijo("Medio", padre, otra)
+		Using hijos As New frmListaHijos(padre)
+			hijos.Show()
+			Assert.Equal(3, Buscar(Of ListView)(hijos, "ListaHijos").Items.Count)
+		End Using
+		Using frm As New frmListaHermanos(Leer(potro.oidCaballo))
+			frm.Show()
+			Dim lista As ListView = Buscar(Of ListView)(frm, "ListaHijos")
+			Assert.Equal(2, lista.Items.Count)
+			Buscar(Of RadioButton)(frm, "radioHermanoEntero").Checked = True
+			Assert.Equal(1, lista.Items.Count)
+			Assert.Equal("Entero", lista.Items(0).Text)
+			Buscar(Of RadioButton)(frm, "radioHermanoMaterno").Checked = True
+			Assert.Equal(1, lista.Items.Count)
+		End Using
+	End Sub
+
+	<Fact>
+	Public Sub PrintPedigree_PreviewsOnTheInstalledPrinter()
+		Preparar()
+		' As the start hands them to CRIOReporting.
+		PrintingLogicCommon.PrintTranslator = MetodosShared.Traductor
+		PrintingLogicCommon.PrintDatosComprador = MetodosShared.DatosComprador
+		PrintingLogicCommon.CrioAssembly = GetType(frmBuscador).Assembly
+		Assert.True(PrinterSettings.InstalledPrinters.Count > 0, "no printer: run scripts/printer.sh")
+		Dim col As New Collection
+		col.Add(New PrintingHorse(Hijo("Hoja", NuevoCaballo("Impreso", "Macho"), Nothing)))
+		Dim doc As PrintDocument = New PrintingLogic(PrintingLogic.TipoImpresion.ArbolGenealogico, col).PrintingDocument
+		' As frmArbolGen.btnImprimirArbol_Click sets it up before the preview.
+		Using dialogo As New PageSetupDialog()
+			dialogo.Document = doc
+			dialogo.PageSettings.Landscape = True
+		End Using
+		Dim vista As New PreviewPrintController
+		doc.PrintController = vista
+		doc.Print()
+		' Under Mono the page stays portrait: its PageSettings.Bounds ignore Landscape.
+		Assert.True(doc.DefaultPageSettings.Landscape)
+		Assert.NotEmpty(vista.GetPreviewPageInfo())
+	End Sub
+
+End Class
