@@ -22,7 +22,7 @@ Public Class NodoEstablo
     DefaultValue("")> _
     Public Overrides Property Text() As String
         Get
-            Return _text
+            Return _text & ""
         End Get
         Set(ByVal value As String)
             _text = value

@@ -1,0 +1,195 @@
+Imports CommonUI
+Imports DorriNor
+Imports GalriRel
+
+''' <summary>
+''' Jobs E (the reproduction tabs of frmReproduccion) and F (stables and paddocks), driven through
+''' their windows' own handlers on a database made from the schema.
+''' </summary>
+Public Class JobsReproductionStablesTests
+
+	Private Shared Function Filtro(ByVal campo As String, ByVal valor As Object) As MGFiltro
+		Dim f As New MGFiltro
+		f.agregarCondicion(campo, MGFiltro.Operador.Igual, valor)
+		Return f
+	End Function
+
+	Private Shared Sub CerrarMensaje()
+		AlAbrirse(Of InfoMessage)(Sub(m) m.Close())
+	End Sub
+
+	''' <summary>Designs a stable through B7 frmABMEstablos, as the user does before F1.</summary>
+	Private Shared Function NuevoEstablo(ByVal nombre As String, ByVal boxes As Integer) As Integer
+		Using frm As New frmABMEstablos()
+			frm.Show()
+			Clic(frm, "btnNuevo")
+			Buscar(Of TextBox)(frm, "txbNombre").Text = nombre
+			Buscar(Of NumericUpDown)(frm, "numCantHileras").Value = 1
+			Buscar(Of NumericUpDown)(frm, "numCant1").Value = boxes
+			Clic(frm, "btnGuardar")
+		End Using
+		For Each r As DataRow In Establo.GetEstablosCombo(Nothing).Rows
+			If CStr(r("Nombre")) = nombre Then Return CInt(r("idEstablo"))
+		Next
+		Throw New Exception("stable not saved")
+	End Function
+
+	<Fact>
+	Public Sub E1_Service_AddedFromTheMaresTab_IsListed_AndConfirmsPregnancy()
+		Preparar()
+		Dim yegua As CCaballo = NuevoCaballo("Yegua E1", "Hembra")
+		NuevoCaballo("Padrillo E1", "Macho")
+		Using frm As New frmReproduccion(yegua)
+			frm.Show()
+			Dim uc As ucServicios = Buscar(Of ucServicios)(frm, "UcServicios1")
+			AlAbrirse(Of frmIngresarServicio)(Sub(d)
+												  AlAbrirse(Of frmSeleccCaballo)(Sub(s)
+																				   Buscar(Of ListView)(s, "lvCaballos").Items(0).Selected = True
+																				   Clic(s, "btnAceptar")
+																			   End Sub)
+												  Clic(d, "btnSeleccionarPadrillo")
+												  Buscar(Of ComboBox)(d, "cbTipoServicio").SelectedIndex = 2
+												  Buscar(Of CheckBox)(d, "CheckConfirmacion").Checked = True
+												  CerrarMensaje()
+												  Clic(d, "btnIngresarServicio")
+											  End Sub)
+			Clic(uc, "btnAgregarServicio")
+			SinFallos()
+			Dim lista As ListView = Buscar(Of ListView)(uc, "lvServicios")
+			Assert.Equal(1, lista.Items.Count)
+			Assert.Equal("Padrillo E1", lista.Items(0).Text)
+		End Using
+		Dim servicio As CServicio = CType(CServicio.GetServicios(Filtro("OidYegua", yegua.oidCaballo))(1), CServicio)
+		Assert.Equal(2, servicio.Tipo)
+		yegua.LeerRegistro()
+		Assert.True(yegua.EstaPreñada)
+	End Sub
+
+	<Fact>
+	Public Sub E1_Service_IsRefused_WithoutStallion_OrType()
+		Preparar()
+		Dim yegua As CCaballo = NuevoCaballo("Yegua E1b", "Hembra")
+		Using d As New frmIngresarServicio(yegua)
+			d.Show()
+			CerrarMensaje()
+			Clic(d, "btnIngresarServicio")
+			Application.DoEvents()
+			SinFallos()
+		End Using
+		Using d As New frmIngresarServicio(yegua)
+			d.Show()
+			AlAbrirse(Of frmSeleccCaballo)(Sub(s) s.Close())
+			Clic(d, "btnSeleccionarPadrillo")
+			CerrarMensaje()
+			Clic(d, "btnIngresarServicio")
+			Assert.NotEqual(DialogResult.OK, d.DialogResult)
+		End Using
+		Assert.Equal(0, CServicio.GetServicios(Filtro("OidYegua", yegua.oidCaballo)).Count)
+	End Sub
+
+	<Fact>
+	Public Sub E2_WaitingListEntry_IsListed_AndTheDoneFilterHidesIt()
+		Preparar()
+		Dim padrillo As CCaballo = NuevoCaballo("Padrillo E2", "Macho")
+		Using frm As New frmReproduccion(padrillo)
+			frm.Show()
+			Dim uc As ucListaDeEsperaReproductor = Buscar(Of ucListaDeEsperaReproductor)(frm, "UcListaDeEsperaReproductor1")
+			AlAbrirse(Of frmAgregarModificarEntradaListaEspera)(Sub(d)
+																	Buscar(Of TextBox)(d, "txtCliente").Text = "Cliente E2"
+																	Buscar(Of ComboBox)(d, "cbTipoServicio").SelectedIndex = 1
+																	Clic(d, "btnAceptar")
+																End Sub)
+			Clic(uc, "btnNuevaEntrada")
+			SinFallos()
+			Dim lista As ListView = Buscar(Of ListView)(uc, "lvListaEspera")
+			Assert.Equal(1, lista.Items.Count)
+			Assert.Equal("Cliente E2", lista.Items(0).SubItems(3).Text)
+			Buscar(Of RadioButton)(uc, "rbListas").Checked = True
+			Assert.Equal(0, lista.Items.Count)
+			Buscar(Of RadioButton)(uc, "rbPendientes").Checked = True
+			Assert.Equal(1, lista.Items.Count)
+		End Using
+		Dim e As EsperaReproductor = CType(EsperaReproductor.GetListaDeEspera(Filtro("oidC", padrillo.oidCaballo))(1), EsperaReproductor)
+		Assert.Equal(1, e.TipoDeServicio)
+		Assert.True(e.EnEspera)
+	End Sub
+
+	<Fact>
+	Public Sub E3_MareCheck_IsListed_AndPregnantExcludesTheOtherFlags()
+		Preparar()
+		Dim yegua As CCaballo = NuevoCaballo("Yegua E3", "Hembra")
+		Using frm As New frmReproduccion(yegua)
+			frm.Show()
+			Dim uc As ucControlReproductivo = Buscar(Of ucControlReproductivo)(frm, "UcControlReproductivo1")
+			AlAbrirse(Of frmAgregarModificarControlReproductivo)(Sub(d)
+																	 Buscar(Of TextBox)(d, "txtVeterinario").Text = "Vet E3"
+																	 Buscar(Of CheckBox)(d, "checkFoliculo").Checked = True
+																	 Buscar(Of CheckBox)(d, "checkOvulo").Checked = True
+																	 Buscar(Of CheckBox)(d, "checkPreñada").Checked = True
+																	 Buscar(Of CheckBox)(d, "checkVacia").Checked = True
+																	 Clic(d, "btnAceptar")
+																 End Sub)
+			Clic(uc, "btnNuevaEntrada")
+			SinFallos()
+			Dim lista As ListView = Buscar(Of ListView)(uc, "lvRevisiones")
+			Assert.Equal(1, lista.Items.Count)
+			Assert.Equal("Vet E3", lista.Items(0).SubItems(5).Text)
+		End Using
+		Dim c As ControlReproductivo = CType(ControlReproductivo.GetControlesReproductivos(Filtro("oidC", yegua.oidCaballo))(1), ControlReproductivo)
+		Assert.True(c.StatusVacia)
+		Assert.False(c.StatusPreñada Or c.StatusFoliculo Or c.StatusOvulo)
+	End Sub
+
+	<Fact>
+	Public Sub E4_Collection_MakesItsStraws_AndAnEditAddsOnlyTheNewOnes()
+		Preparar()
+		Dim padrillo As CCaballo = NuevoCaballo("Padrillo E4", "Macho")
+		Using frm As New frmReproduccion(padrillo)
+			frm.Show()
+			Dim tabs As TabControl = Buscar(Of TabControl)(frm, "TabControlReproduccion")
+			tabs.SelectedTab = tabs.TabPages("TabPageReproductor")
+			Dim uc As ucColectasReproductor = Buscar(Of ucColectasReproductor)(frm, "UcColectasReproductor1")
+			AlAbrirse(Of frmAgregarModificarColecta)(Sub(d)
+														 Buscar(Of NumericUpDown)(d, "nudPajuelas").Value = 3
+														 Clic(d, "btnAceptar")
+													 End Sub)
+			Clic(uc, "btnNuevaColecta")
+			SinFallos()
+			Dim pajillas As ListView = Buscar(Of ListView)(uc, "lvPajillas")
+			Assert.Equal(3, pajillas.Items.Count)
+			AlAbrirse(Of frmAgregarModificarColecta)(Sub(d)
+														 Buscar(Of NumericUpDown)(d, "nudPajuelas").Value = 5
+														 Clic(d, "btnAceptar")
+													 End Sub)
+			Clic(uc, "btnModificarColecta")
+			SinFallos()
+			Assert.Equal(1, Buscar(Of ListView)(uc, "lvColectas").Items.Count)
+			Assert.Equal(5, pajillas.Items.Count)
+			Assert.Equal("5", pajillas.Items(4).Text)
+		End Using
+	End Sub
+
+	<Fact>
+	Public Sub F1_F2_StableMap_ShowsEveryBox_AndAHorsePutInABoxIsSaved()
+		Preparar()
+		Dim caballo As CCaballo = NuevoCaballo("Huesped F2", "Macho")
+		NuevoEstablo("Establo F1", 3)
+		Using frm As New frmEstablos()
+			frm.Show()
+			Dim nodos As Control.ControlCollection = Buscar(Of Panel)(frm, "pnlContenedor").Controls
+			Assert.Equal(3, nodos.Count)
+			Dim nodo As NodoEstablo = CType(nodos(1), NodoEstablo)
+			Assert.Equal(2, nodo.NumeroDeCaballeriza)
+			AlAbrirse(Of frmSeleccCaballo)(Sub(s)
+											   Buscar(Of ListView)(s, "lvCaballos").Items(0).Selected = True
+											   Clic(s, "btnAceptar")
+										   End Sub)
+			Buscar(Of PictureBox)(nodo, "pictAdd").GetType().GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Buscar(Of PictureBox)(nodo, "pictAdd"), {EventArgs.Empty})
+			SinFallos()
+		End Using
+		Dim boxes As Collection = Caballeriza.GetCaballerizas(Filtro("oidCaballo", caballo.oidCaballo))
+		Assert.Equal(1, boxes.Count)
+		Assert.Equal(2, CType(boxes(1), Caballeriza).NumeroDeBox)
+	End Sub
+
+End Class
