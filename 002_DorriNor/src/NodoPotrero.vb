@@ -81,7 +81,7 @@ Public Class NodoPotrero
     DefaultValueAttribute(""), DesignerSerializationVisibility(DesignerSerializationVisibility.Visible)> _
     Public Overrides Property Text() As String
         Get
-            Return (_text)
+            Return (_text & "")
         End Get
         Set(ByVal Value As String)
             _text = Value

@@ -192,4 +192,104 @@ Public Class JobsReproductionStablesTests
 		Assert.Equal(2, CType(boxes(1), Caballeriza).NumeroDeBox)
 	End Sub
 
+	Private Shared Sub ClicEn(ByVal control As Control)
+		control.GetType().GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(control, {EventArgs.Empty})
+	End Sub
+
+	<Fact>
+	Public Sub F3_BoxMarkedForAnotherUse_KeepsItsName()
+		Preparar()
+		NuevoEstablo("Establo F3", 1)
+		Using frm As New frmEstablos()
+			frm.Show()
+			Dim nodo As NodoEstablo = CType(Buscar(Of Panel)(frm, "pnlContenedor").Controls(0), NodoEstablo)
+			AlAbrirse(Of frmNombreOtraFuncion)(Sub(d)
+												   Buscar(Of RadioButton)(d, "RadioButton1").Checked = True
+												   Buscar(Of TextBox)(d, "txtNombreOtraFuncion").Text = "Monturas"
+												   Clic(d, "btnGuardar")
+											   End Sub)
+			ClicEn(Buscar(Of PictureBox)(nodo, "picConfig"))
+			SinFallos()
+			Dim box As Caballeriza = CType(Caballeriza.GetCaballerizas(Filtro("idCaballeriza", CInt(nodo.CaballerizaActual.oid)))(1), Caballeriza)
+			Assert.True(box.TieneOtraFuncion)
+			Assert.Equal("Monturas", box.NombreOtraFuncion)
+		End Using
+	End Sub
+
+	<Fact>
+	Public Sub F4_BoxDetail_SavesItsData_AndEmptyingTheBoxRedrawsTheMap()
+		Preparar()
+		Dim caballo As CCaballo = NuevoCaballo("Huesped F4", "Hembra")
+		NuevoEstablo("Establo F4", 1)
+		Dim box As Caballeriza = CType(Caballeriza.GetCaballerizas(Nothing)(1), Caballeriza)
+		box.oidCaballo = caballo.oidCaballo
+		box.CrearActualizarRegistro()
+		Using frm As New frmEstablos()
+			frm.Show()
+			Dim nodo As NodoEstablo = CType(Buscar(Of Panel)(frm, "pnlContenedor").Controls(0), NodoEstablo)
+			AlAbrirse(Of frmDetalleBox)(Sub(d)
+											Buscar(Of TextBox)(d, "txbResponsable").Text = "Capataz F4"
+											CerrarMensaje()
+											Clic(d, "btnGuardarDatos")
+											AlAbrirse(Of InfoMessage)(Sub(m)
+																		  m.DialogResult = DialogResult.Yes
+																		  m.Close()
+																	  End Sub)
+											Clic(d, "btnVaciarBox")
+										End Sub)
+			ClicEn(nodo)
+			SinFallos()
+			Assert.Null(CType(Buscar(Of Panel)(frm, "pnlContenedor").Controls(0), NodoEstablo).CaballerizaActual.oidCaballo)
+		End Using
+		Assert.Equal(0, Caballeriza.GetCaballerizas(Filtro("oidCaballo", caballo.oidCaballo)).Count)
+	End Sub
+
+	<Fact>
+	Public Sub F5_Paddock_IsCreated_ButNotWithoutAName_NorTwice()
+		Preparar()
+		Using frm As New frmPotreros()
+			frm.Show()
+			For Each nombre As String In {"", "Potrero F5", "Potrero F5"}
+				AlAbrirse(Of frmCrearPotrero)(Sub(d)
+												  Buscar(Of TextBox)(d, "txtNombre").Text = nombre
+												  If nombre = "" OrElse Potrero.GetPotreros(New MGFiltro).Count > 0 Then CerrarMensaje()
+												  Clic(d, "btnAceptar")
+												  If d.Visible Then d.Close()
+											  End Sub)
+				Clic(frm, "btnAgregarPotrero")
+				SinFallos()
+			Next
+			Dim nodos As Control.ControlCollection = Buscar(Of Panel)(frm, "pnlPotreros").Controls
+			Assert.Equal(1, nodos.Count)
+			Assert.IsType(Of NodoPotrero)(nodos(0))
+		End Using
+		Assert.Equal(1, Potrero.GetPotreros(New MGFiltro).Count)
+	End Sub
+
+	<Fact>
+	Public Sub F6_PaddockDetail_ListsTheHorsePutInIt()
+		Preparar()
+		Dim caballo As CCaballo = NuevoCaballo("Pastor F6", "Macho")
+		Dim p As New Potrero
+		p.Nombre = "Potrero F6"
+		p.Superficie = 4
+		Assert.True(DirectCast(p, ObjetoPersistente).CrearActualizarRegistro())
+		p = CType(Potrero.GetPotreros(New MGFiltro)(1), Potrero)
+		Using d As New frmDetallePotrero(p)
+			d.Show()
+			AlAbrirse(Of frmSeleccCaballo)(Sub(s)
+											   Buscar(Of ListView)(s, "lvCaballos").Items(0).Selected = True
+											   AlAbrirse(Of frmAgregarCaballoAPotrero)(Sub(a) Clic(a, "btnAgregar"))
+											   Clic(s, "btnAceptar")
+										   End Sub)
+			Clic(d, "btnAgregarCaballo")
+			SinFallos()
+			Dim lista As ListView = Buscar(Of ListView)(d, "lvCaballos")
+			Assert.Equal(1, lista.Items.Count)
+			Assert.Equal("Pastor F6", lista.Items(0).Text)
+			Assert.Equal("0.25", Buscar(Of Label)(d, "lblAnimalesXHa").Text.Replace(",", "."))
+		End Using
+		Assert.Equal(p.idPotrero, Potrero.GetPotreroDelCaballo(caballo.oidCaballo).idPotrero)
+	End Sub
+
 End Class
