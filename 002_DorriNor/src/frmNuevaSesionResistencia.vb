@@ -89,7 +89,7 @@ Partial Public Class frmNuevaSesionResistencia
             nupMinEmpleados.Value = .TiempoEmpleado.Minutes
             nupSegEmpleados.Value = .TiempoEmpleado.Seconds
             nupMSEmpleados.Value = .TiempoEmpleado.Milliseconds
-            cbGradoExigencia.SelectedItem = .Exigencia
+            cbGradoExigencia.SelectedValue = .Exigencia
         End With
     End Sub
 
@@ -101,7 +101,7 @@ Partial Public Class frmNuevaSesionResistencia
                 currentSession = New SesionResistencia
             End If
             currentSession.oidEntrenamiento = entrenamientoBase.oid
-            currentSession.TiempoEmpleado = New TimeSpan(Convert.ToInt32(nupHorasEmpleadas.Value), Convert.ToInt32(nupMinEmpleados.Value), Convert.ToInt32(nupSegEmpleados.Value), Convert.ToInt32(nupMSEmpleados.Value))
+            currentSession.TiempoEmpleado = New TimeSpan(0, Convert.ToInt32(nupHorasEmpleadas.Value), Convert.ToInt32(nupMinEmpleados.Value), Convert.ToInt32(nupSegEmpleados.Value), Convert.ToInt32(nupMSEmpleados.Value))
             currentSession.PulsacionesEnReposo = tbPulsacionesReposo.Value
             currentSession.Pulsaciones5Min = tbPulsaciones5min.Value
             currentSession.Pulsaciones10Min = tbPulsaciones10min.Value
