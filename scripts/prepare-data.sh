@@ -2,7 +2,7 @@
 # Lays down what the program's data folder lacks, as the installer did: the folder itself
 # (MetodosShared.GetBaseFolder, CommonApplicationData is /usr/share under Mono), the main database
 # dorriNorBD.mdb made from the schema with sqlite3 (an SQLite file for the stand-in Jet engine in
-# stubs/JetOleDb), the plug-in database BRAVETROPluginBD.mdb (ManagerBD.GetPluginDBConnection; no
+# stubs/JetOleDb), the plug-in database (ManagerBD.GetPluginDBConnection; no
 # tables) and the language dictionary. Nothing present is touched. Usage: prepare-data.sh [folder]
 set -euo pipefail
 root="$(cd "$(dirname "$0")/.." && pwd)"

@@ -87,7 +87,7 @@ Public Class PrintingEstablos
                 ' width. Assigning to an Integer rounds the result.
                 offsetX = marginLeft + ev.MarginBounds.Width / 2 - ((tamRect.Width * maxBoxes) + (maxBoxes * 5)) / 2
                 If (currentEstablo.Disposicion = Establo.TipoDeDisposicion.Layout_1_1_1_1) Then
-                    ' EjeX spreads three rows with four equal gaps, measured on the full
+                    ' Layout_1_1_1_1 spreads three rows with four equal gaps, measured on the full
                     ' margin height. With a height of 700 and rows of 105, each gap is (700 -
                     ' 315) / 4, which rounds to 96.
                     separacion = (ev.MarginBounds.Height - (3 * tamRect.Height)) / 4
@@ -95,14 +95,14 @@ Public Class PrintingEstablos
                     arrHileras(1) = arrHileras(0) + separacion + tamRect.Height
                     arrHileras(2) = arrHileras(1) + separacion + tamRect.Height
                 ElseIf (currentEstablo.Disposicion = Establo.TipoDeDisposicion.Layout_1_2_1) Then
-                    ' Asimetrica places rows 2 and 3 back to back, with gaps only above row 1
+                    ' Layout_1_2_1 places rows 2 and 3 back to back, with gaps only above row 1
                     ' and between rows 1 and 2.
                     separacion = (r.Height - (3 * tamRect.Height)) / 3
                     arrHileras(0) = separacion
                     arrHileras(1) = arrHileras(0) + separacion + tamRect.Height
                     arrHileras(2) = arrHileras(1) + tamRect.Height
                 ElseIf (currentEstablo.Disposicion = Establo.TipoDeDisposicion.Layout_2_2) Then
-                    ' Simetrica places rows 1 and 2 back to back, with the one inner gap
+                    ' Layout_2_2 places rows 1 and 2 back to back, with the one inner gap
                     ' before row 3.
                     separacion = (r.Height - (3 * tamRect.Height)) / 3
                     arrHileras(0) = separacion

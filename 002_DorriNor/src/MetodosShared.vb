@@ -40,7 +40,7 @@ Public Module MetodosShared ' Duplicado en VentasPlugin
 
 
     ''' <summary>
-    ''' These folders sit under GetBaseFolder and keep a trailing backslash, so callers can append a
+    ''' These folders sit under GetBaseFolder and keep a trailing separator, so callers can append a
     ''' file name directly.
     ''' </summary>
     Public DIR_IMG As String = Path.Combine(CType(GetBaseFolder(), String), "Imagenes") & Path.DirectorySeparatorChar

@@ -107,7 +107,7 @@ Public Class frmCrearPotrero
             Me.numTxtSuperficie.Value = currentPotrero.Superficie
             Me.txtPastura.Text = currentPotrero.Pasturas
             Me.txtObservaciones.Text = currentPotrero.Observaciones
-            ' Any level other than Bajo or Alto is shown as Medio.
+            ' Any level other than Bajo or Bueno is shown as Medio.
             If currentPotrero.NivelDeAgua = GalriRel.Potrero.Grado.Bajo Then
                 Me.rbAguaBajo.Checked = True
             ElseIf currentPotrero.NivelDeAgua = GalriRel.Potrero.Grado.Bueno Then

@@ -71,7 +71,7 @@ Public Class frmDetallePotrero
         Me.lblTopologia.Text = _currentPotrero.Topografia
         Me.lblSuperficie.Text = _currentPotrero.Superficie.ToString("F")
 
-        ' Any level other than Bajo or Alto is shown as Medio.
+        ' Any level other than Bajo or Bueno is shown as Medio.
         If _currentPotrero.NivelDeAgua = Grado.Bajo Then
             Me.rbAguaBajo.Checked = True
         ElseIf _currentPotrero.NivelDeAgua = Grado.Bueno Then

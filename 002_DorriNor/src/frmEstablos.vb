@@ -97,7 +97,7 @@ Public Class frmEstablos
                 If (establoActual.Disposicion = Establo.TipoDeDisposicion.Layout_1_1_1_1) Then
 
                     If (establoActual.CantidadHileras = 3) Then
-                        ' Enfrentados spaces every row equally. With a 462 high panel and three
+                        ' Layout_1_1_1_1 spaces every row equally. With a 462 high panel and three
                         ' rows of 105: (462 - 315) / 4 = 36.75, rounded to 37, giving tops 37,
                         ' 179, 321.
                         alturaPrimFila = CType((Me.pnlContenedor.Height - (3 * sizeNodos.Height)) / 4, Integer)
@@ -117,7 +117,7 @@ Public Class frmEstablos
                 ElseIf (establoActual.Disposicion = Establo.TipoDeDisposicion.Layout_2_2) Then
 
                     If (establoActual.CantidadHileras = 3) Then
-                        ' Confrontados puts rows 0 and 1 back to back with one gap before the
+                        ' Layout_2_2 puts rows 0 and 1 back to back with one gap before the
                         ' rest. With three rows: 49, 154, 308.
                         alturaPrimFila = CType((Me.pnlContenedor.Height - (3 * sizeNodos.Height)) / 3, Integer)
                         NivelHilera(0) = alturaPrimFila
@@ -137,7 +137,7 @@ Public Class frmEstablos
                 ElseIf (establoActual.Disposicion = Establo.TipoDeDisposicion.Layout_1_2_1) Then
 
                     If (establoActual.CantidadHileras = 3) Then
-                        ' Separados leaves a gap after row 0 and keeps rows 1 and 2 together. With
+                        ' Layout_1_2_1 leaves a gap after row 0 and keeps rows 1 and 2 together. With
                         ' three rows: 49, 203, 308.
                         alturaPrimFila = CType((Me.pnlContenedor.Height - (3 * sizeNodos.Height)) / 3, Integer)
                         NivelHilera(0) = alturaPrimFila
@@ -164,7 +164,7 @@ Public Class frmEstablos
                     NivelHilera(0) = CType((Me.pnlContenedor.Height / 2) - (sizeNodos.Width / 2), Integer)
                 Else
                     If (establoActual.Disposicion = Establo.TipoDeDisposicion.Layout_1_2_1) Then
-                        ' Two Separados rows meet at the panel's middle: 231 - 190 = 41 and 231.
+                        ' Two Layout_1_2_1 rows meet at the panel's middle: 231 - 190 = 41 and 231.
                         NivelHilera(0) = CType((Me.pnlContenedor.Height / 2) - (sizeNodos.Height), Integer)
                         NivelHilera(1) = CType((Me.pnlContenedor.Height / 2), Integer)
                     Else

@@ -50,9 +50,11 @@ Public Class JobsCataloguesTests
 			Clic(d, "btnAceptar")
 			Assert.Equal(DialogResult.OK, d.DialogResult)
 		End Using
+		Dim largo As Pelo = Nothing
 		For Each p As Pelo In Pelo.GetPelos(New MGFiltro())
-			If p.Nombre.Length = 60 Then Assert.Equal(New String("L"c, 49), p.Abreviatura)
+			If p.Nombre.Length = 60 Then largo = p
 		Next
+		Assert.Equal(New String("L"c, 49), largo.Abreviatura)
 	End Sub
 
 	<Fact>
