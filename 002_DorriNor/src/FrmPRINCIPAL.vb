@@ -150,6 +150,9 @@ Public Class FrmPRINCIPAL
 
         ThreadSplash = New Thread(AddressOf Me.llamoSpash)
 
+        ' Mono's legacy AutoScaleBaseSize scaling resizes the form (raising OnSizeChanged) before
+        ' it scales the buttons, so the column lands past the right edge: place it again.
+        OnSizeChanged(EventArgs.Empty)
         ' Plugin buttons are stacked below this position, so it must be set before CargoPlugins
         ' runs.
         ultimoBoton = btnGastosYEntradas.Location

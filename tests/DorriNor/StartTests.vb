@@ -1,3 +1,4 @@
+Imports System.Collections.Generic
 Imports System.Diagnostics
 Imports System.IO
 Imports System.Text.RegularExpressions
@@ -39,6 +40,15 @@ Public Class StartTests
 		Return Nothing
 	End Function
 
+	''' <summary>A window's X, Y, width and height on the screen.</summary>
+	Private Shared Function Geometria(ByVal ventana As String) As Integer()
+		Dim valores As New Dictionary(Of String, Integer)
+		For Each linea As String In Xdotool("getwindowgeometry --shell " & ventana).Split(ControlChars.Lf)
+			valores(linea.Split("="c)(0)) = CInt(linea.Split("="c)(1))
+		Next
+		Return New Integer() {valores("X"), valores("Y"), valores("WIDTH"), valores("HEIGHT")}
+	End Function
+
 	<Fact>
 	Public Sub Start_AsNewUser_ShowsTheTrialWith30RunsLeftThenTheMainWindow()
 		Dim home As String = Path.Combine(Path.GetTempPath(), "home_" & Guid.NewGuid().ToString("N"))
@@ -67,8 +77,13 @@ Public Class StartTests
 			' Its exit button is enabled after TiempoTrialForm seconds; then the main window is left.
 			Threading.Thread.Sleep(4000)
 			Xdotool("mousemove --window " & salir & " 10 10 click 1")
-			Assert.NotNull(Esperar(traductor.GetTextFor("_intl_MAIN_Buscador_"), 30))
-			Assert.NotNull(Esperar(traductor.GetTextFor("_intl_MainTitle_"), 5))
+			Dim boton As String = Esperar(traductor.GetTextFor("_intl_MAIN_Buscador_"), 30)
+			Dim principal As String = Esperar(traductor.GetTextFor("_intl_MainTitle_"), 5)
+			Assert.NotNull(boton)
+			Assert.NotNull(principal)
+			' The button column lies inside the window (under Mono the window keeps its scaled size).
+			Dim b As Integer() = Geometria(boton), v As Integer() = Geometria(principal)
+			Assert.InRange(b(0), v(0) + v(2) \ 2, v(0) + v(2))
 			Assert.Null(Esperar(traductor.GetTextFor("_intl_TrialSALIR_"), 1))
 		Finally
 			If Not programa.HasExited Then programa.Kill()
