@@ -595,19 +595,19 @@ Public Module MetodosShared ' Duplicado en VentasPlugin
     ''' Descomprimir archivo
     ''' </summary>
     ''' <param name="pPath">Path del archivo a descomprimir</param>
-    ''' <returns>El nombre del archivo de la descomprimido</returns>
+    ''' <returns>La ruta del archivo descomprimido, junto al archivo comprimido</returns>
     ''' <remarks></remarks>
     Public Function DescomprimirArchivo(ByVal pPath As String) As String
 
         Try
 
-            ' Returns the name of the last entry in the archive, or "" for an empty archive or on
-            ' any error.
+            ' Returns the path of the last entry, extracted beside the archive, or "" for an empty
+            ' archive or on any error. The entry name alone would be read from the current folder.
             Dim zipFileToCheck As New ZipFile(File.OpenRead(pPath))
             Dim entrada As ZipEntry
             Dim resultado As String = ""
             For Each entrada In zipFileToCheck
-                resultado = entrada.Name
+                resultado = Path.Combine(Path.GetDirectoryName(pPath), entrada.Name)
             Next
 
             Dim zipArchivo As New ZipFile(pPath)
