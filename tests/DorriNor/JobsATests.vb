@@ -1,0 +1,128 @@
+Imports System.Collections.Generic
+Imports System.IO
+Imports System.Reflection
+Imports DorriNor
+Imports GalriRel
+
+''' <summary>
+''' Jobs of the start and main window (A) and of the Herramientas/Ayuda menus (B), through the
+''' classes FrmPRINCIPAL joins. FrmPRINCIPAL itself is not made here: its constructor counts a trial
+''' run in the test user's registry (StartTests runs it as a new user instead).
+''' </summary>
+Public Class JobsATests
+
+	''' <summary>A member of the program's Friend modules (MetodosLoader, MetodosCaballos).</summary>
+	Private Shared Sub Llamar(ByVal modulo As String, ByVal metodo As String, ParamArray argumentos As Object())
+		GetType(FrmPRINCIPAL).Assembly.GetType("DorriNor." & modulo, True).GetMethod(metodo).Invoke(Nothing, argumentos)
+	End Sub
+
+	''' <summary>Answers the import's progress window once its worker has ended.</summary>
+	Private Shared Sub CerrarAvance()
+		AlAbrirse(Of frmAvanceImportacion)(
+			Sub(f)
+				Dim salir As Control = Buscar(Of Control)(f, "btnSalir")
+				Dim limite As Date = Now.AddSeconds(20)
+				Do Until salir.Enabled OrElse Now > limite
+					Application.DoEvents()
+				Loop
+				Clic(f, "btnSalir")
+			End Sub)
+	End Sub
+
+	<Fact>
+	Public Sub CrashReport_ShowsTheMessageAndAppendsTheExceptionToErrorLog()
+		Preparar()
+		Directory.CreateDirectory(CStr(MetodosShared.GetBaseFolder()))
+		Dim mensaje As String = "fallo A2 " & Guid.NewGuid().ToString("N")
+		Dim visto As Boolean = False
+		AlAbrirse(Of InfoMessage)(Sub(f)
+									  visto = True
+									  Clic(f, "BotonSI")
+								  End Sub)
+		GetType(FrmPRINCIPAL).GetMethod("UnhandledExceptionCatcher", BindingFlags.NonPublic Or BindingFlags.Static).Invoke(Nothing, New Object() {Nothing, New Threading.ThreadExceptionEventArgs(New InvalidOperationException(mensaje))})
+		SinFallos()
+		Assert.True(visto)
+		Dim log As New ErrorLog
+		log.ReadXml(Path.Combine(CStr(MetodosShared.GetBaseFolder()), "ErrorLog.xml"))
+		Assert.Single(log.Bitacora.Select("Mensaje = '" & mensaje & "'"))
+	End Sub
+
+	''' <summary>
+	''' A .crioc made by the export's own steps in a folder other than the current one, imported into
+	''' a new database, then again: the second time every horse repeats and CRIOLoader asks.
+	''' </summary>
+	<Fact>
+	Public Sub ImportCrioc_LoadsTheExportedHorses_AndAsksAboutRepeatedOnes()
+		Preparar()
+		Dim carpeta As String = Path.Combine(Path.GetTempPath(), "crioc_" & Guid.NewGuid().ToString("N"))
+		Directory.CreateDirectory(carpeta)
+		Dim tmp As String = Path.Combine(carpeta, "caballos.crioC.tmp")
+		For Each c As CCaballo In New CCaballo() {NuevoCaballo("Exportado Macho", "Macho"), NuevoCaballo("Exportada Hembra", "Hembra")}
+			Llamar("MetodosCaballos", "ExportoArbol", c, New Stack)
+		Next
+		ComponentXML.getInstancia.WriteXML(tmp)
+		ComponentXML.getInstancia.BorrarDataSET()
+		Assert.True(MetodosShared.ComprimirArchivo(tmp))
+		Dim archivo As String = Path.Combine(carpeta, "caballos.crioC")
+		Assert.Equal(tmp, MetodosShared.DescomprimirArchivo(archivo))
+		Assert.True(File.Exists(tmp))
+
+		Preparar()
+		CerrarAvance()
+		Llamar("MetodosLoader", "CargoCaballosDeArchivoCRIOC", archivo)
+		SinFallos()
+		Dim nombres As New List(Of String)
+		For Each c As CCaballo In CCaballo.GetCaballos(New MGFiltro())
+			nombres.Add(c.Nombre)
+		Next
+		nombres.Sort()
+		Assert.Equal(New String() {"Exportada Hembra", "Exportado Macho"}, nombres.ToArray())
+		Assert.False(File.Exists(tmp))
+
+		Dim pregunta As CRIOLoader = Nothing
+		AlAbrirse(Of CRIOLoader)(Sub(f)
+									 pregunta = f
+									 Clic(f, "ControlMiBoton2")
+								 End Sub)
+		CerrarAvance()
+		Llamar("MetodosLoader", "CargoCaballosDeArchivoCRIOC", archivo)
+		SinFallos()
+		Assert.Equal("Mantener", pregunta.answer)
+		Assert.Equal(2, CCaballo.GetCantidadDeCaballos())
+	End Sub
+
+	<Fact>
+	Public Sub TrialEnd_ShowsTheMakersAddressesAndCloses()
+		Preparar()
+		Using frm As New frmTrialEnd("web dada", "correo dado")
+			frm.Show()
+			Assert.Equal(MetodosShared.DatosComprador.MailDorriNor, Buscar(Of Control)(frm, "lblMail").Text)
+			Assert.Equal(MetodosShared.DatosComprador.WebDorriNor, Buscar(Of Control)(frm, "lblWebPage").Text)
+			Clic(frm, "btnSalir")
+			Assert.False(frm.Visible)
+		End Using
+	End Sub
+
+	''' <summary>Wipe demo data: the horses and their own records go; the tasks stay.</summary>
+	<Fact>
+	Public Sub WipeDemoData_RemovesHorsesAndTheirRecordsOnly()
+		Preparar()
+		Dim c As CCaballo = NuevoCaballo("Demo", "Macho")
+		Dim comp As New CCompetencia
+		comp.oidC = c.oid
+		comp.Descripcion = "Raid"
+		comp.Fecha = Date.Today
+		Assert.True(comp.CrearActualizarRegistro())
+		Dim t As New CTarea
+		t.Nombre = "Queda"
+		t.Fecha = Date.Today
+		Assert.True(t.CrearActualizarRegistro())
+
+		Call New DBUpdateScripts().LimpiarBaseDeDatosDEMO()
+
+		Assert.Equal(0, CCaballo.GetCantidadDeCaballos())
+		Assert.Empty(CCompetencia.GetCompetencias(New MGFiltro()))
+		Assert.Single(CTarea.GetTareas(New MGFiltro()))
+	End Sub
+
+End Class
