@@ -192,6 +192,9 @@ Public Class FrmPRINCIPAL
                 ThreadSplash.Abort()
             End If
             frmTrialEnd.ShowDialog(Me)
+            ' Mono applies the Maximized state after Load, on the handle that Application.Exit has
+            ' disposed; the exception would start the program again, with the trial end again.
+            Me.WindowState = FormWindowState.Normal
             Application.Exit()
         Else
 
