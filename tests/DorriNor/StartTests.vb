@@ -49,24 +49,35 @@ Public Class StartTests
 		Return New Integer() {valores("X"), valores("Y"), valores("WIDTH"), valores("HEIGHT")}
 	End Function
 
+	''' <summary>Runs the start command as the user whose home folder is given.</summary>
+	Private Shared Function Iniciar(ByVal home As String) As Process
+		Dim inicio As New ProcessStartInfo("bash", """" & Path.Combine(Raiz(), "scripts", "start.sh") & """")
+		inicio.UseShellExecute = False
+		inicio.EnvironmentVariables("HOME") = home
+		Return Process.Start(inicio)
+	End Function
+
+	''' <summary>
+	''' The texts the program shows, read through a copy in home of the dictionary the start lays in
+	''' the data folder (GetTextFor writes unknown keys back into its file).
+	''' </summary>
+	Private Shared Function Textos(ByVal home As String) As FormTranslator.Translator
+		Dim diccionario As String = Path.Combine(CStr(MetodosShared.GetBaseFolder()), "dorriNorLang.xml")
+		For i As Integer = 1 To 60
+			If File.Exists(diccionario) Then Exit For
+			Threading.Thread.Sleep(500)
+		Next
+		File.Copy(diccionario, Path.Combine(home, "dorriNorLang.xml"), True)
+		Return New FormTranslator.Translator(FormTranslator.Translator.Language.Español, home)
+	End Function
+
 	<Fact>
 	Public Sub Start_AsNewUser_ShowsTheTrialWith30RunsLeftThenTheMainWindow()
 		Dim home As String = Path.Combine(Path.GetTempPath(), "home_" & Guid.NewGuid().ToString("N"))
 		Directory.CreateDirectory(home)
-		Dim inicio As New ProcessStartInfo("bash", """" & Path.Combine(Raiz(), "scripts", "start.sh") & """")
-		inicio.UseShellExecute = False
-		inicio.EnvironmentVariables("HOME") = home
-		Dim programa As Process = Process.Start(inicio)
+		Dim programa As Process = Iniciar(home)
 		Try
-			' The texts the program shows, read through a copy of the dictionary the start lays in the
-			' data folder (GetTextFor writes unknown keys back into its file).
-			Dim diccionario As String = Path.Combine(CStr(MetodosShared.GetBaseFolder()), "dorriNorLang.xml")
-			For i As Integer = 1 To 60
-				If File.Exists(diccionario) Then Exit For
-				Threading.Thread.Sleep(500)
-			Next
-			File.Copy(diccionario, Path.Combine(home, "dorriNorLang.xml"))
-			Dim traductor As New FormTranslator.Translator(FormTranslator.Translator.Language.Español, home)
+			Dim traductor As FormTranslator.Translator = Textos(home)
 
 			' The trial screen, and a new user's counter: this run counted 30 and left 29.
 			Assert.NotNull(Esperar(String.Format(traductor.GetTextFor("_intl_TrialRestanXEjecucionesDeY_"), 30, 30), 60))
@@ -88,6 +99,35 @@ Public Class StartTests
 		Finally
 			If Not programa.HasExited Then programa.Kill()
 			programa.WaitForExit()
+			Directory.Delete(home, True)
+		End Try
+	End Sub
+
+	''' <summary>
+	''' A user whose 30 trial runs are used up gets the trial end screen at the next start, and its
+	''' exit ends the program (under Mono the program used to start again at the same screen).
+	''' </summary>
+	<Fact>
+	Public Sub Start_AfterTheLastTrialRun_ShowsTheTrialEndWhoseExitEndsTheProgram()
+		Dim home As String = Path.Combine(Path.GetTempPath(), "home_" & Guid.NewGuid().ToString("N"))
+		Directory.CreateDirectory(home)
+		Dim programa As Process = Nothing
+		Try
+			For i As Integer = 1 To 30
+				programa = Iniciar(home)
+				Dim trial As String = Esperar(Textos(home).GetTextFor("_intl_TrialSALIR_"), 60)
+				programa.Kill()
+				programa.WaitForExit()
+				Assert.NotNull(trial)
+			Next
+			programa = Iniciar(home)
+			Dim salir As String = Esperar(Textos(home).GetTextFor("_intl_TrialExit_"), 60)
+			Assert.NotNull(salir)
+			Dim b As Integer() = Geometria(salir)
+			Xdotool("mousemove " & (b(0) + b(2) \ 2) & " " & (b(1) + b(3) \ 2) & " click 1")
+			Assert.True(programa.WaitForExit(20000))
+		Finally
+			If programa IsNot Nothing AndAlso Not programa.HasExited Then programa.Kill()
 			Directory.Delete(home, True)
 		End Try
 	End Sub
