@@ -27,13 +27,7 @@ Public Class PrintingLogicTests
     End Class
 
     Shared Sub New()
-        Dim dir As New DirectoryInfo(AppDomain.CurrentDomain.BaseDirectory)
-        Do Until File.Exists(Path.Combine(dir.FullName, "006_FormTranslator", "src", "dorriNorLang.xml"))
-            dir = dir.Parent
-        Loop
-        Dim carpeta As String = Path.Combine(Path.GetTempPath(), "crioReporting_" & Guid.NewGuid().ToString("N"))
-        Directory.CreateDirectory(carpeta)
-        File.Copy(Path.Combine(dir.FullName, "006_FormTranslator", "src", "dorriNorLang.xml"), Path.Combine(carpeta, "dorriNorLang.xml"))
+        Dim carpeta As String = CarpetaConDiccionario()
         PrintingLogicCommon.PrintTranslator = New FormTranslator.Translator(FormTranslator.Translator.Language.Español, carpeta)
         PrintingLogicCommon.PrintFormatoFecha = "dd/MM/yyyy"
         PrintingLogicCommon.PrintFooterReporteCustom = ""

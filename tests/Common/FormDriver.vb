@@ -2,7 +2,8 @@ Imports System.Collections.Generic
 Imports System.IO
 
 ''' <summary>
-''' Drives the program's windows as a user does, for the tests of every job: Buscar/Clic find a control by name and click
+''' Drives the program's windows as a user does, for the tests of every job: RaizDelProyecto and
+''' CarpetaConDiccionario find the checkout and copy its dictionary; Buscar/Clic find a control by name and click
 ''' it; AlAbrirse(Of T)(accion) answers the next T dialog (modal ones too) from a timer that runs
 ''' inside its loop; SinFallos() fails the test with what went wrong inside those dialogs (a dialog
 ''' left open two seconds after its action is closed and counted). Types are taken by name so this
@@ -19,6 +20,14 @@ Public Module FormDriver
             dir = dir.Parent
         Loop
         Return dir.FullName
+    End Function
+
+    ''' <summary>A fresh folder holding a copy of the dictionary the program ships.</summary>
+    Public Function CarpetaConDiccionario() As String
+        Dim carpeta As String = Path.Combine(Path.GetTempPath(), "dorriNorLang_" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(carpeta)
+        File.Copy(Path.Combine(RaizDelProyecto(), "006_FormTranslator", "src", "dorriNorLang.xml"), Path.Combine(carpeta, "dorriNorLang.xml"))
+        Return carpeta
     End Function
 
     Public Function Buscar(Of T As Control)(ByVal padre As Control, ByVal nombre As String) As T

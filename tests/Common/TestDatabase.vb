@@ -14,10 +14,7 @@ Public Module TestDatabase
     Private ultimo As String
 
     Public Function Create() As String
-        Dim root As String = AppDomain.CurrentDomain.BaseDirectory
-        Do Until IO.File.Exists(IO.Path.Combine(root, "003_GalriRel/src/dorriNorBD.sql"))
-            root = IO.Path.GetDirectoryName(root.TrimEnd("/"c))
-        Loop
+        Dim root As String = RaizDelProyecto()
         Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), "dorriNorBD-" & Guid.NewGuid().ToString("N") & ".mdb")
         Dim start As New ProcessStartInfo("sqlite3", """" & file & """")
         start.UseShellExecute = False

@@ -13,10 +13,7 @@ Public Class ExportTests
 		Dim carpeta As String = Path.Combine(Path.GetTempPath(), "export_" & Guid.NewGuid().ToString("N"))
 		Directory.CreateDirectory(carpeta)
 		If MetodosShared.userConfigSettings Is Nothing Then MetodosShared.userConfigSettings = New dorriNorSettings()
-		If MetodosShared.Traductor Is Nothing Then
-			File.WriteAllText(Path.Combine(carpeta, "dorriNorLang.xml"), "<root><languages /><tokens /></root>")
-			MetodosShared.Traductor = New FormTranslator.Translator(FormTranslator.Translator.Language.Español, carpeta)
-		End If
+		PrepararTraductor()
 
 		Dim cuenta As New DataTable
 		cuenta.Columns.Add("Fecha", GetType(Date)).Caption = "Dia"

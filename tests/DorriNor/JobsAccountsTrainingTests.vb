@@ -9,19 +9,6 @@ Imports GalriRel
 ''' </summary>
 Public Class JobsAccountsTrainingTests
 
-	Private Shared Function NuevoRubro(ByVal nombre As String, ByVal entrada As Boolean) As Rubro
-		Dim r As New Rubro
-		r.Nombre = nombre
-		r.esEntrada = entrada
-		r.estaActivo = True
-		Assert.True(r.CrearActualizarRegistro())
-		' The insert leaves the new id unread, so the stored row is looked up by name.
-		For Each guardado As Rubro In Rubro.GetRubros(Nothing)
-			If guardado.Nombre = nombre Then Return guardado
-		Next
-		Return Nothing
-	End Function
-
 	Private Shared Sub NuevoAsiento(ByVal oidC As String, ByVal rubro As Rubro, ByVal monto As Double, ByVal descripcion As String)
 		Dim a As New Asiento
 		a.oidC = oidC
@@ -39,13 +26,6 @@ Public Class JobsAccountsTrainingTests
 		Buscar(Of TextBox)(d, "txbDescripcion").Text = "W8 " & rubro
 		Buscar(Of RadioButton)(d, "rbDividir").Checked = dividir
 		Clic(d, "btnIngresar")
-	End Sub
-
-	Private Shared Sub Responder(ByVal respuesta As DialogResult)
-		AlAbrirse(Of InfoMessage)(Sub(m)
-									  m.DialogResult = respuesta
-									  m.Close()
-								  End Sub)
 	End Sub
 
 	Private Shared Function Textos(ByVal lista As ListView, ByVal columna As Integer) As List(Of String)

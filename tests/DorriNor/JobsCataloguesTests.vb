@@ -17,10 +17,6 @@ Public Class JobsCataloguesTests
 		Return texto
 	End Function
 
-	Private Shared Sub Aceptar(ByVal mensaje As InfoMessage)
-		mensaje.Close()
-	End Sub
-
 	<Fact>
 	Public Sub CoatColours_BulkEntry_SavesEachFilledLineOnce_AndRelists()
 		Preparar()
@@ -41,7 +37,7 @@ Public Class JobsCataloguesTests
 		Preparar()
 		Using d As New frmAgregarModificarPelo()
 			d.Show()
-			AlAbrirse(Of InfoMessage)(AddressOf Aceptar)
+			Responder(DialogResult.Cancel)
 			Clic(d, "btnAceptar")
 			SinFallos()
 			Assert.Null(d.UltimoPelo)
@@ -69,7 +65,7 @@ Public Class JobsCataloguesTests
 				Dim repetida As Boolean = veces = 3
 				AlAbrirse(Of frmAgregarModificarSeniasParticulares)(Sub(d)
 																		Buscar(Of TextBox)(d, "txbNombreSenia").Text = "Blanca"
-																		If repetida Then AlAbrirse(Of InfoMessage)(AddressOf Aceptar)
+																		If repetida Then Responder(DialogResult.Cancel)
 																		Clic(d, "btnAceptar")
 																		If repetida Then Clic(d, "btnCancelar")
 																	End Sub)
@@ -121,7 +117,7 @@ Public Class JobsCataloguesTests
 			Buscar(Of ListView)(frm, "lvAsociaciones").Items(0).Selected = True
 			AlAbrirse(Of frmAgregarModificarAsociacion)(Sub(d)
 															Buscar(Of TextBox)(d, "txbNombre").Text = "  "
-															AlAbrirse(Of InfoMessage)(AddressOf Aceptar)
+															Responder(DialogResult.Cancel)
 															Clic(d, "btnAceptar")
 															Assert.True(d.Visible)
 															Buscar(Of TextBox)(d, "txbNombre").Text = "Criollos del Sur"

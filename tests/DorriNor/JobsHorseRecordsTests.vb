@@ -16,22 +16,6 @@ Public Class JobsHorseRecordsTests
 		objeto.GetType().GetMethod(metodo, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(objeto, argumentos)
 	End Sub
 
-	Private Shared Sub Responder(ByVal respuesta As DialogResult)
-		AlAbrirse(Of InfoMessage)(Sub(m)
-									  m.DialogResult = respuesta
-									  m.Close()
-								  End Sub)
-	End Sub
-
-	Private Shared Function NuevoRubro(ByVal nombre As String, ByVal entrada As Boolean) As Rubro
-		Dim r As New Rubro()
-		r.Nombre = nombre
-		r.esEntrada = entrada
-		r.estaActivo = True
-		Assert.True(r.CrearActualizarRegistro())
-		Return r
-	End Function
-
 	Private Shared Function Asientos(ByVal caballo As CCaballo) As Collection
 		Dim filtro As New MGFiltro
 		filtro.agregarCondicion("oidCaballo", MGFiltro.Operador.Igual, caballo.oidCaballo)

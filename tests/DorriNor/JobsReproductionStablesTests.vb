@@ -14,10 +14,6 @@ Public Class JobsReproductionStablesTests
 		Return f
 	End Function
 
-	Private Shared Sub CerrarMensaje()
-		AlAbrirse(Of InfoMessage)(Sub(m) m.Close())
-	End Sub
-
 	''' <summary>Designs a stable through B7 frmABMEstablos, as the user does before F1.</summary>
 	Private Shared Function NuevoEstablo(ByVal nombre As String, ByVal boxes As Integer) As Integer
 		Using frm As New frmABMEstablos()
@@ -50,7 +46,7 @@ Public Class JobsReproductionStablesTests
 												  Clic(d, "btnSeleccionarPadrillo")
 												  Buscar(Of ComboBox)(d, "cbTipoServicio").SelectedIndex = 2
 												  Buscar(Of CheckBox)(d, "CheckConfirmacion").Checked = True
-												  CerrarMensaje()
+												  Responder(DialogResult.Cancel)
 												  Clic(d, "btnIngresarServicio")
 											  End Sub)
 			Clic(uc, "btnAgregarServicio")
@@ -71,7 +67,7 @@ Public Class JobsReproductionStablesTests
 		Dim yegua As CCaballo = NuevoCaballo("Yegua E1b", "Hembra")
 		Using d As New frmIngresarServicio(yegua)
 			d.Show()
-			CerrarMensaje()
+			Responder(DialogResult.Cancel)
 			Clic(d, "btnIngresarServicio")
 			Application.DoEvents()
 			SinFallos()
@@ -80,7 +76,7 @@ Public Class JobsReproductionStablesTests
 			d.Show()
 			AlAbrirse(Of frmSeleccCaballo)(Sub(s) s.Close())
 			Clic(d, "btnSeleccionarPadrillo")
-			CerrarMensaje()
+			Responder(DialogResult.Cancel)
 			Clic(d, "btnIngresarServicio")
 			Assert.NotEqual(DialogResult.OK, d.DialogResult)
 		End Using
@@ -229,7 +225,7 @@ Public Class JobsReproductionStablesTests
 			Dim nodo As NodoEstablo = CType(Buscar(Of Panel)(frm, "pnlContenedor").Controls(0), NodoEstablo)
 			AlAbrirse(Of frmDetalleBox)(Sub(d)
 											Buscar(Of TextBox)(d, "txbResponsable").Text = "Capataz F4"
-											CerrarMensaje()
+											Responder(DialogResult.Cancel)
 											Clic(d, "btnGuardarDatos")
 											AlAbrirse(Of InfoMessage)(Sub(m)
 																		  m.DialogResult = DialogResult.Yes
@@ -252,7 +248,7 @@ Public Class JobsReproductionStablesTests
 			For Each nombre As String In {"", "Potrero F5", "Potrero F5"}
 				AlAbrirse(Of frmCrearPotrero)(Sub(d)
 												  Buscar(Of TextBox)(d, "txtNombre").Text = nombre
-												  If nombre = "" OrElse Potrero.GetPotreros(New MGFiltro).Count > 0 Then CerrarMensaje()
+												  If nombre = "" OrElse Potrero.GetPotreros(New MGFiltro).Count > 0 Then Responder(DialogResult.Cancel)
 												  Clic(d, "btnAceptar")
 												  If d.Visible Then d.Close()
 											  End Sub)

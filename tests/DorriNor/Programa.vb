@@ -1,11 +1,11 @@
-Imports System.IO
 Imports DorriNor
 Imports GalriRel
 
 ''' <summary>
 ''' The program's state as its start sets it up, for the jobs' tests: Preparar() gives a fresh
 ''' database from the schema, the user's settings and the shipped dictionary; NuevoCaballo saves a
-''' horse through CCaballo as the program does.
+''' horse through CCaballo as the program does; NuevoRubro an account category; Responder answers the
+''' next InfoMessage with the given result (Cancel closes it).
 ''' </summary>
 Public Module Programa
 
@@ -15,12 +15,12 @@ Public Module Programa
         TestDatabase.Create()
         FormDriver._fallos.Clear()
         If MetodosShared.userConfigSettings Is Nothing Then MetodosShared.userConfigSettings = New dorriNorSettings()
-        If MetodosShared.Traductor Is Nothing Then
-            Dim carpeta As String = Path.Combine(Path.GetTempPath(), "dorriNorLang_" & Guid.NewGuid().ToString("N"))
-            Directory.CreateDirectory(carpeta)
-            File.Copy(Path.Combine(RaizDelProyecto(), "006_FormTranslator", "src", "dorriNorLang.xml"), Path.Combine(carpeta, "dorriNorLang.xml"))
-            MetodosShared.Traductor = New FormTranslator.Translator(FormTranslator.Translator.Language.Español, carpeta)
-        End If
+        PrepararTraductor()
+    End Sub
+
+    ''' <summary>The dictionary the program ships, loaded as the start loads it.</summary>
+    Public Sub PrepararTraductor()
+        If MetodosShared.Traductor Is Nothing Then MetodosShared.Traductor = New FormTranslator.Translator(FormTranslator.Translator.Language.Español, CarpetaConDiccionario())
     End Sub
 
     ''' <summary>Saves a new horse with a unique BU and RP and returns it.</summary>
@@ -36,5 +36,25 @@ Public Module Programa
         Assert.True(c.CrearActualizarRegistro())
         Return c
     End Function
+
+    Public Function NuevoRubro(ByVal nombre As String, ByVal entrada As Boolean) As Rubro
+        Dim r As New Rubro()
+        r.Nombre = nombre
+        r.esEntrada = entrada
+        r.estaActivo = True
+        Assert.True(r.CrearActualizarRegistro())
+        ' The insert leaves the new id unread, so the stored row is looked up by name.
+        For Each guardado As Rubro In Rubro.GetRubros(Nothing)
+            If guardado.Nombre = nombre Then Return guardado
+        Next
+        Return Nothing
+    End Function
+
+    Public Sub Responder(ByVal respuesta As DialogResult)
+        AlAbrirse(Of InfoMessage)(Sub(m)
+                                      m.DialogResult = respuesta
+                                      m.Close()
+                                  End Sub)
+    End Sub
 
 End Module

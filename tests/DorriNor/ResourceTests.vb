@@ -23,22 +23,6 @@ Public Class ResourceTests
 		CType(obj, IDisposable).Dispose()
 	End Sub
 
-	''' <summary>
-	''' The user controls a form holds translate themselves as they are made, as in the running
-	''' program, with the dictionary it ships.
-	''' </summary>
-	Private Shared Sub PrepararTraductor()
-		If MetodosShared.Traductor IsNot Nothing Then Return
-		Dim dir As New DirectoryInfo(AppDomain.CurrentDomain.BaseDirectory)
-		Do Until File.Exists(Path.Combine(dir.FullName, "006_FormTranslator", "src", "dorriNorLang.xml"))
-			dir = dir.Parent
-		Loop
-		Dim carpeta As String = Path.Combine(Path.GetTempPath(), "dorriNorLang_" & Guid.NewGuid().ToString("N"))
-		Directory.CreateDirectory(carpeta)
-		File.Copy(Path.Combine(dir.FullName, "006_FormTranslator", "src", "dorriNorLang.xml"), Path.Combine(carpeta, "dorriNorLang.xml"))
-		MetodosShared.Traductor = New FormTranslator.Translator(FormTranslator.Translator.Language.Español, carpeta)
-	End Sub
-
 	<Fact>
 	Public Sub EveryFormAndControl_RunsInitializeComponentWithItsResources()
 		PrepararTraductor()

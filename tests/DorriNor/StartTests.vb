@@ -11,14 +11,6 @@ Imports DorriNor
 ''' </summary>
 Public Class StartTests
 
-	Private Shared Function Raiz() As String
-		Dim dir As New DirectoryInfo(AppDomain.CurrentDomain.BaseDirectory)
-		Do Until File.Exists(Path.Combine(dir.FullName, "scripts", "start.sh"))
-			dir = dir.Parent
-		Loop
-		Return dir.FullName
-	End Function
-
 	Private Shared Function Xdotool(ByVal argumentos As String) As String
 		Dim inicio As New ProcessStartInfo("xdotool", argumentos)
 		inicio.UseShellExecute = False
@@ -51,7 +43,7 @@ Public Class StartTests
 
 	''' <summary>Runs the start command as the user whose home folder is given.</summary>
 	Private Shared Function Iniciar(ByVal home As String) As Process
-		Dim inicio As New ProcessStartInfo("bash", """" & Path.Combine(Raiz(), "scripts", "start.sh") & """")
+		Dim inicio As New ProcessStartInfo("bash", """" & Path.Combine(RaizDelProyecto(), "scripts", "start.sh") & """")
 		inicio.UseShellExecute = False
 		inicio.EnvironmentVariables("HOME") = home
 		Return Process.Start(inicio)

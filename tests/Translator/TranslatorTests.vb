@@ -5,20 +5,6 @@ Imports FormTranslator
 
 Public Class TranslatorTests
 
-	''' <summary>
-	''' A fresh data folder holding a copy of the dictionary the program ships.
-	''' </summary>
-	Private Shared Function CarpetaConDiccionario() As String
-		Dim dir As New DirectoryInfo(AppDomain.CurrentDomain.BaseDirectory)
-		Do Until File.Exists(Path.Combine(dir.FullName, "006_FormTranslator", "src", "dorriNorLang.xml"))
-			dir = dir.Parent
-		Loop
-		Dim carpeta As String = Path.Combine(Path.GetTempPath(), "dorriNorLang_" & Guid.NewGuid().ToString("N"))
-		Directory.CreateDirectory(carpeta)
-		File.Copy(Path.Combine(dir.FullName, "006_FormTranslator", "src", "dorriNorLang.xml"), Path.Combine(carpeta, "dorriNorLang.xml"))
-		Return carpeta
-	End Function
-
 	<Fact>
 	Public Sub KnownToken_GivesTheTextOfTheCurrentLanguage()
 		Dim carpeta As String = CarpetaConDiccionario()
