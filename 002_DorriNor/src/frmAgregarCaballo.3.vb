@@ -364,8 +364,8 @@ Partial Public Class frmAgregarCaballo
     End Sub
     ''' <summary>
     ''' Copies the form into caballoActual without saving, so the parents and pictures windows see
-    ''' the values currently on screen. Unlike the save handler, it upper-cases the name, reads Sexo
-    ''' from the combo text, always takes the picker date and leaves Microchip untouched.
+    ''' the values currently on screen. Unlike the save handler, it upper-cases the name, always
+    ''' takes the picker date and leaves Microchip untouched.
     ''' </summary>
     Private Sub CargoDatosAlCaballo()
         If caballoActual Is Nothing Then
@@ -397,7 +397,7 @@ Partial Public Class frmAgregarCaballo
         caballoActual.RegistroADN = TBADN.Text.Trim
         caballoActual.Descripcion = TBDescripcion.Text.Trim
         caballoActual.EstaPreñada = False
-        caballoActual.Sexo = ComboBoxSexo.Text
+        caballoActual.Sexo = ComboBoxSexo.SelectedValue
         caballoActual.Nacimiento = DateNacim.Value.Date
         caballoActual.Pelo = DirectCast(Me.ComboPelos.SelectedItem, DataRowView).Item("Nombre")
         caballoActual.Asociacion = CType(Me.ComboAsociacion.SelectedItem, DataRowView).Item("Nombre")

@@ -115,7 +115,12 @@ Partial Public Class frmAgregarModificarCategoria
     Private Sub comboImagenes_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles comboImagenes.SelectedIndexChanged
         Dim indice As Integer
         indice = CType(Me.comboImagenes.SelectedItem, ImageComboItem).ImageIndex
-        ' The preview file name is the index plus "B.png": index 3 loads "3B.png".
-        Me.pbImagen.Image = MetodosShared.GetEmbeddedImage(CStr(indice & "B.png"))
+        ' The preview file name is the index plus "B.png": index 3 loads "3B.png". The "no image"
+        ' item (-1) has no file and clears the preview, as the load does.
+        If indice = -1 Then
+            Me.pbImagen.Image = Nothing
+        Else
+            Me.pbImagen.Image = MetodosShared.GetEmbeddedImage(CStr(indice & "B.png"))
+        End If
     End Sub
 End Class

@@ -1,0 +1,131 @@
+Imports CommonUI
+Imports DorriNor
+Imports GalriRel
+
+''' <summary>
+''' The main window's buttons (section C of the job list): each window made as FrmPRINCIPAL's
+''' ClickBoton makes it, driven through its own buttons on a database made from the schema.
+''' </summary>
+Public Class JobsMainButtonsTests
+
+	Private Shared Sub NuevaRaza(ByVal nombre As String)
+		Dim r As New Raza
+		r.Nombre = nombre
+		Assert.True(r.CrearActualizarRegistro())
+	End Sub
+
+	Private Shared Function Fila(ByVal sql As String) As Object
+		Dim cmd As New OleDb.OleDbCommand
+		cmd.Connection = ManagerBD.GetInstance().GetCONEXION
+		cmd.CommandText = sql
+		Return cmd.ExecuteScalar()
+	End Function
+
+	''' <summary>C1 + C2: a mare registered, then her parents assigned; the second BU of the breed is refused.</summary>
+	<Fact>
+	Public Sub RegisterHorse_ThenParents_KeepsTheSexValue_AndRefusesADuplicateBU()
+		Preparar()
+		NuevaRaza("Criolla")
+		Dim padre As CCaballo = NuevoCaballo("Padrillo", "Macho")
+		Using frm As New frmAgregarCaballo
+			frm.Show()
+			Buscar(Of TextBox)(frm, "TBNombre").Text = "Alta"
+			Buscar(Of TextBox)(frm, "TBBU").Text = "X1"
+			Buscar(Of ComboBox)(frm, "ComboBoxSexo").SelectedValue = "Hembra"
+			Clic(frm, "BotonAgregarCaballo")
+			Assert.Equal(1, CInt(Fila("SELECT COUNT(*) FROM Caballos WHERE BU = 'X1' AND Raza = 'Criolla'")))
+
+			' The parents window saves the horse as the form shows it: its sex is the value, not the text.
+			AlAbrirse(Of frmSeleccionarPadres)(Sub(d)
+												   AlAbrirse(Of frmSeleccCaballo)(Sub(s)
+																					  Buscar(Of ListView)(s, "lvCaballos").Items(0).Selected = True
+																					  Clic(s, "btnAceptar")
+																				  End Sub)
+												   Clic(d, "btnSeleccionarPadrillo")
+												   Clic(d, "btnAsignarPadres")
+											   End Sub)
+			Clic(frm, "btnAgregarPadres")
+			SinFallos()
+			Assert.Equal("Hembra", CStr(Fila("SELECT Sexo FROM Caballos WHERE BU = 'X1'")))
+			Assert.Equal(padre.oid, CStr(Fila("SELECT oidPadre FROM Caballos WHERE BU = 'X1'")))
+
+			Clic(frm, "BotonNuevoCaballo")
+			Buscar(Of TextBox)(frm, "TBNombre").Text = "Otra"
+			Buscar(Of TextBox)(frm, "TBBU").Text = "X1"
+			Buscar(Of ComboBox)(frm, "ComboBoxSexo").SelectedValue = "Hembra"
+			Buscar(Of ComboBox)(frm, "ComboRazas").SelectedIndex = 1
+			Clic(frm, "BotonAgregarCaballo")
+			Assert.Equal(1, CInt(Fila("SELECT COUNT(*) FROM Caballos WHERE BU = 'X1'")))
+		End Using
+	End Sub
+
+	''' <summary>C1 quick add of a category: choosing "no image" clears the preview instead of failing.</summary>
+	<Fact>
+	Public Sub QuickCategory_NoImageItem_ClearsThePreview()
+		Preparar()
+		Using frm As New frmAgregarModificarCategoria
+			frm.Show()
+			Dim combo As ComboBox = Buscar(Of ComboBox)(frm, "comboImagenes")
+			combo.SelectedIndex = 2
+			Assert.NotNull(Buscar(Of PictureBox)(frm, "pbImagen").Image)
+			combo.SelectedIndex = 0
+			Assert.Null(Buscar(Of PictureBox)(frm, "pbImagen").Image)
+		End Using
+	End Sub
+
+	''' <summary>C3: a BU already used in the breed is refused; horses without BU ("No") never clash.</summary>
+	<Fact>
+	Public Sub QuickEntry_RefusesDuplicateBU_ButNotUnregisteredHorses()
+		Preparar()
+		NuevaRaza("Criolla")
+		Using frm As New frmIngresoRapidoCaballos
+			frm.Show()
+			For Each bu As String In New String() {"Q1", "Q1", "", ""}
+				Buscar(Of TextBox)(frm, "TBQuickNombre").Text = "Rapido"
+				Buscar(Of ComboBox)(frm, "ComboQuickSexo").SelectedValue = "Macho"
+				Buscar(Of ComboBox)(frm, "ComboRaza").SelectedIndex = 1
+				Buscar(Of CheckBox)(frm, "checkBU").Checked = (bu = "")
+				Buscar(Of CheckBox)(frm, "checkRP").Checked = True
+				Buscar(Of TextBox)(frm, "TBQuickBU").Text = bu
+				Clic(frm, "btnGuardar")
+			Next
+		End Using
+		Assert.Equal(1, CInt(Fila("SELECT COUNT(*) FROM Caballos WHERE BU = 'Q1'")))
+		Assert.Equal(2, CInt(Fila("SELECT COUNT(*) FROM Caballos WHERE BU = 'No'")))
+	End Sub
+
+	''' <summary>C4 + C5: a task saved with two horses, reopened, one horse removed, saved again.</summary>
+	<Fact>
+	Public Sub Task_SavedWithHorses_ThenEdited_KeepsTheRemainingHorse()
+		Preparar()
+		Dim a As CCaballo = NuevoCaballo("Uno", "Macho")
+		Dim b As CCaballo = NuevoCaballo("Dos", "Hembra")
+		Using frm As New frmIngresarTarea
+			frm.Show()
+			AlAbrirse(Of InfoMessage)(Sub(m) m.Close())
+			Clic(frm, "btnGuardar") ' no name: refused with a message
+			SinFallos()
+			Assert.Equal(0, CInt(Fila("SELECT COUNT(*) FROM Tareas")))
+			Buscar(Of TextBox)(frm, "txtTitulo").Text = "Vacunar"
+			Buscar(Of TextBox)(frm, "TBDescripcion").Text = "Antigripal"
+			frm.caballosAfectados.Add(a, a.oid)
+			frm.caballosAfectados.Add(b, b.oid)
+			Clic(frm, "btnGuardar")
+		End Using
+		Dim oid As String = CStr(Fila("SELECT oidTarea FROM Tareas"))
+		Assert.Equal("'" & a.oid & "','" & b.oid & "'", CStr(Fila("SELECT Involucrados FROM Tareas")))
+
+		Using frm As New frmIngresarTarea
+			frm.tareaActual = CType(CTarea.GetTareas(Nothing)(1), CTarea)
+			frm.Show()
+			Dim lista As ListView = Buscar(Of ListView)(frm, "ListView1")
+			Assert.Equal(2, lista.Items.Count)
+			lista.Items(0).Checked = True
+			Clic(frm, "btnQuitarSeleccionados")
+			Clic(frm, "btnGuardar")
+		End Using
+		Assert.Equal(1, CInt(Fila("SELECT COUNT(*) FROM Tareas")))
+		Assert.Equal("'" & b.oid & "'", CStr(Fila("SELECT Involucrados FROM Tareas WHERE oidTarea = '" & oid & "'")))
+	End Sub
+
+End Class
