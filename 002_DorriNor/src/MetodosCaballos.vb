@@ -212,7 +212,7 @@ Public Class ImportacionCRIOC
 		' Runs only after every oid is remapped, so parents and competitions already point at
 		' final oids.
 		Me.InsercionDeCaballos()
-		avance.btnSalir.Enabled = True
+		avance.Invoke(New MethodInvoker(Sub() avance.btnSalir.Enabled = True))
 
 	End Sub
 	Private Sub mantengoCaballos()
@@ -244,7 +244,7 @@ Public Class ImportacionCRIOC
 			avance.Actualizar(mensaje, currentItems, totalItems)
 		Next
 		Me.InsercionDeCaballos()
-		avance.btnSalir.Enabled = True
+		avance.Invoke(New MethodInvoker(Sub() avance.btnSalir.Enabled = True))
 	End Sub
 	Private Sub ingresoCaballos()
 		Dim oidViejo As String
@@ -268,8 +268,10 @@ Public Class ImportacionCRIOC
 			avance.Actualizar(mensaje, currentItems, totalItems)
 		Next
 		Me.InsercionDeCaballos()
-		avance.btnSalir.Enabled = True
-		avance.TopMost = True
+		avance.Invoke(New MethodInvoker(Sub()
+												 avance.btnSalir.Enabled = True
+												 avance.TopMost = True
+											 End Sub))
 	End Sub
 	Private Sub InsercionDeCaballos()
 		Dim cab As CCaballo

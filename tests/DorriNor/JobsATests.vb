@@ -57,6 +57,7 @@ Public Class JobsATests
 		Dim carpeta As String = Path.Combine(Path.GetTempPath(), "crioc_" & Guid.NewGuid().ToString("N"))
 		Directory.CreateDirectory(carpeta)
 		Dim tmp As String = Path.Combine(carpeta, "caballos.crioC.tmp")
+		ComponentXML.getInstancia.BorrarDataSET()
 		For Each c As CCaballo In New CCaballo() {NuevoCaballo("Exportado Macho", "Macho"), NuevoCaballo("Exportada Hembra", "Hembra")}
 			Llamar("MetodosCaballos", "ExportoArbol", c, New Stack)
 		Next
