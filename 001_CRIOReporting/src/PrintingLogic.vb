@@ -4,7 +4,7 @@ Imports GalriRel
 
 Partial Public Class PrintingLogic
     ' Objeto que se encarga de la impresión de la hoja actual
-    Private docToPrint As Printing.PrintDocument
+    Private WithEvents docToPrint As Printing.PrintDocument
     ''' <summary>
     ''' Horses handed to the list and image-export constructors. It is never Nothing once one of
     ''' those constructors has run.
@@ -52,6 +52,10 @@ Partial Public Class PrintingLogic
     ''' Global page number handed from a finished report to the next one in a multiple job.
     ''' </summary>
     Private pageCounter As Integer
+    ''' <summary>
+    ''' The report that draws the exported pedigree images, one horse per call.
+    ''' </summary>
+    Private exportador As PrintingDatosCaballos
 
     ''' <summary>
     ''' Contructor que se utiliza para el Pedigree Tree y Pedigree Tree Enhaced
@@ -490,7 +494,9 @@ Partial Public Class PrintingLogic
     ''' </summary>
     ''' <returns>la imagen del árbol genealógico</returns>
     Public Function CaballoExportPedigreeImage() As Image
-        Dim print As PrintingDatosCaballos = New PrintingDatosCaballos()
+        ' Kept between calls, so each call draws the next horse of the list.
+        If exportador Is Nothing Then exportador = New PrintingDatosCaballos()
+        Dim print As PrintingDatosCaballos = exportador
         print.genCollection = CaballosAImprimir
         print.ColorAbajo = Me.ColorAbajo
         print.ColorArriba = Me.ColorArriba
@@ -499,6 +505,19 @@ Partial Public Class PrintingLogic
         print.Titulo3DelListado = Me.Titulo3DelListado
         Return print.CaballoExportPedigreeImage()
     End Function
+
+    ''' <summary>
+    ''' Mono's print preview sizes each page from PaperSize alone and ignores Landscape, which cut
+    ''' a landscape page off on the right. Under Mono this page's copy of the settings gets the
+    ''' paper turned instead; the margin bounds the reports draw in stay the same.
+    ''' </summary>
+    Private Sub docToPrint_QueryPageSettings(ByVal sender As Object, ByVal e As Printing.QueryPageSettingsEventArgs) Handles docToPrint.QueryPageSettings
+        If e.PageSettings.Landscape AndAlso Type.GetType("Mono.Runtime") IsNot Nothing Then
+            Dim hoja As Printing.PaperSize = e.PageSettings.PaperSize
+            e.PageSettings.PaperSize = New Printing.PaperSize(hoja.PaperName, hoja.Height, hoja.Width)
+            e.PageSettings.Landscape = False
+        End If
+    End Sub
 
     ''' <summary>
     ''' Pueden imprimirse fichas, árboles genealógicos, listados.

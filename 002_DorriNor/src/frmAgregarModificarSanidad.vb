@@ -81,6 +81,7 @@ Public Class frmAgregarModificarSanidad
             If Not _esMultiple Then
                 antActual.oidC = caballo.oid
                 antActual.CrearActualizarRegistro()
+                Me.DialogResult = Windows.Forms.DialogResult.OK
             Else
                 ' In multiple mode nothing is written here; the caller gets OK and reads the
                 ' filled record through AntecedenteCreado. oidC is not set on this path.

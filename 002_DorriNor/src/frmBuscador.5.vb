@@ -294,22 +294,22 @@ Partial Public Class frmBuscador
                         For Each imagen As PrintingHorse In coleccionCaballos
                             ' The file name is the horse's name in lower case with apostrophes
                             ' removed, so "Don Juan's" at scale 2 becomes "don juans_P.png".
-                            fileName = CarpetaASalvaImag & "\" + imagen.Caballo.Nombre.Replace("'", "").ToLower & ".png"
+                            fileName = CarpetaASalvaImag & IO.Path.DirectorySeparatorChar & imagen.Caballo.Nombre.Replace("'", "").ToLower & ".png"
                             tmpImg = ImpresionGeneral.CaballoExportPedigreeImage()
                             ' Exact comparison on a Single works here because 1.5 and 2 are
                             ' exactly representable. Any other scale, including 1, keeps the image
                             ' at full size with the "_G" suffix.
                             If escala = 1.5 Then
-                                fileName = CarpetaASalvaImag & "\" + imagen.Caballo.Nombre.Replace("'", "").ToLower & "_M.png"
+                                fileName = CarpetaASalvaImag & IO.Path.DirectorySeparatorChar & imagen.Caballo.Nombre.Replace("'", "").ToLower & "_M.png"
                                 ' The size is divided by the scale and rounded by CInt, which
                                 ' rounds halves to even. A 1200x900 image gives 800x600 at 1.5,
                                 ' and a width of 1001 at scale 2 gives 500.
                                 tmpImg = tmpImg.GetThumbnailImage(CInt(tmpImg.Width / escala), CInt(tmpImg.Height / escala), Nothing, IntPtr.Zero)
                             ElseIf escala = 2 Then
-                                fileName = CarpetaASalvaImag & "\" + imagen.Caballo.Nombre.Replace("'", "").ToLower & "_P.png"
+                                fileName = CarpetaASalvaImag & IO.Path.DirectorySeparatorChar & imagen.Caballo.Nombre.Replace("'", "").ToLower & "_P.png"
                                 tmpImg = tmpImg.GetThumbnailImage(CInt(tmpImg.Width / escala), CInt(tmpImg.Height / escala), Nothing, IntPtr.Zero)
                             Else
-                                fileName = CarpetaASalvaImag & "\" + imagen.Caballo.Nombre.Replace("'", "").ToLower & "_G.png"
+                                fileName = CarpetaASalvaImag & IO.Path.DirectorySeparatorChar & imagen.Caballo.Nombre.Replace("'", "").ToLower & "_G.png"
                             End If
                             tmpImg.Save(fileName, System.Drawing.Imaging.ImageFormat.Png)
                             indice += 1

@@ -67,7 +67,7 @@ Partial Public Class frmSanidad
 
     Private Sub btnNueva_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnNueva.Click
         Dim frm As New frmAgregarModificarSanidad(caballo)
-        ' That form closes without setting a result after saving, so the list is always reloaded.
+        ' The list is reloaded whatever the form's result.
         frm.ShowDialog(Me)
         CargarLista()
     End Sub

@@ -407,7 +407,9 @@ Public Class frmWizardGrupales
                                 antecedenteM.oidC = objCaballo.oidCaballo
 
                                 ' As with shoeing, one antecedent object is retargeted per horse
-                                ' and has to be saved before the loop moves on.
+                                ' and has to be saved before the loop moves on. Its insert gives it
+                                ' an oid, which is cleared so each horse gets a record of its own.
+                                antecedenteM.oid = "Indefinido"
                                 antecedenteM.CrearActualizarRegistro()
                                 Me._ingresos += 1
                             Next
