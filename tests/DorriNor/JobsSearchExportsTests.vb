@@ -1,0 +1,208 @@
+Imports System.Drawing.Printing
+Imports System.IO
+Imports CommonUI
+Imports CRIOReporting
+Imports DorriNor
+Imports GalriRel
+
+''' <summary>
+''' The search window's copy, export, catalogue and group-action jobs (JOBS.md D4-D6, D8, D10),
+''' driven through the windows frmBuscador opens. The preview test needs a printer queue
+''' (scripts/printer.sh).
+''' </summary>
+Public Class JobsSearchExportsTests
+
+	''' <summary>As the start hands them to CRIOReporting.</summary>
+	Private Shared Sub Reportes()
+		PrintingLogicCommon.PrintTranslator = MetodosShared.Traductor
+		PrintingLogicCommon.PrintDatosComprador = MetodosShared.DatosComprador
+		PrintingLogicCommon.PrintFormatoFecha = MetodosShared.userConfigSettings.FormatoFecha
+		PrintingLogicCommon.PrintNombreCategoria = MetodosShared.userConfigSettings.NombreCategoría
+		PrintingLogicCommon.CrioAssembly = GetType(frmBuscador).Assembly
+	End Sub
+
+	Private Shared Function Caballos(ParamArray nombres As String()) As Collection
+		Dim col As New Collection
+		For Each nombre As String In nombres
+			col.Add(New PrintingHorse(NuevoCaballo(nombre, "Macho")))
+		Next
+		Return col
+	End Function
+
+	''' <summary>Clicks a catalogue format as a user does: the item selects itself and raises Click.</summary>
+	Private Shared Sub Elegir(ByVal frm As Form, ByVal item As String)
+		GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance) _
+			.Invoke(Buscar(Of Control)(frm, item), New Object() {EventArgs.Empty})
+	End Sub
+
+	Private Shared Sub Responder(ByVal respuesta As DialogResult)
+		AlAbrirse(Of InfoMessage)(Sub(m)
+									  m.DialogResult = respuesta
+									  m.Close()
+								  End Sub)
+	End Sub
+
+	Private Shared Function Antecedentes(ByVal c As CCaballo) As Collection
+		Dim filtro As New MGFiltro
+		filtro.agregarCondicion("oidC", MGFiltro.Operador.Igual, c.oidCaballo)
+		Return CAntSanitario.GetAntecedentes(filtro)
+	End Function
+
+	''' <summary>Opens the group wizard on the given horses with health records chosen in step 1.</summary>
+	Private Shared Function AsistenteDeSanidad(ByVal lista As Collection) As frmWizardGrupales
+		Dim wiz As New frmWizardGrupales(lista)
+		wiz.Show()
+		Buscar(Of RadioButton)(wiz, "rbSanidad").Checked = True
+		Clic(wiz, "btnSiguiente")
+		Return wiz
+	End Function
+
+	<Fact>
+	Public Sub D4_Copy_PutsOneLinePerSelectedHorseOnTheClipboard()
+		Preparar()
+		Caballos("Alfa", "Beta", "Gama")
+		Using frm As New frmBuscador()
+			frm.Show()
+			Dim lista As ListView = Buscar(Of ListView)(frm, "ListaCaballos")
+			lista.Items(0).Selected = True
+			lista.Items(2).Selected = True
+			For Each item As MenuItem In lista.ContextMenu.MenuItems
+				If item.Text.Contains("MenuCopiar") Then item.PerformClick()
+			Next
+			Dim lineas As String() = Clipboard.GetText().Split(New String() {Environment.NewLine}, StringSplitOptions.None)
+			Assert.Equal(3, lineas.Length)
+			Assert.StartsWith(lista.Items(2).Text & vbTab, lineas(1))
+		End Using
+	End Sub
+
+	<Fact>
+	Public Sub D5_Export_OneFileHoldsTheCheckedHorsesAndTheirAncestorsOnce()
+		Preparar()
+		Dim padre As CCaballo = NuevoCaballo("Padre", "Macho")
+		Dim potro As CCaballo = NuevoCaballo("Potro", "Macho")
+		potro.Padre = padre
+		potro.Madre = NuevoCaballo("Madre", "Hembra")
+		Assert.True(potro.CrearActualizarRegistro())
+		Dim archivo As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".crioC.tmp")
+		' As btnExportarAArchivo_Click does for each checked row (the module is not public).
+		Dim exporto As Reflection.MethodInfo = GetType(frmBuscador).Assembly.GetType("DorriNor.MetodosCaballos").GetMethod("ExportoArbol")
+		For Each c As CCaballo In New CCaballo() {padre, potro}
+			exporto.Invoke(Nothing, New Object() {c, New Stack})
+		Next
+		ComponentXML.getInstancia.WriteXML(archivo)
+		ComponentXML.getInstancia.BorrarDataSET()
+		Assert.True(ComprimirArchivo(archivo))
+		Dim entrada As String = DescomprimirArchivo(archivo.Replace(".tmp", ""))
+		Dim datos As New DataSet
+		datos.ReadXml(Path.Combine(Path.GetTempPath(), entrada))
+		Assert.Equal(3, datos.Tables("Caballo").Rows.Count)
+	End Sub
+
+	<Fact>
+	Public Sub D6_PedigreeImages_DrawEachHorseOfTheList_AtTheChosenSize()
+		Preparar()
+		Reportes()
+		Dim logica As New PrintingLogic(PrintingLogic.TipoImagen.ArbolGenealogico, Caballos("Uno", "Dos"))
+		Using frm As New frmConfigExportImagen(logica)
+			frm.Show()
+			Buscar(Of TextBox)(frm, "txbLinea1").Text = "Haras"
+			Buscar(Of RadioButton)(frm, "rbMedio").Checked = True
+			Clic(frm, "btnAceptar")
+			Assert.Equal(1.5F, frm.ImageSize)
+		End Using
+		Dim imagenes(1) As String
+		For i As Integer = 0 To 1
+			Using ms As New MemoryStream()
+				logica.CaballoExportPedigreeImage().Save(ms, Imaging.ImageFormat.Png)
+				imagenes(i) = Convert.ToBase64String(ms.ToArray())
+			End Using
+		Next
+		Assert.NotEqual(imagenes(0), imagenes(1))
+	End Sub
+
+	<Fact>
+	Public Sub D8_Catalogues_CountTheSheetsOfTheRowsLeft()
+		Preparar()
+		Using frm As New frmImprimirCatalogos(Caballos("Uno", "Dos", "Tres"))
+			frm.Show()
+			Dim hojas As Label = Buscar(Of Label)(frm, "lblCantidad")
+			' Nothing selected: nothing is removed.
+			Clic(frm, "btnSacarDeLista")
+			Assert.Equal("3", hojas.Text)
+			Buscar(Of ListView)(frm, "ListaCaballos").Items(1).Selected = True
+			Clic(frm, "btnSacarDeLista")
+			Assert.Equal("2", hojas.Text)
+			Elegir(frm, "mItemPrintFichasX2")
+			Assert.Equal("1", hojas.Text)
+			Elegir(frm, "mItemPrintPictures")
+			Assert.Equal("0", hojas.Text)
+		End Using
+	End Sub
+
+	<Fact>
+	Public Sub D8_Preview_ShowsTreesLandscape_AndSheetsPortrait()
+		Preparar()
+		Reportes()
+		Assert.True(PrinterSettings.InstalledPrinters.Count > 0, "no printer: run scripts/printer.sh")
+		For Each tipo As PrintingLogic.TipoImpresion In {PrintingLogic.TipoImpresion.ArbolGenealogico, PrintingLogic.TipoImpresion.Catalogo1x}
+			Dim doc As PrintDocument = New PrintingLogic(tipo, Caballos("Hoja")).PrintingDocument
+			Dim apaisado As Boolean = (tipo = PrintingLogic.TipoImpresion.ArbolGenealogico)
+			' As frmImprimirCatalogos.btnImprimir_Click sets the page up before the preview.
+			Using dialogo As New PageSetupDialog()
+				dialogo.Document = doc
+				dialogo.PageSettings.Landscape = apaisado
+			End Using
+			Dim vista As New PreviewPrintController
+			doc.PrintController = vista
+			doc.Print()
+			Dim pagina As Size = vista.GetPreviewPageInfo()(0).PhysicalSize
+			Assert.Equal(apaisado, pagina.Width > pagina.Height)
+			Assert.True(doc.DefaultPageSettings.PaperSize.Height > doc.DefaultPageSettings.PaperSize.Width)
+		Next
+	End Sub
+
+	<Fact>
+	Public Sub D10_Wizard_CopiesTheHealthRecordToEveryHorse()
+		Preparar()
+		Dim lista As New Collection
+		lista.Add(NuevoCaballo("Uno", "Macho"))
+		lista.Add(NuevoCaballo("Dos", "Hembra"))
+		Using wiz As frmWizardGrupales = AsistenteDeSanidad(lista)
+			AlAbrirse(Of frmAgregarModificarSanidad)(Sub(d)
+														 Buscar(Of ComboBox)(d, "cbTipoAntecedente").SelectedIndex = 1
+														 Buscar(Of TextBox)(d, "txtDescripcion").Text = "Vacuna"
+														 Clic(d, "btnGuardarModificar")
+													 End Sub)
+			Clic(wiz, "btnSiguiente")
+			SinFallos()
+			Assert.Equal("2", Buscar(Of Label)(wiz, "lblIngresos").Text)
+		End Using
+		For Each c As CCaballo In lista
+			Assert.Equal(1, Antecedentes(c).Count)
+		Next
+	End Sub
+
+	<Fact>
+	Public Sub D10_Wizard_OneByOne_CountsTheSavedRecord_AfterAnEmptyDescription()
+		Preparar()
+		Dim lista As New Collection
+		lista.Add(NuevoCaballo("Solo", "Macho"))
+		Using wiz As frmWizardGrupales = AsistenteDeSanidad(lista)
+			Buscar(Of RadioButton)(wiz, "rbUnoAUno").Checked = True
+			AlAbrirse(Of frmAgregarModificarSanidad)(Sub(d)
+														 Responder(DialogResult.OK)
+														 Clic(d, "btnGuardarModificar")
+														 Buscar(Of ComboBox)(d, "cbTipoAntecedente").SelectedIndex = 1
+														 Buscar(Of TextBox)(d, "txtDescripcion").Text = "Herida"
+														 Responder(DialogResult.No)
+														 Clic(d, "btnGuardarModificar")
+													 End Sub)
+			Clic(wiz, "btnSiguiente")
+			SinFallos()
+			Assert.Equal("1", Buscar(Of Label)(wiz, "lblIngresos").Text)
+			Assert.Equal("0", Buscar(Of Label)(wiz, "lblCancelados").Text)
+		End Using
+		Assert.Equal(1, Antecedentes(CType(lista(1), CCaballo)).Count)
+	End Sub
+
+End Class
