@@ -84,6 +84,8 @@ Public Class JobsSearchExportsTests
 		potro.Madre = NuevoCaballo("Madre", "Hembra")
 		Assert.True(potro.CrearActualizarRegistro())
 		Dim archivo As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".crioC.tmp")
+		' The data set is shared by the process; other tests leave rows in it.
+		ComponentXML.getInstancia.BorrarDataSET()
 		' As btnExportarAArchivo_Click does for each checked row (the module is not public).
 		Dim exporto As Reflection.MethodInfo = GetType(frmBuscador).Assembly.GetType("DorriNor.MetodosCaballos").GetMethod("ExportoArbol")
 		For Each c As CCaballo In New CCaballo() {padre, potro}
