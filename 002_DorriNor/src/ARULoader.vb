@@ -100,6 +100,10 @@ Public Class ARULoader
         Me.btnSalir.IconoBoton = MetodosShared.GetEmbeddedImage("PuertaExit.png", 35, 35)
     End Sub
 
+    Private Sub btnDetener_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnDetener.Click
+        MetodosLoader.DetenerProcesoDeCarga()
+    End Sub
+
     Private Sub btnSalir_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSalir.Click
         Me.Close()
     End Sub

@@ -46,6 +46,7 @@ Module MetodosLoader
         hashCriadores.Clear()
         hashPadres.Clear()
         mapaOidBU.Clear()
+        DeboCancelar = False
 
         ventana = vent
 
@@ -184,6 +185,7 @@ Module MetodosLoader
         strBaseBU = linea.Substring(0, 3)
         strNumeroBU = linea.Substring(3, 7).Trim()
         unCaballo.BU = strBaseBU & strNumeroBU
+        unCaballo.Raza = hashRazas.Item(strBaseBU)
 
         ' BUs ending in "-" or "_" are neither saved nor added to hashPadres or mapaOidBU. The
         ' function then returns False, so the caller counts them under new horses.
@@ -296,7 +298,7 @@ Module MetodosLoader
                         End If
                     Else
                         unPelo.CrearActualizarRegistro()
-
+                        unCaballo.Pelo = elPelo
                     End If
 
                 End If

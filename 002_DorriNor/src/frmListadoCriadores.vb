@@ -86,27 +86,27 @@ Public Class frmListadoCriadores
 
         If Me.TBNombre.Text.Trim <> "" Then
             Dim strNombre As String = Me.TBNombre.Text.Trim.Replace("*", "%")
-            objFiltro.agregarCondicion("Nombre", GalriRel.MGFiltro.Operador.Igual, strNombre & "%")
+            objFiltro.agregarCondicion("Nombre", GalriRel.MGFiltro.Operador.OperadorLike, strNombre & "%")
         End If
 
         If Me.TBDireccion.Text.Trim <> "" Then
             Dim strDireccion As String = Me.TBDireccion.Text.Trim.Replace("*", "%")
-            objFiltro.agregarCondicion("Direccion", GalriRel.MGFiltro.Operador.Igual, strDireccion & "%")
+            objFiltro.agregarCondicion("Direccion", GalriRel.MGFiltro.Operador.OperadorLike, strDireccion & "%")
         End If
 
         If Me.TBTelefonos.Text.Trim <> "" Then
             Dim strTelefonos As String = Me.TBTelefonos.Text.Trim.Replace("*", "%")
-            objFiltro.agregarCondicion("Telefonos", GalriRel.MGFiltro.Operador.Igual, strTelefonos & "%")
+            objFiltro.agregarCondicion("Telefonos", GalriRel.MGFiltro.Operador.OperadorLike, strTelefonos & "%")
         End If
 
         If Me.TBCiudad.Text.Trim <> "" Then
             Dim strCiudad As String = Me.TBCiudad.Text.Trim.Replace("*", "%")
-            objFiltro.agregarCondicion("Ciudad", GalriRel.MGFiltro.Operador.Igual, strCiudad & "%")
+            objFiltro.agregarCondicion("Ciudad", GalriRel.MGFiltro.Operador.OperadorLike, strCiudad & "%")
         End If
 
         If Me.TBeMail.Text.Trim <> "" Then
             Dim strEMail As String = Me.TBeMail.Text.Trim.Replace("*", "%")
-            objFiltro.agregarCondicion("email", GalriRel.MGFiltro.Operador.Igual, strEMail & "%")
+            objFiltro.agregarCondicion("email", GalriRel.MGFiltro.Operador.OperadorLike, strEMail & "%")
         End If
 
         Return objFiltro
