@@ -126,27 +126,29 @@ Module MetodosLoader
             claveHash = lineaRRGGLeida.Substring(0, 3)
             If hashRazas.ContainsKey(claveHash) Then 'Si es una raza que soporta el programa...ingreso
                 Dim Modificacion As Boolean = IngresoCaballos(lineaRRGGLeida) 'cada línea representa un caballo.
-                ventana.cantidadCaballos += 1
-                If Modificacion Then
-                    ' The label text doubles as the counter. It is parsed with CDbl, incremented
-                    ' and converted back to text.
-                    ventana.lblCaballosModificados.Text = CDbl(ventana.lblCaballosModificados.Text) + 1
-                Else
-                    ventana.lblCaballosNuevos.Text = CDbl(ventana.lblCaballosNuevos.Text) + 1
-                End If
+                EnVentana(Sub()
+                              ventana.cantidadCaballos += 1
+                              If Modificacion Then
+                                  ' The label text doubles as the counter. It is parsed with CDbl, incremented
+                                  ' and converted back to text.
+                                  ventana.lblCaballosModificados.Text = CDbl(ventana.lblCaballosModificados.Text) + 1
+                              Else
+                                  ventana.lblCaballosNuevos.Text = CDbl(ventana.lblCaballosNuevos.Text) + 1
+                              End If
+                          End Sub)
             End If
             'Calculo del tiempo transcurrido
             unTime = DateTime.Now.Subtract(InicioProceso)
             ' Only Minutes and Seconds are shown, so the display wraps after an hour. 1h05m12s
             ' shows as "05:12".
-            ventana.lblTiempoTranscurrido.Text = unTime.Minutes.ToString("00") & ":" & unTime.Seconds.ToString("00")
+            EnVentana(Sub() ventana.lblTiempoTranscurrido.Text = unTime.Minutes.ToString("00") & ":" & unTime.Seconds.ToString("00"))
         Loop
         sr_Caballos.Close()
 
         'Calculo del tiempo transcurrido
         unTime = DateTime.Now.Subtract(InicioProceso)
-        ventana.lblTiempoTranscurrido.Text = unTime.Minutes.ToString("00") & ":" & unTime.Seconds.ToString("00")
-        ventana.BarraProgreso.Text = Traductor.GetTextFor("_intl_ActualizandoDatos_")
+        EnVentana(Sub() ventana.lblTiempoTranscurrido.Text = unTime.Minutes.ToString("00") & ":" & unTime.Seconds.ToString("00"))
+        EnVentana(Sub() ventana.BarraProgreso.Text = Traductor.GetTextFor("_intl_ActualizandoDatos_"))
 
         ' Parent linking runs only after every line has been saved. A sire or dam that appears
         ' later in the file than its foal therefore still resolves through mapaOidBU.
@@ -154,7 +156,7 @@ Module MetodosLoader
 
         'Calculo del tiempo transcurrido
         unTime = DateTime.Now.Subtract(InicioProceso)
-        ventana.lblTiempoTranscurrido.Text = unTime.Minutes.ToString("00") & ":" & unTime.Seconds.ToString("00")
+        EnVentana(Sub() ventana.lblTiempoTranscurrido.Text = unTime.Minutes.ToString("00") & ":" & unTime.Seconds.ToString("00"))
 
         ' hashRazas and hashSeñasCabeza survive other paths, but cargarCaballos clears everything
         ' before the next run.
@@ -168,8 +170,18 @@ Module MetodosLoader
         hashSeñasPatas.Clear() '< limpio el hash antes
 
 
-        ventana.BarraProgreso.Text = Traductor.GetTextFor("_intl_CargaDeCaballosFinalizada_")
-        ventana.GroupBox1.Enabled = True
+        EnVentana(Sub()
+                      ventana.BarraProgreso.Text = Traductor.GetTextFor("_intl_CargaDeCaballosFinalizada_")
+                      ventana.GroupBox1.Enabled = True
+                  End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' Runs a change to the loader window on the window's thread: the load runs on threadLoader,
+    ''' and Mono's controls are not safe to change from another thread.
+    ''' </summary>
+    Private Sub EnVentana(ByVal cambio As MethodInvoker)
+        ventana.Invoke(cambio)
     End Sub
     Private Function IngresoCaballos(ByVal linea As String) As Boolean
         Dim returnVal As Boolean
