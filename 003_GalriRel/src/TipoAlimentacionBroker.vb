@@ -178,8 +178,6 @@ Public Class TipoAlimentacionBroker
         cmd.CommandText = "SELECT idTipoComida, Nombre FROM TipoComidas WHERE idCategoriaAlimentacion = @idCategoriaAlimentacion "
         cmd.Parameters.Add("@idCategoriaAlimentacion", pIdCategoria)
         da.SelectCommand = cmd
-        ' Typed as Jet's Long Integer, so a combo bound to it takes an Integer as SelectedValue.
-        dt.Columns.Add("idTipoComida", GetType(Integer))
         da.Fill(dt)
 
         'Agrego una fila vacia

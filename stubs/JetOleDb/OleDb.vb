@@ -200,15 +200,40 @@ Public Module OleDb
 
         Public Function Fill(ByVal table As DataTable) As Integer
             Using cmd As SqliteCommand = SelectCommand.ToSqlite(), adapter As New SqliteDataAdapter(cmd)
-                Return adapter.Fill(table)
+                Fill = adapter.Fill(table)
+                ComoJet(table)
             End Using
         End Function
 
         Public Function Fill(ByVal dataSet As DataSet) As Integer
             Using cmd As SqliteCommand = SelectCommand.ToSqlite(), adapter As New SqliteDataAdapter(cmd)
-                Return adapter.Fill(dataSet)
+                Fill = adapter.Fill(dataSet)
+                For Each table As DataTable In dataSet.Tables
+                    ComoJet(table)
+                Next
             End Using
         End Function
+
+        ''' <summary>
+        ''' Jet gives its whole numbers (LONG, COUNTER) as Int32, where SQLite's INTEGER reads as Int64:
+        ''' the Int64 columns a fill made become Int32, so a value compared or bound to an Integer
+        ''' matches as it did under Jet.
+        ''' </summary>
+        Private Shared Sub ComoJet(ByVal table As DataTable)
+            For Each columna As DataColumn In New ArrayList(table.Columns)
+                If columna.DataType IsNot GetType(Long) Then Continue For
+                Dim jet As New DataColumn(columna.ColumnName & "_jet", GetType(Integer))
+                table.Columns.Add(jet)
+                For Each fila As DataRow In table.Rows
+                    fila(jet) = fila(columna)
+                Next
+                Dim orden As Integer = columna.Ordinal
+                table.Columns.Remove(columna)
+                jet.ColumnName = columna.ColumnName
+                jet.SetOrdinal(orden)
+            Next
+            table.AcceptChanges()
+        End Sub
 
         Public Sub Dispose()
         End Sub
