@@ -340,12 +340,6 @@ Public Class JobsHorseRecordsTests
 		Dim caballo As CCaballo = NuevoCaballo("Premiado", "Macho")
 		NuevoRubro("Premios", True)
 		Dim hoja As String = Path.Combine(Path.GetTempPath(), "W6_" & Guid.NewGuid().ToString("N") & ".xls")
-		' The reporting part as the start sets it up.
-		CRIOReporting.PrintingLogicCommon.DIR_IMG = MetodosShared.DIR_IMG
-		CRIOReporting.PrintingLogicCommon.PrintDatosComprador = MetodosShared.DatosComprador
-		CRIOReporting.PrintingLogicCommon.PrintTranslator = MetodosShared.Traductor
-		CRIOReporting.PrintingLogicCommon.PrintFormatoFecha = MetodosShared.userConfigSettings.FormatoFecha
-		CRIOReporting.PrintingLogicCommon.CrioAssembly = GetType(FrmPRINCIPAL).Assembly
 		Using frm As New frmCuentaCaballo(caballo)
 			frm.Show()
 			AlAbrirse(Of frmAddAsiento)(Sub(a)

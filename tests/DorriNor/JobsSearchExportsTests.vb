@@ -12,15 +12,6 @@ Imports GalriRel
 ''' </summary>
 Public Class JobsSearchExportsTests
 
-	''' <summary>As the start hands them to CRIOReporting.</summary>
-	Private Shared Sub Reportes()
-		PrintingLogicCommon.PrintTranslator = MetodosShared.Traductor
-		PrintingLogicCommon.PrintDatosComprador = MetodosShared.DatosComprador
-		PrintingLogicCommon.PrintFormatoFecha = MetodosShared.userConfigSettings.FormatoFecha
-		PrintingLogicCommon.PrintNombreCategoria = MetodosShared.userConfigSettings.NombreCategoría
-		PrintingLogicCommon.CrioAssembly = GetType(frmBuscador).Assembly
-	End Sub
-
 	Private Shared Function Caballos(ParamArray nombres As String()) As Collection
 		Dim col As New Collection
 		For Each nombre As String In nombres
@@ -103,7 +94,6 @@ Public Class JobsSearchExportsTests
 	<Fact>
 	Public Sub D6_PedigreeImages_DrawEachHorseOfTheList_AtTheChosenSize()
 		Preparar()
-		Reportes()
 		Dim logica As New PrintingLogic(PrintingLogic.TipoImagen.ArbolGenealogico, Caballos("Uno", "Dos"))
 		Using frm As New frmConfigExportImagen(logica)
 			frm.Show()
@@ -144,7 +134,6 @@ Public Class JobsSearchExportsTests
 	<Fact>
 	Public Sub D8_Preview_ShowsTreesLandscape_AndSheetsPortrait()
 		Preparar()
-		Reportes()
 		Assert.True(PrinterSettings.InstalledPrinters.Count > 0, "no printer: run scripts/printer.sh")
 		For Each tipo As PrintingLogic.TipoImpresion In {PrintingLogic.TipoImpresion.ArbolGenealogico, PrintingLogic.TipoImpresion.Catalogo1x}
 			Dim doc As PrintDocument = New PrintingLogic(tipo, Caballos("Hoja")).PrintingDocument

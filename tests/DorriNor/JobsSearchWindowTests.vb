@@ -134,10 +134,6 @@ Public Class JobsSearchWindowTests
 	<Fact>
 	Public Sub PrintPedigree_PreviewsOnTheInstalledPrinter()
 		Preparar()
-		' As the start hands them to CRIOReporting.
-		PrintingLogicCommon.PrintTranslator = MetodosShared.Traductor
-		PrintingLogicCommon.PrintDatosComprador = MetodosShared.DatosComprador
-		PrintingLogicCommon.CrioAssembly = GetType(frmBuscador).Assembly
 		Assert.True(PrinterSettings.InstalledPrinters.Count > 0, "no printer: run scripts/printer.sh")
 		Dim col As New Collection
 		col.Add(New PrintingHorse(Hijo("Hoja", NuevoCaballo("Impreso", "Macho"), Nothing)))
@@ -150,9 +146,8 @@ Public Class JobsSearchWindowTests
 		Dim vista As New PreviewPrintController
 		doc.PrintController = vista
 		doc.Print()
-		' Under Mono the page stays portrait: its PageSettings.Bounds ignore Landscape.
-		Assert.True(doc.DefaultPageSettings.Landscape)
-		Assert.NotEmpty(vista.GetPreviewPageInfo())
+		Dim pagina As Size = vista.GetPreviewPageInfo()(0).PhysicalSize
+		Assert.True(pagina.Width > pagina.Height)
 	End Sub
 
 End Class

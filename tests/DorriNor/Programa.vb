@@ -16,6 +16,13 @@ Public Module Programa
         FormDriver._fallos.Clear()
         If MetodosShared.userConfigSettings Is Nothing Then MetodosShared.userConfigSettings = New dorriNorSettings()
         PrepararTraductor()
+        ' The reporting part, as the start hands it the program's settings.
+        CRIOReporting.PrintingLogicCommon.DIR_IMG = MetodosShared.DIR_IMG
+        CRIOReporting.PrintingLogicCommon.PrintDatosComprador = MetodosShared.DatosComprador
+        CRIOReporting.PrintingLogicCommon.PrintTranslator = MetodosShared.Traductor
+        CRIOReporting.PrintingLogicCommon.PrintFormatoFecha = MetodosShared.userConfigSettings.FormatoFecha
+        CRIOReporting.PrintingLogicCommon.PrintNombreCategoria = MetodosShared.userConfigSettings.NombreCategoría
+        CRIOReporting.PrintingLogicCommon.CrioAssembly = GetType(FrmPRINCIPAL).Assembly
     End Sub
 
     ''' <summary>The dictionary the program ships, loaded as the start loads it.</summary>
