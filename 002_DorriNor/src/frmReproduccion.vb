@@ -39,6 +39,8 @@ Public Class frmReproduccion
             Me.UcColectasReproductor1.Caballo = Me.currentHorse
             Me.UcListaDeEsperaReproductor1.Caballo = Me.currentHorse
             TabControlReproduccion.TabPages.Remove(TabPageRevision)
+            ' Windows shows the page that takes the removed selected page's place; Mono leaves it hidden.
+            TabControlReproduccion.SelectedTab.Show()
         Else
             Me.UcControlReproductivo1.Caballo = Me.currentHorse
             TabControlReproduccion.TabPages.Remove(TabPageReproductor)

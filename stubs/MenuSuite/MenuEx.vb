@@ -81,11 +81,14 @@ Namespace ControlVault.MenuSuite
 
         Private Sub OnMeasureItem(ByVal sender As Object, ByVal e As MeasureItemEventArgs)
             Dim item As MenuItem = CType(sender, MenuItem)
+            ' A hidden item takes no space; Mono still raises its events, with empty bounds.
+            If Not item.Visible Then e.ItemWidth = 0 : e.ItemHeight = 0 : Return
             MenuPainter.MeasureItem(item, e, ImageOf(item))
         End Sub
 
         Private Sub OnDrawItem(ByVal sender As Object, ByVal e As DrawItemEventArgs)
             Dim item As MenuItem = CType(sender, MenuItem)
+            If Not item.Visible Then Return
             MenuPainter.DrawItem(item, e, ImageOf(item))
         End Sub
     End Class
