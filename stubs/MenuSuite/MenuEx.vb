@@ -22,9 +22,6 @@ Namespace ControlVault.MenuSuite
 
         Public ImageList As ImageList
 
-        Public Sub New()
-        End Sub
-
         Public Sub New(ByVal container As IContainer)
             container.Add(Me)
         End Sub
@@ -100,9 +97,6 @@ Namespace ControlVault.MenuSuite
         Private Const ImageColumn As Integer = 24
 
         Public Skin As Skin = Skin.Office2003
-
-        Public Sub New()
-        End Sub
 
         Public Sub New(ByVal container As IContainer)
             container.Add(Me)
