@@ -98,6 +98,9 @@ Namespace ControlVault.MenuSuite
 
         Public Skin As Skin = Skin.Office2003
 
+        Public Sub New()
+        End Sub
+
         Public Sub New(ByVal container As IContainer)
             container.Add(Me)
         End Sub
