@@ -128,4 +128,29 @@ Public Class JobsMainButtonsTests
 		Assert.Equal("'" & b.oid & "'", CStr(Fila("SELECT Involucrados FROM Tareas WHERE oidTarea = '" & oid & "'")))
 	End Sub
 
+	''' <summary>C8: stallion and mare picked in SEL; without a type the service is refused with a message, with one it is saved.</summary>
+	<Fact>
+	Public Sub Service_PickedInTheSelector_NeedsAType_ThenIsSaved()
+		Preparar()
+		Dim padre As CCaballo = NuevoCaballo("Padrillo", "Macho")
+		Dim madre As CCaballo = NuevoCaballo("Yegua", "Hembra")
+		Using frm As New frmIngresarServicio
+			frm.Show()
+			For Each boton As String In New String() {"btnSeleccionarPadrillo", "btnSeleccionarYegua"}
+				AlAbrirse(Of frmSeleccCaballo)(Sub(s)
+												   Buscar(Of ListView)(s, "lvCaballos").Items(0).Selected = True
+												   Clic(s, "btnAceptar")
+											   End Sub)
+				Clic(frm, boton)
+			Next
+			Responder(DialogResult.OK)
+			Clic(frm, "btnIngresarServicio")
+			SinFallos()
+			Assert.Equal(0, CInt(Fila("SELECT COUNT(*) FROM Servicios")))
+			Buscar(Of ComboBox)(frm, "cbTipoServicio").SelectedValue = 2
+			Clic(frm, "btnIngresarServicio")
+		End Using
+		Assert.Equal(2, CInt(Fila("SELECT TipoServicio FROM Servicios WHERE oidYegua = '" & madre.oid & "' AND oidPadrillo = '" & padre.oid & "'")))
+	End Sub
+
 End Class
