@@ -153,4 +153,34 @@ Public Class JobsMainButtonsTests
 		Assert.Equal(2, CInt(Fila("SELECT TipoServicio FROM Servicios WHERE oidYegua = '" & madre.oid & "' AND oidPadrillo = '" & padre.oid & "'")))
 	End Sub
 
+	''' <summary>Clicks a LinkLabel's text (right-aligned) as the mouse does: PerformClick has no counterpart there.</summary>
+	Private Shared Sub ClicEnEnlace(ByVal enlace As LinkLabel)
+		Dim e As New MouseEventArgs(MouseButtons.Left, 1, enlace.Width - 5, enlace.Height \ 2, 0)
+		For Each metodo As String In New String() {"OnMouseDown", "OnMouseUp"}
+			GetType(LinkLabel).GetMethod(metodo, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(enlace, New Object() {e})
+		Next
+	End Sub
+
+	''' <summary>C2 quick add: the sire's "or enter a new one" link opens the quick entry and its new horse is assigned.</summary>
+	<Fact>
+	Public Sub Parents_QuickAddLink_AssignsTheNewSire()
+		Preparar()
+		NuevaRaza("Criolla")
+		Dim hijo As CCaballo = NuevoCaballo("Potrillo", "Macho")
+		Using frm As New frmSeleccionarPadres(hijo)
+			frm.Show()
+			AlAbrirse(Of frmIngresoRapidoCaballos)(Sub(d)
+													   Buscar(Of TextBox)(d, "TBQuickNombre").Text = "Nuevo"
+													   Buscar(Of ComboBox)(d, "ComboRaza").SelectedIndex = 1
+													   Buscar(Of CheckBox)(d, "checkBU").Checked = True
+													   Buscar(Of CheckBox)(d, "checkRP").Checked = True
+													   Clic(d, "btnGuardar")
+												   End Sub)
+			ClicEnEnlace(Buscar(Of LinkLabel)(frm, "linkAgregarPadre"))
+			SinFallos()
+			Clic(frm, "btnAsignarPadres")
+		End Using
+		Assert.Equal("NUEVO", CStr(Fila("SELECT p.Nombre FROM Caballos h JOIN Caballos p ON p.oidCaballo = h.oidPadre WHERE h.oidCaballo = '" & hijo.oid & "'")))
+	End Sub
+
 End Class
