@@ -527,13 +527,13 @@ Public Class frmArbolGen
 
                     'HACK PARA QUE NO SE VAYA DEMACIADO GRANDE
                     If dockW = 1.5 Then
-                        fileName = path & "\" & caballoActual.Nombre.Replace("'", "").ToLower & "_M" & ".png"
+                        fileName = path & IO.Path.DirectorySeparatorChar & caballoActual.Nombre.Replace("'", "").ToLower & "_M" & ".png"
                         img = img.GetThumbnailImage(CInt(img.Width / dockW), CInt(img.Height / dockW), Nothing, IntPtr.Zero)
                     ElseIf dockW = 2 Then
-                        fileName = path & "\" & caballoActual.Nombre.Replace("'", "").ToLower & "_P" & ".png"
+                        fileName = path & IO.Path.DirectorySeparatorChar & caballoActual.Nombre.Replace("'", "").ToLower & "_P" & ".png"
                         img = img.GetThumbnailImage(CInt(img.Width / dockW), CInt(img.Height / dockW), Nothing, IntPtr.Zero)
                     Else
-                        fileName = path & "\" & caballoActual.Nombre.Replace("'", "").ToLower & "_G" & ".png"
+                        fileName = path & IO.Path.DirectorySeparatorChar & caballoActual.Nombre.Replace("'", "").ToLower & "_G" & ".png"
                     End If
                     img.Save(fileName, System.Drawing.Imaging.ImageFormat.Png)
                     Dim msg As New InfoMessage(300, "CRIO", String.Format(Traductor.GetTextFor("_intl_ImagenPedigreeExportadaExitosamente_"), caballoActual.Nombre, path), InfoMessage.ImagenAMostrar.Information, False, False)

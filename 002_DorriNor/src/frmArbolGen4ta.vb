@@ -640,7 +640,7 @@ Public Class frmArbolGen4ta
                 Dim filename As String
                 ' Only apostrophes are removed and the name is lowercased. For example, folder
                 ' C:\Caballos and name Don'Pepe give C:\Caballos\donpepe.png.
-                filename = carpetaAExportar & "\" & caballoActual.Nombre.Replace("'", "").ToLower & ".png"
+                filename = carpetaAExportar & IO.Path.DirectorySeparatorChar & caballoActual.Nombre.Replace("'", "").ToLower & ".png"
                 Try
                     ' Any failure while saving is caught and reported with the full file name.
                     m.CaballoExportPedigreeImage().Save(filename, System.Drawing.Imaging.ImageFormat.Png)

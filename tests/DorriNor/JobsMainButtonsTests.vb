@@ -183,4 +183,42 @@ Public Class JobsMainButtonsTests
 		Assert.Equal("NUEVO", CStr(Fila("SELECT p.Nombre FROM Caballos h JOIN Caballos p ON p.oidCaballo = h.oidPadre WHERE h.oidCaballo = '" & hijo.oid & "'")))
 	End Sub
 
+	''' <summary>Pedigree tree image export (D11): the PNG is written inside the folder chosen, not beside it.</summary>
+	<Fact>
+	Public Sub TreeImageExport_WritesIntoTheChosenFolder()
+		Preparar()
+		' As the start hands them to CRIOReporting.
+		CRIOReporting.PrintingLogicCommon.PrintTranslator = MetodosShared.Traductor
+		CRIOReporting.PrintingLogicCommon.PrintDatosComprador = MetodosShared.DatosComprador
+		CRIOReporting.PrintingLogicCommon.CrioAssembly = GetType(frmBuscador).Assembly
+		Dim caballo As CCaballo = NuevoCaballo("Retrato", "Macho")
+		caballo.LeerRef()
+		Dim carpeta As String = IO.Path.Combine(IO.Path.GetTempPath(), "arbol_" & Guid.NewGuid().ToString("N"))
+		IO.Directory.CreateDirectory(carpeta)
+		Using frm As New frmArbolGen(caballo)
+			frm.Show()
+			CType(frm.GetType().GetProperty("FolderBrowserDialog1", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(frm, Nothing), FolderBrowserDialog).SelectedPath = carpeta
+			AlAbrirse(Of frmConfigExportImagen)(Sub(d) Clic(d, "btnAceptar"))
+			' Mono shows the folder dialog as a CommonDialog.DialogForm; it is answered OK, keeping the folder set above.
+			Dim timer As New Timer With {.Interval = 50}
+			AddHandler timer.Tick, Sub()
+									   For Each f As Form In Application.OpenForms
+										   If f.Visible AndAlso f.GetType().Name = "DialogForm" Then
+											   timer.Stop()
+											   f.DialogResult = DialogResult.OK
+											   Exit For
+										   End If
+									   Next
+								   End Sub
+			timer.Start()
+			Clic(frm, "btnExportarComoImagen")
+			SinFallos()
+		End Using
+		' The result message is not modal.
+		For Each f As Form In New ArrayList(Application.OpenForms)
+			If TypeOf f Is InfoMessage Then f.Close()
+		Next
+		Assert.True(IO.File.Exists(IO.Path.Combine(carpeta, "retrato_G.png")))
+	End Sub
+
 End Class
