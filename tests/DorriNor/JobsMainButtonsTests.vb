@@ -221,4 +221,47 @@ Public Class JobsMainButtonsTests
 		Assert.True(IO.File.Exists(IO.Path.Combine(carpeta, "retrato_G.png")))
 	End Sub
 
+	''' <summary>C5 from the agenda: the task's view lists its horses and its state button saves the toggled state.</summary>
+	<Fact>
+	Public Sub TaskView_ListsItsHorses_AndSavesTheToggledState()
+		Preparar()
+		Dim a As CCaballo = NuevoCaballo("Uno", "Hembra")
+		Dim t As New CTarea
+		t.Nombre = "Herrar"
+		t.Descripcion = ""
+		t.Fecha = Date.Today
+		t.Hora = "9"
+		t.Prioridad = "Alta"
+		t.CaballosInvolucrados = "'" & a.oid & "'"
+		Assert.True(t.CrearActualizarRegistro())
+		Using frm As New frmMostrarTarea(CType(CTarea.GetTareas(Nothing)(1), CTarea))
+			frm.Show()
+			Assert.Equal("(1)Uno", Buscar(Of ListView)(frm, "lvInvolucrados").Items(0).Text)
+			Clic(frm, "btnCambiarEstado")
+		End Using
+		Assert.True(CType(CTarea.GetTareas(Nothing)(1), CTarea).fueRealizada)
+	End Sub
+
+	''' <summary>C9: the per-horse totals are listed and exported to the spreadsheet file with the horse's name and amount.</summary>
+	<Fact>
+	Public Sub IncomeAndExpenses_ListsAndExportsTheTotalsPerHorse()
+		Preparar()
+		Dim c As CCaballo = NuevoCaballo("Vendido", "Macho")
+		Dim asiento As New Asiento
+		asiento.Fecha = Date.Today
+		asiento.Descripcion = "Venta"
+		asiento.oidC = c.oid
+		asiento.RubroAsiento = NuevoRubro("Ventas", True)
+		asiento.Monto = 250
+		Assert.True(asiento.CrearActualizarRegistro())
+		Dim archivo As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".xls")
+		Using frm As New frmReporteGastosEntradas
+			frm.Show()
+			Assert.Equal("Vendido", Buscar(Of ListView)(frm, "lvMontoXCaballo").Items(0).Text)
+			' The export behind btnExportarTotalesXCaballo, once its save dialog has given the file.
+			frm.GetType().GetMethod("ExportoTotalesPorCaballo", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, New Object() {archivo})
+		End Using
+		Assert.Contains("<tr><td>Vendido</td><td>250</td></tr>", IO.File.ReadAllText(archivo))
+	End Sub
+
 End Class
