@@ -128,4 +128,140 @@ Public Class JobsMainButtonsTests
 		Assert.Equal("'" & b.oid & "'", CStr(Fila("SELECT Involucrados FROM Tareas WHERE oidTarea = '" & oid & "'")))
 	End Sub
 
+	''' <summary>C8: stallion and mare picked in SEL; without a type the service is refused with a message, with one it is saved.</summary>
+	<Fact>
+	Public Sub Service_PickedInTheSelector_NeedsAType_ThenIsSaved()
+		Preparar()
+		Dim padre As CCaballo = NuevoCaballo("Padrillo", "Macho")
+		Dim madre As CCaballo = NuevoCaballo("Yegua", "Hembra")
+		Using frm As New frmIngresarServicio
+			frm.Show()
+			For Each boton As String In New String() {"btnSeleccionarPadrillo", "btnSeleccionarYegua"}
+				AlAbrirse(Of frmSeleccCaballo)(Sub(s)
+												   Buscar(Of ListView)(s, "lvCaballos").Items(0).Selected = True
+												   Clic(s, "btnAceptar")
+											   End Sub)
+				Clic(frm, boton)
+			Next
+			Responder(DialogResult.OK)
+			Clic(frm, "btnIngresarServicio")
+			SinFallos()
+			Assert.Equal(0, CInt(Fila("SELECT COUNT(*) FROM Servicios")))
+			Buscar(Of ComboBox)(frm, "cbTipoServicio").SelectedValue = 2
+			Clic(frm, "btnIngresarServicio")
+		End Using
+		Assert.Equal(2, CInt(Fila("SELECT TipoServicio FROM Servicios WHERE oidYegua = '" & madre.oid & "' AND oidPadrillo = '" & padre.oid & "'")))
+	End Sub
+
+	''' <summary>Clicks a LinkLabel's text (right-aligned) as the mouse does: PerformClick has no counterpart there.</summary>
+	Private Shared Sub ClicEnEnlace(ByVal enlace As LinkLabel)
+		Dim e As New MouseEventArgs(MouseButtons.Left, 1, enlace.Width - 5, enlace.Height \ 2, 0)
+		For Each metodo As String In New String() {"OnMouseDown", "OnMouseUp"}
+			GetType(LinkLabel).GetMethod(metodo, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(enlace, New Object() {e})
+		Next
+	End Sub
+
+	''' <summary>C2 quick add: the sire's "or enter a new one" link opens the quick entry and its new horse is assigned.</summary>
+	<Fact>
+	Public Sub Parents_QuickAddLink_AssignsTheNewSire()
+		Preparar()
+		NuevaRaza("Criolla")
+		Dim hijo As CCaballo = NuevoCaballo("Potrillo", "Macho")
+		Using frm As New frmSeleccionarPadres(hijo)
+			frm.Show()
+			AlAbrirse(Of frmIngresoRapidoCaballos)(Sub(d)
+													   Buscar(Of TextBox)(d, "TBQuickNombre").Text = "Nuevo"
+													   Buscar(Of ComboBox)(d, "ComboRaza").SelectedIndex = 1
+													   Buscar(Of CheckBox)(d, "checkBU").Checked = True
+													   Buscar(Of CheckBox)(d, "checkRP").Checked = True
+													   Clic(d, "btnGuardar")
+												   End Sub)
+			ClicEnEnlace(Buscar(Of LinkLabel)(frm, "linkAgregarPadre"))
+			SinFallos()
+			Clic(frm, "btnAsignarPadres")
+		End Using
+		Assert.Equal("NUEVO", CStr(Fila("SELECT p.Nombre FROM Caballos h JOIN Caballos p ON p.oidCaballo = h.oidPadre WHERE h.oidCaballo = '" & hijo.oid & "'")))
+	End Sub
+
+	''' <summary>Pedigree tree image export (D11): the PNG is written inside the folder chosen, not beside it.</summary>
+	<Fact>
+	Public Sub TreeImageExport_WritesIntoTheChosenFolder()
+		Preparar()
+		' As the start hands them to CRIOReporting.
+		CRIOReporting.PrintingLogicCommon.PrintTranslator = MetodosShared.Traductor
+		CRIOReporting.PrintingLogicCommon.PrintDatosComprador = MetodosShared.DatosComprador
+		CRIOReporting.PrintingLogicCommon.CrioAssembly = GetType(frmBuscador).Assembly
+		Dim caballo As CCaballo = NuevoCaballo("Retrato", "Macho")
+		caballo.LeerRef()
+		Dim carpeta As String = IO.Path.Combine(IO.Path.GetTempPath(), "arbol_" & Guid.NewGuid().ToString("N"))
+		IO.Directory.CreateDirectory(carpeta)
+		Using frm As New frmArbolGen(caballo)
+			frm.Show()
+			CType(frm.GetType().GetProperty("FolderBrowserDialog1", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(frm, Nothing), FolderBrowserDialog).SelectedPath = carpeta
+			AlAbrirse(Of frmConfigExportImagen)(Sub(d) Clic(d, "btnAceptar"))
+			' Mono shows the folder dialog as a CommonDialog.DialogForm; it is answered OK, keeping the folder set above.
+			Dim timer As New Timer With {.Interval = 50}
+			AddHandler timer.Tick, Sub()
+									   For Each f As Form In Application.OpenForms
+										   If f.Visible AndAlso f.GetType().Name = "DialogForm" Then
+											   timer.Stop()
+											   f.DialogResult = DialogResult.OK
+											   Exit For
+										   End If
+									   Next
+								   End Sub
+			timer.Start()
+			Clic(frm, "btnExportarComoImagen")
+			SinFallos()
+		End Using
+		' The result message is not modal.
+		For Each f As Form In New ArrayList(Application.OpenForms)
+			If TypeOf f Is InfoMessage Then f.Close()
+		Next
+		Assert.True(IO.File.Exists(IO.Path.Combine(carpeta, "retrato_G.png")))
+	End Sub
+
+	''' <summary>C5 from the agenda: the task's view lists its horses and its state button saves the toggled state.</summary>
+	<Fact>
+	Public Sub TaskView_ListsItsHorses_AndSavesTheToggledState()
+		Preparar()
+		Dim a As CCaballo = NuevoCaballo("Uno", "Hembra")
+		Dim t As New CTarea
+		t.Nombre = "Herrar"
+		t.Descripcion = ""
+		t.Fecha = Date.Today
+		t.Hora = "9"
+		t.Prioridad = "Alta"
+		t.CaballosInvolucrados = "'" & a.oid & "'"
+		Assert.True(t.CrearActualizarRegistro())
+		Using frm As New frmMostrarTarea(CType(CTarea.GetTareas(Nothing)(1), CTarea))
+			frm.Show()
+			Assert.Equal("(1)Uno", Buscar(Of ListView)(frm, "lvInvolucrados").Items(0).Text)
+			Clic(frm, "btnCambiarEstado")
+		End Using
+		Assert.True(CType(CTarea.GetTareas(Nothing)(1), CTarea).fueRealizada)
+	End Sub
+
+	''' <summary>C9: the per-horse totals are listed and exported to the spreadsheet file with the horse's name and amount.</summary>
+	<Fact>
+	Public Sub IncomeAndExpenses_ListsAndExportsTheTotalsPerHorse()
+		Preparar()
+		Dim c As CCaballo = NuevoCaballo("Vendido", "Macho")
+		Dim asiento As New Asiento
+		asiento.Fecha = Date.Today
+		asiento.Descripcion = "Venta"
+		asiento.oidC = c.oid
+		asiento.RubroAsiento = NuevoRubro("Ventas", True)
+		asiento.Monto = 250
+		Assert.True(asiento.CrearActualizarRegistro())
+		Dim archivo As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".xls")
+		Using frm As New frmReporteGastosEntradas
+			frm.Show()
+			Assert.Equal("Vendido", Buscar(Of ListView)(frm, "lvMontoXCaballo").Items(0).Text)
+			' The export behind btnExportarTotalesXCaballo, once its save dialog has given the file.
+			frm.GetType().GetMethod("ExportoTotalesPorCaballo", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, New Object() {archivo})
+		End Using
+		Assert.Contains("<tr><td>Vendido</td><td>250</td></tr>", IO.File.ReadAllText(archivo))
+	End Sub
+
 End Class
