@@ -54,6 +54,12 @@ Public Class VentanaBaseTraining
         End If
     End Sub
 
+    ' Lets a user's first typed value count in a NumericUpDown under Mono, as VentanaBase does.
+    Protected Overrides Function ProcessKeyPreview(ByRef m As Message) As Boolean
+        CommonUI.VentanaBase.TeclaEnNumerico(m)
+        Return MyBase.ProcessKeyPreview(m)
+    End Function
+
 #Region "   Ordenador ColumnClick    "
 
     Private orden As CommonUI.OrdenadorDeListView

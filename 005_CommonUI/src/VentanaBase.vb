@@ -155,6 +155,24 @@ Public Class VentanaBase
     End Sub
 
     ''' <summary>
+    ''' Under Mono a NumericUpDown keeps ChangingText set after its own UpdateEditText wrote the text
+    ''' it already showed, and then drops the user's next edit as its own; a key typed into its box
+    ''' clears the flag first. The flag only matters inside UpdateEditText, so where it is already
+    ''' clear (Windows) this changes nothing.
+    ''' </summary>
+    Protected Overrides Function ProcessKeyPreview(ByRef m As Message) As Boolean
+        TeclaEnNumerico(m)
+        Return MyBase.ProcessKeyPreview(m)
+    End Function
+
+    Public Shared Sub TeclaEnNumerico(ByVal m As Message)
+        Dim caja As Control = Control.FromHandle(m.HWnd)
+        If caja IsNot Nothing AndAlso TypeOf caja.Parent Is UpDownBase Then
+            GetType(UpDownBase).GetProperty("ChangingText", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).SetValue(caja.Parent, False, Nothing)
+        End If
+    End Sub
+
+    ''' <summary>
     ''' One sorter is shared by every list, and each click flips its order, whichever column or list
     ''' is clicked.
     ''' </summary>
