@@ -507,9 +507,9 @@ Partial Public Class PrintingLogic
     End Function
 
     ''' <summary>
-    ''' Mono's print preview sizes each page from PaperSize alone and ignores Landscape, which cut
-    ''' a landscape page off on the right. Under Mono this page's copy of the settings gets the
-    ''' paper turned instead; the margin bounds the reports draw in stay the same.
+    ''' Mono sizes each printed or previewed page from PaperSize alone and ignores Landscape, so under
+    ''' Mono this page's copy of the settings gets the paper turned instead; the margin bounds the
+    ''' reports draw in stay the same.
     ''' </summary>
     Private Sub docToPrint_QueryPageSettings(ByVal sender As Object, ByVal e As Printing.QueryPageSettingsEventArgs) Handles docToPrint.QueryPageSettings
         If e.PageSettings.Landscape AndAlso Type.GetType("Mono.Runtime") IsNot Nothing Then

@@ -178,10 +178,11 @@ Module MetodosLoader
 
     ''' <summary>
     ''' Runs a change to the loader window on the window's thread: the load runs on threadLoader,
-    ''' and Mono's controls are not safe to change from another thread.
+    ''' and Mono's controls are not safe to change from another thread. A window already closed
+    ''' takes no more changes.
     ''' </summary>
     Private Sub EnVentana(ByVal cambio As MethodInvoker)
-        ventana.Invoke(cambio)
+        If Not ventana.IsDisposed Then ventana.Invoke(cambio)
     End Sub
     Private Function IngresoCaballos(ByVal linea As String) As Boolean
         Dim returnVal As Boolean

@@ -602,7 +602,7 @@ Public Module MetodosShared ' Duplicado en VentasPlugin
         Try
 
             ' Returns the path of the last entry, extracted beside the archive, or "" for an empty
-            ' archive or on any error. The entry name alone would be read from the current folder.
+            ' archive or on any error.
             Dim zipFileToCheck As New ZipFile(File.OpenRead(pPath))
             Dim entrada As ZipEntry
             Dim resultado As String = ""

@@ -6,8 +6,7 @@ Imports System.IO
 ''' CarpetaConDiccionario find the checkout and copy its dictionary; Buscar/Clic find a control by name and click
 ''' it; AlAbrirse(Of T)(accion) answers the next T dialog (modal ones too) from a timer that runs
 ''' inside its loop; SinFallos() fails the test with what went wrong inside those dialogs (a dialog
-''' left open two seconds after its action is closed and counted). Types are taken by name so this
-''' file compiles with any TestParts.
+''' left open two seconds after its action is closed and counted).
 ''' </summary>
 Public Module FormDriver
 

@@ -6,8 +6,7 @@ Imports System.Reflection
 ''' (003_GalriRel/src/dorriNorBD.sql) with sqlite3, as scripts/prepare-data.sh does, points
 ''' GalriRel's ManagerBD at it (its next GetCONEXION opens the new file) and returns the file's
 ''' path; the previous call's file is deleted. ManagerBD is one per process, so tests that use it
-''' must not run in parallel (the runner is called with -parallel none). Types are taken by name
-''' so this file compiles with any TestParts.
+''' must not run in parallel (the runner is called with -parallel none).
 ''' </summary>
 Public Module TestDatabase
 

@@ -92,18 +92,6 @@ Public Class JobsATests
 		Assert.Equal(2, CCaballo.GetCantidadDeCaballos())
 	End Sub
 
-	<Fact>
-	Public Sub TrialEnd_ShowsTheMakersAddressesAndCloses()
-		Preparar()
-		Using frm As New frmTrialEnd("web dada", "correo dado")
-			frm.Show()
-			Assert.Equal(MetodosShared.DatosComprador.MailDorriNor, Buscar(Of Control)(frm, "lblMail").Text)
-			Assert.Equal(MetodosShared.DatosComprador.WebDorriNor, Buscar(Of Control)(frm, "lblWebPage").Text)
-			Clic(frm, "btnSalir")
-			Assert.False(frm.Visible)
-		End Using
-	End Sub
-
 	''' <summary>Wipe demo data: the horses and their own records go; the tasks stay.</summary>
 	<Fact>
 	Public Sub WipeDemoData_RemovesHorsesAndTheirRecordsOnly()

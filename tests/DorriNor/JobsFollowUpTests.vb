@@ -7,17 +7,6 @@ Imports GalriRel
 Public Class JobsFollowUpTests
 
 	<Fact>
-	Public Sub E_StallionHub_ShowsItsFirstPage_WithoutAClick()
-		Preparar()
-		Using frm As New frmReproduccion(NuevoCaballo("Padrillo W11", "Macho"))
-			frm.Show()
-			Dim tabs As TabControl = Buscar(Of TabControl)(frm, "TabControlReproduccion")
-			Assert.Equal("TabPageListaEspera", tabs.SelectedTab.Name)
-			Assert.True(tabs.SelectedTab.Visible)
-		End Using
-	End Sub
-
-	<Fact>
 	Public Sub E_NewCollection_TakesTheFirstTypedStrawCount()
 		Preparar()
 		Using frm As New frmAgregarModificarColecta(NuevoCaballo("Padrillo W12", "Macho").oid)

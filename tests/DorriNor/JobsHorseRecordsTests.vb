@@ -377,7 +377,10 @@ Public Class JobsHorseRecordsTests
 		End Using
 		Using frm As New frmReproduccion(NuevoCaballo("Padrillo", "Macho"))
 			frm.Show()
-			Assert.Equal(3, Buscar(Of TabControl)(frm, "TabControlReproduccion").TabPages.Count)
+			Dim paginas As TabControl = Buscar(Of TabControl)(frm, "TabControlReproduccion")
+			Assert.Equal(3, paginas.TabPages.Count)
+			' Its first page shows without a click, once the mares' page is gone.
+			Assert.True(paginas.SelectedTab.Visible)
 		End Using
 	End Sub
 

@@ -102,7 +102,7 @@ Public Class JobsMainButtonsTests
 		Dim b As CCaballo = NuevoCaballo("Dos", "Hembra")
 		Using frm As New frmIngresarTarea
 			frm.Show()
-			AlAbrirse(Of InfoMessage)(Sub(m) m.Close())
+			Responder(DialogResult.Cancel)
 			Clic(frm, "btnGuardar") ' no name: refused with a message
 			SinFallos()
 			Assert.Equal(0, CInt(Fila("SELECT COUNT(*) FROM Tareas")))
@@ -187,10 +187,6 @@ Public Class JobsMainButtonsTests
 	<Fact>
 	Public Sub TreeImageExport_WritesIntoTheChosenFolder()
 		Preparar()
-		' As the start hands them to CRIOReporting.
-		CRIOReporting.PrintingLogicCommon.PrintTranslator = MetodosShared.Traductor
-		CRIOReporting.PrintingLogicCommon.PrintDatosComprador = MetodosShared.DatosComprador
-		CRIOReporting.PrintingLogicCommon.CrioAssembly = GetType(frmBuscador).Assembly
 		Dim caballo As CCaballo = NuevoCaballo("Retrato", "Macho")
 		caballo.LeerRef()
 		Dim carpeta As String = IO.Path.Combine(IO.Path.GetTempPath(), "arbol_" & Guid.NewGuid().ToString("N"))

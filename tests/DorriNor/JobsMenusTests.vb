@@ -11,13 +11,6 @@ Imports GalriRel
 Public Class JobsMenusTests
 
 	''' <summary>Answers the next InfoMessage with the given button.</summary>
-	Private Shared Sub Responder(ByVal respuesta As DialogResult)
-		AlAbrirse(Of InfoMessage)(Sub(m)
-									  m.DialogResult = respuesta
-									  m.Close()
-								  End Sub)
-	End Sub
-
 	Private Shared Function Textos(ByVal lista As ListView) As List(Of String)
 		Dim r As New List(Of String)
 		For Each item As ListViewItem In lista.Items

@@ -26,13 +26,6 @@ Public Class JobsSearchExportsTests
 			.Invoke(Buscar(Of Control)(frm, item), New Object() {EventArgs.Empty})
 	End Sub
 
-	Private Shared Sub Responder(ByVal respuesta As DialogResult)
-		AlAbrirse(Of InfoMessage)(Sub(m)
-									  m.DialogResult = respuesta
-									  m.Close()
-								  End Sub)
-	End Sub
-
 	Private Shared Function Antecedentes(ByVal c As CCaballo) As Collection
 		Dim filtro As New MGFiltro
 		filtro.agregarCondicion("oidC", MGFiltro.Operador.Igual, c.oidCaballo)
@@ -87,7 +80,7 @@ Public Class JobsSearchExportsTests
 		Assert.True(ComprimirArchivo(archivo))
 		Dim entrada As String = DescomprimirArchivo(archivo.Replace(".tmp", ""))
 		Dim datos As New DataSet
-		datos.ReadXml(Path.Combine(Path.GetTempPath(), entrada))
+		datos.ReadXml(entrada)
 		Assert.Equal(3, datos.Tables("Caballo").Rows.Count)
 	End Sub
 
