@@ -110,11 +110,6 @@ Public Class frmSeleccionarPadres
     Private Sub frmSeleccionarPadres_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         btnSalir.IconoBoton = GetEmbeddedImage("PuertaExit.png", 35, 35)
         btnAsignarPadres.IconoBoton = GetEmbeddedImage("Padres.png", 35, 35)
-        ' These labels and links are a pixel or two shorter than a line of their font: Windows
-        ' clips the line, Mono neither draws it nor finds a link in it to click.
-        For Each c As Control In New Control() {Label3, Label4, Label5, Label6, Label10, Label11, Label12, Label13, linkAgregarPadre, linkAgregarMadre}
-            c.Height = Math.Max(c.Height, c.Font.Height + 1)
-        Next
 
         ' Rebuilt on every load, replacing any grey icons the constructor made, so the clear-link
         ' handlers always have an image to show.

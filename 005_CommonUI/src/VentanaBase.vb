@@ -160,6 +160,22 @@ Public Class VentanaBase
     ''' clears the flag first. The flag only matters inside UpdateEditText, so where it is already
     ''' clear (Windows) this changes nothing.
     ''' </summary>
+    ''' <summary>
+    ''' Mono draws nothing in a label shorter than a line of its font, where Windows clips the line,
+    ''' and a link label then has no link to click: under Mono such labels grow to one line.
+    ''' </summary>
+    Protected Overrides Sub OnLoad(ByVal e As System.EventArgs)
+        MyBase.OnLoad(e)
+        If Type.GetType("Mono.Runtime") IsNot Nothing Then AlturaDeLinea(Me)
+    End Sub
+
+    Private Shared Sub AlturaDeLinea(ByVal padre As Control)
+        For Each c As Control In padre.Controls
+            If TypeOf c Is Label AndAlso c.Text <> "" AndAlso c.Height <= c.Font.Height Then c.Height = c.Font.Height + 1
+            AlturaDeLinea(c)
+        Next
+    End Sub
+
     Protected Overrides Function ProcessKeyPreview(ByRef m As Message) As Boolean
         TeclaEnNumerico(m)
         Return MyBase.ProcessKeyPreview(m)
