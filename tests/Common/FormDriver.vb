@@ -4,7 +4,7 @@ Imports System.IO
 ''' <summary>
 ''' Drives the program's windows as a user does, for the tests of every job: RaizDelProyecto and
 ''' CarpetaConDiccionario find the checkout and copy its dictionary; Buscar/Clic find a control by name and click
-''' it; AlAbrirse(Of T)(accion) answers the next T dialog (modal ones too) from a timer that runs
+''' it; Textos reads a list's column; AlAbrirse(Of T)(accion) answers the next T dialog (modal ones too) from a timer that runs
 ''' inside its loop; SinFallos() fails the test with what went wrong inside those dialogs (a dialog
 ''' left open two seconds after its action is closed and counted).
 ''' </summary>
@@ -40,6 +40,15 @@ Public Module FormDriver
         Dim control As Control = Buscar(Of Control)(padre, boton)
         control.GetType().GetMethod("PerformClick").Invoke(control, Nothing)
     End Sub
+
+    ''' <summary>The texts of one column of a list, top to bottom.</summary>
+    Public Function Textos(ByVal lista As ListView, ByVal columna As Integer) As List(Of String)
+        Dim r As New List(Of String)
+        For Each item As ListViewItem In lista.Items
+            r.Add(item.SubItems(columna).Text)
+        Next
+        Return r
+    End Function
 
     Public Sub AlAbrirse(Of T As Form)(ByVal accion As Action(Of T))
         Dim timer As New Timer()

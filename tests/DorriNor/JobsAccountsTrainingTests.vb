@@ -9,15 +9,6 @@ Imports GalriRel
 ''' </summary>
 Public Class JobsAccountsTrainingTests
 
-	Private Shared Sub NuevoAsiento(ByVal oidC As String, ByVal rubro As Rubro, ByVal monto As Double, ByVal descripcion As String)
-		Dim a As New Asiento
-		a.oidC = oidC
-		a.RubroAsiento = rubro
-		a.Monto = monto
-		a.Descripcion = descripcion
-		a.CrearActualizarRegistro()
-	End Sub
-
 	''' <summary>Fills frmAddAsiento with the named category and amount and enters it.</summary>
 	Private Shared Sub Ingresar(ByVal d As frmAddAsiento, ByVal rubro As String, ByVal monto As Double, ByVal dividir As Boolean)
 		Dim combo As ComboBox = Buscar(Of ComboBox)(d, "cbRubros")
@@ -27,14 +18,6 @@ Public Class JobsAccountsTrainingTests
 		Buscar(Of RadioButton)(d, "rbDividir").Checked = dividir
 		Clic(d, "btnIngresar")
 	End Sub
-
-	Private Shared Function Textos(ByVal lista As ListView, ByVal columna As Integer) As List(Of String)
-		Dim r As New List(Of String)
-		For Each item As ListViewItem In lista.Items
-			r.Add(item.SubItems(columna).Text)
-		Next
-		Return r
-	End Function
 
 	Private Shared Function NuevoEntrenamiento(ByVal caballo As CCaballo, ByVal tipo As CEntrenamiento.TipoEntrenamiento, ByVal idDefinicion As Integer) As CEntrenamiento
 		Dim e As New CEntrenamiento

@@ -243,13 +243,7 @@ Public Class JobsMainButtonsTests
 	Public Sub IncomeAndExpenses_ListsAndExportsTheTotalsPerHorse()
 		Preparar()
 		Dim c As CCaballo = NuevoCaballo("Vendido", "Macho")
-		Dim asiento As New Asiento
-		asiento.Fecha = Date.Today
-		asiento.Descripcion = "Venta"
-		asiento.oidC = c.oid
-		asiento.RubroAsiento = NuevoRubro("Ventas", True)
-		asiento.Monto = 250
-		Assert.True(asiento.CrearActualizarRegistro())
+		NuevoAsiento(c.oid, NuevoRubro("Ventas", True), 250, "Venta")
 		Dim archivo As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".xls")
 		Using frm As New frmReporteGastosEntradas
 			frm.Show()

@@ -11,14 +11,6 @@ Imports GalriRel
 Public Class JobsMenusTests
 
 	''' <summary>Answers the next InfoMessage with the given button.</summary>
-	Private Shared Function Textos(ByVal lista As ListView) As List(Of String)
-		Dim r As New List(Of String)
-		For Each item As ListViewItem In lista.Items
-			r.Add(item.Text)
-		Next
-		Return r
-	End Function
-
 	<Fact>
 	Public Sub Breeders_AddUpdateDelete()
 		Preparar()
@@ -27,7 +19,7 @@ Public Class JobsMenusTests
 			Buscar(Of TextBox)(frm, "TBNombre").Text = "juan perez"
 			Clic(frm, "btnAgregar")
 			Dim lista As ListView = Buscar(Of ListView)(frm, "ListView1")
-			Assert.Equal({"Juan perez"}, Textos(lista))
+			Assert.Equal({"Juan perez"}, Textos(lista, 0))
 			lista.Items(0).Selected = True
 			Buscar(Of TextBox)(frm, "TBTelefonos").Text = "099 123"
 			Clic(frm, "btnAgregar")
@@ -196,7 +188,7 @@ Public Class JobsMenusTests
 				Clic(frm, "btnNueva")
 			Next
 			SinFallos()
-			Assert.Equal({"Criolla"}, Textos(Buscar(Of ListView)(frm, "lvRazas")))
+			Assert.Equal({"Criolla"}, Textos(Buscar(Of ListView)(frm, "lvRazas"), 0))
 		End Using
 		Using bulk As New frmIngresoMultipleRazas()
 			bulk.Show()
@@ -289,7 +281,7 @@ Public Class JobsMenusTests
 													 End Sub)
 			Clic(frm, "btnNuevaFeed2")
 			SinFallos()
-			Assert.Equal({"Alfalfa"}, Textos(Buscar(Of ListView)(frm, "lvFeed2")))
+			Assert.Equal({"Alfalfa"}, Textos(Buscar(Of ListView)(frm, "lvFeed2"), 0))
 			Assert.Empty(Buscar(Of ListView)(frm, "lvFeed1").Items)
 		End Using
 	End Sub
@@ -321,7 +313,7 @@ Public Class JobsMenusTests
 												 End Sub)
 			CType(frm.Controls("btnAgregar"), MGButton).PerformClick() ' FeedViewer1 holds a btnAgregar too
 			SinFallos()
-			Assert.Equal({"Invierno"}, Textos(Buscar(Of ListView)(frm, "lstAlimentaciones")))
+			Assert.Equal({"Invierno"}, Textos(Buscar(Of ListView)(frm, "lstAlimentaciones"), 0))
 		End Using
 		Dim comidas As ComidasDiarias = CType(Alimentacion.GetAlimentaciones(Nothing)(1), Alimentacion).Comidas
 		Assert.Equal(1, comidas.Comidas.Rows.Count)

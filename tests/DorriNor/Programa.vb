@@ -57,6 +57,17 @@ Public Module Programa
         Return Nothing
     End Function
 
+    ''' <summary>Saves an account entry of today, for the horse given ("" for none).</summary>
+    Public Sub NuevoAsiento(ByVal oidC As String, ByVal rubro As Rubro, ByVal monto As Double, ByVal descripcion As String)
+        Dim a As New Asiento
+        a.Fecha = Date.Today
+        a.oidC = oidC
+        a.RubroAsiento = rubro
+        a.Monto = monto
+        a.Descripcion = descripcion
+        Assert.True(a.CrearActualizarRegistro())
+    End Sub
+
     Public Sub Responder(ByVal respuesta As DialogResult)
         AlAbrirse(Of InfoMessage)(Sub(m)
                                       m.DialogResult = respuesta
