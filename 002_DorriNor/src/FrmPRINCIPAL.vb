@@ -388,7 +388,13 @@ Public Class FrmPRINCIPAL
     End Sub
 
     Private Sub mnuItemVerDatos_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuItemVerDatos.Click
-        Process.Start(GetBaseFolder())
+        ' Mono's Process.Start opens no folder; on Linux the desktop's xdg-open does what the
+        ' Windows shell does with one.
+        If Environment.OSVersion.Platform = PlatformID.Unix Then
+            Process.Start("xdg-open", Chr(34) & GetBaseFolder() & Chr(34))
+        Else
+            Process.Start(GetBaseFolder())
+        End If
     End Sub
 
     ''' <summary>
