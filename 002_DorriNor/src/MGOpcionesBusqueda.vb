@@ -147,11 +147,9 @@ Public Class MGOpcionesBusqueda
             filtro.agregarCondicion("BU", MGFiltro.Operador.OperadorLike, tBU & "%")
         End If
 
-        Dim tRP As Integer
+        Dim tRP As String
         If Me.tbRP.Text.Trim <> "" Then
-            ' CInt throws on non-numeric text, and leading zeros are lost: "007" becomes 7, so the
-            ' match is "7%".
-            tRP = CInt(Me.tbRP.Text.Trim)
+            tRP = Me.tbRP.Text.Replace("'", "''")
             filtro.agregarCondicion("RP", MGFiltro.Operador.OperadorLike, tRP & "%")
         End If
 
