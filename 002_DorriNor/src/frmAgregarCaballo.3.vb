@@ -364,8 +364,8 @@ Partial Public Class frmAgregarCaballo
     End Sub
     ''' <summary>
     ''' Copies the form into caballoActual without saving, so the parents and pictures windows see
-    ''' the values currently on screen. Unlike the save handler, it upper-cases the name, always
-    ''' takes the picker date and leaves Microchip untouched.
+    ''' the values currently on screen. Unlike the save handler, it upper-cases the name and leaves
+    ''' Microchip untouched.
     ''' </summary>
     Private Sub CargoDatosAlCaballo()
         If caballoActual Is Nothing Then
@@ -398,7 +398,11 @@ Partial Public Class frmAgregarCaballo
         caballoActual.Descripcion = TBDescripcion.Text.Trim
         caballoActual.EstaPreñada = False
         caballoActual.Sexo = ComboBoxSexo.SelectedValue
-        caballoActual.Nacimiento = DateNacim.Value.Date
+        If DateNacim.Enabled Then
+            caballoActual.Nacimiento = DateNacim.Value.Date
+        Else
+            caballoActual.Nacimiento = Date.MinValue
+        End If
         caballoActual.Pelo = DirectCast(Me.ComboPelos.SelectedItem, DataRowView).Item("Nombre")
         caballoActual.Asociacion = CType(Me.ComboAsociacion.SelectedItem, DataRowView).Item("Nombre")
         caballoActual.SeñasCabeza = CType(Me.ComboSeñasCabeza.SelectedItem, DataRowView).Item("Senia")
