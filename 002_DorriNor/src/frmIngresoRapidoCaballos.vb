@@ -174,7 +174,8 @@ Public Class frmIngresoRapidoCaballos
                 nuevoCrio.BU = "No"
                 nuevoCrio.EstaInscripto = False
             End If
-            nuevoCrio.Preparatorio = CType(ComboQuickCategoria.SelectedItem, DataRowView).Item("Nombre")
+            ' The blank first row (id -1) leaves the horse without a category.
+            If CInt(ComboQuickCategoria.SelectedValue) <> -1 Then nuevoCrio.Categoria = New GalriRel.Categoria(CInt(ComboQuickCategoria.SelectedValue))
 
             If checkRP.Checked = False Then
                 nuevoCrio.RP = TBQuickRP.Text
