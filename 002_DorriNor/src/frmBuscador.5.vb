@@ -419,8 +419,10 @@ Partial Public Class frmBuscador
                                          String.Format(Traductor.GetTextFor("_intl_DeseaEliminarElCaballo_"), Caballo.Nombre), _
                                          InfoMessage.ImagenAMostrar.Question, True, True)
             If miBox.DialogResult = DialogResult.Yes Then
-                ' The record is deleted first and the row removed afterwards, so a failing delete
-                ' leaves the row in place. Only a Yes answer deletes.
+                ' As the toolbar delete, its foals and the loaded horses drop it first. The record
+                ' is deleted before the row is removed, so a failing delete leaves the row in place.
+                CCaballo.EliminoReferenciasACaballoEliminado(Caballo)
+                hashCaballosCargados.Remove(Caballo.oidCaballo)
                 Caballo.EliminarRegistro()
                 Me.ListaCaballos.Items(Me.ListaCaballos.SelectedItems(0).Index).Remove()
                 ListaCaballos.Refresh()
