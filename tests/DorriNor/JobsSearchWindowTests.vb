@@ -55,6 +55,87 @@ Public Class JobsSearchWindowTests
 	End Sub
 
 	<Fact>
+	Public Sub Search_ByRP_FindsTheTextAsTyped()
+		Preparar()
+		For Each rp As String In {"RP-7", "007", "7"}
+			Dim c As CCaballo = NuevoCaballo("Rp" & rp, "Macho")
+			c.RP = rp
+			Assert.True(c.CrearActualizarRegistro())
+		Next
+		Using frm As New frmBuscador()
+			frm.Show()
+			For Each rp As String In {"RP-7", "007"}
+				Buscar(Of TextBox)(frm, "tbRP").Text = rp
+				Clic(frm, "btnBuscar")
+				Dim hasta As Date = Date.Now.AddSeconds(10)
+				Do Until Buscar(Of Control)(frm, "btnBuscar").Enabled OrElse Date.Now > hasta
+					Application.DoEvents()
+				Loop
+				Assert.Equal({rp}, Textos(Buscar(Of ListView)(frm, "ListaCaballos"), 2))
+			Next
+		End Using
+	End Sub
+
+	<Fact>
+	Public Sub RightClickDelete_LeavesTheOffspringWithoutThatParent()
+		Preparar()
+		Dim potro As CCaballo = Hijo("Potro", NuevoCaballo("Borrado", "Macho"), Nothing)
+		Using frm As New frmBuscador()
+			frm.Show()
+			Dim lista As ListView = Buscar(Of ListView)(frm, "ListaCaballos")
+			lista.Items(0).Selected = True
+			Responder(DialogResult.Yes)
+			lista.ContextMenu.MenuItems(2).PerformClick()
+			SinFallos()
+			Assert.Equal({"Potro"}, Textos(lista, 0))
+		End Using
+		Assert.Null(Leer(potro.oidCaballo).Padre)
+	End Sub
+
+	<Fact>
+	Public Sub RegisterWithoutBirthDate_ThenParents_KeepsNoBirthDate()
+		Preparar()
+		Using frm As New frmAgregarCaballo
+			frm.Show()
+			Buscar(Of TextBox)(frm, "TBNombre").Text = "SinFecha"
+			Buscar(Of TextBox)(frm, "TBBU").Text = "F1"
+			Buscar(Of ComboBox)(frm, "ComboBoxSexo").SelectedValue = "Macho"
+			Buscar(Of CheckBox)(frm, "CheckFecha").Checked = True
+			Clic(frm, "BotonAgregarCaballo")
+			AlAbrirse(Of frmSeleccionarPadres)(Sub(d) Clic(d, "btnAsignarPadres"))
+			Clic(frm, "btnAgregarPadres")
+			SinFallos()
+		End Using
+		Dim f As New MGFiltro
+		f.agregarCondicion("BU", MGFiltro.Operador.igual, "F1")
+		Assert.Equal(Date.MinValue, CType(CCaballo.GetCaballos(f)(1), CCaballo).Nacimiento)
+	End Sub
+
+	<Fact>
+	Public Sub QuickEntry_SavesThePickedCategoryAsTheCategory()
+		Preparar()
+		Dim raza As New Raza
+		raza.Nombre = "Criolla"
+		Assert.True(raza.CrearActualizarRegistro())
+		Dim categoria As New Categoria
+		categoria.Nombre = "Potranca"
+		Assert.True(categoria.CrearActualizarRegistro())
+		Using frm As New frmIngresoRapidoCaballos
+			frm.Show()
+			Buscar(Of TextBox)(frm, "TBQuickNombre").Text = "Rapida"
+			Buscar(Of ComboBox)(frm, "ComboQuickSexo").SelectedValue = "Hembra"
+			Buscar(Of ComboBox)(frm, "ComboRaza").SelectedIndex = 1
+			Buscar(Of CheckBox)(frm, "checkBU").Checked = True
+			Buscar(Of CheckBox)(frm, "checkRP").Checked = True
+			Buscar(Of ComboBox)(frm, "ComboQuickCategoria").SelectedIndex = 1
+			Clic(frm, "btnGuardar")
+		End Using
+		Dim f As New MGFiltro
+		f.agregarCondicion("Nombre", MGFiltro.Operador.igual, "RAPIDA")
+		Assert.Equal("Potranca", CType(CCaballo.GetCaballos(f)(1), CCaballo).Categoria.Nombre)
+	End Sub
+
+	<Fact>
 	Public Sub Task_ForTwoUnregisteredHorses_HandsBothOnKeyedByOid()
 		Preparar()
 		NuevoCaballo("SinBuUno", "Macho")
