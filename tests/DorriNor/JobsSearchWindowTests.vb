@@ -95,6 +95,9 @@ Public Class JobsSearchWindowTests
 	<Fact>
 	Public Sub RegisterWithoutBirthDate_ThenParents_KeepsNoBirthDate()
 		Preparar()
+		Dim raza As New Raza
+		raza.Nombre = "Criolla"
+		Assert.True(raza.CrearActualizarRegistro())
 		Using frm As New frmAgregarCaballo
 			frm.Show()
 			Buscar(Of TextBox)(frm, "TBNombre").Text = "SinFecha"
@@ -102,6 +105,7 @@ Public Class JobsSearchWindowTests
 			Buscar(Of ComboBox)(frm, "ComboBoxSexo").SelectedValue = "Macho"
 			Buscar(Of CheckBox)(frm, "CheckFecha").Checked = True
 			Clic(frm, "BotonAgregarCaballo")
+			Assert.False(Buscar(Of Control)(frm, "BotonAgregarCaballo").Enabled)
 			AlAbrirse(Of frmSeleccionarPadres)(Sub(d) Clic(d, "btnAsignarPadres"))
 			Clic(frm, "btnAgregarPadres")
 			SinFallos()
