@@ -67,12 +67,17 @@ Public Class StartTests
 	Public Sub Start_AsNewUser_ShowsTheTrialWith30RunsLeftThenTheMainWindow()
 		Dim home As String = Path.Combine(Path.GetTempPath(), "home_" & Guid.NewGuid().ToString("N"))
 		Directory.CreateDirectory(home)
+		' The data folder's dictionary as a fresh install lays it (the start copies it only where none is).
+		Directory.CreateDirectory(CStr(MetodosShared.GetBaseFolder()))
+		File.Copy(Path.Combine(RaizDelProyecto(), "006_FormTranslator", "src", "dorriNorLang.xml"), Path.Combine(CStr(MetodosShared.GetBaseFolder()), "dorriNorLang.xml"), True)
 		Dim programa As Process = Iniciar(home)
 		Try
 			Dim traductor As FormTranslator.Translator = Textos(home)
 
-			' The trial screen, and a new user's counter: this run counted 30 and left 29.
-			Assert.NotNull(Esperar(String.Format(traductor.GetTextFor("_intl_TrialRestanXEjecucionesDeY_"), 30, 30), 60))
+			' The trial screen reads the runs left, and a new user's counter: this run counted 30 and left 29.
+			Dim restan As String = Esperar(String.Format(traductor.GetTextFor("_intl_TrialRestanXEjecucionesDeY_"), 30, 30), 60)
+			Assert.NotNull(restan)
+			Assert.Contains("30", Xdotool("getwindowname " & restan))
 			Dim salir As String = Esperar(traductor.GetTextFor("_intl_TrialSALIR_"), 5)
 			Assert.NotNull(salir)
 			Assert.Contains(">29<", File.ReadAllText(Path.Combine(home, ".mono/registry/CurrentUser/software/mirerocc60/values.xml")))

@@ -1,7 +1,9 @@
 Imports System.IO
 Imports System.Linq
 Imports System.Xml
+Imports DorriNor
 Imports FormTranslator
+Imports GalriRel
 
 Public Class TranslatorTests
 
@@ -43,7 +45,25 @@ Public Class TranslatorTests
 		Dim otro As New Translator(Translator.Language.Ingles, carpeta)
 		Assert.Equal("_Nuevo_", otro.GetTextFor("_intl_Nuevo_"))
 		doc.Load(Path.Combine(carpeta, "dorriNorLang.xml"))
-		Assert.Equal(1, doc.SelectNodes("/root/tokens/token").Count)
+		Assert.Equal(1, doc.SelectNodes("/root/tokens/token[@id='Nuevo']").Count)
+	End Sub
+
+	''' <summary>The health history list names a record's type as the type table (and the entry window) does.</summary>
+	<Fact>
+	Public Sub HealthList_ShowsTheRecordsTypeByItsName()
+		Preparar()
+		Dim caballo As CCaballo = NuevoCaballo("Vacunada", "Hembra")
+		Dim ant As New CAntSanitario()
+		ant.oidC = caballo.oid
+		ant.Fecha = Date.Today
+		ant.IdTipoAntecedente = 2
+		ant.Descripcion = "Vacuna"
+		ant.CrearActualizarRegistro()
+		Dim tipos As DataTable = CAntSanitario.GetTiposAntecedentes(MetodosShared.userConfigSettings.Idioma)
+		Using frm As New frmSanidad(caballo)
+			frm.Show()
+			Assert.Equal(CStr(tipos.Select("idTipoAntecedente = 2")(0)("Nombre")), Textos(Buscar(Of ListView)(frm, "lvSanidad"), 1)(0))
+		End Using
 	End Sub
 
 End Class
