@@ -100,7 +100,7 @@ Public Class frmAgregarModificarRubro
                 Me.Close()
             Else
                 ' A False result is reported as the name already being in use.
-                Dim miInfoMessage As New InfoMessage(300, "CRIO", String.Format(MetodosShared.Traductor.GetTextFor("_intl_CTA_YaExisteUnRubroConElNombre"), unaRubro.Nombre), InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
+                Dim miInfoMessage As New InfoMessage(300, "CRIO", String.Format(MetodosShared.Traductor.GetTextFor("_intl_CTA_YaExisteUnRubroConElNombre_"), unaRubro.Nombre), InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
                 txbNombre.SelectAll()
             End If
 

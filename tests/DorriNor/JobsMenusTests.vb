@@ -201,6 +201,7 @@ Public Class JobsMenusTests
 	<Fact>
 	Public Sub AccountCategory_AddedAndRepeatRejected()
 		Preparar()
+		Dim aviso As String = Nothing
 		Using frm As New frmABMRubros()
 			frm.Show()
 			AlAbrirse(Of frmAgregarModificarRubro)(Sub(d)
@@ -211,13 +212,18 @@ Public Class JobsMenusTests
 			Clic(frm, "btnAgregar")
 			AlAbrirse(Of frmAgregarModificarRubro)(Sub(d)
 													   Buscar(Of TextBox)(d, "txbNombre").Text = "Pensión"
-													   Responder(DialogResult.OK)
+													   AlAbrirse(Of InfoMessage)(Sub(m)
+																					 aviso = Buscar(Of Label)(m, "lblTexto").Text
+																					 m.Close()
+																				 End Sub)
 													   Clic(d, "btnAceptar")
 													   Clic(d, "btnCancelar")
 												   End Sub)
 			Clic(frm, "btnAgregar")
 			SinFallos()
 			Assert.Equal(1, Buscar(Of ListView)(frm, "ListView1").Items.Count)
+			' The repeat is refused naming the category.
+			Assert.Contains("Pensión", aviso)
 		End Using
 		Dim rubro As Rubro = CType(Rubro.GetRubros(Nothing)(1), Rubro)
 		Assert.True(rubro.esEntrada)
