@@ -90,8 +90,8 @@ Public Class PotreroBroker
         Cmd.Connection = ManagerBD.GetInstance.GetCONEXION
 
         sql.Append("INSERT INTO Potreros ")
-        sql.Append("          ( Nombre, Superficie , GradoAgua,  GradoPasto , GradoSombra, OtrosAnimales, Observaciones, Pastura ) ")
-        sql.Append("VALUES    ( @Nombre, @Superficie, @GradoAgua, @GradoPasto, @GradoSombra, @OtrosAnimales, @Observaciones, @Pastura )")
+        sql.Append("          ( Nombre, Superficie , Topografia, GradoAgua,  GradoPasto , GradoSombra, OtrosAnimales, Observaciones, Pastura ) ")
+        sql.Append("VALUES    ( @Nombre, @Superficie, @Topografia, @GradoAgua, @GradoPasto, @GradoSombra, @OtrosAnimales, @Observaciones, @Pastura )")
 
         Cmd.CommandText = sql.ToString
 
@@ -100,6 +100,7 @@ Public Class PotreroBroker
             With ci
                 Cmd.Parameters.Add("@Nombre", .Nombre)
                 Cmd.Parameters.Add("@Superficie", .Superficie)
+                Cmd.Parameters.Add("@Topografia", .Topografia)
                 Cmd.Parameters.Add("@GradoAgua", CInt(.NivelDeAgua))
                 Cmd.Parameters.Add("@GradoPasto", CInt(.NivelDePastura))
                 Cmd.Parameters.Add("@GradoSombra", CInt(.NivelDeSombra))
@@ -126,7 +127,7 @@ Public Class PotreroBroker
         Cmd.Connection = ManagerBD.GetInstance.GetCONEXION
 
         sql.Append("UPDATE [Potreros] ")
-        sql.Append("SET    [Nombre] = @Nombre, [Superficie] = @Superficie,  ")
+        sql.Append("SET    [Nombre] = @Nombre, [Superficie] = @Superficie, [Topografia] = @Topografia, ")
         sql.Append("       [GradoAgua] = @GradoAgua, [GradoPasto] = @GradoPasto, [GradoSombra] = @GradoSombra, ")
         sql.Append("       [OtrosAnimales] = @OtrosAnimales, Observaciones = @Observaciones, Pastura = @Pastura ")
         sql.Append("WHERE [idPotrero] = @idPotrero ")
@@ -139,6 +140,7 @@ Public Class PotreroBroker
             With ci
                 Cmd.Parameters.Add("@Nombre", .Nombre)
                 Cmd.Parameters.Add("@Superficie", .Superficie)
+                Cmd.Parameters.Add("@Topografia", .Topografia)
                 Cmd.Parameters.Add("@GradoAgua", CInt(.NivelDeAgua))
                 Cmd.Parameters.Add("@GradoPasto", CInt(.NivelDePastura))
                 Cmd.Parameters.Add("@GradoSombra", CInt(.NivelDeSombra))
@@ -170,6 +172,11 @@ Public Class PotreroBroker
             .CantidadOtrosAnimales = CInt(pRow("OtrosAnimales"))
             .Nombre = CStr(pRow("Nombre"))
             .Superficie = CDbl(pRow("Superficie"))
+            If pRow("Topografia") Is DBNull.Value Then
+                .Topografia = ""
+            Else
+                .Topografia = CStr(pRow("Topografia"))
+            End If
             .Observaciones = CStr(pRow("Observaciones"))
 
             If pRow("Pastura") Is DBNull.Value Then
