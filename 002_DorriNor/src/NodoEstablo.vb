@@ -204,9 +204,9 @@ Public Class NodoEstablo
             ' holds its oid.
             If GalriRel.Caballeriza.GetCaballerizas(filtro).Count = 0 Then
                 _currentCaballeriza.oidCaballo = frmSeleccCaballo.Seleccionado.oid
-                _currentCaballeriza.CrearActualizarRegistro()
                 _currentCaballeriza.TieneOtraFuncion = False
                 _currentCaballeriza.NombreOtraFuncion = ""
+                _currentCaballeriza.CrearActualizarRegistro()
                 _caballoActual = frmSeleccCaballo.Seleccionado
                 LayOutControls()
                 Me.Invalidate()
