@@ -174,10 +174,9 @@ Public Class frmDetallePotrero
                 If unF.ShowDialog(Me) = DialogResult.OK Then
                     fechaIngreso = unF.FechaIngreso
                     obs = unF.Observaciones
+                    GalriRel.Potrero.AgregarCaballo(Me._currentPotrero.idPotrero, CType(dato, CCaballo).oidCaballo, fechaIngreso, obs)
+                    huboCambios = True
                 End If
-
-                GalriRel.Potrero.AgregarCaballo(Me._currentPotrero.idPotrero, CType(dato, CCaballo).oidCaballo, fechaIngreso, obs)
-                huboCambios = True
             Else
                 'caballo en otro potrero
                 If unP.idPotrero = Me._currentPotrero.idPotrero Then
@@ -192,12 +191,11 @@ Public Class frmDetallePotrero
                         If unF.ShowDialog(Me) = DialogResult.OK Then
                             fechaIngreso = unF.FechaIngreso
                             obs = unF.Observaciones
+                            ' The argument order is horse, origin paddock, destination paddock, the
+                            ' same as in btnCambiarPotrero_Click.
+                            GalriRel.Potrero.CambiarCaballoDePotrero(CType(dato, CCaballo).oidCaballo, unP.idPotrero, _currentPotrero.idPotrero, fechaIngreso, obs)
+                            huboCambios = True
                         End If
-
-                        ' The argument order is horse, origin paddock, destination paddock, the
-                        ' same as in btnCambiarPotrero_Click.
-                        GalriRel.Potrero.CambiarCaballoDePotrero(CType(dato, CCaballo).oidCaballo, unP.idPotrero, _currentPotrero.idPotrero, fechaIngreso, obs)
-                        huboCambios = True
                     End If
                 End If
 
@@ -401,14 +399,14 @@ Public Class frmDetallePotrero
                 If unF.ShowDialog(Me) = DialogResult.OK Then
                     fechaIngreso = unF.FechaIngreso
                     obs = unF.Observaciones
+                    ' Here the horse leaves the current paddock for the selected one, so it drops out
+                    ' of the reloaded list.
+                    GalriRel.Potrero.CambiarCaballoDePotrero(CType(dr("oidCaballo"), String), Me._currentPotrero.idPotrero, unFrm.IdPotreroSeleccionado, fechaIngreso, obs)
+                    CargarListaCaballos()
+                    ' Only this move-out sets the flag. Moving a horse in from another paddock through
+                    ' btnAgregarCaballo does not.
+                    _seCambioPotrero = True
                 End If
-                ' Here the horse leaves the current paddock for the selected one, so it drops out
-                ' of the reloaded list.
-                GalriRel.Potrero.CambiarCaballoDePotrero(CType(dr("oidCaballo"), String), Me._currentPotrero.idPotrero, unFrm.IdPotreroSeleccionado, fechaIngreso, obs)
-                CargarListaCaballos()
-                ' Only this move-out sets the flag. Moving a horse in from another paddock through
-                ' btnAgregarCaballo does not.
-                _seCambioPotrero = True
             End If
         End If
     End Sub
