@@ -213,6 +213,30 @@ Public Class JobsReproductionStablesTests
 	End Sub
 
 	<Fact>
+	Public Sub F3_BoxMarkedForAnotherUse_LosesItWhenAHorseGoesIn()
+		Preparar()
+		Dim caballo As CCaballo = NuevoCaballo("Huesped F3", "Macho")
+		NuevoEstablo("Establo F3b", 1)
+		Dim box As Caballeriza = CType(Caballeriza.GetCaballerizas(Nothing)(1), Caballeriza)
+		box.TieneOtraFuncion = True
+		box.NombreOtraFuncion = "Monturas"
+		box.CrearActualizarRegistro()
+		Using frm As New frmEstablos()
+			frm.Show()
+			Dim nodo As NodoEstablo = CType(Buscar(Of Panel)(frm, "pnlContenedor").Controls(0), NodoEstablo)
+			AlAbrirse(Of frmSeleccCaballo)(Sub(s)
+											   Buscar(Of ListView)(s, "lvCaballos").Items(0).Selected = True
+											   Clic(s, "btnAceptar")
+										   End Sub)
+			ClicEn(Buscar(Of PictureBox)(nodo, "pictAdd"))
+			SinFallos()
+		End Using
+		box = CType(Caballeriza.GetCaballerizas(Filtro("oidCaballo", caballo.oidCaballo))(1), Caballeriza)
+		Assert.False(box.TieneOtraFuncion)
+		Assert.Equal("", box.NombreOtraFuncion)
+	End Sub
+
+	<Fact>
 	Public Sub F4_BoxDetail_SavesItsData_AndEmptyingTheBoxRedrawsTheMap()
 		Preparar()
 		Dim caballo As CCaballo = NuevoCaballo("Huesped F4", "Hembra")
@@ -263,6 +287,41 @@ Public Class JobsReproductionStablesTests
 	End Sub
 
 	<Fact>
+	Public Sub F5_PaddockTopography_IsSaved_AndReadBackInTheEditAndDetailWindows()
+		Preparar()
+		Using frm As New frmPotreros()
+			frm.Show()
+			AlAbrirse(Of frmCrearPotrero)(Sub(d)
+											  Buscar(Of TextBox)(d, "txtNombre").Text = "Potrero F5b"
+											  Buscar(Of TextBox)(d, "txtTopografia").Text = "Ondulada"
+											  Clic(d, "btnAceptar")
+										  End Sub)
+			Clic(frm, "btnAgregarPotrero")
+			SinFallos()
+			Dim nodo As Control = Buscar(Of Panel)(frm, "pnlPotreros").Controls(0)
+			ClicEn(nodo)
+			Dim leida As String = Nothing
+			AlAbrirse(Of frmCrearPotrero)(Sub(d)
+											  leida = Buscar(Of TextBox)(d, "txtTopografia").Text
+											  Buscar(Of TextBox)(d, "txtTopografia").Text = "Llana"
+											  Clic(d, "btnAceptar")
+										  End Sub)
+			Clic(frm, "btnModificarPotrero")
+			SinFallos()
+			Assert.Equal("Ondulada", leida)
+			nodo = Buscar(Of Panel)(frm, "pnlPotreros").Controls(0)
+			AlAbrirse(Of frmDetallePotrero)(Sub(d)
+												leida = Buscar(Of Label)(d, "lblTopologia").Text
+												Clic(d, "btnVolver")
+											End Sub)
+			nodo.GetType().GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(nodo, {EventArgs.Empty})
+			SinFallos()
+			Assert.Equal("Llana", leida)
+		End Using
+		Assert.Equal("Llana", CType(Potrero.GetPotreros(New MGFiltro)(1), Potrero).Topografia)
+	End Sub
+
+	<Fact>
 	Public Sub F6_PaddockDetail_ListsTheHorsePutInIt()
 		Preparar()
 		Dim caballo As CCaballo = NuevoCaballo("Pastor F6", "Macho")
@@ -286,6 +345,28 @@ Public Class JobsReproductionStablesTests
 			Assert.Equal("0.25", Buscar(Of Label)(d, "lblAnimalesXHa").Text.Replace(",", "."))
 		End Using
 		Assert.Equal(p.idPotrero, Potrero.GetPotreroDelCaballo(caballo.oidCaballo).idPotrero)
+	End Sub
+
+	<Fact>
+	Public Sub F6_PaddockDetail_CancelInTheHorseDialog_AddsNoHorse()
+		Preparar()
+		Dim caballo As CCaballo = NuevoCaballo("Pastor F6b", "Macho")
+		Dim p As New Potrero
+		p.Nombre = "Potrero F6b"
+		Assert.True(DirectCast(p, ObjetoPersistente).CrearActualizarRegistro())
+		p = CType(Potrero.GetPotreros(New MGFiltro)(1), Potrero)
+		Using d As New frmDetallePotrero(p)
+			d.Show()
+			AlAbrirse(Of frmSeleccCaballo)(Sub(s)
+											   Buscar(Of ListView)(s, "lvCaballos").Items(0).Selected = True
+											   AlAbrirse(Of frmAgregarCaballoAPotrero)(Sub(a) Clic(a, "btnCancelar"))
+											   Clic(s, "btnAceptar")
+										   End Sub)
+			Clic(d, "btnAgregarCaballo")
+			SinFallos()
+			Assert.Equal(0, Buscar(Of ListView)(d, "lvCaballos").Items.Count)
+		End Using
+		Assert.Null(Potrero.GetPotreroDelCaballo(caballo.oidCaballo))
 	End Sub
 
 End Class
