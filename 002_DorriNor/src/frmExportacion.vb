@@ -78,7 +78,6 @@ Public Class frmExportacion
 
     Private Sub BtnExportar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnExportar.Click
         Panel2.Visible = True
-        btnSalir.Enabled = False
         MgBar2.Width = 0
         MgBar2.ColorFinal = Color.DarkBlue
         MgBar2.ColorInicial = Color.RoyalBlue
@@ -176,7 +175,10 @@ Public Class frmExportacion
             End If
         Else
             'they cancelled the save file dialog
-
+            BtnExportar.Enabled = True
+            btnFiltrar.Enabled = True
+            btnSeleccionarNinguno.Enabled = True
+            btnSeleccionarTodos.Enabled = True
         End If
 
 

@@ -84,6 +84,35 @@ Public Class JobsSearchExportsTests
 		Assert.Equal(3, datos.Tables("Caballo").Rows.Count)
 	End Sub
 
+	''' <summary>The export window (C7): a refused export and a cancelled save dialog leave its buttons as they were.</summary>
+	<Fact>
+	Public Sub C7_ExportWindow_RefusedOrCancelled_LeavesItsButtonsAsTheyWere()
+		Preparar()
+		NuevoCaballo("Exportable", "Macho")
+		Using frm As New frmExportacion()
+			frm.Show()
+			Responder(DialogResult.OK)
+			Clic(frm, "BtnExportar")
+			SinFallos()
+			Assert.True(Buscar(Of Control)(frm, "btnSalir").Enabled)
+			Clic(frm, "btnFiltrar")
+			Buscar(Of ListView)(frm, "ListView1").Items(0).Checked = True
+			Clic(frm, "BtnExportar")
+			' The save dialog runs in the export's thread, so it is cancelled through that thread.
+			Dim limite As Date = Now.AddSeconds(10)
+			Do While frm.threadExp.IsAlive AndAlso Now < limite
+				For Each f As Form In Application.OpenForms
+					Dim dialogo As Form = f
+					If Not TypeOf f Is frmExportacion Then dialogo.BeginInvoke(New MethodInvoker(Sub() dialogo.DialogResult = DialogResult.Cancel))
+				Next
+				Application.DoEvents()
+			Loop
+			For Each boton As String In {"btnSalir", "BtnExportar", "btnFiltrar", "btnSeleccionarTodos", "btnSeleccionarNinguno"}
+				Assert.True(Buscar(Of Control)(frm, boton).Enabled, boton)
+			Next
+		End Using
+	End Sub
+
 	<Fact>
 	Public Sub D6_PedigreeImages_DrawEachHorseOfTheList_AtTheChosenSize()
 		Preparar()
