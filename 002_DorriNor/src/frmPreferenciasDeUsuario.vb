@@ -47,9 +47,10 @@ Public Class frmPreferenciasDeUsuario
         MetodosShared.cargoComboIdiomas(ddlIdioma)
         MetodosShared.cargoComboFormatosFecha(ddlFormatoFecha)
 
-        ' Refilling the combos resets the language selection, so the chosen value is put back
-        ' here. The value was also stored before the refill for the same reason.
+        ' Refilling the combos resets both selections, so the chosen language and the stored date
+        ' format are put back here. The language was also stored before the refill for the same reason.
         ddlIdioma.SelectedValue = idiomaASetear
+        ddlFormatoFecha.SelectedValue = MetodosShared.userConfigSettings.FormatoFecha
 
         ReTraducirPantalla()
         ' Requires the window to be shown with an FrmPRINCIPAL owner. Without one, this cast or
@@ -180,6 +181,7 @@ Public Class frmPreferenciasDeUsuario
         txbSimboloDeMoneda.Text = MetodosShared.userConfigSettings.SimboloMoneda
         txbNombreCustom1.Text = MetodosShared.userConfigSettings.NombreEstadoCustom1
         txbNombreCustom2.Text = MetodosShared.userConfigSettings.NombreEstadoCustom2
+        txtNombreCategoria.Text = MetodosShared.userConfigSettings.NombreCategoría
         ' Shows the saved name in quotes, not the text box being edited. For example, "Prestado"
         ' is shown as ` " Prestado " `.
         lblNombreCustom1.Text = " "" " & MetodosShared.userConfigSettings.NombreEstadoCustom1 & " "" "

@@ -258,6 +258,37 @@ Public Class JobsMenusTests
 		Assert.Equal(0, Grupo.GetGrupos(Nothing).Count)
 	End Sub
 
+	''' <summary>Preferences (B5, B6): the stored category name and date format are shown, kept through a language change and saved.</summary>
+	<Fact>
+	Public Sub Preferences_KeepTheStoredCategoryAndDateFormat_ThroughALanguageChange()
+		Preparar()
+		Dim config As String = Environment.GetEnvironmentVariable("XDG_CONFIG_HOME")
+		' Both buttons save the user's settings file: here into a folder of the test's own.
+		Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N")))
+		MetodosShared.userConfigSettings.NombreCategoría = "Potranca"
+		MetodosShared.userConfigSettings.FormatoFecha = "MM/dd/yyyy"
+		' The owner the menu gives it, the main window, with its controls only: its constructor counts a trial run.
+		Dim principal As FrmPRINCIPAL = CType(Runtime.Serialization.FormatterServices.GetUninitializedObject(GetType(FrmPRINCIPAL)), FrmPRINCIPAL)
+		GetType(Form).GetConstructor(Type.EmptyTypes).Invoke(principal, Nothing)
+		GetType(FrmPRINCIPAL).GetMethod("InitializeComponent", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(principal, Nothing)
+		Try
+			Using frm As New frmPreferenciasDeUsuario()
+				frm.Show(principal)
+				Assert.Equal("Potranca", Buscar(Of TextBox)(frm, "txtNombreCategoria").Text)
+				Clic(frm, "btnCambiarIdioma")
+				Assert.Equal("MM/dd/yyyy", Buscar(Of ComboBox)(frm, "ddlFormatoFecha").SelectedValue)
+				Clic(frm, "btnGuardarConfiguracion")
+			End Using
+			Assert.Equal("Potranca", MetodosShared.userConfigSettings.NombreCategoría)
+			Assert.Equal("MM/dd/yyyy", MetodosShared.userConfigSettings.FormatoFecha)
+		Finally
+			MetodosShared.userConfigSettings.NombreCategoría = ""
+			MetodosShared.userConfigSettings.FormatoFecha = "dd/MM/yyyy"
+			Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", config)
+			principal.Dispose()
+		End Try
+	End Sub
+
 	''' <summary>Saves a feed type of the category through frmABMTipoAlimentacion.</summary>
 	Private Shared Sub NuevoTipo(ByVal frm As Form, ByVal categoria As Integer, ByVal nombre As String)
 		AlAbrirse(Of frmAltaModTipoAlimentacion)(Sub(d)
