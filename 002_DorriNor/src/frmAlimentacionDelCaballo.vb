@@ -81,6 +81,13 @@ Public Class frmAlimentacionDelCaballo
         Me.Close()
     End Sub
 
+    Private Sub btnAgregarAlimentacion_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnAgregarAlimentacion.Click
+        Dim f As New frmAlimentacion()
+        f.ShowDialog(Me)
+        ' The list is reloaded so that a plan added in frmAlimentacion appears in the combo.
+        Me.CargarListaAlimentaciones()
+    End Sub
+
     Private Sub lnkDetalleBox_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lnkDetalleBox.LinkClicked
         If Not horseBox.oidCaballo Is Nothing Then
             Dim frmBox As New frmDetalleBox(horseBox)

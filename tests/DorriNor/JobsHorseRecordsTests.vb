@@ -284,6 +284,25 @@ Public Class JobsHorseRecordsTests
 		End Using
 	End Sub
 
+	''' <summary>The diet's "+" opens the diets window; a diet added there is offered on return.</summary>
+	<Fact>
+	Public Sub D25_Diet_PlusOpensTheDietsWindow_AndOffersTheDietAddedThere()
+		Preparar()
+		Using frm As New frmAlimentacionDelCaballo(NuevoCaballo("Goloso", "Macho"))
+			frm.Show()
+			AlAbrirse(Of frmAlimentacion)(Sub(a)
+											  ' As its add button saves one (its own test drives that).
+											  Dim dieta As New Alimentacion()
+											  dieta.Nombre = "Engorde"
+											  dieta.CrearActualizarRegistro()
+											  a.Close()
+										  End Sub)
+			Clic(frm, "btnAgregarAlimentacion")
+			SinFallos()
+			Assert.Equal("Engorde", CType(Buscar(Of ComboBox)(frm, "comboAlimentaciones").Items(1), VTPair).Texto)
+		End Using
+	End Sub
+
 	<Fact>
 	Public Sub D26_Measurements_TheNextEntryStartsFromTheLatest()
 		Preparar()
