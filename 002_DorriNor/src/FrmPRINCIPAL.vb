@@ -388,12 +388,18 @@ Public Class FrmPRINCIPAL
     End Sub
 
     Private Sub mnuItemVerDatos_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuItemVerDatos.Click
-        ' Mono's Process.Start opens no folder; on Linux the desktop's xdg-open does what the
-        ' Windows shell does with one.
+        AbrirConElEscritorio(CStr(GetBaseFolder()))
+    End Sub
+
+    ''' <summary>
+    ''' Opens a folder or a document as the desktop does. Mono's Process.Start opens neither; on
+    ''' Linux the desktop's xdg-open does what the Windows shell does with one.
+    ''' </summary>
+    Friend Shared Sub AbrirConElEscritorio(ByVal ruta As String)
         If Environment.OSVersion.Platform = PlatformID.Unix Then
-            Process.Start("xdg-open", Chr(34) & GetBaseFolder() & Chr(34))
+            Process.Start("xdg-open", Chr(34) & ruta & Chr(34))
         Else
-            Process.Start(GetBaseFolder())
+            Process.Start(ruta)
         End If
     End Sub
 
