@@ -98,13 +98,17 @@ Public Class JobsSearchExportsTests
 			Clic(frm, "btnFiltrar")
 			Buscar(Of ListView)(frm, "ListView1").Items(0).Checked = True
 			Clic(frm, "BtnExportar")
-			' The save dialog runs in the export's thread, so it is cancelled through that thread.
+			' The save dialog is the window of the export's thread, and is cancelled through that thread.
+			Dim dialogo As Form = Nothing
 			Dim limite As Date = Now.AddSeconds(10)
-			Do While frm.threadExp.IsAlive AndAlso Now < limite
-				For Each f As Form In Application.OpenForms
-					Dim dialogo As Form = f
-					If Not TypeOf f Is frmExportacion Then dialogo.BeginInvoke(New MethodInvoker(Sub() dialogo.DialogResult = DialogResult.Cancel))
+			Do While dialogo Is Nothing AndAlso Now < limite
+				Application.DoEvents()
+				For i As Integer = 0 To Application.OpenForms.Count - 1
+					If Application.OpenForms(i).InvokeRequired Then dialogo = Application.OpenForms(i)
 				Next
+			Loop
+			dialogo.BeginInvoke(New MethodInvoker(Sub() dialogo.DialogResult = DialogResult.Cancel))
+			Do While frm.threadExp.IsAlive AndAlso Now < limite
 				Application.DoEvents()
 			Loop
 			For Each boton As String In {"btnSalir", "BtnExportar", "btnFiltrar", "btnSeleccionarTodos", "btnSeleccionarNinguno"}
