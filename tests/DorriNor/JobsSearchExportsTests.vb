@@ -84,6 +84,39 @@ Public Class JobsSearchExportsTests
 		Assert.Equal(3, datos.Tables("Caballo").Rows.Count)
 	End Sub
 
+	''' <summary>The export window (C7): a refused export and a cancelled save dialog leave its buttons as they were.</summary>
+	<Fact>
+	Public Sub C7_ExportWindow_RefusedOrCancelled_LeavesItsButtonsAsTheyWere()
+		Preparar()
+		NuevoCaballo("Exportable", "Macho")
+		Using frm As New frmExportacion()
+			frm.Show()
+			Responder(DialogResult.OK)
+			Clic(frm, "BtnExportar")
+			SinFallos()
+			Assert.True(Buscar(Of Control)(frm, "btnSalir").Enabled)
+			Clic(frm, "btnFiltrar")
+			Buscar(Of ListView)(frm, "ListView1").Items(0).Checked = True
+			Clic(frm, "BtnExportar")
+			' The save dialog is the window of the export's thread, and is cancelled through that thread.
+			Dim dialogo As Form = Nothing
+			Dim limite As Date = Now.AddSeconds(10)
+			Do While dialogo Is Nothing AndAlso Now < limite
+				Application.DoEvents()
+				For i As Integer = 0 To Application.OpenForms.Count - 1
+					If Application.OpenForms(i).InvokeRequired Then dialogo = Application.OpenForms(i)
+				Next
+			Loop
+			dialogo.BeginInvoke(New MethodInvoker(Sub() dialogo.DialogResult = DialogResult.Cancel))
+			Do While frm.threadExp.IsAlive AndAlso Now < limite
+				Application.DoEvents()
+			Loop
+			For Each boton As String In {"btnSalir", "BtnExportar", "btnFiltrar", "btnSeleccionarTodos", "btnSeleccionarNinguno"}
+				Assert.True(Buscar(Of Control)(frm, boton).Enabled, boton)
+			Next
+		End Using
+	End Sub
+
 	<Fact>
 	Public Sub D6_PedigreeImages_DrawEachHorseOfTheList_AtTheChosenSize()
 		Preparar()
