@@ -48,10 +48,10 @@ Public Class frmIngresarTarea
                 tareaActual.Prioridad = ComboPrioridad.SelectedValue
             End If
             tareaActual.Fecha = DatePickerNuevaTarea.Value.Date
-            ' "--:--" is stored as "00"; any other entry keeps its first two characters, so
-            ' "14:00" becomes "14".
+            ' "--:--" (no time) is stored as "--"; any other entry keeps its first two characters,
+            ' so "14:00" becomes "14".
             If ComboHora.SelectedItem = "--:--" Then
-                tareaActual.Hora = "00"
+                tareaActual.Hora = "--"
             Else
                 tareaActual.Hora = ComboHora.Text.Substring(0, 2) 'ME QUEDO CON LA HORA (..)
             End If
@@ -81,7 +81,7 @@ Public Class frmIngresarTarea
 
             'y ahora limpia para una tarea nueva
             txtTitulo.Text = ""
-            ComboHora.SelectedItem = "Todo el día"
+            ComboHora.SelectedItem = "--:--"
             caballosAfectados = New Collection
             TBDescripcion.Text = ""
             DatePickerNuevaTarea.Value = Now.Date
@@ -122,8 +122,13 @@ Public Class frmIngresarTarea
             End If
             ComboPrioridad.SelectedValue = tareaActual.Prioridad
             If tareaActual.CaballosInvolucrados.Trim.Length > 0 Then
-                ' Replaces the empty collection with the horses named in the stored oid string.
-                caballosAfectados = CCaballo.GetCaballosFromOidString(tareaActual.CaballosInvolucrados)
+                ' The horses named in the stored oid string, plus those handed in (each once, keyed by
+                ' oid); the handed-in collection itself is left as it was.
+                Dim caballos As Collection = CCaballo.GetCaballosFromOidString(tareaActual.CaballosInvolucrados)
+                For Each caballo As CCaballo In caballosAfectados
+                    If Not caballos.Contains(caballo.oidCaballo) Then caballos.Add(caballo, caballo.oidCaballo)
+                Next
+                caballosAfectados = caballos
             End If
 
 
