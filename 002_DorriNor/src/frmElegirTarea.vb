@@ -126,9 +126,9 @@ Public Class frmElegirTarea
             item.SubItems.Add(tarea.Nombre)
 
             cantidadSeleccionados = 0
-            ' The guard keeps an empty string at 0. Split on "" would give one empty element,
-            ' while "12,15,20" gives 3.
-            If tarea.CaballosInvolucrados <> "" Then
+            ' The guards keep "" and "''" (a task saved with no horses) at 0. Split on either
+            ' would give one element, while "12,15,20" gives 3.
+            If tarea.CaballosInvolucrados <> "" AndAlso tarea.CaballosInvolucrados <> "''" Then
                 seleccionados = tarea.CaballosInvolucrados.Split(",")
                 cantidadSeleccionados = seleccionados.Length
             End If
@@ -141,8 +141,8 @@ Public Class frmElegirTarea
                 item.SubItems.Add(MetodosShared.Traductor.GetTextFor("_intl_crioC_No_"))
             End If
 
-            ' A task whose time is now or earlier shows as overdue.
-            If tarea.Fecha > Now Then
+            ' A task shows as overdue only from the day after its date, as in the main window.
+            If tarea.Fecha >= Now.Date Then
                 item.SubItems.Add(MetodosShared.Traductor.GetTextFor("_intl_crioC_No_"))
             Else
                 item.SubItems.Add(MetodosShared.Traductor.GetTextFor("_intl_crioC_Si_"))

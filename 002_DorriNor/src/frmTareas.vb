@@ -77,7 +77,7 @@ Public Class frmTareas
             filtroEspecial.agregarCondicion("Realizada", MGFiltro.Operador.Igual, True)
             If CheckFecha.Checked = True Then
                 'y la condicion sobre la fecha elegida
-                filtroEspecial.agregarCondicion("Fecha", MGFiltro.Operador.Distinto, DateTimeBusqueda.Value.Date)
+                filtroEspecial.agregarCondicion("Fecha", MGFiltro.Operador.Igual, DateTimeBusqueda.Value.Date)
             End If
         End If
 
@@ -117,9 +117,10 @@ Public Class frmTareas
 
             'cantidad de caballos involucrados
             Dim cantCaballos As Integer = 0
-            If tarea.CaballosInvolucrados <> "" Then
-                ' Count is the number of comma-separated entries, so "3,7,12" gives 3. The empty
-                ' check keeps "" at 0, since Split would return one element.
+            If tarea.CaballosInvolucrados <> "" AndAlso tarea.CaballosInvolucrados <> "''" Then
+                ' Count is the number of comma-separated entries, so "3,7,12" gives 3. The checks
+                ' keep "" and "''" (a task saved with no horses) at 0, since Split would return one
+                ' element.
                 cantCaballos = tarea.CaballosInvolucrados.Split(","c).Length
             End If
             lviTarea.SubItems.Add(CStr(cantCaballos))
