@@ -238,6 +238,102 @@ Public Class JobsMainButtonsTests
 		Assert.True(CType(CTarea.GetTareas(Nothing)(1), CTarea).fueRealizada)
 	End Sub
 
+	''' <summary>C4: two tasks saved in a row in one window; the second, its hour untouched, is stored and listed with no time.</summary>
+	<Fact>
+	Public Sub Task_TwoSavedInARow_TheSecondHasNoTime()
+		Preparar()
+		Using frm As New frmIngresarTarea
+			frm.Show()
+			For Each titulo As String In New String() {"Vacunar", "Herrar"}
+				Buscar(Of TextBox)(frm, "txtTitulo").Text = titulo
+				Buscar(Of TextBox)(frm, "TBDescripcion").Text = titulo
+				If titulo = "Vacunar" Then Buscar(Of ComboBox)(frm, "ComboHora").SelectedItem = "14:00"
+				Clic(frm, "btnGuardar")
+			Next
+		End Using
+		Assert.Equal("14", CStr(Fila("SELECT Hora FROM Tareas WHERE Nombre = 'Vacunar'")))
+		Assert.Equal("--", CStr(Fila("SELECT Hora FROM Tareas WHERE Nombre = 'Herrar'")))
+		Using frm As New frmTareas
+			frm.Show()
+			Assert.Contains("--:--", Textos(Buscar(Of ListView)(frm, "lvTareas"), 1))
+		End Using
+	End Sub
+
+	''' <summary>C4 from the agenda: a task saved with no horses is listed with 0 horses there and in the search window's task list.</summary>
+	<Fact>
+	Public Sub Task_WithNoHorses_IsListedWithZero()
+		Preparar()
+		Using frm As New frmTareas
+			frm.Show()
+			AlAbrirse(Of frmIngresarTarea)(Sub(d)
+											   Buscar(Of TextBox)(d, "txtTitulo").Text = "Limpiar"
+											   Buscar(Of TextBox)(d, "TBDescripcion").Text = "Boxes"
+											   Clic(d, "btnGuardar")
+											   d.Close()
+										   End Sub)
+			Clic(frm, "btnNuevaTarea")
+			SinFallos()
+			Assert.Equal(New String() {"0"}, Textos(Buscar(Of ListView)(frm, "lvTareas"), 3).ToArray())
+		End Using
+		Using frm As New frmElegirTarea
+			frm.Show()
+			Assert.Equal(New String() {"0"}, Textos(Buscar(Of ListView)(frm, "ListaTareas"), 3).ToArray())
+		End Using
+	End Sub
+
+	''' <summary>C4: "Realizadas" with a date lists the done tasks of that date alone.</summary>
+	<Fact>
+	Public Sub TaskAgenda_DoneOnADate_ListsThatDatesDoneTasks()
+		Preparar()
+		For Each dias As Integer In New Integer() {0, -1}
+			Dim t As New CTarea
+			t.Nombre = "Hecha" & -dias
+			t.Descripcion = ""
+			t.Fecha = Date.Today.AddDays(dias)
+			t.Hora = "--"
+			t.fueRealizada = True
+			t.CaballosInvolucrados = ""
+			Assert.True(t.CrearActualizarRegistro())
+		Next
+		Using frm As New frmTareas
+			frm.Show()
+			Buscar(Of RadioButton)(frm, "RadioB_Realizadas").Checked = True
+			Buscar(Of DateTimePicker)(frm, "DateTimeBusqueda").Value = Date.Today
+			Buscar(Of CheckBox)(frm, "CheckFecha").Checked = True
+			Clic(frm, "btnAtras")
+			Assert.Equal(New String() {"Hecha1"}, Textos(Buscar(Of ListView)(frm, "lvTareas"), 2).ToArray())
+		End Using
+	End Sub
+
+	''' <summary>The search window's task button, "add to an existing task": today's task is not overdue, and the checked horse joins its stored one.</summary>
+	<Fact>
+	Public Sub TaskChooser_AddsTheCheckedHorseToTheTask()
+		Preparar()
+		Dim a As CCaballo = NuevoCaballo("Uno", "Macho")
+		Dim b As CCaballo = NuevoCaballo("Dos", "Hembra")
+		Dim t As New CTarea
+		t.Nombre = "Desparasitar"
+		t.Descripcion = "Todos"
+		t.Hora = "--"
+		t.CaballosInvolucrados = "'" & a.oid & "'"
+		Assert.True(t.CrearActualizarRegistro())
+		Using frm As New frmElegirTarea
+			frm.listaCaballos.Add(b, b.oidCaballo)
+			frm.Show()
+			Dim lista As ListView = Buscar(Of ListView)(frm, "ListaTareas")
+			Assert.Equal(New String() {MetodosShared.Traductor.GetTextFor("_intl_crioC_No_")}, Textos(lista, 5).ToArray())
+			Buscar(Of RadioButton)(frm, "RadioB_Agregar").Checked = True
+			lista.Items(0).Selected = True
+			AlAbrirse(Of frmIngresarTarea)(Sub(d)
+											   Clic(d, "btnGuardar")
+											   d.Close()
+										   End Sub)
+			Clic(frm, "btnAceptar")
+			SinFallos()
+		End Using
+		Assert.Equal("'" & a.oid & "','" & b.oid & "'", CStr(Fila("SELECT Involucrados FROM Tareas")))
+	End Sub
+
 	''' <summary>C9: the per-horse totals are listed and exported to the spreadsheet file with the horse's name and amount.</summary>
 	<Fact>
 	Public Sub IncomeAndExpenses_ListsAndExportsTheTotalsPerHorse()
