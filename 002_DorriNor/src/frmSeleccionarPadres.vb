@@ -110,11 +110,6 @@ Public Class frmSeleccionarPadres
     Private Sub frmSeleccionarPadres_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         btnSalir.IconoBoton = GetEmbeddedImage("PuertaExit.png", 35, 35)
         btnAsignarPadres.IconoBoton = GetEmbeddedImage("Padres.png", 35, 35)
-        ' A parent's RP and BU labels are a line high even while empty, so Mono draws a parent
-        ' picked later (the base window grows only the labels that have text at load).
-        For Each c As Label In New Label() {Label10, Label11, Label12, Label13}
-            c.Height = Math.Max(c.Height, c.Font.Height + 1)
-        Next
 
         ' Rebuilt on every load, replacing any grey icons the constructor made, so the clear-link
         ' handlers always have an image to show.

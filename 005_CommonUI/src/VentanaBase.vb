@@ -155,14 +155,9 @@ Public Class VentanaBase
     End Sub
 
     ''' <summary>
-    ''' Under Mono a NumericUpDown keeps ChangingText set after its own UpdateEditText wrote the text
-    ''' it already showed, and then drops the user's next edit as its own; a key typed into its box
-    ''' clears the flag first. The flag only matters inside UpdateEditText, so where it is already
-    ''' clear (Windows) this changes nothing.
-    ''' </summary>
-    ''' <summary>
     ''' Mono draws nothing in a label shorter than a line of its font, where Windows clips the line,
-    ''' and a link label then has no link to click: under Mono such labels grow to one line.
+    ''' and a link label then has no link to click: under Mono such labels grow to one line once
+    ''' they hold text (at load, or when a text is given them later).
     ''' </summary>
     Protected Overrides Sub OnLoad(ByVal e As System.EventArgs)
         MyBase.OnLoad(e)
@@ -171,11 +166,25 @@ Public Class VentanaBase
 
     Private Shared Sub AlturaDeLinea(ByVal padre As Control)
         For Each c As Control In padre.Controls
-            If TypeOf c Is Label AndAlso c.Text <> "" AndAlso c.Height <= c.Font.Height Then c.Height = c.Font.Height + 1
+            If TypeOf c Is Label AndAlso c.Height <= c.Font.Height Then
+                AddHandler c.TextChanged, AddressOf UnaLinea
+                UnaLinea(c, EventArgs.Empty)
+            End If
             AlturaDeLinea(c)
         Next
     End Sub
 
+    Private Shared Sub UnaLinea(ByVal sender As Object, ByVal e As EventArgs)
+        Dim c As Control = CType(sender, Control)
+        If c.Text <> "" AndAlso c.Height <= c.Font.Height Then c.Height = c.Font.Height + 1
+    End Sub
+
+    ''' <summary>
+    ''' Under Mono a NumericUpDown keeps ChangingText set after its own UpdateEditText wrote the text
+    ''' it already showed, and then drops the user's next edit as its own; a key typed into its box
+    ''' clears the flag first. The flag only matters inside UpdateEditText, so where it is already
+    ''' clear (Windows) this changes nothing.
+    ''' </summary>
     Protected Overrides Function ProcessKeyPreview(ByRef m As Message) As Boolean
         TeclaEnNumerico(m)
         Return MyBase.ProcessKeyPreview(m)
