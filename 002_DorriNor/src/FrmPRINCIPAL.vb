@@ -392,18 +392,6 @@ Public Class FrmPRINCIPAL
     End Sub
 
     ''' <summary>
-    ''' Opens a folder or a document as the desktop does. Mono's Process.Start opens neither; on
-    ''' Linux the desktop's xdg-open does what the Windows shell does with one.
-    ''' </summary>
-    Friend Shared Sub AbrirConElEscritorio(ByVal ruta As String)
-        If Environment.OSVersion.Platform = PlatformID.Unix Then
-            Process.Start("xdg-open", Chr(34) & ruta & Chr(34))
-        Else
-            Process.Start(ruta)
-        End If
-    End Sub
-
-    ''' <summary>
     ''' AccessibleDescription and AccessibleName hold translation keys, not text. MouseEntrando
     ''' translates them on hover.
     ''' </summary>

@@ -60,6 +60,18 @@ Public Module MetodosShared ' Duplicado en VentasPlugin
         Return Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData), "BRAVETRO Equine Software")
     End Function
 
+    ''' <summary>
+    ''' Opens a folder or a document as the desktop does. Mono's Process.Start opens neither; on
+    ''' Linux the desktop's xdg-open does what the Windows shell does with one.
+    ''' </summary>
+    Public Sub AbrirConElEscritorio(ByVal ruta As String)
+        If Environment.OSVersion.Platform = PlatformID.Unix Then
+            Process.Start("xdg-open", Chr(34) & ruta & Chr(34))
+        Else
+            Process.Start(ruta)
+        End If
+    End Sub
+
     ' AMBOS
     Public DatosComprador As New CustomMediaData.UserInfo
 

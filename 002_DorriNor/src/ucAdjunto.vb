@@ -60,7 +60,7 @@ Public Class ucAdjunto
         ' Ubicacion is relative to DIR_ADJUNTOS; a missing file makes the click do nothing.
         Dim dirFile As String = Path.Combine(MetodosShared.DIR_ADJUNTOS, currentAdjunto.Ubicacion)
         If File.Exists(dirFile) Then
-            FrmPRINCIPAL.AbrirConElEscritorio(dirFile)
+            MetodosShared.AbrirConElEscritorio(dirFile)
         End If
     End Sub
 
