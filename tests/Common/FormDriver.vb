@@ -6,7 +6,7 @@ Imports System.IO
 ''' CarpetaConDiccionario find the checkout and copy its dictionary; Buscar/Clic find a control by name and click
 ''' it; Textos reads a list's column; AlAbrirse(Of T)(accion) answers the next T dialog (modal ones too) from a timer that runs
 ''' inside its loop; SinFallos() fails the test with what went wrong inside those dialogs (a dialog
-''' left open two seconds after its action is closed and counted).
+''' left open two seconds after its action is closed and counted); AbiertoEnElEscritorio notes what an action hands the desktop's opener.
 ''' </summary>
 Public Module FormDriver
 
@@ -83,6 +83,31 @@ Public Module FormDriver
             End Sub
         timer.Start()
     End Sub
+
+    ''' <summary>
+    ''' Runs accion with a desktop opener (xdg-open) on PATH that notes what it is handed, and returns
+    ''' that path (Nothing after ten seconds without one).
+    ''' </summary>
+    Public Function AbiertoEnElEscritorio(ByVal accion As Action) As String
+        Dim bin As String = Path.Combine(Path.GetTempPath(), "xdg_" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(bin)
+        Dim abierto As String = Path.Combine(bin, "abierto.txt")
+        File.WriteAllText(Path.Combine(bin, "xdg-open"), "#!/bin/sh" & vbLf & "echo ""$1"" > '" & abierto & "'" & vbLf)
+        Diagnostics.Process.Start("chmod", "+x """ & Path.Combine(bin, "xdg-open") & """").WaitForExit()
+        Dim path0 As String = Environment.GetEnvironmentVariable("PATH")
+        Environment.SetEnvironmentVariable("PATH", bin & ":" & path0)
+        Try
+            accion()
+        Finally
+            Environment.SetEnvironmentVariable("PATH", path0)
+        End Try
+        Dim limite As Date = Now.AddSeconds(10)
+        Do Until File.Exists(abierto) OrElse Now > limite
+            Threading.Thread.Sleep(100)
+        Loop
+        If Not File.Exists(abierto) Then Return Nothing
+        Return File.ReadAllText(abierto).Trim()
+    End Function
 
     Public Sub SinFallos()
         Dim fallos As String = String.Join(Environment.NewLine, _fallos.ToArray())

@@ -95,24 +95,11 @@ Public Class JobsATests
 	''' <summary>Open the data folder (B3): the folder is handed to the desktop's opener, here one that notes it.</summary>
 	<Fact>
 	Public Sub OpenDataFolder_HandsTheFolderToTheDesktop()
-		Dim bin As String = Path.Combine(Path.GetTempPath(), "xdg_" & Guid.NewGuid().ToString("N"))
-		Directory.CreateDirectory(bin)
-		Dim abierto As String = Path.Combine(bin, "abierto.txt")
-		File.WriteAllText(Path.Combine(bin, "xdg-open"), "#!/bin/sh" & vbLf & "echo ""$1"" > '" & abierto & "'" & vbLf)
-		Diagnostics.Process.Start("chmod", "+x """ & Path.Combine(bin, "xdg-open") & """").WaitForExit()
-		Dim path0 As String = Environment.GetEnvironmentVariable("PATH")
-		Environment.SetEnvironmentVariable("PATH", bin & ":" & path0)
-		Try
-			Dim principal As Object = Runtime.Serialization.FormatterServices.GetUninitializedObject(GetType(FrmPRINCIPAL))
-			GetType(FrmPRINCIPAL).GetMethod("mnuItemVerDatos_Click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(principal, New Object() {Nothing, EventArgs.Empty})
-		Finally
-			Environment.SetEnvironmentVariable("PATH", path0)
-		End Try
-		Dim limite As Date = Now.AddSeconds(10)
-		Do Until File.Exists(abierto) OrElse Now > limite
-			Threading.Thread.Sleep(100)
-		Loop
-		Assert.Equal(CStr(MetodosShared.GetBaseFolder()), File.ReadAllText(abierto).Trim())
+		Dim abierto As String = AbiertoEnElEscritorio(Sub()
+														  Dim principal As Object = Runtime.Serialization.FormatterServices.GetUninitializedObject(GetType(FrmPRINCIPAL))
+														  GetType(FrmPRINCIPAL).GetMethod("mnuItemVerDatos_Click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(principal, New Object() {Nothing, EventArgs.Empty})
+													  End Sub)
+		Assert.Equal(CStr(MetodosShared.GetBaseFolder()), abierto)
 	End Sub
 
 	''' <summary>Wipe demo data: the horses and their own records go; the tasks stay.</summary>

@@ -184,38 +184,27 @@ Public Class JobsHorseRecordsTests
 	<Fact>
 	Public Sub D20_Attachment_ItsNameOpensTheFileOnTheDesktop()
 		Preparar()
-		Dim bin As String = Path.Combine(Path.GetTempPath(), "xdg_" & Guid.NewGuid().ToString("N"))
-		Directory.CreateDirectory(bin)
-		Dim abierto As String = Path.Combine(bin, "abierto.txt")
-		File.WriteAllText(Path.Combine(bin, "xdg-open"), "#!/bin/sh" & vbLf & "echo ""$1"" > '" & abierto & "'" & vbLf)
-		Diagnostics.Process.Start("chmod", "+x """ & Path.Combine(bin, "xdg-open") & """").WaitForExit()
-		File.WriteAllText(Path.Combine(bin, "informe.pdf"), "informe")
-		Dim path0 As String = Environment.GetEnvironmentVariable("PATH")
-		Environment.SetEnvironmentVariable("PATH", bin & ":" & path0)
-		Dim copia As String
-		Try
-			Using frm As New frmAdjuntos(NuevoCaballo("Consultada", "Hembra"))
-				frm.Show()
-				AlAbrirse(Of frmAgregarModificarAdjunto)(Sub(d)
-															 Buscar(Of TextBox)(d, "tbRutaImagen").Text = Path.Combine(bin, "informe.pdf")
-															 Buscar(Of TextBox)(d, "txtNombreAMostrar").Text = "Informe"
-															 Clic(d, "btnGuardar")
-														 End Sub)
-				Lanzar(frm, "lnkAgregarAdjunto_LinkClicked", frm, Nothing)
-				SinFallos()
-				Dim fila As ucAdjunto = CType(Buscar(Of Panel)(frm, "pnlAdjuntos").Controls(0), ucAdjunto)
-				copia = Path.Combine(MetodosShared.DIR_ADJUNTOS, fila.AdjuntoActual.Ubicacion)
-				Lanzar(fila, "lnkNomAdjunto_LinkClicked", fila, Nothing)
-			End Using
-		Finally
-			Environment.SetEnvironmentVariable("PATH", path0)
-		End Try
-		Dim limite As Date = Now.AddSeconds(10)
-		Do Until File.Exists(abierto) OrElse Now > limite
-			Threading.Thread.Sleep(100)
-		Loop
-		Assert.Equal(copia, File.ReadAllText(abierto).Trim())
+		Dim origen As String = Path.Combine(Path.GetTempPath(), "informe_" & Guid.NewGuid().ToString("N") & ".pdf")
+		File.WriteAllText(origen, "informe")
+		Dim copia As String = Nothing
+		Dim abierto As String = AbiertoEnElEscritorio(Sub()
+														  Using frm As New frmAdjuntos(NuevoCaballo("Consultada", "Hembra"))
+															  frm.Show()
+															  AlAbrirse(Of frmAgregarModificarAdjunto)(Sub(d)
+																										   Buscar(Of TextBox)(d, "tbRutaImagen").Text = origen
+																										   Buscar(Of TextBox)(d, "txtNombreAMostrar").Text = "Informe"
+																										   Clic(d, "btnGuardar")
+																									   End Sub)
+															  Lanzar(frm, "lnkAgregarAdjunto_LinkClicked", frm, Nothing)
+															  SinFallos()
+															  Dim fila As ucAdjunto = CType(Buscar(Of Panel)(frm, "pnlAdjuntos").Controls(0), ucAdjunto)
+															  copia = Path.Combine(MetodosShared.DIR_ADJUNTOS, fila.AdjuntoActual.Ubicacion)
+															  Lanzar(fila, "lnkNomAdjunto_LinkClicked", fila, Nothing)
+														  End Using
+													  End Sub)
+		Assert.Equal(copia, abierto)
 		File.Delete(copia)
+		File.Delete(origen)
 	End Sub
 
 	<Fact>

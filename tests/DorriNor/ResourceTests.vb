@@ -25,7 +25,7 @@ Public Class ResourceTests
 
 	<Fact>
 	Public Sub EveryFormAndControl_RunsInitializeComponentWithItsResources()
-		PrepararTraductor()
+		Preparar()
 		Dim fallas As New List(Of String)
 		Dim probados As Integer = 0
 		For Each tipo As Type In GetType(FrmPRINCIPAL).Assembly.GetTypes()
