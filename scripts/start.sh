@@ -4,5 +4,7 @@
 set -euo pipefail
 cd "$(dirname "$0")/.."
 bash scripts/prepare-data.sh
+# The stand-in for the Windows calculator (stubs/Calc/Calc.exe) is found first on PATH.
+export PATH="$PWD/stubs/Calc:$PATH"
 export MONO_IOMAP=all
 exec mono 002_DorriNor/src/bin/Debug/DorriNor.exe "$@"
