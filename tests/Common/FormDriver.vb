@@ -6,7 +6,8 @@ Imports System.IO
 ''' CarpetaConDiccionario find the checkout and copy its dictionary; Buscar/Clic find a control by name and click
 ''' it; Textos reads a list's column; AlAbrirse(Of T)(accion) answers the next T dialog (modal ones too) from a timer that runs
 ''' inside its loop; SinFallos() fails the test with what went wrong inside those dialogs (a dialog
-''' left open two seconds after its action is closed and counted); AbiertoEnElEscritorio notes what an action hands the desktop's opener.
+''' left open two seconds after its action is closed and counted); IniciadoDesdeElPath notes what an action hands a program it starts
+''' from PATH, AbiertoEnElEscritorio what it hands the desktop's opener.
 ''' </summary>
 Public Module FormDriver
 
@@ -85,15 +86,15 @@ Public Module FormDriver
     End Sub
 
     ''' <summary>
-    ''' Runs accion with a desktop opener (xdg-open) on PATH that notes what it is handed, and returns
-    ''' that path (Nothing after ten seconds without one).
+    ''' Runs accion with a stand-in for programa on PATH that notes its first argument when started, and returns
+    ''' that argument (Nothing after ten seconds without a start).
     ''' </summary>
-    Public Function AbiertoEnElEscritorio(ByVal accion As Action) As String
-        Dim bin As String = Path.Combine(Path.GetTempPath(), "xdg_" & Guid.NewGuid().ToString("N"))
+    Public Function IniciadoDesdeElPath(ByVal programa As String, ByVal accion As Action) As String
+        Dim bin As String = Path.Combine(Path.GetTempPath(), "bin_" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(bin)
         Dim abierto As String = Path.Combine(bin, "abierto.txt")
-        File.WriteAllText(Path.Combine(bin, "xdg-open"), "#!/bin/sh" & vbLf & "echo ""$1"" > '" & abierto & "'" & vbLf)
-        Diagnostics.Process.Start("chmod", "+x """ & Path.Combine(bin, "xdg-open") & """").WaitForExit()
+        File.WriteAllText(Path.Combine(bin, programa), "#!/bin/sh" & vbLf & "echo ""$1"" > '" & abierto & "'" & vbLf)
+        Diagnostics.Process.Start("chmod", "+x """ & Path.Combine(bin, programa) & """").WaitForExit()
         Dim path0 As String = Environment.GetEnvironmentVariable("PATH")
         Environment.SetEnvironmentVariable("PATH", bin & ":" & path0)
         Try
@@ -107,6 +108,11 @@ Public Module FormDriver
         Loop
         If Not File.Exists(abierto) Then Return Nothing
         Return File.ReadAllText(abierto).Trim()
+    End Function
+
+    ''' <summary>The path accion hands the desktop's opener (xdg-open), through IniciadoDesdeElPath.</summary>
+    Public Function AbiertoEnElEscritorio(ByVal accion As Action) As String
+        Return IniciadoDesdeElPath("xdg-open", accion)
     End Function
 
     Public Sub SinFallos()

@@ -127,6 +127,24 @@ Public Class JobsAccountsTrainingTests
 		End Using
 	End Sub
 
+	''' <summary>The entry window's calculator button, opened from the establishment account, starts the Calc.exe on PATH.</summary>
+	<Fact>
+	Public Sub EntryWindow_CalculatorButton_StartsTheCalcExeOnThePath()
+		Preparar()
+		Using frm As New frmCuentaEstablecimiento()
+			frm.Show()
+			Dim iniciado As String = IniciadoDesdeElPath("Calc.exe", Sub()
+																	  AlAbrirse(Of frmAddAsiento)(Sub(d)
+																									  Clic(d, "btnCalc")
+																									  d.Close()
+																								  End Sub)
+																	  Clic(frm, "btnNuevo")
+																  End Sub)
+			SinFallos()
+			Assert.NotNull(iniciado)
+		End Using
+	End Sub
+
 	' G2 -----------------------------------------------------------------------------------------
 
 	<Fact>
