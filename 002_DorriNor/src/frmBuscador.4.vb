@@ -494,6 +494,8 @@ Partial Public Class frmBuscador
             If msgResult.DialogResult = Windows.Forms.DialogResult.Yes Then
                 'Primero, si es un Padre en un caballo: Null en sus ref. como Mare,Padre,tutor.
                 CCaballo.EliminoReferenciasACaballoEliminado(cab)
+                ' The listed horses drop it as Padre or Madre too, as the database just did.
+                QuitoPadreEliminadoDeLaLista(cab)
                 ' Dropping the oid from the hash lets a later adding search show this oid again.
                 hashCaballosCargados.Remove(cab.oidCaballo)
                 cab.EliminarRegistro()
@@ -503,6 +505,14 @@ Partial Public Class frmBuscador
                 ListaCaballos.Refresh()
             End If
         End If
+    End Sub
+
+    Private Sub QuitoPadreEliminadoDeLaLista(ByVal pCaballo As CCaballo)
+        For Each unItem As ListViewItem In Me.ListaCaballos.Items
+            Dim caballo As CCaballo = CType(unItem.Tag, CCaballo)
+            If caballo.Padre IsNot Nothing AndAlso caballo.Padre.oidCaballo = pCaballo.oidCaballo Then caballo.Padre = Nothing
+            If caballo.Madre IsNot Nothing AndAlso caballo.Madre.oidCaballo = pCaballo.oidCaballo Then caballo.Madre = Nothing
+        Next
     End Sub
 
     Private Sub btnBuscar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBuscar.Click

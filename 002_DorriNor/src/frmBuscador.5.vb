@@ -422,6 +422,8 @@ Partial Public Class frmBuscador
                 ' As the toolbar delete, its foals and the loaded horses drop it first. The record
                 ' is deleted before the row is removed, so a failing delete leaves the row in place.
                 CCaballo.EliminoReferenciasACaballoEliminado(Caballo)
+                ' The listed horses drop it as Padre or Madre too, as the database just did.
+                QuitoPadreEliminadoDeLaLista(Caballo)
                 hashCaballosCargados.Remove(Caballo.oidCaballo)
                 Caballo.EliminarRegistro()
                 Me.ListaCaballos.Items(Me.ListaCaballos.SelectedItems(0).Index).Remove()
