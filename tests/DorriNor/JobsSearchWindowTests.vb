@@ -93,6 +93,27 @@ Public Class JobsSearchWindowTests
 	End Sub
 
 	<Fact>
+	Public Sub Delete_ThenSavingTheListedFoal_KeepsNoSire()
+		Preparar()
+		Dim raza As New Raza
+		raza.Nombre = "Criolla"
+		Assert.True(raza.CrearActualizarRegistro())
+		Dim potro As CCaballo = Hijo("Potro", NuevoCaballo("Borrado", "Macho"), Nothing)
+		Using frm As New frmBuscador()
+			frm.Show()
+			Dim lista As ListView = Buscar(Of ListView)(frm, "ListaCaballos")
+			lista.Items(0).Selected = True
+			Responder(DialogResult.Yes)
+			Clic(frm, "btnEliminar")
+			lista.Items(0).Selected = True
+			AlAbrirse(Of frmModificarCaballo)(Sub(d) Clic(d, "BotonGuardar"))
+			Clic(frm, "btnModificar")
+			SinFallos()
+		End Using
+		Assert.Null(Leer(potro.oidCaballo).Padre)
+	End Sub
+
+	<Fact>
 	Public Sub RegisterWithoutBirthDate_ThenParents_KeepsNoBirthDate()
 		Preparar()
 		Dim raza As New Raza
