@@ -84,10 +84,8 @@ Public Class frmExportacion
         Panel2.Visible = True
 
         If ListView1.CheckedItems.Count > 0 Then 'si hay caballos seleccionados
-            ' Export runs on its own thread so the form can still take the Cancel click. STA is
-            ' needed because exportoCaballos opens a SaveFileDialog from that thread.
+            ' Export runs on its own thread so the form can still take the Cancel click.
             threadExp = New System.Threading.Thread(AddressOf exportoCaballos)
-            threadExp.SetApartmentState(System.Threading.ApartmentState.STA)
             threadExp.Start()
             btnSalir.Enabled = False
             BtnExportar.Enabled = False
@@ -106,8 +104,8 @@ Public Class frmExportacion
     Public Sub exportoCaballos()
         Dim myFilename As String = ""
         SaveFileDialog1.OverwritePrompt = True
-        'if the name is ok and the user presses ok
-        If SaveFileDialog1.ShowDialog(Me) = DialogResult.OK Then
+        'if the name is ok and the user presses ok; the dialog is shown on the form's own thread
+        If Invoke(New Func(Of DialogResult)(Function() SaveFileDialog1.ShowDialog(Me))) = DialogResult.OK Then
             'the user has selected a file - do something with the filename
             'make sure there is actually a filename first though
             myFilename = SaveFileDialog1.FileName
