@@ -97,20 +97,23 @@ Public Class JobsSearchExportsTests
 			Assert.True(Buscar(Of Control)(frm, "btnSalir").Enabled)
 			Clic(frm, "btnFiltrar")
 			Buscar(Of ListView)(frm, "ListView1").Items(0).Checked = True
-			Clic(frm, "BtnExportar")
-			' The save dialog is the window of the export's thread, and is cancelled through that thread.
+			' The save dialog opens on the window's thread, so a timer of this thread finds it in its loop and cancels it.
 			Dim dialogo As Form = Nothing
-			Dim limite As Date = Now.AddSeconds(10)
-			Do While dialogo Is Nothing AndAlso Now < limite
+			Dim timer As New Timer() With {.Interval = 50}
+			AddHandler timer.Tick, Sub()
+									   For Each f As Form In Application.OpenForms
+										   If f.Owner Is frm Then dialogo = f
+									   Next
+									   If dialogo Is Nothing Then Exit Sub
+									   timer.Dispose()
+									   dialogo.DialogResult = DialogResult.Cancel
+								   End Sub
+			timer.Start()
+			Clic(frm, "BtnExportar")
+			Do Until frm.threadExp.Join(10)
 				Application.DoEvents()
-				For i As Integer = 0 To Application.OpenForms.Count - 1
-					If Application.OpenForms(i).InvokeRequired Then dialogo = Application.OpenForms(i)
-				Next
 			Loop
-			dialogo.BeginInvoke(New MethodInvoker(Sub() dialogo.DialogResult = DialogResult.Cancel))
-			Do While frm.threadExp.IsAlive AndAlso Now < limite
-				Application.DoEvents()
-			Loop
+			Assert.False(dialogo.InvokeRequired)
 			For Each boton As String In {"btnSalir", "BtnExportar", "btnFiltrar", "btnSeleccionarTodos", "btnSeleccionarNinguno"}
 				Assert.True(Buscar(Of Control)(frm, boton).Enabled, boton)
 			Next
