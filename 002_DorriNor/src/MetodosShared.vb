@@ -1,6 +1,7 @@
 Imports FormTranslator
 Imports GalriRel
 Imports System.IO
+Imports System.Linq
 Imports DorriNor.CommonEnumerations
 Imports System.Windows.Forms
 Imports ZedGraph
@@ -70,6 +71,21 @@ Public Module MetodosShared ' Duplicado en VentasPlugin
         Else
             Process.Start(ruta)
         End If
+    End Sub
+
+    ''' <summary>
+    ''' Gives the preview's print button the action it has on Windows: it prints the preview's document
+    ''' and the preview stays open. Mono's preview leaves that button (the first of its ToolBar) without
+    ''' one, and the controller a preview leaves on the document sends nothing to the printer.
+    ''' </summary>
+    Public Sub ImprimirDesdeLaVistaPrevia(ByVal vista As PrintPreviewDialog)
+        If Environment.OSVersion.Platform <> PlatformID.Unix Then Return
+        Dim barra As ToolBar = vista.Controls.OfType(Of ToolBar)().First()
+        AddHandler barra.ButtonClick, Sub(s As Object, e As ToolBarButtonClickEventArgs)
+                                          If e.Button IsNot barra.Buttons(0) Then Return
+                                          vista.Document.PrintController = New Printing.StandardPrintController
+                                          vista.Document.Print()
+                                      End Sub
     End Sub
 
     ' AMBOS
