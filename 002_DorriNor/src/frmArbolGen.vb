@@ -331,6 +331,7 @@ Public Class frmArbolGen
                     preview.Icon = Me.Icon
                     preview.Document = PageSetupDialog1.Document
                     preview.Text = Traductor.GetTextFor("_intl_PRINT_VistaPrevia_")
+                    ImprimirDesdeLaVistaPrevia(preview)
 
 
                     ' Any exception from the preview or from printing is caught, and nothing is
@@ -375,6 +376,7 @@ Public Class frmArbolGen
                 preview.Icon = Me.Icon
                 preview.Document = PageSetupDialog1.Document
                 preview.Text = Traductor.GetTextFor("_intl_PRINT_VistaPrevia_")
+                ImprimirDesdeLaVistaPrevia(preview)
 
 
                 Try

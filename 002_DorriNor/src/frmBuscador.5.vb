@@ -130,6 +130,7 @@ Partial Public Class frmBuscador
                     ' if the preview returns OK.
                     verImpre.Document = PageSetupDialog1.Document
                     verImpre.Text = Traductor.GetTextFor("_intl_PRINT_VistaPrevia_")
+                    ImprimirDesdeLaVistaPrevia(verImpre)
                     If verImpre.ShowDialog = Windows.Forms.DialogResult.OK Then
                         ImpresionGeneral.PrintingDocument.Print()
                     End If
@@ -168,6 +169,7 @@ Partial Public Class frmBuscador
                     verImpre.Icon = Me.Icon
                     verImpre.Document = PageSetupDialog1.Document
                     verImpre.Text = Traductor.GetTextFor("_intl_PRINT_VistaPrevia_")
+                    ImprimirDesdeLaVistaPrevia(verImpre)
                     If verImpre.ShowDialog = Windows.Forms.DialogResult.OK Then
                         ImpresionGeneral.PrintingDocument.Print()
                     End If

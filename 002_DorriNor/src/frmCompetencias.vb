@@ -172,6 +172,7 @@ Partial Public Class frmCompetencias
                         ' settings chosen here also apply to the printout.
                         PrintPreviewDialog1.Document = Me.PageSetupDialog1.Document
                         PrintPreviewDialog1.Text = MetodosShared.Traductor.GetTextFor("_intl_PRINT_VistaPrevia_")
+                        MetodosShared.ImprimirDesdeLaVistaPrevia(PrintPreviewDialog1)
                         If PrintPreviewDialog1.ShowDialog = DialogResult.OK Then
                             PrintingClass.PrintingDocument.Print()
                         End If

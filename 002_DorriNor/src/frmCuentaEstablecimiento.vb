@@ -251,6 +251,7 @@ Partial Public Class frmCuentaEstablecimiento
                 prev.Icon = Me.Icon
                 prev.Document = PageSetupDialog1.Document
                 prev.Text = MetodosShared.Traductor.GetTextFor("_intl_PRINT_VistaPrevia_")
+                MetodosShared.ImprimirDesdeLaVistaPrevia(prev)
                 Try
                     If prev.ShowDialog = Windows.Forms.DialogResult.OK Then
                         lp.PrintingDocument.Print()

@@ -192,6 +192,7 @@ Public Class frmDetalleBox
                 vistaPrevia.Icon = Me.Icon
                 vistaPrevia.Document = Me.PageSetupDialog1.Document
                 vistaPrevia.Text = Traductor.GetTextFor("_intl_PRINT_VistaPrevia_")
+                ImprimirDesdeLaVistaPrevia(vistaPrevia)
                 Try
 
                     If vistaPrevia.ShowDialog() = DialogResult.OK Then

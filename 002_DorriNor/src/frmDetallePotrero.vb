@@ -359,6 +359,7 @@ Public Class frmDetallePotrero
                 previewDlg.Icon = Me.Icon
                 previewDlg.Document = Me.PageSetupDialog1.Document
                 previewDlg.Text = MetodosShared.Traductor.GetTextFor("_intl_PRINT_VistaPrevia_")
+                MetodosShared.ImprimirDesdeLaVistaPrevia(previewDlg)
                 'hay que envolver todo por las dudas, algunas impresoras de red no son detectadas
                 'al principio del programa y generan un error al tratar de imprimir
                 Try

@@ -236,6 +236,7 @@ Partial Public Class frmDetallesGastosEntradas
                 printPreviewDialog1.Icon = Me.Icon
                 printPreviewDialog1.Document = PageSetupDialog1.Document
                 printPreviewDialog1.Text = MetodosShared.Traductor.GetTextFor("_intl_PRINT_VistaPrevia_")
+                MetodosShared.ImprimirDesdeLaVistaPrevia(printPreviewDialog1)
                 Try
                     If printPreviewDialog1.ShowDialog() = DialogResult.OK Then
                         oPl.PrintingDocument.Print()

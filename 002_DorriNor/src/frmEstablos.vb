@@ -279,6 +279,7 @@ Public Class frmEstablos
                 Preview.Icon = Me.Icon
                 Preview.Document = PageSetupDialog1.Document
                 Preview.Text = Traductor.GetTextFor("_intl_PRINT_VistaPrevia_")
+                ImprimirDesdeLaVistaPrevia(Preview)
                 Try
                     ' The document is sent to the printer only when the preview returns OK.
                     If Preview.ShowDialog() = DialogResult.OK Then

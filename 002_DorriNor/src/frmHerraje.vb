@@ -188,6 +188,7 @@ Public Class frmHerraje
                         wForm.Icon = Me.Icon
                         wForm.Document = PageSetupDialog1.Document
                         wForm.Text = MetodosShared.Traductor.GetTextFor("_intl_PRINT_VistaPrevia_")
+                        MetodosShared.ImprimirDesdeLaVistaPrevia(wForm)
                         If wForm.ShowDialog() = Windows.Forms.DialogResult.OK Then
                             wImpresion.PrintingDocument.Print()
                         End If

@@ -224,6 +224,7 @@ Public Class frmImprimirCatalogos
                     dlgPreview.Icon = Me.Icon
                     dlgPreview.Document = Me.PageSetupDialog1.Document
                     dlgPreview.Text = MetodosShared.Traductor.GetTextFor("_intl_PRINT_VistaPrevia_")
+                    MetodosShared.ImprimirDesdeLaVistaPrevia(dlgPreview)
                     ' The document is printed only when the preview closes with OK. Any other
                     ' result prints nothing.
                     If dlgPreview.ShowDialog() = DialogResult.OK Then
@@ -246,6 +247,7 @@ Public Class frmImprimirCatalogos
                     dlgPreview.Icon = Me.Icon
                     dlgPreview.Document = Me.PageSetupDialog1.Document
                     dlgPreview.Text = MetodosShared.Traductor.GetTextFor("_intl_PRINT_VistaPrevia_")
+                    MetodosShared.ImprimirDesdeLaVistaPrevia(dlgPreview)
                     If dlgPreview.ShowDialog() = DialogResult.OK Then
                         logicaImpresora.PrintingDocument.Print()
                     End If
@@ -270,6 +272,7 @@ Public Class frmImprimirCatalogos
                         dlgPreview.Icon = Me.Icon
                         dlgPreview.Document = Me.PageSetupDialog1.Document
                         dlgPreview.Text = MetodosShared.Traductor.GetTextFor("_intl_PRINT_VistaPrevia_")
+                        MetodosShared.ImprimirDesdeLaVistaPrevia(dlgPreview)
                         If dlgPreview.ShowDialog() = DialogResult.OK Then
                             logicaImpresora.PrintingDocument.Print()
                         End If
@@ -301,6 +304,7 @@ Public Class frmImprimirCatalogos
                         dlgPreview.Icon = Me.Icon
                         dlgPreview.Document = Me.PageSetupDialog1.Document
                         dlgPreview.Text = MetodosShared.Traductor.GetTextFor("_intl_PRINT_VistaPrevia_")
+                        MetodosShared.ImprimirDesdeLaVistaPrevia(dlgPreview)
                         If dlgPreview.ShowDialog() = DialogResult.OK Then
                             logicaImpresora.PrintingDocument.Print()
                         End If

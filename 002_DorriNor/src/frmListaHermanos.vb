@@ -186,6 +186,7 @@ Public Class frmListaHermanos
                         oPrintPreviewDialog.Icon = Me.Icon
                         oPrintPreviewDialog.Document = PageSetupDialog1.Document
                         oPrintPreviewDialog.Text = Traductor.GetTextFor("_intl_PRINT_VistaPrevia_")
+                        ImprimirDesdeLaVistaPrevia(oPrintPreviewDialog)
                         Dim r2 As DialogResult = oPrintPreviewDialog.ShowDialog()
                         If r2 = Windows.Forms.DialogResult.OK Then
                             ' Prints only when the preview dialog returns OK.

@@ -195,6 +195,7 @@ Public Class frmMedidas
 
                         aPreview.Document = PageSetupDialog1.Document
                         aPreview.Text = MetodosShared.Traductor.GetTextFor("_intl_PRINT_VistaPrevia_")
+                        MetodosShared.ImprimirDesdeLaVistaPrevia(aPreview)
                         If aPreview.ShowDialog = Windows.Forms.DialogResult.OK Then
                             ' This is the same document object given to the setup dialog and the
                             ' preview, so the page settings chosen there apply. Closing the

@@ -182,6 +182,7 @@ Public Class frmPotreros
                 ' apply.
                 ppd.Document = Me.PageSetupDialog1.Document
                 ppd.Text = Traductor.GetTextFor("_intl_PRINT_VistaPrevia_")
+                ImprimirDesdeLaVistaPrevia(ppd)
                 Try
                     If ppd.ShowDialog() = DialogResult.OK Then
                         pl.PrintingDocument.Print()

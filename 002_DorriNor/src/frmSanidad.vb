@@ -112,6 +112,7 @@ Partial Public Class frmSanidad
                     PrintPreviewDialog1.Icon = Me.Icon
                     PrintPreviewDialog1.Document = Me.PageSetupDialog1.Document
                     PrintPreviewDialog1.Text = MetodosShared.Traductor.GetTextFor("_intl_PRINT_VistaPrevia_")
+                    MetodosShared.ImprimirDesdeLaVistaPrevia(PrintPreviewDialog1)
                     If PrintPreviewDialog1.ShowDialog = DialogResult.OK Then
                         PrintingClass.PrintingDocument.Print()
                     End If

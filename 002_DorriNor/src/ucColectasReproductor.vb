@@ -246,6 +246,7 @@ Partial Public Class ucColectasReproductor
                         ' margins and paper chosen there carry over.
                         ppd.Document = Me.PageSetupDialog1.Document
                         ppd.Text = MetodosShared.Traductor.GetTextFor("_intl_PRINT_VistaPrevia_")
+                        MetodosShared.ImprimirDesdeLaVistaPrevia(ppd)
                         If ppd.ShowDialog = Windows.Forms.DialogResult.OK Then
                             ' Printing happens only when the preview closes with OK. Closing it
                             ' any other way prints nothing.

@@ -205,6 +205,7 @@ Public Class ucListaDeEsperaReproductor
                         Dim PrintPreviewDialog1 As New PrintPreviewDialog()
                         PrintPreviewDialog1.Document = Me.PageSetupDialog1.Document
                         PrintPreviewDialog1.Text = Traductor.GetTextFor("_intl_PRINT_VistaPrevia_")
+                        ImprimirDesdeLaVistaPrevia(PrintPreviewDialog1)
                         ' The list is printed only when the preview dialog closes with OK.
                         If PrintPreviewDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
                             listaDeEsperaReproductor.PrintingDocument.Print()
