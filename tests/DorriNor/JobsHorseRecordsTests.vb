@@ -381,6 +381,33 @@ Public Class JobsHorseRecordsTests
 	End Sub
 
 	<Fact>
+	Public Sub D27_Shoeing_PreviewsPrintButton_PrintsTheList()
+		Preparar()
+		Dim impresas As Integer = 0
+		Using frm As New frmHerraje(NuevoCaballo("Impreso", "Macho"))
+			frm.Show()
+			AlAbrirse(Of frmAgregarModificarHerrado)(Sub(d)
+														 Buscar(Of CheckBox)(d, "CheckAnteriores").Checked = True
+														 Clic(d, "btnAceptar")
+													 End Sub)
+			Clic(frm, "btnAgregar")
+			' Page setup answered OK; in the preview, the first button of its toolbar pressed.
+			AlAbrirse(Of Form)(Sub(d) d.AcceptButton.PerformClick())
+			AlAbrirse(Of PrintPreviewDialog)(Sub(v)
+												 Dim paginas As Integer = 0
+												 AddHandler v.Document.PrintPage, Sub() paginas += 1
+												 Dim barra As ToolBar = v.Controls.OfType(Of ToolBar)().First()
+												 Lanzar(barra, "OnButtonClick", New ToolBarButtonClickEventArgs(barra.Buttons(0)))
+												 impresas = paginas
+												 v.Close()
+											 End Sub)
+			Clic(frm, "btnImprimir")
+			SinFallos()
+		End Using
+		Assert.True(impresas > 0)
+	End Sub
+
+	<Fact>
 	Public Sub D28_Account_EntryAdded_IsTotalled_Previewed_AndExported()
 		Preparar()
 		Dim caballo As CCaballo = NuevoCaballo("Premiado", "Macho")
