@@ -469,6 +469,7 @@ Public Class frmArbolGen4ta
                     p.Icon = Me.Icon
                     p.Document = PageSetupDialog1.Document()
                     p.Text = MetodosShared.Traductor.GetTextFor("_intl_PRINT_VistaPrevia_")
+                    MetodosShared.ImprimirDesdeLaVistaPrevia(p)
                     Dim dlgResult As DialogResult
                     Try
                         dlgResult = p.ShowDialog()
@@ -507,6 +508,7 @@ Public Class frmArbolGen4ta
                 p.Icon = Me.Icon
                 p.Document = PageSetupDialog1.Document()
                 p.Text = MetodosShared.Traductor.GetTextFor("_intl_PRINT_VistaPrevia_")
+                MetodosShared.ImprimirDesdeLaVistaPrevia(p)
                 Dim dlgResult As DialogResult
                 Try
                     dlgResult = p.ShowDialog()

@@ -172,6 +172,7 @@ Public Class frmCuentaCaballo
                 ventanaPrintPreview.Icon = Me.Icon
                 ventanaPrintPreview.Document = PageSetupDialog1.Document
                 ventanaPrintPreview.Text = Traductor.GetTextFor("")
+                ImprimirDesdeLaVistaPrevia(ventanaPrintPreview)
                 ' Preview or print errors are ignored, and the form stays open.
                 Try
                     If ventanaPrintPreview.ShowDialog() = System.Windows.Forms.DialogResult.OK Then

@@ -131,6 +131,7 @@ Public Class frmListaHijos
                         pDialog.Icon = Me.Icon
                         pDialog.Document = PageSetupDialog1.Document
                         pDialog.Text = MetodosShared.Traductor.GetTextFor("_intl_PRINT_VistaPrevia_")
+                        MetodosShared.ImprimirDesdeLaVistaPrevia(pDialog)
                         If pDialog.ShowDialog() = Windows.Forms.DialogResult.OK Then
                             ' Printing happens only when the preview dialog returns OK.
                             i.PrintingDocument.Print()

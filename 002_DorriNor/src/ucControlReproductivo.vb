@@ -175,6 +175,7 @@ Public Class ucControlReproductivo
                         ' edited.
                         myPrintPreviewDialog.Document = PageSetupDialog1.Document
                         myPrintPreviewDialog.Text = Traductor.GetTextFor("_intl_PRINT_VistaPrevia_") ' "Vista Previa"
+                        ImprimirDesdeLaVistaPrevia(myPrintPreviewDialog)
 
                         Dim drPreview As DialogResult = myPrintPreviewDialog.ShowDialog()
                         If drPreview = DialogResult.OK Then
