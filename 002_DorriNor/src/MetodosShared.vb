@@ -1,7 +1,6 @@
 Imports FormTranslator
 Imports GalriRel
 Imports System.IO
-Imports System.Linq
 Imports DorriNor.CommonEnumerations
 Imports System.Windows.Forms
 Imports ZedGraph
