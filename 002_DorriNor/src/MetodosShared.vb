@@ -73,17 +73,34 @@ Public Module MetodosShared ' Duplicado en VentasPlugin
     End Sub
 
     ''' <summary>
-    ''' Gives the preview's print button the action it has on Windows: it prints the preview's document
+    ''' Gives the preview's print button the action it has on Windows: it prints the preview's pages
     ''' and the preview stays open. Mono's preview leaves that button (the first of its ToolBar) without
-    ''' one, and the controller a preview leaves on the document sends nothing to the printer.
+    ''' one. On a printer page Mono scales shapes but leaves text at its unscaled place and size, so the
+    ''' document is drawn once more into page images, as the preview draws it, and those are printed.
     ''' </summary>
     Public Sub ImprimirDesdeLaVistaPrevia(ByVal vista As PrintPreviewDialog)
         If Environment.OSVersion.Platform <> PlatformID.Unix Then Return
         Dim barra As ToolBar = vista.Controls.OfType(Of ToolBar)().First()
         AddHandler barra.ButtonClick, Sub(s As Object, e As ToolBarButtonClickEventArgs)
                                           If e.Button IsNot barra.Buttons(0) Then Return
-                                          vista.Document.PrintController = New Printing.StandardPrintController
+                                          Dim anterior As Printing.PrintController = vista.Document.PrintController
+                                          Dim imagenes As New Printing.PreviewPrintController
+                                          vista.Document.PrintController = imagenes
                                           vista.Document.Print()
+                                          vista.Document.PrintController = anterior
+                                          Dim paginas As Printing.PreviewPageInfo() = imagenes.GetPreviewPageInfo()
+                                          Dim hojas As New Printing.PrintDocument
+                                          hojas.DefaultPageSettings = vista.Document.DefaultPageSettings
+                                          hojas.PrinterSettings = vista.Document.PrinterSettings
+                                          hojas.PrintController = New Printing.StandardPrintController
+                                          Dim i As Integer = 0
+                                          ' Into its PhysicalSize: PageBounds cuts landscape pages under Mono.
+                                          AddHandler hojas.PrintPage, Sub(o As Object, p As Printing.PrintPageEventArgs)
+                                                                          p.Graphics.DrawImage(paginas(i).Image, New Rectangle(Point.Empty, paginas(i).PhysicalSize))
+                                                                          i += 1
+                                                                          p.HasMorePages = i < paginas.Length
+                                                                      End Sub
+                                          hojas.Print()
                                       End Sub
     End Sub
 

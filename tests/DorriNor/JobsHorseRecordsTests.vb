@@ -16,6 +16,19 @@ Public Class JobsHorseRecordsTests
 		objeto.GetType().GetMethod(metodo, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(objeto, argumentos)
 	End Sub
 
+	''' <summary>What programa writes to its standard output.</summary>
+	Private Shared Function Salida(ByVal programa As String, ByVal argumentos As String) As String
+		Dim proceso As Diagnostics.Process = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo(programa, argumentos) With {.UseShellExecute = False, .RedirectStandardOutput = True})
+		Dim texto As String = proceso.StandardOutput.ReadToEnd()
+		proceso.WaitForExit()
+		Return texto
+	End Function
+
+	''' <summary>The number of the last job CUPS completed (0 for none).</summary>
+	Private Shared Function UltimoTrabajo() As Integer
+		Return Salida("lpstat", "-W completed -o").Split({vbLf}, StringSplitOptions.RemoveEmptyEntries).Select(Function(l) CInt(l.Split(" "c)(0).Split("-"c).Last())).DefaultIfEmpty(0).Max()
+	End Function
+
 	Private Shared Function Asientos(ByVal caballo As CCaballo) As Collection
 		Dim filtro As New MGFiltro
 		filtro.agregarCondicion("oidCaballo", MGFiltro.Operador.Igual, caballo.oidCaballo)
@@ -384,6 +397,7 @@ Public Class JobsHorseRecordsTests
 	Public Sub D27_Shoeing_PreviewsPrintButton_PrintsTheList()
 		Preparar()
 		Dim impresas As Integer = 0
+		Dim antes As Integer = UltimoTrabajo()
 		Using frm As New frmHerraje(NuevoCaballo("Impreso", "Macho"))
 			frm.Show()
 			AlAbrirse(Of frmAgregarModificarHerrado)(Sub(d)
@@ -404,7 +418,16 @@ Public Class JobsHorseRecordsTests
 			Clic(frm, "btnImprimir")
 			SinFallos()
 		End Using
+		' The press reaches the printer: one more completed job, with as many pages as the preview.
+		Dim limite As Date = Now.AddSeconds(30)
+		Do While UltimoTrabajo() = antes AndAlso Now < limite
+			Threading.Thread.Sleep(200)
+		Loop
+		Dim trabajo As Integer = UltimoTrabajo()
+		Assert.True(trabajo > antes)
+		Dim atributos As String = Salida("ipptool", "-tv ipp://localhost/jobs/" & trabajo & " get-job-attributes.test")
 		Assert.True(impresas > 0)
+		Assert.Matches("job-impressions-completed \(integer\) = " & impresas & "\b", atributos)
 	End Sub
 
 	<Fact>
