@@ -24,6 +24,4 @@ if ! lpstat -p "$queue" >/dev/null 2>&1; then
 fi
 # cups-pdf names every job alike, so each print would replace the last PDF; Label 1 puts the job
 # number in front of each file's name (the backend reads its configuration at every job).
-if ! grep -q '^Label 1' /etc/cups/cups-pdf.conf; then
-    sed -i 's/^#\?Label .*/Label 1/' /etc/cups/cups-pdf.conf
-fi
+sed -i 's/^#\?Label .*/Label 1/' /etc/cups/cups-pdf.conf

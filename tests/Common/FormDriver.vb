@@ -115,6 +115,18 @@ Public Module FormDriver
         Return IniciadoDesdeElPath("xdg-open", accion)
     End Function
 
+    ''' <summary>What programa, started with argumentos, writes to its standard output.</summary>
+    Public Function Salida(ByVal programa As String, ByVal argumentos As String) As String
+        Dim inicio As New Diagnostics.ProcessStartInfo(programa, argumentos)
+        inicio.UseShellExecute = False
+        inicio.RedirectStandardOutput = True
+        Using p As Diagnostics.Process = Diagnostics.Process.Start(inicio)
+            Dim texto As String = p.StandardOutput.ReadToEnd()
+            p.WaitForExit()
+            Return texto
+        End Using
+    End Function
+
     Public Sub SinFallos()
         Dim fallos As String = String.Join(Environment.NewLine, _fallos.ToArray())
         _fallos.Clear()

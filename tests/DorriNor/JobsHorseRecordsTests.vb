@@ -16,14 +16,6 @@ Public Class JobsHorseRecordsTests
 		objeto.GetType().GetMethod(metodo, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(objeto, argumentos)
 	End Sub
 
-	''' <summary>What programa writes to its standard output.</summary>
-	Private Shared Function Salida(ByVal programa As String, ByVal argumentos As String) As String
-		Dim proceso As Diagnostics.Process = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo(programa, argumentos) With {.UseShellExecute = False, .RedirectStandardOutput = True})
-		Dim texto As String = proceso.StandardOutput.ReadToEnd()
-		proceso.WaitForExit()
-		Return texto
-	End Function
-
 	''' <summary>The number of the last job CUPS completed (0 for none).</summary>
 	Private Shared Function UltimoTrabajo() As Integer
 		Return Salida("lpstat", "-W completed -o").Split({vbLf}, StringSplitOptions.RemoveEmptyEntries).Select(Function(l) CInt(l.Split(" "c)(0).Split("-"c).Last())).DefaultIfEmpty(0).Max()

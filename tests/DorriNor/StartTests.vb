@@ -12,14 +12,7 @@ Imports DorriNor
 Public Class StartTests
 
 	Private Shared Function Xdotool(ByVal argumentos As String) As String
-		Dim inicio As New ProcessStartInfo("xdotool", argumentos)
-		inicio.UseShellExecute = False
-		inicio.RedirectStandardOutput = True
-		Using p As Process = Process.Start(inicio)
-			Dim salida As String = p.StandardOutput.ReadToEnd()
-			p.WaitForExit()
-			Return salida.Trim()
-		End Using
+		Return Salida("xdotool", argumentos).Trim()
 	End Function
 
 	''' <summary>The first visible window whose text starts with texto, waited for up to segundos.</summary>
