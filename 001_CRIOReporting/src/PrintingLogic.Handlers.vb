@@ -78,8 +78,7 @@ Partial Public Class PrintingLogic
             Case TipoImpresion.ListadoSanidadCaballo
                 Dim sanidad As New PrintingSanidad()
                 printingSpecificLogic = sanidad
-                ' DoPrintEvent reads the records through configuracionImpMultiple.FiltroSanidad.
-                handler = AddressOf sanidad.DoPrintEvent
+                handler = AddressOf sanidad.Sanidad_ListadoSanidad
             Case TipoImpresion.ListadoCompetenciasCaballo
                 Dim competencias As New PrintingCompetencias()
                 printingSpecificLogic = competencias

@@ -573,7 +573,7 @@ Public Class PrintingReproduction : Inherits PrintingBase
                 ' Dibujo el encabezado Vagina y el resultado
                 anchoVagina = CInt(ev.Graphics.MeasureString(intlVagina, f_Title, New SizeF(200, 20)).Width)
                 ev.Graphics.DrawString(intlVagina, f_Title, Brushes.Black, New RectangleF(xDer2, ySuperior + 20, ancho, 20), formatoIzquierdo)
-                ev.Graphics.DrawString(currentControlRep.Utero, f_Normal, Brushes.Black, New RectangleF(xDer2 + anchoVagina + 2, ySuperior + 20, ancho - anchoVagina - 4, 20), formatoIzquierdo)
+                ev.Graphics.DrawString(currentControlRep.Vagina, f_Normal, Brushes.Black, New RectangleF(xDer2 + anchoVagina + 2, ySuperior + 20, ancho - anchoVagina - 4, 20), formatoIzquierdo)
 
                 ' Estableces las coordenadas de los rect de estados
                 ' Desarme los estados porque son todos 2 columnas

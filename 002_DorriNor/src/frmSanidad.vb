@@ -96,14 +96,11 @@ Partial Public Class frmSanidad
         If lvSanidad.Items.Count = 0 Then Exit Sub
         Try
             If PrinterSettings.InstalledPrinters.Count > 0 Then
-                ' PrintingSanidad reads its records through FiltroSanidad.
-                Dim parametros As New CRIOReporting.MultipleSetupParameters
                 Dim filtro As New MGFiltro
                 filtro.agregarCondicion("oidC", MGFiltro.Operador.Igual, caballo.oidCaballo)
                 filtro.ordenarPor("Fecha ASC")
-                parametros.ImprimirSanidad = True
-                parametros.FiltroSanidad = filtro
-                Dim PrintingClass As New CRIOReporting.PrintingLogic(CRIOReporting.PrintingLogic.TipoImpresion.ListadoSanidadCaballo, caballo, parametros)
+                Dim PrintingClass As New CRIOReporting.PrintingLogic(CRIOReporting.PrintingLogic.TipoImpresion.ListadoSanidadCaballo, filtro)
+                PrintingClass.CaballoEncabezadoDeListado = caballo
                 Me.PageSetupDialog1.Document = PrintingClass.PrintingDocument
                 Me.PageSetupDialog1.PageSettings.Landscape = False
                 Me.PageSetupDialog1.AllowOrientation = False

@@ -94,11 +94,7 @@ Public Class PrintingLogicTests
                 potrero.Nombre = "Bajo"
                 potrero.CrearActualizarRegistro()
                 logica = If(tipo = TI.PotrerosDetalle, New PrintingLogic(tipo, potrero), New PrintingLogic(tipo, New MGFiltro()))
-            Case TI.ListadoSanidadCaballo
-                Dim parametros As New MultipleSetupParameters()
-                parametros.FiltroSanidad = deLaYegua
-                logica = New PrintingLogic(tipo, yegua, parametros)
-            Case TI.Reproduccion_ListaEsperaReproductor, TI.Reproduccion_RevisionesReproductivas, TI.Reproduccion_ColectasSemen
+            Case TI.ListadoSanidadCaballo, TI.Reproduccion_ListaEsperaReproductor, TI.Reproduccion_RevisionesReproductivas, TI.Reproduccion_ColectasSemen
                 logica = New PrintingLogic(tipo, deLaYegua)
             Case Else
                 logica = New PrintingLogic(tipo, lista)
