@@ -213,9 +213,11 @@ Public MustInherit Class PrintingBase
         canvas.DrawString(Titulo3DelListado, fontTitulo3, Brushes.DimGray, line3Rect, minif)
 
         'Fecha de Impresión
-        rect = New RectangleF(leftMargin + newWidth + 10, topMargin + newWidth - 25, anchoHoja - newWidth - 20, 20)
+        rect = New RectangleF(leftMargin + newWidth + 10, topMargin + altoEncabezado - 25, anchoHoja - newWidth - 20, 20)
         canvas.DrawString(Date.Today.ToString(PrintingLogicCommon.PrintFormatoFecha), fontTitulo2, Brushes.DimGray, rect, minif)
 
+        fontFechaHoy.Dispose()
+        minif.Dispose()
     End Sub
 
     ''' <summary>
@@ -269,6 +271,7 @@ Public MustInherit Class PrintingBase
         ' The thumbnail call rounds w and h to whole pixels.
         imgToPaint = pImage.GetThumbnailImage(w, h, Nothing, Nothing)
         g.DrawImage(imgToPaint, x, y, w, h)
+        imgToPaint.Dispose()
 
         If centradaVerticalmente Then
             Return w
@@ -291,7 +294,7 @@ Public MustInherit Class PrintingBase
         ' The width is measured on the local page text and used to right-align both variants. In a
         ' multiple job, + binds tighter than &, so 3 earlier pages and local page 2 print as page
         ' 5.
-        stringSize = g.MeasureString(cadena, footerFont2)
+        stringSize = g.MeasureString(cadena, footerFont)
         ' NEW: para imprimir multiple
         If Me.globalPageNumber > 0 And Not Me.configuracionImpMultiple Is Nothing Then
             ' si
@@ -317,6 +320,9 @@ Public MustInherit Class PrintingBase
 
         End If
 
+        footerFont.Dispose()
+        footerFont2.Dispose()
+        fontVencimiento.Dispose()
     End Sub
 
 End Class
