@@ -128,6 +128,7 @@ Public Class PrintingCompetencias
         mensaje.DrawString(intlDescripcion, largeFont, Brushes.Black, area, formatoCentrado)
 
         yposition = yposition + tamañoRecuadroSuperiorDelPrintLabel
+        Dim inicioFilas As Integer = yposition
 
 
         posibleMedidaImprimible = CInt(posicionActuacion - posicionDescripcion)
@@ -151,6 +152,11 @@ Public Class PrintingCompetencias
                 medida = CInt(medidasRectangulo.Height)
             End If
 
+            ' A row taller than a whole continuation page is cut to the space left on it.
+            If Me.currentPageNumber > 1 AndAlso yposition = inicioFilas AndAlso yposition + medida >= marginBottom Then
+                medida = CInt(marginBottom) - yposition - 1
+            End If
+
 
             ' A row that does not fit is not counted, so the same row is drawn first on the next
             ' page.
@@ -171,6 +177,7 @@ Public Class PrintingCompetencias
                 mensaje = ev.Graphics
                 area = New RectangleF(posicion4, yposition, posicionDescripcion - posicion4, medida)
                 mensaje.DrawString(competencia.Fecha.Date.ToString(PrintingLogicCommon.PrintFormatoFecha), fuenteFecha, Brushes.Black, area, formatoCentrado)
+                If fuenteFecha IsNot defaultFont Then fuenteFecha.Dispose()
 
                 ' descripcion
                 mensaje = ev.Graphics
@@ -183,6 +190,7 @@ Public Class PrintingCompetencias
                 mensaje = ev.Graphics
                 area = New RectangleF(posicionActuacion + 5, yposition, marginRight - posicionActuacion, medida)
                 mensaje.DrawString(competencia.Actuacion.Trim, fuenteActuacion, Brushes.Black, area, formatoIzquierdo)
+                If fuenteActuacion IsNot defaultFont Then fuenteActuacion.Dispose()
 
                 yposition = yposition + medida
 
@@ -239,6 +247,9 @@ Public Class PrintingCompetencias
             Me.estoyEnElPreview = False
 
         End If
+
+        largeFont.Dispose()
+        defaultFont.Dispose()
     End Sub
 
 
