@@ -76,7 +76,7 @@ Public Class PrintingCuentas
     Else
       margenIzquierdo = 20
       top = 20
-      margenDerecho = ev.MarginBounds.Right - margenIzquierdo
+      margenDerecho = margenIzquierdo + ev.MarginBounds.Width - 10
     End If
 
     Dim xFecha, xRubro, xDescripcion As Single
@@ -257,6 +257,9 @@ Public Class PrintingCuentas
       ev.Graphics.DrawString("TOTAL: " & CStr(Me.currentAmount), BoldFont, Brushes.Black, New RectangleF(margenDerecho - 350, genYpos + 5, 330, 30), formatoDerecho)
       Me.currentAmount = 0
     End If
+    BoldFont.Dispose()
+    CABOBoldFont.Dispose()
+    regularFont.Dispose()
   End Sub
 
   ''' <summary>
@@ -282,7 +285,7 @@ Public Class PrintingCuentas
     Else
       margenIzquierdo = 20
       top = 20
-      margenDerecho = ev.MarginBounds.Right - margenIzquierdo
+      margenDerecho = margenIzquierdo + ev.MarginBounds.Width - 10
     End If
 
     Dim xFecha, xRubro, xCaballo, xDescripcion As Single
@@ -449,5 +452,8 @@ Public Class PrintingCuentas
       ev.Graphics.DrawString("TOTAL: " & CStr(Me.currentAmount), BoldFont, Brushes.Black, New RectangleF(ev.MarginBounds.Right - 350, genYpos + 5, 330, 30), formatoDerecho)
       Me.currentAmount = 0
     End If
+    BoldFont.Dispose()
+    CABOBoldFont.Dispose()
+    regularFont.Dispose()
   End Sub
 End Class
