@@ -24,7 +24,7 @@ Partial Public Class PrintingDatosCaballos
         Dim margenCatalogo2x, margenCatalogo2xDerecha As Single
         Dim margenTituloTopY As Single
         ' In preview the layout follows MarginBounds. On the printer it starts 20 from the page
-        ' origin and stops 20 short of the right margin.
+        ' origin and stops 10 short of the card's right edge, as in preview.
         If estoyEnElPreview Then
             margenCatalogo2x = ev.MarginBounds.Left + 10
             margenTituloTopY = ev.MarginBounds.Top
@@ -32,7 +32,7 @@ Partial Public Class PrintingDatosCaballos
         Else
             margenCatalogo2x = 20
             margenTituloTopY = 20
-            margenCatalogo2xDerecha = ev.MarginBounds.Right - margenCatalogo2x
+            margenCatalogo2xDerecha = margenCatalogo2x + ev.MarginBounds.Width - 10
         End If
 
         margenFoto2x = 400
@@ -50,6 +50,9 @@ Partial Public Class PrintingDatosCaballos
         strLeftFormat.Alignment = StringAlignment.Near
         strLeftFormat.LineAlignment = StringAlignment.Center
         strLeftFormat.FormatFlags = StringFormatFlags.NoWrap
+        Dim penNegro2 As New Pen(System.Drawing.Color.Black, 2)
+        Dim penAzul2 As New Pen(Color.RoyalBlue, 2)
+        Dim penRojo2 As New Pen(Color.Red, 2)
 
 
         Dim cantidadPullDownsPorPagina As Int32 = 1
@@ -75,9 +78,9 @@ Partial Public Class PrintingDatosCaballos
 
             ' Each entry card is half the margin height less 20, which leaves a gap between the
             ' two entries.
-            DrawRoundRect(ev.Graphics, New Pen(System.Drawing.Color.Black, 2), margenCatalogo2x, margenTituloTopY, ev.MarginBounds.Width, CSng(ev.MarginBounds.Height / 2 - 20), 10)
-            DrawRoundRect(ev.Graphics, New Pen(System.Drawing.Color.Black, 2), margenCatalogo2x, margenTituloTopY, anchoNombreCaballo, anchoNombreCaballo, 10)
-            DrawRoundRect(ev.Graphics, New Pen(System.Drawing.Color.Black, 2), margenCatalogo2x, margenTituloTopY, ev.MarginBounds.Width, anchoNombreCaballo, 10)
+            DrawRoundRect(ev.Graphics, penNegro2, margenCatalogo2x, margenTituloTopY, ev.MarginBounds.Width, CSng(ev.MarginBounds.Height / 2 - 20), 10)
+            DrawRoundRect(ev.Graphics, penNegro2, margenCatalogo2x, margenTituloTopY, anchoNombreCaballo, anchoNombreCaballo, 10)
+            DrawRoundRect(ev.Graphics, penNegro2, margenCatalogo2x, margenTituloTopY, ev.MarginBounds.Width, anchoNombreCaballo, 10)
             ' The credit text runs in a 15-wide strip along the right edge, as tall as the card,
             ' and is given the card's bottom Y as its start.
             EscribirVertical(ev.Graphics, PrintTranslator.GetTextFor("_intl_PR_CreadoPor_"), margenCatalogo2xDerecha - altoLineaLabel, CSng(margenTituloTopY + ev.MarginBounds.Height / 2 - 20), CSng(ev.MarginBounds.Height / 2 - 20), altoLineaLabel, fntNegrita, Color.DarkGray)
@@ -201,16 +204,16 @@ Partial Public Class PrintingDatosCaballos
             DrawFilledRoundRect(ev.Graphics, Pens.Black, idxComp + anchoHorseBox, posYHorzRect3, anchoFotoCab, alturaAFrontRect, 8, Color.White, Color.White, LinearGradientMode.Vertical)
             DrawFilledRoundRect(ev.Graphics, Pens.Black, idxComp + anchoHorseBox, posYHorzRect4, anchoFotoCab, alturaAFrontRect, 8, Color.White, Color.White, LinearGradientMode.Vertical)
             '/conectores
-            ev.Graphics.DrawLine(New Pen(Color.RoyalBlue, 2), idxComp + 150, altoComp + 30 + 25, idxComp + 200, altoComp + 30 + 25)
-            ev.Graphics.DrawLine(New Pen(Color.Red, 2), idxComp + 150, altoComp + 150 + 25, idxComp + 200, altoComp + 150 + 25)
-            ev.Graphics.DrawLine(New Pen(Color.RoyalBlue, 2), idxComp + 150, altoComp + 210 + 25, idxComp + 200, altoComp + 210 + 25)
-            ev.Graphics.DrawLine(New Pen(Color.Red, 2), idxComp + 150, altoComp + 330 + 25, idxComp + 200, altoComp + 330 + 25)
+            ev.Graphics.DrawLine(penAzul2, idxComp + 150, altoComp + 30 + 25, idxComp + 200, altoComp + 30 + 25)
+            ev.Graphics.DrawLine(penRojo2, idxComp + 150, altoComp + 150 + 25, idxComp + 200, altoComp + 150 + 25)
+            ev.Graphics.DrawLine(penAzul2, idxComp + 150, altoComp + 210 + 25, idxComp + 200, altoComp + 210 + 25)
+            ev.Graphics.DrawLine(penRojo2, idxComp + 150, altoComp + 330 + 25, idxComp + 200, altoComp + 330 + 25)
 
             'verticales
-            ev.Graphics.DrawLine(New Pen(Color.RoyalBlue, 2), idxComp + 150, altoComp + 30 + 25, idxComp + 150, altoComp + 90)
-            ev.Graphics.DrawLine(New Pen(Color.Red, 2), idxComp + 150, altoComp + 150 + 25, idxComp + 150, altoComp + 140)
-            ev.Graphics.DrawLine(New Pen(Color.RoyalBlue, 2), idxComp + 150, altoComp + 210 + 25, idxComp + 150, altoComp + 270)
-            ev.Graphics.DrawLine(New Pen(Color.Red, 2), idxComp + 150, altoComp + 330 + 25, idxComp + 150, altoComp + 320)
+            ev.Graphics.DrawLine(penAzul2, idxComp + 150, altoComp + 30 + 25, idxComp + 150, altoComp + 90)
+            ev.Graphics.DrawLine(penRojo2, idxComp + 150, altoComp + 150 + 25, idxComp + 150, altoComp + 140)
+            ev.Graphics.DrawLine(penAzul2, idxComp + 150, altoComp + 210 + 25, idxComp + 150, altoComp + 270)
+            ev.Graphics.DrawLine(penRojo2, idxComp + 150, altoComp + 330 + 25, idxComp + 150, altoComp + 320)
 
             Dim padre, madre As CCaballo
             padre = cab.Padre
@@ -319,11 +322,11 @@ Partial Public Class PrintingDatosCaballos
 
 
             If ImprimirHorseDetails Then
-                ' Moves the second entry to the lower half: half the margin height plus 35, so a
-                ' height of 1000 gives 535. This value is not offset by MarginBounds.Top. The flag
+                ' Moves the second entry to the lower half: half the margin height plus 15 below the
+                ' first entry's top, so a top of 20 and a height of 1000 give 535. The flag
                 ' makes the move happen once per page, and margenTituloTopY is set again at the
                 ' start of each call.
-                margenTituloTopY = CSng(ev.MarginBounds.Height / 2 + 20 + 15)
+                margenTituloTopY = CSng(margenTituloTopY + ev.MarginBounds.Height / 2 + 15)
                 ImprimirHorseDetails = Not ImprimirHorseDetails
             End If
 
@@ -345,6 +348,15 @@ Partial Public Class PrintingDatosCaballos
         ' The preview flag is read after the loop, so on the page holding the last horse it has
         ' already been cleared above.
         If PrintDatosComprador.EsVersionDePrueba() And Not estoyEnElPreview Then DibujarWatermarkDemo(ev.Graphics, ev)
+        penNegro2.Dispose()
+        penAzul2.Dispose()
+        penRojo2.Dispose()
+        strLeftFormat.Dispose()
+        fntTituloCatalogo2x.Dispose()
+        fntTitulo.Dispose()
+        fntNormal.Dispose()
+        fntNegrita.Dispose()
+        fntPequeña.Dispose()
     End Sub
 
 
