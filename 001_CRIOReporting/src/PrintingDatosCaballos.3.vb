@@ -26,7 +26,7 @@ Partial Public Class PrintingDatosCaballos
         Else
             xPosStart = 20
             yPosStart = 20
-            yEndColorFondo = ev.MarginBounds.Right - xPosStart
+            yEndColorFondo = xPosStart + ev.MarginBounds.Width - 10
         End If
 
 
@@ -50,10 +50,13 @@ Partial Public Class PrintingDatosCaballos
         ' Header height, which is also the side of the square icon box left of the title box.
         Dim hRectangEncabezado As Integer = 100
 
-        'SUPERIOR
-        DrawRoundRect(ev.Graphics, New Pen(Color.DimGray, 2), ((xPosStart + hRectangEncabezado) + 5), yPosStart, (ev.MarginBounds.Width - hRectangEncabezado) - 5, hRectangEncabezado, 10)
+        Dim penBorde As New Pen(Color.DimGray, 2)
+        Dim penLinea As New Pen(Color.DarkGray, 2)
 
-        DrawRoundRect(ev.Graphics, New Pen(Color.DimGray, 2), xPosStart, yPosStart, hRectangEncabezado, hRectangEncabezado, 10)
+        'SUPERIOR
+        DrawRoundRect(ev.Graphics, penBorde, ((xPosStart + hRectangEncabezado) + 5), yPosStart, (ev.MarginBounds.Width - hRectangEncabezado) - 5, hRectangEncabezado, 10)
+
+        DrawRoundRect(ev.Graphics, penBorde, xPosStart, yPosStart, hRectangEncabezado, hRectangEncabezado, 10)
 
         'CENTER
 
@@ -63,9 +66,9 @@ Partial Public Class PrintingDatosCaballos
         ' puts the first divider at 600 and the second at 750 (600 + 600 × 0.25).
         Dim xPosLine1 As Integer = CInt(xRectangTitle + xRectangTitle * 0.25)
 
-        ev.Graphics.DrawLine(New Pen(Color.DarkGray, 2), xRectangTitle, yPosStart, xRectangTitle, yPosStart + hRectangEncabezado)
-        ev.Graphics.DrawLine(New Pen(Color.DarkGray, 2), xPosLine1, yPosStart, xPosLine1, yPosStart + hRectangEncabezado)
-        ev.Graphics.DrawLine(New Pen(Color.DarkGray, 2), xRectangTitle, (yPosStart + hRectangEncabezado * 0.5F), yEndColorFondo, (yPosStart + hRectangEncabezado * 0.5F))
+        ev.Graphics.DrawLine(penLinea, xRectangTitle, yPosStart, xRectangTitle, yPosStart + hRectangEncabezado)
+        ev.Graphics.DrawLine(penLinea, xPosLine1, yPosStart, xPosLine1, yPosStart + hRectangEncabezado)
+        ev.Graphics.DrawLine(penLinea, xRectangTitle, (yPosStart + hRectangEncabezado * 0.5F), yEndColorFondo, (yPosStart + hRectangEncabezado * 0.5F))
 
         Dim sizeTitle As SizeF = ev.Graphics.MeasureString(caballo.Nombre.ToUpper(), titlefont)
 
@@ -95,6 +98,7 @@ Partial Public Class PrintingDatosCaballos
         Dim xPosGenero As Integer = CInt(xPosStart + hRectangEncabezado / 2 - imgGenero.Width / 2)
 
         ev.Graphics.DrawImage(imgGenero, xPosGenero - 5, yPosGenero - 5)
+        imgGenero.Dispose()
 
 
         ' The two rows are centred at 25 and 75 below yPosStart, the middles of the halves split
@@ -169,7 +173,7 @@ Partial Public Class PrintingDatosCaballos
 
         ' The outer frame spans the full margin width and is 600 high. The boxes reach 950 (600 +
         ' 350) from its left edge.
-        DrawRoundRect(ev.Graphics, New Pen(Color.DimGray, 2), xbasicoTextos, yBasico, ev.MarginBounds.Width, hPdfield, 10)
+        DrawRoundRect(ev.Graphics, penBorde, xbasicoTextos, yBasico, ev.MarginBounds.Width, hPdfield, 10)
         EscribirVertical(ev.Graphics, PrintingLogicCommon.PrintTranslator.GetTextFor("_intl_PR_CreadoPor_"), (yEndColorFondo - 20), yBasico + 10 + hPdfield - 20, hPdfield - 20, 35, boldfont, Color.DarkGray)
 
         'back colors
@@ -446,6 +450,16 @@ Partial Public Class PrintingDatosCaballos
         If PrintingLogicCommon.PrintDatosComprador.EsVersionDePrueba And Not Me.estoyEnElPreview Then
             DibujarWatermarkDemo(ev.Graphics, ev)
         End If
+
+        titlefont.Dispose()
+        boldfont.Dispose()
+        boldfontTitle.Dispose()
+        Smallfont.Dispose()
+        fonttexto.Dispose()
+        fontheader.Dispose()
+        centerPrintFormat.Dispose()
+        penBorde.Dispose()
+        penLinea.Dispose()
 
     End Sub
 
