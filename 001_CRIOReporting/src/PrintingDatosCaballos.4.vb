@@ -18,8 +18,8 @@ Partial Public Class PrintingDatosCaballos
         Dim margenTop As Single
         Dim margenDerecho As Single
         ' In preview the header starts at the margin bounds, 10 units in from the left margin.
-        ' On paper it starts 20 units from the Graphics origin, and the right edge is pulled
-        ' in by the same 20.
+        ' On paper it starts 20 units from the Graphics origin, and the right edge stays 10
+        ' inside the header box, as in preview.
         If estoyEnElPreview Then
             margenIzquierdo = ev.MarginBounds.Left + 10
             margenTop = ev.MarginBounds.Top
@@ -27,7 +27,7 @@ Partial Public Class PrintingDatosCaballos
         Else
             margenIzquierdo = 20
             margenTop = 20
-            margenDerecho = ev.MarginBounds.Right - margenIzquierdo
+            margenDerecho = margenIzquierdo + ev.MarginBounds.Width - 10
         End If
 
         ' Font sizes fall by generation: 18 for the horse, 12 for the parents, 11 for the
@@ -42,6 +42,7 @@ Partial Public Class PrintingDatosCaballos
         Dim fontPadreChico As New Font("Arial", 10, FontStyle.Bold)
         Dim fontVerChico As New Font("Arial", 9, FontStyle.Bold)
         Dim fontVersMuyChicas As New Font("Arial", 7, FontStyle.Bold)
+        Dim penMarco As New Pen(Color.DimGray, 2)
 
         ' NoClip lets text run past its rectangle instead of being cut off. The gen-5 names
         ' pass no StringFormat, so they wrap inside their rectangle and are clipped to it.
@@ -76,8 +77,8 @@ Partial Public Class PrintingDatosCaballos
         ' The two header boxes share the top edge. The photo box is 70 by 70, and the data box
         ' starts 5 units to its right, with its right edge at margenIzquierdo +
         ' MarginBounds.Width.
-        PrintingLogicCommon.DrawRoundRect(ev.Graphics, New Pen(Color.DimGray, 2), margenIzquierdo + alturaCaballoFoto + 5, margenTop, ev.MarginBounds.Width - alturaCaballoFoto - 5, alturaCaballoFoto, 10)
-        PrintingLogicCommon.DrawRoundRect(ev.Graphics, New Pen(Color.DimGray, 2), margenIzquierdo, margenTop, alturaCaballoFoto, alturaCaballoFoto, 10)
+        PrintingLogicCommon.DrawRoundRect(ev.Graphics, penMarco, margenIzquierdo + alturaCaballoFoto + 5, margenTop, ev.MarginBounds.Width - alturaCaballoFoto - 5, alturaCaballoFoto, 10)
+        PrintingLogicCommon.DrawRoundRect(ev.Graphics, penMarco, margenIzquierdo, margenTop, alturaCaballoFoto, alturaCaballoFoto, 10)
         ' The name cell takes 53% of the header box right of the photo. Example:
         ' margenIzquierdo 20 and MarginBounds.Width 1000 put that box at x 95 with width 925,
         ' and 95 + 0.53 × 925 = 585.25, which the Integer assignment rounds to 585.
@@ -88,11 +89,11 @@ Partial Public Class PrintingDatosCaballos
         ' and RP cells lie between the two dividers, and the coat and birth-date cells lie
         ' right of divisorFoto2.
         Dim divisorFoto2 As Integer = CInt(divisorFoto + divisorFoto * 0.25)
-        ev.Graphics.DrawLine(New Pen(Color.DimGray, 2), CType(divisorFoto, Single), margenTop, CType(divisorFoto, Single), margenTop + alturaCaballoFoto)
-        ev.Graphics.DrawLine(New Pen(Color.DimGray, 2), CType(divisorFoto2, Single), margenTop, CType(divisorFoto2, Single), margenTop + alturaCaballoFoto)
+        ev.Graphics.DrawLine(penMarco, CType(divisorFoto, Single), margenTop, CType(divisorFoto, Single), margenTop + alturaCaballoFoto)
+        ev.Graphics.DrawLine(penMarco, CType(divisorFoto2, Single), margenTop, CType(divisorFoto2, Single), margenTop + alturaCaballoFoto)
         ' The horizontal divider splits only the cells right of divisorFoto, BU over RP and
         ' coat over birth date, so the name cell keeps the full height.
-        ev.Graphics.DrawLine(New Pen(Color.DimGray, 2), CType(divisorFoto, Single), CType(margenTop + intAlturaCaballoFoto_2, Single), margenDerecho + 10, CType(margenTop + intAlturaCaballoFoto_2, Single))
+        ev.Graphics.DrawLine(penMarco, CType(divisorFoto, Single), CType(margenTop + intAlturaCaballoFoto_2, Single), margenDerecho + 10, CType(margenTop + intAlturaCaballoFoto_2, Single))
 
         ' The name is upper-cased and centred both ways between the photo box and divisorFoto.
         ev.Graphics.DrawString(caballoImpr.Nombre.ToUpper, fontNombre, Brushes.DimGray, _
@@ -566,7 +567,7 @@ Partial Public Class PrintingDatosCaballos
         '****************************************************************************************
 
         '------Marco del arbol---------
-        PrintingLogicCommon.DrawRoundRect(ev.Graphics, New Pen(Color.DimGray, 2), xMarcoArbol, yMarcoArbol, ev.MarginBounds.Width, ev.MarginBounds.Height - alturaCaballoFoto - 5, 10)
+        PrintingLogicCommon.DrawRoundRect(ev.Graphics, penMarco, xMarcoArbol, yMarcoArbol, ev.MarginBounds.Width, ev.MarginBounds.Height - alturaCaballoFoto - 5, 10)
         ' The boxes start 10 units inside the tree frame, which is MarginBounds.Height - 75
         ' tall.
         Dim yInicial As Integer = yMarcoArbol + 10
@@ -912,12 +913,12 @@ Partial Public Class PrintingDatosCaballos
             ev.Graphics.DrawString(padrepadrepadre.Pelo, fontAsesor, Brushes.Black, _
                 New RectangleF(BoxXBisabuelos + 5, CType(yBisabuelos + 1 + 2 * (BoxAltoBisabuelos / 3), Single), BoxAnchoBisabuelos - 5, CType(2 * (BoxAltoBisabuelos / 3), Single)), formatoCentrado)
         End If
-        ' Each step moves down by two gen-4 boxes plus 1, one great-grandparent per pair of
-        ' gen-4 boxes. Example: BoxAltoDatos 40 gives a step of 81, so the eight tops are 27,
-        ' 108, 189, 270, 351, 432, 513 and 594 below the frame top.
-        yBisabuelos = yBisabuelos + BoxAltoDatos * 2 + 1
+        ' Each step moves down by two gen-4 boxes plus their two gaps, one great-grandparent
+        ' per pair of gen-4 boxes. Example: BoxAltoDatos 40 gives a step of 82, so the eight
+        ' tops are 27, 109, 191, 273, 355, 437, 519 and 601 below the frame top.
+        yBisabuelos = yBisabuelos + BoxAltoDatos * 2 + 2
 
-        ' Second great-grandparent, a dam, top at 108.
+        ' Second great-grandparent, a dam, top at 109.
         PrintingLogicCommon.DrawFilledRoundRect(ev.Graphics, Pens.Black, BoxXBisabuelos, yBisabuelos, BoxAnchoBisabuelos, BoxAltoBisabuelos, CType(10, Single), ColorBoxBG2_full, ColorBoxBG2_a2, Drawing2D.LinearGradientMode.Vertical)
         If Not padrepadremadre Is Nothing Then
             ev.Graphics.DrawString(padrepadremadre.Nombre, fontPadreChico, Brushes.Black, _
@@ -927,9 +928,9 @@ Partial Public Class PrintingDatosCaballos
             ev.Graphics.DrawString(padrepadremadre.Pelo, fontAsesor, Brushes.Black, _
                 New RectangleF(BoxXBisabuelos + 5, CType(yBisabuelos + 1 + 2 * (BoxAltoBisabuelos / 3), Single), BoxAnchoBisabuelos - 5, CType(2 * (BoxAltoBisabuelos / 3), Single)), formatoCentrado)
         End If
-        yBisabuelos = yBisabuelos + BoxAltoDatos * 2 + 1
+        yBisabuelos = yBisabuelos + BoxAltoDatos * 2 + 2
 
-        ' Third, a sire, top at 189, the first reached through padremadre.
+        ' Third, a sire, top at 191, the first reached through padremadre.
         PrintingLogicCommon.DrawFilledRoundRect(ev.Graphics, Pens.Black, BoxXBisabuelos, yBisabuelos, BoxAnchoBisabuelos, BoxAltoBisabuelos, CType(10, Single), ColorBoxBG1_full, ColorBoxBG1_a2, Drawing2D.LinearGradientMode.Vertical)
         If Not padremadrepadre Is Nothing Then
             ev.Graphics.DrawString(padremadrepadre.Nombre, fontPadreChico, Brushes.Black, _
@@ -939,9 +940,9 @@ Partial Public Class PrintingDatosCaballos
             ev.Graphics.DrawString(padremadrepadre.Pelo, fontAsesor, Brushes.Black, _
                 New RectangleF(BoxXBisabuelos + 5, CType(yBisabuelos + 1 + 2 * (BoxAltoBisabuelos / 3), Single), BoxAnchoBisabuelos - 5, CType(2 * (BoxAltoBisabuelos / 3), Single)), formatoCentrado)
         End If
-        yBisabuelos = yBisabuelos + BoxAltoDatos * 2 + 1
+        yBisabuelos = yBisabuelos + BoxAltoDatos * 2 + 2
 
-        ' Fourth, a dam, top at 270.
+        ' Fourth, a dam, top at 273.
         PrintingLogicCommon.DrawFilledRoundRect(ev.Graphics, Pens.Black, BoxXBisabuelos, yBisabuelos, BoxAnchoBisabuelos, BoxAltoBisabuelos, CType(10, Single), ColorBoxBG2_full, ColorBoxBG2_a2, Drawing2D.LinearGradientMode.Vertical)
         If Not padremadremadre Is Nothing Then
             ev.Graphics.DrawString(padremadremadre.Nombre, fontPadreChico, Brushes.Black, _
@@ -951,9 +952,9 @@ Partial Public Class PrintingDatosCaballos
             ev.Graphics.DrawString(padremadremadre.Pelo, fontAsesor, Brushes.Black, _
                 New RectangleF(BoxXBisabuelos + 5, CType(yBisabuelos + 1 + 2 * (BoxAltoBisabuelos / 3), Single), BoxAnchoBisabuelos - 5, CType(2 * (BoxAltoBisabuelos / 3), Single)), formatoCentrado)
         End If
-        yBisabuelos = yBisabuelos + BoxAltoDatos * 2 + 1
+        yBisabuelos = yBisabuelos + BoxAltoDatos * 2 + 2
 
-        ' Fifth, a sire, top at 351, the first of the maternal half.
+        ' Fifth, a sire, top at 355, the first of the maternal half.
         PrintingLogicCommon.DrawFilledRoundRect(ev.Graphics, Pens.Black, BoxXBisabuelos, yBisabuelos, BoxAnchoBisabuelos, BoxAltoBisabuelos, CType(10, Single), ColorBoxBG1_full, ColorBoxBG1_a2, Drawing2D.LinearGradientMode.Vertical)
         If Not madrepadrepadre Is Nothing Then
             ev.Graphics.DrawString(madrepadrepadre.Nombre, fontPadreChico, Brushes.Black, _
@@ -963,9 +964,9 @@ Partial Public Class PrintingDatosCaballos
             ev.Graphics.DrawString(madrepadrepadre.Pelo, fontAsesor, Brushes.Black, _
                 New RectangleF(BoxXBisabuelos + 5, CType(yBisabuelos + 1 + 2 * (BoxAltoBisabuelos / 3), Single), BoxAnchoBisabuelos - 5, CType(2 * (BoxAltoBisabuelos / 3), Single)), formatoCentrado)
         End If
-        yBisabuelos = yBisabuelos + BoxAltoDatos * 2 + 1
+        yBisabuelos = yBisabuelos + BoxAltoDatos * 2 + 2
 
-        ' Sixth, a dam, top at 432.
+        ' Sixth, a dam, top at 437.
         PrintingLogicCommon.DrawFilledRoundRect(ev.Graphics, Pens.Black, BoxXBisabuelos, yBisabuelos, BoxAnchoBisabuelos, BoxAltoBisabuelos, CType(10, Single), ColorBoxBG2_full, ColorBoxBG2_a2, Drawing2D.LinearGradientMode.Vertical)
         If Not madrepadremadre Is Nothing Then
             ev.Graphics.DrawString(madrepadremadre.Nombre, fontPadreChico, Brushes.Black, _
@@ -975,9 +976,9 @@ Partial Public Class PrintingDatosCaballos
             ev.Graphics.DrawString(madrepadremadre.Pelo, fontAsesor, Brushes.Black, _
                 New RectangleF(BoxXBisabuelos + 5, CType(yBisabuelos + 1 + 2 * (BoxAltoBisabuelos / 3), Single), BoxAnchoBisabuelos - 5, CType(2 * (BoxAltoBisabuelos / 3), Single)), formatoCentrado)
         End If
-        yBisabuelos = yBisabuelos + BoxAltoDatos * 2 + 1
+        yBisabuelos = yBisabuelos + BoxAltoDatos * 2 + 2
 
-        ' Seventh, a sire, top at 513.
+        ' Seventh, a sire, top at 519.
         PrintingLogicCommon.DrawFilledRoundRect(ev.Graphics, Pens.Black, BoxXBisabuelos, yBisabuelos, BoxAnchoBisabuelos, BoxAltoBisabuelos, CType(10, Single), ColorBoxBG1_full, ColorBoxBG1_a2, Drawing2D.LinearGradientMode.Vertical)
         If Not madremadrepadre Is Nothing Then
             ev.Graphics.DrawString(madremadrepadre.Nombre, fontPadreChico, Brushes.Black, _
@@ -987,9 +988,9 @@ Partial Public Class PrintingDatosCaballos
             ev.Graphics.DrawString(madremadrepadre.Pelo, fontAsesor, Brushes.Black, _
                 New RectangleF(BoxXBisabuelos + 5, CType(yBisabuelos + 1 + 2 * (BoxAltoBisabuelos / 3), Single), BoxAnchoBisabuelos - 5, CType(2 * (BoxAltoBisabuelos / 3), Single)), formatoCentrado)
         End If
-        yBisabuelos = yBisabuelos + BoxAltoDatos * 2 + 1
+        yBisabuelos = yBisabuelos + BoxAltoDatos * 2 + 2
 
-        ' Eighth, a dam, top at 594.
+        ' Eighth, a dam, top at 601.
         PrintingLogicCommon.DrawFilledRoundRect(ev.Graphics, Pens.Black, BoxXBisabuelos, yBisabuelos, BoxAnchoBisabuelos, BoxAltoBisabuelos, CType(10, Single), ColorBoxBG2_full, ColorBoxBG2_a2, Drawing2D.LinearGradientMode.Vertical)
         If Not madremadremadre Is Nothing Then
             ev.Graphics.DrawString(madremadremadre.Nombre, fontPadreChico, Brushes.Black, _
@@ -1102,6 +1103,20 @@ Partial Public Class PrintingDatosCaballos
         If PrintingLogicCommon.PrintDatosComprador.EsVersionDePrueba() And Me.estoyEnElPreview = False Then
             PrintingLogicCommon.DibujarWatermarkDemo(ev.Graphics, ev)
         End If
+
+        fontNombre.Dispose()
+        fontNombreHijo.Dispose()
+        fontAsesor.Dispose()
+        fontAsesorGen.Dispose()
+        fontNacioPadre.Dispose()
+        fontNacioPadreChico.Dispose()
+        fontPadreChico.Dispose()
+        fontVerChico.Dispose()
+        fontVersMuyChicas.Dispose()
+        formatoCentrado.Dispose()
+        formatoCentralMedio.Dispose()
+        formatoIzqMedio.Dispose()
+        penMarco.Dispose()
 
     End Sub
 End Class
