@@ -51,7 +51,7 @@ Partial Public Class PrintingDatosCaballos
         Dim marginAbsoluteLeft, marginAbsoluteRight, marginAbsoluteTop As Single
 
         ' In preview the layout follows MarginBounds. When printing, the origin is fixed at 20,20
-        ' and the right edge is MarginBounds.Right less that same 20.
+        ' and the right edge stays 10 inside the card, as in preview.
         If estoyEnElPreview Then
             marginAbsoluteLeft = ev.MarginBounds.Left + 10
             marginAbsoluteTop = ev.MarginBounds.Top
@@ -59,7 +59,7 @@ Partial Public Class PrintingDatosCaballos
         Else
             marginAbsoluteLeft = 20
             marginAbsoluteTop = 20
-            marginAbsoluteRight = ev.MarginBounds.Right - marginAbsoluteLeft
+            marginAbsoluteRight = marginAbsoluteLeft + ev.MarginBounds.Width - 10
         End If
 
         '-----------------------------------------------------------------------------------
@@ -381,12 +381,13 @@ Partial Public Class PrintingDatosCaballos
                                                         fixedWidth, _
                                                         fixedHeight)
                 ev.Graphics.DrawImage(MyImage, imgx, imgy, MyImage.Width, MyImage.Height)
-                MyImage.Dispose()
-                ImagenOriginal.Dispose()
             Catch ex As Exception
                 ' Any failure while scaling or drawing the photo is caught, so the rest of the
                 ' page still prints.
                 Dim msg As String = ex.Message
+            Finally
+                If Not MyImage Is Nothing Then MyImage.Dispose()
+                ImagenOriginal.Dispose()
             End Try
         End If
         '---------------------------------------------------------------------------
