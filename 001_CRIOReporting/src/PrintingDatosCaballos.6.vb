@@ -79,13 +79,15 @@ Partial Public Class PrintingDatosCaballos
         Dim ligthGray As Color = Color.FromArgb(255, 230, 230, 230)
         Dim lightGray2 As Color = Color.FromArgb(255, 252, 252, 252)
 
-        DrawRoundRect(canvas, New Pen(Color.Black, 1), contentLeft, top, width, height, 10)
-        DrawFilledHalfRoundedRect(canvas, New Pen(Color.Black, 1), contentLeft, top, width, 30, 10, Color.WhiteSmoke, Color.LightSteelBlue, Drawing2D.LinearGradientMode.Vertical, TipoDeRectangulo.Arriba)
+        Dim penBlack As New Pen(Color.Black, 1)
+        Dim penTransparent As New Pen(Color.Transparent, 1)
+        DrawRoundRect(canvas, penBlack, contentLeft, top, width, height, 10)
+        DrawFilledHalfRoundedRect(canvas, penBlack, contentLeft, top, width, 30, 10, Color.WhiteSmoke, Color.LightSteelBlue, Drawing2D.LinearGradientMode.Vertical, TipoDeRectangulo.Arriba)
 
         ' Both column fills start below the 30-unit title band and are 32 shorter than the box, so
         ' they stay inside its border.
-        DrawFilledHalfRoundedRect(canvas, New Pen(Color.Transparent, 1), contentLeft + 1, top + 31, labelRight + 4 - contentLeft, height - 32, 10, ligthGray, ligthGray, Drawing2D.LinearGradientMode.Horizontal, TipoDeRectangulo.Cuarto)
-        DrawFilledHalfRoundedRect(canvas, New Pen(Color.Transparent, 1), valueLeft - 5, top + 31, right - labelRight - 6, height - 32, 10, lightGray2, lightGray2, Drawing2D.LinearGradientMode.Horizontal, TipoDeRectangulo.Tercero)
+        DrawFilledHalfRoundedRect(canvas, penTransparent, contentLeft + 1, top + 31, labelRight + 4 - contentLeft, height - 32, 10, ligthGray, ligthGray, Drawing2D.LinearGradientMode.Horizontal, TipoDeRectangulo.Cuarto)
+        DrawFilledHalfRoundedRect(canvas, penTransparent, valueLeft - 5, top + 31, right - labelRight - 6, height - 32, 10, lightGray2, lightGray2, Drawing2D.LinearGradientMode.Horizontal, TipoDeRectangulo.Tercero)
 
         currentY += 30
 
@@ -93,7 +95,7 @@ Partial Public Class PrintingDatosCaballos
         Dim caballoNombreFont As Font = GetBestFitFont(pCaballo.Nombre.ToUpper, fontTitulo, CInt(width), canvas)
         canvas.DrawString(pCaballo.Nombre.ToUpper, caballoNombreFont, Brushes.Navy, New RectangleF(contentLeft, top, width, 30), formatCenter)
 
-        canvas.DrawLine(New Pen(Color.Black, 1), contentLeft, currentY, CanvasW - 20, currentY)
+        canvas.DrawLine(penBlack, contentLeft, currentY, CanvasW - 20, currentY)
 
         Dim img As System.Drawing.Image
         If pCaballo.Sexo = "Macho" Then
@@ -169,6 +171,16 @@ Partial Public Class PrintingDatosCaballos
             canvas.DrawString(CCriador.GetCriadorDeOID(pCaballo.Propietario).Nombre, fontValue, Brushes.Black, valueLeft, currentY)
         End If
         currentY += 20
+
+        penBlack.Dispose()
+        penTransparent.Dispose()
+        fontTitulo.Dispose()
+        fontNro.Dispose()
+        fontLabel.Dispose()
+        fontValue.Dispose()
+        formatCenter.Dispose()
+        formatRight.Dispose()
+        formatLeft.Dispose()
 
         Return height
     End Function
