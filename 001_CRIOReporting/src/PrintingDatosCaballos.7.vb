@@ -49,9 +49,10 @@ Partial Public Class PrintingDatosCaballos
         intAlto = 810
         dibujo = New Bitmap(intAncho, intAlto, PixelFormat.Format32bppPArgb)
         g = Graphics.FromImage(dibujo)
+        Try
         ' A new Bitmap starts fully transparent, so this white fill gives the exported image
         ' an opaque background.
-        g.FillRectangle(New SolidBrush(Color.White), 0, 0, intAncho, intAlto)
+        g.FillRectangle(Brushes.White, 0, 0, intAncho, intAlto)
         g.SmoothingMode = SmoothingMode.AntiAlias
 
         Dim padre As CCaballo
@@ -106,7 +107,9 @@ Partial Public Class PrintingDatosCaballos
         Dim posicionX As Integer = CType(x, Integer)
         ' The panel is 1060 wide, from x = 20 to xDerecha (1080). It is drawn before the boxes
         ' so they sit on top of it.
-        PrintingLogicCommon.DrawFilledHalfRoundedRect(g, New Pen(Color.Black, 1), posicionX, posY, intAncho - (margenX * 2), altoTitlo, 10.0F, Me.ColorAbajo, Me.ColorArriba, LinearGradientMode.ForwardDiagonal, PrintingLogicCommon.TipoDeRectangulo.Redondeado)
+        Using bordePanel As New Pen(Color.Black, 1)
+            PrintingLogicCommon.DrawFilledHalfRoundedRect(g, bordePanel, posicionX, posY, intAncho - (margenX * 2), altoTitlo, 10.0F, Me.ColorAbajo, Me.ColorArriba, LinearGradientMode.ForwardDiagonal, PrintingLogicCommon.TipoDeRectangulo.Redondeado)
+        End Using
 
 
         ' The credit line is placed in a 35-pixel band that ends at xDerecha, inside the
@@ -389,6 +392,14 @@ Partial Public Class PrintingDatosCaballos
         If PrintingLogicCommon.PrintDatosComprador.EsVersionDePrueba() Then
             PrintingLogicCommon.DibujarWatermarkDemo(g, intAncho, intAlto)
         End If
+
+        fBsubtitulo.Dispose()
+        fRsubtitulo.Dispose()
+        fIntRect.Dispose()
+        fHoriz.Dispose()
+        Finally
+            g.Dispose()
+        End Try
 
         ' The method keeps no reference to the bitmap, so the caller owns it.
         Return dibujo
