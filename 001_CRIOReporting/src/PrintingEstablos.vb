@@ -150,7 +150,7 @@ Public Class PrintingEstablos
             End While
             offsetX = marginLeft + ev.MarginBounds.Width / 2 - ((tamRect.Width * maxBoxes) + (maxBoxes * 5)) / 2
             If (currentEstablo.CantidadHileras = 1) Then
-                arrHileras(0) = r.Height / 2 - (tamRect.Width / 2)
+                arrHileras(0) = r.Height / 2 - (tamRect.Height / 2)
             Else
                 If currentEstablo.Disposicion = Establo.TipoDeDisposicion.Layout_1_2_1 Then
                     ' Two asymmetric rows sit back to back, meeting at the vertical middle of
@@ -223,7 +223,9 @@ Public Class PrintingEstablos
                     ' neither counter. With 20 boxes, 3 with another function and 12 with a
                     ' horse, the footer reads 12 of 17.
                     If box.TieneOtraFuncion Then
-                        ev.Graphics.FillRectangle(New LinearGradientBrush(boxRectangle, Color.Gray, Color.White, LinearGradientMode.ForwardDiagonal), boxRectangle)
+                        Using grisBrush As New LinearGradientBrush(boxRectangle, Color.Gray, Color.White, LinearGradientMode.ForwardDiagonal)
+                            ev.Graphics.FillRectangle(grisBrush, boxRectangle)
+                        End Using
                         ' A blank name falls back to the translated generic label.
                         If box.NombreOtraFuncion.Trim = "" Then
                             ev.Graphics.DrawString(PrintTranslator.GetTextFor("_intl_PR_OtraFuncion_").ToUpper, fontNormal, Brushes.Black, boxRectangle, sf2)
@@ -232,7 +234,9 @@ Public Class PrintingEstablos
                         End If
                         boxesLibres += 1
                     Else
-                        ev.Graphics.FillRectangle(New Drawing2D.HatchBrush(Drawing2D.HatchStyle.BackwardDiagonal, Color.Gray, Color.White), boxRectangle)
+                        Using hatch As New Drawing2D.HatchBrush(Drawing2D.HatchStyle.BackwardDiagonal, Color.Gray, Color.White)
+                            ev.Graphics.FillRectangle(hatch, boxRectangle)
+                        End Using
                         ev.Graphics.FillRectangle(HorizBrush, boxRectangle)
                         ' Only the free label is left-aligned in a 25-unit strip at the top,
                         ' not centred.
@@ -240,6 +244,7 @@ Public Class PrintingEstablos
                     End If
                 End If
 
+                HorizBrush.Dispose()
                 PrintingLogicCommon.DrawFilledHalfRoundedRect(ev.Graphics, Pens.Black, offsetXMasAncho, arrHileras(hileraActual - 1) + (tamRect.Height - 30), tamRect.Width, 30, 8, Color.DarkGray, Color.White, LinearGradientMode.Vertical, PrintingLogicCommon.TipoDeRectangulo.Abajo)
                 Dim circuloNumero As RectangleF = New RectangleF(offsetXMasAncho + 5, arrHileras(hileraActual - 1) + (tamRect.Height - 25), 20, 20)
                 ev.Graphics.DrawEllipse(Pens.Navy, circuloNumero)
@@ -280,8 +285,8 @@ Public Class PrintingEstablos
         ' The gray fill is offset 6 units and drawn first, so the white panel drawn after it
         ' leaves a shadow. The width is the logo plus a 400-unit text area plus 20 of padding.
         ev.Graphics.FillRectangle(Brushes.Gray, marginLeft + 6, ev.MarginBounds.Bottom - maxWidthLogoComprador - 6, anchoLogo + 400 + 20, maxWidthLogoComprador)
-        ev.Graphics.DrawRectangle(Pens.Black, marginLeft, ev.MarginBounds.Bottom - maxWidthLogoComprador, anchoLogo + 400 + 20, maxWidthLogoComprador)
         ev.Graphics.FillRectangle(Brushes.White, marginLeft, ev.MarginBounds.Bottom - maxWidthLogoComprador, anchoLogo + 400 + 20, maxWidthLogoComprador)
+        ev.Graphics.DrawRectangle(Pens.Black, marginLeft, ev.MarginBounds.Bottom - maxWidthLogoComprador, anchoLogo + 400 + 20, maxWidthLogoComprador)
 
         DibujarLogoCabaña(ev.Graphics, marginLeft, ev.MarginBounds.Bottom - maxWidthLogoComprador, anchoLogo, maxWidthLogoComprador, logo, False)
         Dim fontTitulo As Font = GetBestFitFont(currentEstablo.Nombre, fontTituloH, 350, ev.Graphics)
@@ -467,12 +472,12 @@ Public Class PrintingEstablos
                         End If
                         ev.Graphics.DrawString("- " & alimento & ": " & drComida.Cantidad, fontNormal, Brushes.Black, New RectangleF(CType(leftDatosCaballo + 25, Integer), topComidas + lefOfDelta, CType(widthcolumna - 25, Integer), 22), sf1)
                         lefOfDelta = lefOfDelta + 24
-                        If lefOfDelta > ev.MarginBounds.Bottom Then Exit For
+                        If topComidas + lefOfDelta + 22 > ev.MarginBounds.Bottom Then Exit For
                     Next
                     ' Leave 20 units between one shift's items and the next heading.
                     lefTurno = lefOfDelta + 20
 
-                    If lefTurno > ev.MarginBounds.Bottom Then Exit For
+                    If topComidas + lefTurno + 25 > ev.MarginBounds.Bottom Then Exit For
                 End If
             Next
 
