@@ -160,7 +160,7 @@ Public Class PrintingHerrajes
                 ' leaves that cell empty.
                 If currentHerrajeReal.ProximaFecha <> Nothing Then
                     Dim textProx As String = currentHerrajeReal.ProximaFecha.Date.ToString(PrintFormatoFecha)
-                    Dim drawFontProx As Font = GetBestFitFont(text, fuenteTexto, mediciones(1) - mediciones(0), ev.Graphics)
+                    Dim drawFontProx As Font = GetBestFitFont(textProx, fuenteTexto, mediciones(5) - mediciones(4), ev.Graphics)
                     ev.Graphics.DrawString(textProx, drawFontProx, Brushes.Black, New RectangleF(mediciones(4), startY, mediciones(5) - mediciones(4), alturaFila), formatoCentrado)
                 End If
                 ev.Graphics.DrawString(currentHerrajeReal.Herrador, fuenteTexto, Brushes.Black, New RectangleF(mediciones(5) + 2, startY, mediciones(6) - mediciones(5) - 4, alturaFila), formatoIzquierdo)
@@ -199,6 +199,10 @@ Public Class PrintingHerrajes
 
         'Dibujando Marca de Agua en caso de ser version demo
         DibujarPieDePaginas(ev.Graphics, filaTope, startX, endX)
+        fuenteHorse.Dispose()
+        fuenteSubtitulo.Dispose()
+        fuenteLista.Dispose()
+        fuenteTexto.Dispose()
 
         ' The trial watermark is left out of the preview and drawn only on real printing.
         If PrintDatosComprador.EsVersionDePrueba And (Not estoyEnElPreview) Then
