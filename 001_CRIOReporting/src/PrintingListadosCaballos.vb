@@ -167,7 +167,7 @@ Public Class PrintingListadosCaballos
           ev.Graphics.DrawString(c.Nacimiento.Date.ToString(PrintFormatoFecha), fuenteFecha, Brushes.Black, New RectangleF(xSexo, yMargenHeader, xFechaNac - xSexo, 30), formatoCentrado)
         End If
         Dim fuenteRP = PrintingLogicCommon.GetBestFitFont(c.RP, normalFont, xSexo - xRP - 2, ev.Graphics)
-        ev.Graphics.DrawString(c.RP, normalFont, Brushes.Black, New RectangleF(xRP, yMargenHeader, xSexo - xRP - 5, 30), formatoDerecho)
+        ev.Graphics.DrawString(c.RP, fuenteRP, Brushes.Black, New RectangleF(xRP, yMargenHeader, xSexo - xRP - 5, 30), formatoDerecho)
 
         ' Anything other than "Hembra", including an empty value, prints the male abbreviation.
         If (c.Sexo = "Hembra") Then
@@ -199,6 +199,8 @@ Public Class PrintingListadosCaballos
       ev.Graphics.DrawLine(Pens.Black, xBU, 50, xBU, yMargenHeader)
       ev.Graphics.DrawLine(Pens.Black, xSexo, 50, xSexo, yMargenHeader)
     End If
+    normalFont.Dispose()
+    smallFont.Dispose()
 
     DibujarPieDePaginas(ev.Graphics, yBottomMargin, xLeftMargin, xRightMargin)
 
@@ -335,9 +337,9 @@ Public Class PrintingListadosCaballos
           ev.Graphics.DrawString(c.Nacimiento.Date.ToString(PrintFormatoFecha), fuenteFecha, Brushes.Black, New RectangleF(xFechaNac, yMargenHeader, xTipoHermano - xFechaNac, 30), formatoCentrado)
         End If
         Dim fuenteRP = PrintingLogicCommon.GetBestFitFont(c.RP, normalFont, xFechaNac - xRP - 2, ev.Graphics)
-        ev.Graphics.DrawString(c.RP, normalFont, Brushes.Black, New RectangleF(xRP, yMargenHeader, xFechaNac - xRP - 5, 30), formatoCentrado)
+        ev.Graphics.DrawString(c.RP, fuenteRP, Brushes.Black, New RectangleF(xRP, yMargenHeader, xFechaNac - xRP - 5, 30), formatoCentrado)
         Dim fuenteBU = PrintingLogicCommon.GetBestFitFont(c.BUaMostrar, normalFont, xRP - xBU - 2, ev.Graphics)
-        ev.Graphics.DrawString(c.BUaMostrar, normalFont, Brushes.Black, New RectangleF(xBU, yMargenHeader, xRP - xBU - 2, 30), formatoCentrado)
+        ev.Graphics.DrawString(c.BUaMostrar, fuenteBU, Brushes.Black, New RectangleF(xBU, yMargenHeader, xRP - xBU - 2, 30), formatoCentrado)
 
         Dim tipoDeHermano As String = ""
         ' An empty string comes back when no parent is shared, so the cell stays blank.
@@ -377,6 +379,8 @@ Public Class PrintingListadosCaballos
       ev.Graphics.DrawLine(Pens.Black, xSexo, 50, xSexo, yMargenHeader)
       ev.Graphics.DrawLine(Pens.Black, xFechaNac, 50, xFechaNac, yMargenHeader)
     End If
+    normalFont.Dispose()
+    boldFont.Dispose()
 
     DibujarPieDePaginas(ev.Graphics, yBottomMargin, xLeftMargin, xRightMargin)
 
@@ -409,7 +413,7 @@ Public Class PrintingListadosCaballos
     Dim hayMasPaginas As Boolean = False
     Dim xLeftMargin As Single
     ' In preview the page's margin bounds are used. When printing, left and top are fixed at 20
-    ' and the right edge moves in by the same 20.
+    ' and the right edge is where the rows end, as in preview.
     If (estoyEnElPreview) Then
       xLeftMargin = ev.MarginBounds.Left + 10
     Else
@@ -420,7 +424,7 @@ Public Class PrintingListadosCaballos
     If (estoyEnElPreview) Then
       xRightMargin = ev.MarginBounds.Right
     Else
-      xRightMargin = ev.MarginBounds.Right - xLeftMargin
+      xRightMargin = xLeftMargin + ev.MarginBounds.Width - 10
     End If
 
     Dim yTopMargin As Single
@@ -535,6 +539,9 @@ Public Class PrintingListadosCaballos
       ev.Graphics.DrawLine(Pens.Black, xPelo, 50, xPelo, yMargenHeader)
       ev.Graphics.DrawLine(Pens.Black, xFechaNac, 50, xFechaNac, yMargenHeader)
     End If
+    normalFont.Dispose()
+    smallFont.Dispose()
+    formato.Dispose()
 
     DibujarPieDePaginas(ev.Graphics, yBottomMargin, xLeftMargin, xRightMargin)
 
@@ -579,7 +586,7 @@ Public Class PrintingListadosCaballos
     If (estoyEnElPreview) Then
       xRightMargin = ev.MarginBounds.Right
     Else
-      xRightMargin = ev.MarginBounds.Right - xLeftMargin
+      xRightMargin = xLeftMargin + ev.MarginBounds.Width - 10
     End If
 
     Dim yTopMargin As Single
@@ -623,6 +630,8 @@ Public Class PrintingListadosCaballos
 
     ' NoWrap keeps a long name on one line inside the 25-high band.
     formatoIzquierdo.FormatFlags = StringFormatFlags.NoWrap
+    Dim lapizGrueso As New Pen(Color.Black, 2S)
+    Dim lapizFino As New Pen(Color.Black, 1S)
 
     Do While currentIterador <= genCollection.Count
       If (cantRenglones < cantRenglonesPorPag) Then
@@ -634,10 +643,10 @@ Public Class PrintingListadosCaballos
         ' Order matters here. The blue tab is drawn first, the white lower band is drawn over it
         ' starting 35 further right, and the upper band comes last. The number goes in the tab's
         ' left 35.
-        PrintingLogicCommon.DrawFilledHalfRoundedRect(ev.Graphics, New Pen(Color.Black, 2S), xNombre, yMargenHeader + 25, 100, 20, 5, Color.SteelBlue, Color.White, Drawing2D.LinearGradientMode.Horizontal, PrintingLogicCommon.TipoDeRectangulo.Cuarto)
-        PrintingLogicCommon.DrawFilledHalfRoundedRect(ev.Graphics, New Pen(Color.Black, 1S), xNombre + 35, yMargenHeader + 25, ev.MarginBounds.Width - 65, 23, 18, Color.White, Color.White, Drawing2D.LinearGradientMode.Vertical, PrintingLogicCommon.TipoDeRectangulo.Cuarto)
+        PrintingLogicCommon.DrawFilledHalfRoundedRect(ev.Graphics, lapizGrueso, xNombre, yMargenHeader + 25, 100, 20, 5, Color.SteelBlue, Color.White, Drawing2D.LinearGradientMode.Horizontal, PrintingLogicCommon.TipoDeRectangulo.Cuarto)
+        PrintingLogicCommon.DrawFilledHalfRoundedRect(ev.Graphics, lapizFino, xNombre + 35, yMargenHeader + 25, ev.MarginBounds.Width - 65, 23, 18, Color.White, Color.White, Drawing2D.LinearGradientMode.Vertical, PrintingLogicCommon.TipoDeRectangulo.Cuarto)
 
-        PrintingLogicCommon.DrawFilledHalfRoundedRect(ev.Graphics, New Pen(Color.Black, 2S), xNombre, yMargenHeader, ev.MarginBounds.Width - 20, 25, 20, Color.White, Color.LightSteelBlue, Drawing2D.LinearGradientMode.Vertical, PrintingLogicCommon.TipoDeRectangulo.Primero)
+        PrintingLogicCommon.DrawFilledHalfRoundedRect(ev.Graphics, lapizGrueso, xNombre, yMargenHeader, ev.MarginBounds.Width - 20, 25, 20, Color.White, Color.LightSteelBlue, Drawing2D.LinearGradientMode.Vertical, PrintingLogicCommon.TipoDeRectangulo.Primero)
         ' The number is the item's position in the whole list, so it keeps counting across
         ' pages.
         ev.Graphics.DrawString(currentIterador, numberFont, Brushes.White, New RectangleF(xNombre, yMargenHeader + 25, 35, 22), formatoCentrado)
@@ -687,6 +696,12 @@ Public Class PrintingListadosCaballos
         Exit Do
       End If
     Loop
+    lapizGrueso.Dispose()
+    lapizFino.Dispose()
+    normalFont.Dispose()
+    nombreFont.Dispose()
+    numberFont.Dispose()
+    jovenesFont.Dispose()
 
     DibujarPieDePaginas(ev.Graphics, yBottomMargin, xLeftMargin, xRightMargin)
 
@@ -729,7 +744,7 @@ Public Class PrintingListadosCaballos
     If (estoyEnElPreview) Then
       xRightMargin = ev.MarginBounds.Right
     Else
-      xRightMargin = ev.MarginBounds.Right - xLeftMargin
+      xRightMargin = xLeftMargin + ev.MarginBounds.Width - 10
     End If
 
     Dim yTopMargin As Single
@@ -769,16 +784,24 @@ Public Class PrintingListadosCaballos
     Dim cantSupCol As Integer = 4
     Dim altoNombre As Integer = 20
 
-    Dim altoDispImagenes As Single = ev.MarginBounds.Height - y
+    Dim altoDispImagenes As Single = ev.MarginBounds.Bottom - y
 
     ' Leaves out the 30 between yBottomMargin and the margin bottom, where the footer goes.
     Dim altoDib As Integer = altoDispImagenes - (ev.MarginBounds.Bottom - yBottomMargin)
     ' This is the horizontal gap between the three cells. A width of 700 gives (700 - 20 - 660)
     ' / 2 = 10.
     Dim ancho As Integer = (ev.MarginBounds.Width - 20 - anchoCelda * 3) / 2
+    If ancho < 0 Then
+      anchoCelda = (ev.MarginBounds.Width - 20) \ 3
+      ancho = 0
+    End If
     ' This is the vertical gap for each row. Four rows of 220 take 880, so an altoDib of 1000
-    ' gives (1000 - 880) / 4 = 30; below 880 the gap goes negative.
+    ' gives (1000 - 880) / 4 = 30; below 880 the gap is 0 and the pictures are made shorter.
     Dim alto As Integer = (altoDib - (altoCelda + altoNombre) * 4) / 4
+    If alto < 0 Then
+      altoCelda = altoDib \ 4 - altoNombre
+      alto = 0
+    End If
 
     Dim iFila As Integer = 1
     Dim iCol As Integer = 1
@@ -798,8 +821,8 @@ Public Class PrintingListadosCaballos
         ' cantSupCol. After the twelfth cell, the index is moved past the horse just drawn and
         ' the page ends.
         If iFila = cantSupFila And iCol = cantSupCol Then
-          hayMasPaginas = True
           currentIterador += 1
+          hayMasPaginas = QuedanImagenes(currentIterador)
           Exit Do
         End If
 
@@ -816,6 +839,8 @@ Public Class PrintingListadosCaballos
 
       currentIterador += 1
     Loop
+    normalFont.Dispose()
+    nombreFont.Dispose()
 
     DibujarPieDePaginas(ev.Graphics, yBottomMargin, xLeftMargin, xRightMargin)
 
@@ -871,5 +896,13 @@ Public Class PrintingListadosCaballos
 
     Return result
 
+  End Function
+
+  Private Function QuedanImagenes(ByVal desde As Integer) As Boolean
+    For i As Integer = desde To genCollection.Count
+      Dim ph As PrintingHorse = genCollection(i)
+      If Not ph.ImagenCaballo Is Nothing Then Return True
+    Next
+    Return False
   End Function
 End Class
