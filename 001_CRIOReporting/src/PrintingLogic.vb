@@ -469,9 +469,9 @@ Partial Public Class PrintingLogic
                 CType(printQueue.Peek(), PrintingBase).globalPageNumber = pageCounter
                 ' Orientation is set here so the next report's first page is drawn with it.
                 If (printQueue.Peek().ImprimirLandscape = True) Then
-                    ev.PageSettings.Landscape = True
+                    docToPrint.DefaultPageSettings.Landscape = True
                 Else
-                    ev.PageSettings.Landscape = False
+                    docToPrint.DefaultPageSettings.Landscape = False
                 End If
             End If
         End If
@@ -486,6 +486,7 @@ Partial Public Class PrintingLogic
             ' every report from the first page.
             printQueue = New Queue(printQueue2)
             pageCounter = 0
+            docToPrint.DefaultPageSettings.Landscape = (printQueue.Peek().ImprimirLandscape = True)
         End If
     End Sub
 
