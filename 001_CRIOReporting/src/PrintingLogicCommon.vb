@@ -236,6 +236,7 @@ Public Module PrintingLogicCommon
         Dim rect As New Rectangle(x, y, width, height)
         Dim painter As New LinearGradientBrush(rect, Color1, Color2, orientation)
         g.FillPath(painter, gp)
+        painter.Dispose()
         g.DrawPath(p, gp)
         gp.Dispose()
     End Sub
@@ -254,6 +255,7 @@ Public Module PrintingLogicCommon
         Dim rect As New Rectangle(x, y, width, height)
         Dim painter As New LinearGradientBrush(rect, Color1, Color2, orientation)
         g.FillPath(painter, gp)
+        painter.Dispose()
         g.DrawPath(p, gp)
         gp.Dispose()
     End Sub
@@ -321,7 +323,9 @@ Public Module PrintingLogicCommon
                 Dim p2 As Point = New Point(CType(x + (radius / 2), Integer), CType(y + height - radius, Integer))
                 Dim p3 As Point = New Point(CType(x, Integer), CType(y + height, Integer))
                 Dim myPoints As Point() = New Point() {p1, p2, p3}
-                g.FillPolygon(New SolidBrush(Color1), myPoints)
+                Using brocha As New SolidBrush(Color1)
+                    g.FillPolygon(brocha, myPoints)
+                End Using
             Else
                 g.DrawLine(p, x, y + radius, x, y + height)
             End If
@@ -334,7 +338,9 @@ Public Module PrintingLogicCommon
                 Dim p2 As Point = New Point(CType(x + (radius / 2), Integer), CType(y + radius, Integer))
                 Dim p3 As Point = New Point(CType(x, Integer), CType(y, Integer))
                 Dim myPoints As Point() = New Point() {p1, p2, p3}
-                g.FillPolygon(New SolidBrush(Color1), myPoints)
+                Using brocha As New SolidBrush(Color1)
+                    g.FillPolygon(brocha, myPoints)
+                End Using
             Else
                 g.DrawLine(p, x, y + height - radius, x, y)
             End If
@@ -351,7 +357,9 @@ Public Module PrintingLogicCommon
         Dim _TamanioTexto As Integer = g.MeasureString(pTexto, _FontAtras).Width
         While _TamanioTexto >= pWidth
             If _FontAtras.Size - 1 > 1 Then
-                _FontAtras = New Font(_FontAtras.FontFamily, _FontAtras.Size - 1, _FontAtras.Style, _FontAtras.Unit)
+                Dim _FontNueva As Font = New Font(_FontAtras.FontFamily, _FontAtras.Size - 1, _FontAtras.Style, _FontAtras.Unit)
+                If _FontAtras IsNot pFontInicial Then _FontAtras.Dispose()
+                _FontAtras = _FontNueva
             Else
                 Exit While
             End If
@@ -384,6 +392,8 @@ Public Module PrintingLogicCommon
            image.Height), 0, 0, image.Width, image.Height, _
            GraphicsUnit.Pixel, attributes)
 
+        attributes.Dispose()
+        gr.Dispose()
         Return bmp
     End Function
 
@@ -416,11 +426,20 @@ Public Module PrintingLogicCommon
     ''' Forces 16x16 whatever the source proportions.
     ''' </summary>
     Public Function Get16X16EmbeddedImage(ByVal nombreImagen As String) As System.Drawing.Image
-        Return Image.FromStream(CrioAssembly.GetManifestResourceStream("DorriNor." + nombreImagen)).GetThumbnailImage(16, 16, Nothing, System.IntPtr.Zero)
+        Dim str As Stream = CrioAssembly.GetManifestResourceStream("DorriNor." + nombreImagen)
+        Dim imgOrigen As Image = Image.FromStream(str)
+        Dim miniatura As Image = imgOrigen.GetThumbnailImage(16, 16, Nothing, System.IntPtr.Zero)
+        imgOrigen.Dispose()
+        str.Dispose()
+        Return miniatura
     End Function
     Public Function GetEmbeddedImage(ByVal nombreImagen As String, ByVal tamañoX As Integer, ByVal tamañoY As Integer) As System.Drawing.Image
         Dim str As Stream = CrioAssembly.GetManifestResourceStream("DorriNor." + nombreImagen)
-        Return Image.FromStream(str).GetThumbnailImage(tamañoX, tamañoY, Nothing, System.IntPtr.Zero)
+        Dim imgOrigen As Image = Image.FromStream(str)
+        Dim miniatura As Image = imgOrigen.GetThumbnailImage(tamañoX, tamañoY, Nothing, System.IntPtr.Zero)
+        imgOrigen.Dispose()
+        str.Dispose()
+        Return miniatura
     End Function
 
     ''' <summary>
@@ -462,6 +481,7 @@ Public Module PrintingLogicCommon
             g.FillRectangle(Brushes.DarkGray, CType(coordX + 4, Single), CType(coordY - 4, Single), Width, Height)
         End If
         g.DrawImage(img, CType(coordX, Single), CType(coordY, Single), Width, Height)
+        img.Dispose()
         If pBorde Then
             g.DrawRectangle(Pens.Black, New Rectangle(coordX, coordY, CType(Width, Integer), CType(Height, Integer)))
         End If
