@@ -181,6 +181,10 @@ Public Class PrintingMedidas
 
         End While
 
+        fuenteTitulos.Dispose()
+        fuenteSubTitulos.Dispose()
+        fuenteFilas.Dispose()
+
         ' Dibujado de pie de la ultima pagina
         DibujarPieDePaginas(ev.Graphics, CInt(yMax), CInt(xLeftMargen), CInt(xRightMargen))
 
