@@ -61,7 +61,7 @@ Public Class PrintingPotreros
         Dim wuPixel As Integer
         Dim margenIzq, margenDer, margenSup As Single
         ' In preview the margins come from MarginBounds. When printing, fixed 20-unit offsets
-        ' are used, and the right edge is pulled in by the same 20.
+        ' are used, and the right edge is where the rows end, as in preview.
         If Me.estoyEnElPreview Then
             margenIzq = ev.MarginBounds.Left + 10
             margenSup = ev.MarginBounds.Top
@@ -69,7 +69,7 @@ Public Class PrintingPotreros
         Else
             margenIzq = 20
             margenSup = 20
-            margenDer = ev.MarginBounds.Right - margenIzq
+            margenDer = margenIzq + ev.MarginBounds.Width - 10
         End If
         Dim fontTitulo As New Font(nombreFuente, 26, FontStyle.Bold)
         Dim fontSubTitulo As New Font(nombreFuente, 12, FontStyle.Bold)
@@ -231,6 +231,14 @@ Public Class PrintingPotreros
             currentPotreroID = 1
             estoyEnElPreview = False
         End If
+        fontTitulo.Dispose()
+        fontSubTitulo.Dispose()
+        fontStdText.Dispose()
+        _iconoAgua.Dispose()
+        _iconoArbol.Dispose()
+        _iconoPasto.Dispose()
+        brush.Dispose()
+        brush2.Dispose()
     End Sub
 
     ''' <summary>
@@ -243,6 +251,7 @@ Public Class PrintingPotreros
         Dim alturaEncabezado As Single = 25.0F
         Dim brush As SolidBrush
         Dim fuenteNombreVaca As Font = New Font("Verdana", CType(8.25, Single), CType((System.Drawing.FontStyle.Bold), FontStyle), GraphicsUnit.Point, CType(0, Byte))
+        Dim fuenteNegrita As New Font(fuenteNombreVaca, FontStyle.Bold)
         PrintingLogicCommon.DrawFilledHalfRoundedRect(g, Pens.Sienna, r.X, r.Y, r.Width - 1, r.Height - 1, 10, _ColorInicial, _ColorFinal, LinearGradientMode.ForwardDiagonal, PrintingLogicCommon.TipoDeRectangulo.Redondeado)
         'Debo ajustar la fuente del nombre de la vaca.
         formatoCentrado.FormatFlags = StringFormatFlags.NoClip
@@ -327,7 +336,7 @@ Public Class PrintingPotreros
         ' Running Y cursor for the rows in the box. Each row is 15 high.
         Dim unRecConsumo As Single = RECTANGULO_SUSCRITO.Y
         Dim txt As String = PrintTranslator.GetTextFor("_intl_pot_Poblacion_")
-        Dim fuente As Font = GetBestFitFont(txt, New Font(fuenteNombreVaca, FontStyle.Bold), RECTANGULO_SUSCRITO.Width, g)
+        Dim fuente As Font = GetBestFitFont(txt, fuenteNegrita, RECTANGULO_SUSCRITO.Width, g)
         g.DrawString(txt, fuente, Brushes.DarkGreen, New RectangleF(RECTANGULO_SUSCRITO.X + (x_Pasto / 2), RECTANGULO_SUSCRITO.Y, RECTANGULO_SUSCRITO.Width - x_Pasto, 15), formatoIzquierdo)
         unRecConsumo += 15
 
@@ -342,7 +351,7 @@ Public Class PrintingPotreros
         Dim totalCantidad As Integer = 0
         Dim currentValor As Integer
         currentValor = Potrero.GetCantidadCaballos(_potrero.idPotrero)
-        fuente = GetBestFitFont(currentValor.ToString, New Font(fuenteNombreVaca, FontStyle.Bold), RECTANGULO_SUSCRITO.Width, g)
+        fuente = GetBestFitFont(currentValor.ToString, fuenteNegrita, RECTANGULO_SUSCRITO.Width, g)
         g.DrawString(currentValor.ToString, fuente, Brushes.Red, New RectangleF(RECTANGULO_SUSCRITO.X + RECTANGULO_SUSCRITO.Width - x_Pasto - anchoConsumo + (x_Pasto / 2), unRecConsumo, anchoConsumo, 15), formatoDerecho)
         totalCantidad = totalCantidad + currentValor
         unRecConsumo += 15
@@ -352,7 +361,7 @@ Public Class PrintingPotreros
         fuente = GetBestFitFont(txt, fuenteNombreVaca, RECTANGULO_SUSCRITO.Width, g)
         g.DrawString(txt, fuente, Brushes.DarkGreen, New RectangleF(RECTANGULO_SUSCRITO.X + (x_Pasto / 2), unRecConsumo, RECTANGULO_SUSCRITO.Width - x_Pasto - anchoConsumo, 15), formatoDerecho)
         currentValor = _potrero.CantidadOtrosAnimales()
-        fuente = GetBestFitFont(currentValor.ToString, New Font(fuenteNombreVaca, FontStyle.Bold), RECTANGULO_SUSCRITO.Width, g)
+        fuente = GetBestFitFont(currentValor.ToString, fuenteNegrita, RECTANGULO_SUSCRITO.Width, g)
         g.DrawString(currentValor.ToString, fuente, Brushes.Red, New RectangleF(RECTANGULO_SUSCRITO.X + RECTANGULO_SUSCRITO.Width - x_Pasto - anchoConsumo + (x_Pasto / 2), unRecConsumo, anchoConsumo, 15), formatoDerecho)
         totalCantidad = totalCantidad + currentValor
         unRecConsumo += 15
@@ -378,7 +387,7 @@ Public Class PrintingPotreros
         txt = PrintTranslator.GetTextFor("_intl_pot_Total_")
         fuente = GetBestFitFont(txt, fuenteNombreVaca, RECTANGULO_SUSCRITO.Width, g)
         g.DrawString(txt, fuente, Brushes.DarkGreen, New RectangleF(RECTANGULO_SUSCRITO.X + (x_Pasto / 2), unRecConsumo, RECTANGULO_SUSCRITO.Width - x_Pasto - anchoConsumo, 15), formatoDerecho)
-        fuente = GetBestFitFont(totalCantidad.ToString, New Font(fuenteNombreVaca, FontStyle.Bold), RECTANGULO_SUSCRITO.Width, g)
+        fuente = GetBestFitFont(totalCantidad.ToString, fuenteNegrita, RECTANGULO_SUSCRITO.Width, g)
         g.DrawString(totalCantidad.ToString, fuente, Brushes.Red, New RectangleF(RECTANGULO_SUSCRITO.X + RECTANGULO_SUSCRITO.Width - x_Pasto - anchoConsumo + (x_Pasto / 2), unRecConsumo, anchoConsumo, 15), formatoDerecho)
 
         Dim anchoCeldas As Integer = 15
@@ -395,7 +404,7 @@ Public Class PrintingPotreros
             ' separator.
             dotacionCaballo = (totalCantidad) / _potrero.Superficie()
             dotacion = dotacionCaballo.ToString("F") & " / Há"
-            fuente = GetBestFitFont(dotacion, New Font(fuenteNombreVaca, FontStyle.Bold), CType(RECTANGULO_SUSCRITO.Width / 2, Integer), g)
+            fuente = GetBestFitFont(dotacion, fuenteNegrita, CType(RECTANGULO_SUSCRITO.Width / 2, Integer), g)
             g.DrawString(dotacion, fuente, Brushes.Brown, New RectangleF(RECTANGULO_SUSCRITO.X + (x_Pasto / 2), RECTANGULO_SUSCRITO.Y + RECTANGULO_SUSCRITO.Height - numeroCeldaDiaria, (RECTANGULO_SUSCRITO.Width / 2) - x_Pasto, anchoCeldas), formatoIzquierdo)
         End If
         numeroCeldaDiaria = numeroCeldaDiaria + anchoCeldas
@@ -403,8 +412,15 @@ Public Class PrintingPotreros
         Dim dotacionProyectada As String
         dotacionProyectada = _potrero.Superficie.ToString("F") & " Há."
         ' Starts from a 16-pixel font and shrinks it to fit half the box width.
-        fuente = GetBestFitFont(dotacionProyectada, New Font(fuenteNombreVaca.FontFamily, 16, FontStyle.Bold, GraphicsUnit.Pixel), CType(RECTANGULO_SUSCRITO.Width / 2, Integer), g)
+        Dim fuenteSuperficie As New Font(fuenteNombreVaca.FontFamily, 16, FontStyle.Bold, GraphicsUnit.Pixel)
+        fuente = GetBestFitFont(dotacionProyectada, fuenteSuperficie, CType(RECTANGULO_SUSCRITO.Width / 2, Integer), g)
         g.DrawString(dotacionProyectada, fuente, Brushes.DarkBlue, New RectangleF(RECTANGULO_SUSCRITO.X + (x_Pasto / 2), RECTANGULO_SUSCRITO.Y + RECTANGULO_SUSCRITO.Height - numeroCeldaDiaria, (RECTANGULO_SUSCRITO.Width / 2) - x_Pasto, anchoCeldas), formatoIzquierdo)
+        fuenteSuperficie.Dispose()
+        fuenteNegrita.Dispose()
+        fuenteNombreVaca.Dispose()
+        brush.Dispose()
+        _brushGradiente2.Dispose()
+        _brushGradiente3.Dispose()
 
 
     End Sub
@@ -424,7 +440,7 @@ Public Class PrintingPotreros
         Else
             margenIzq = 20
             margenSup = 20
-            margenDer = ev.MarginBounds.Right - margenIzq
+            margenDer = margenIzq + ev.MarginBounds.Width - 10
         End If
 
         Dim fontTitulo As New Font(nombreFuente, 26, FontStyle.Bold)
@@ -689,6 +705,15 @@ Public Class PrintingPotreros
             currentPotreroID = 1
             estoyEnElPreview = False
         End If
+        fontTitulo.Dispose()
+        fontSubTitulo.Dispose()
+        fontDetalle.Dispose()
+        fontListadoTituloCabecera.Dispose()
+        _iconoAgua.Dispose()
+        _iconoArbol.Dispose()
+        _iconoPasto.Dispose()
+        brush.Dispose()
+        brush2.Dispose()
 
     End Sub
 
