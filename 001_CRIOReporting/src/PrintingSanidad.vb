@@ -36,6 +36,7 @@ Public Class PrintingSanidad
         Dim rightMargin As Single = ev.MarginBounds.Right
         Dim intMargen As Integer
         Dim posInicialTitulos As Integer
+        Dim posPrimerRegistro As Integer
 
         ' Default to this being the last page. Only the overflow branch below asks for another
         ' page.
@@ -98,6 +99,7 @@ Public Class PrintingSanidad
         '--------------------------------------------------------------------------------------------------------------------------
 
         posInicialTitulos = posInicialTitulos + heightParaUnRegistro
+        posPrimerRegistro = posInicialTitulos
         ' Description width is the page width minus 510. For example, a 650-wide margin area
         ' leaves 140 for the wrapped text.
         maxWidth = intl22 - intl21
@@ -121,6 +123,11 @@ Public Class PrintingSanidad
                 heightParaUnRegistro = CInt(sizeF1.Height)
             End If
 
+            ' Un registro mas alto que una pagina entera se recorta para que entre en esta pagina
+            If currentPageNumber > 1 AndAlso posInicialTitulos = posPrimerRegistro AndAlso posInicialTitulos + heightParaUnRegistro >= maxHeight Then
+                heightParaUnRegistro = CInt(maxHeight - posInicialTitulos) - 1
+            End If
+
             '-------------------------------------------------------------------------------------------
 
             If posInicialTitulos + heightParaUnRegistro < maxHeight Then
@@ -138,6 +145,7 @@ Public Class PrintingSanidad
                 elFontParaLaFecha = GetBestFitFont(anItem.Fecha.Date.ToString(PrintFormatoFecha), myAntFont, CInt(intl18 - intl17), ev.Graphics)
 
                 ev.Graphics.DrawString(anItem.Fecha.Date.ToString(PrintFormatoFecha), elFontParaLaFecha, Brushes.Black, New RectangleF(leftMargin, posInicialTitulos, intl18 - leftMargin, heightParaUnRegistro), formatoCentrado)
+                If elFontParaLaFecha IsNot myAntFont Then elFontParaLaFecha.Dispose()
                 ' The type label comes from a key built from the id. For example, id 3 gives
                 ' "_intl_EHR_TipoAntecedente3_".
                 ev.Graphics.DrawString(PrintTranslator.GetTextFor("_intl_EHR_TipoAntecedente" & anItem.IdTipoAntecedente.ToString() & "_"), myAntFont, Brushes.Black, New RectangleF(intl18, posInicialTitulos, intl20 - intl18, heightParaUnRegistro), formatoCentrado)
@@ -146,6 +154,7 @@ Public Class PrintingSanidad
 
                 elFontParaVeterinario = GetBestFitFont(anItem.Veterinario.Trim, myAntFont, CInt(rightMargin - intl22), ev.Graphics)
                 ev.Graphics.DrawString(anItem.Veterinario, elFontParaVeterinario, Brushes.Black, New RectangleF(intl22 + 5, posInicialTitulos, rightMargin - intl22, heightParaUnRegistro), formatoIzquierdo)
+                If elFontParaVeterinario IsNot myAntFont Then elFontParaVeterinario.Dispose()
 
                 posInicialTitulos = posInicialTitulos + heightParaUnRegistro
 
@@ -161,6 +170,8 @@ Public Class PrintingSanidad
 
         Loop
 
+        myAntFont.Dispose()
+        myAntFontBold.Dispose()
 
         If currentPageNumber = 1 Then
             ' Dividers are drawn after the rows so they run over the shading, from the top of the
