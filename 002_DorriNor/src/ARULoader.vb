@@ -62,12 +62,12 @@ Public Class ARULoader
     End Sub
 
     Private Sub btnExaminarAnimales_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExaminarAnimales.Click
-        OpenFileDialog1.ShowDialog()
+        If OpenFileDialog1.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Return
         Me.txtArchivoAnimales.Text = OpenFileDialog1.FileName()
     End Sub
 
     Private Sub btnExaminarCriadores_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExaminarCriadores.Click
-        OpenFileDialog1.ShowDialog()
+        If OpenFileDialog1.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Return
         Me.txtArchivoCriadores.Text = OpenFileDialog1.FileName()
     End Sub
 
