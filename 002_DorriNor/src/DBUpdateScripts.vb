@@ -149,9 +149,14 @@ Public Class DBUpdateScripts
             mod_exitosa = True
 
         Catch ex As Exception
-            ' Any failure, including columns that already exist, is swallowed and reported as
-            ' False. Version 1.1 then skips the data migration and is not recorded.
+            ' Columns that already exist from an earlier run count as added, so the data
+            ' migration still runs. Any other failure is thrown to the caller.
             Dim err_mesage As String = ex.Message
+            If ColumnasVersion_1_1_Existen(cmd) Then
+                mod_exitosa = True
+            Else
+                Throw
+            End If
 
         Finally
             cmd.Connection.Close()
@@ -160,6 +165,15 @@ Public Class DBUpdateScripts
 
         Return mod_exitosa
 
+    End Function
+
+    Private Function ColumnasVersion_1_1_Existen(ByVal cmd As OleDbCommand) As Boolean
+        Dim dataComp As New DataTable
+        cmd.CommandText = "SELECT * FROM Caballos WHERE 1=0"
+        Dim adaptador As New OleDbDataAdapter(cmd)
+        adaptador.Fill(dataComp)
+        Return dataComp.Columns.Contains("Raza") AndAlso dataComp.Columns.Contains("SeñaCabeza") _
+            AndAlso dataComp.Columns.Contains("SeñaCuerpo") AndAlso dataComp.Columns.Contains("SeñaPatas")
     End Function
 
     Private Function ActualizarDatosTablaCaballos() As Boolean
@@ -181,7 +195,7 @@ Public Class DBUpdateScripts
 
             For Each row As DataRow In dataCaballos.Rows
 
-                Dim Señas As String = row.Item("Señas")
+                Dim Señas As String = row.Item("Señas").ToString()
                 Dim separadores(0) As Char
                 separadores(0) = ","
                 ' The old Señas field held comma-separated markings in the order head, legs,
@@ -1185,11 +1199,11 @@ Public Class DBUpdateScripts
         Me.CargarTipoServicio()
 
         'cretaeFKs
-        resultadoCreacionOK = Me.CrearForeignKeys_3_0()
+        Me.CrearForeignKeys_3_0()
 
-        ' Only the foreign-key step's result decides whether 3.0 is recorded. That step
-        ' catches its own errors and returns False. When it fails the stored version stays at
-        ' 2.1, so the next start runs the whole 3.0 step again.
+        ' As in 2.0, the foreign-key step's result is ignored. That step catches its own
+        ' errors and writes them to the console. The whole 3.0 step cannot run twice, so the
+        ' version is recorded even when a constraint could not be added.
         If resultadoCreacionOK Then
             'Cambiar la version en la base
             ManagerBD.GetInstance.SetDBVersion(3, 0)
