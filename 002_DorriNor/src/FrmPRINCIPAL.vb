@@ -47,6 +47,7 @@ Public Class FrmPRINCIPAL
                 Application.DoEvents()
                 ' Exceptions on the UI thread go to UnhandledExceptionCatcher through this event
                 ' instead of ending Run. The Catch below sees only what this event does not take.
+                RemoveHandler Application.ThreadException, AddressOf UnhandledExceptionCatcher
                 AddHandler Application.ThreadException, AddressOf UnhandledExceptionCatcher
                 Application.Run(New FrmPRINCIPAL)
                 done = True
@@ -758,6 +759,7 @@ Public Class FrmPRINCIPAL
 
         b.Blend = MyBlend
         pevent.Graphics.FillRectangle(b, bound)
+        b.Dispose()
 
         Dim anchoImagen As Int32 = Me.ClientSize.Width
         Dim altoImagen As Int32 = Me.ClientSize.Height
@@ -805,6 +807,9 @@ Public Class FrmPRINCIPAL
         pevent.Graphics.DrawImage(imageDesc, rectDescripcion.X, rectDescripcion.Y + rectDescripcion.Height - 60, 64, 64)
 
         pevent.Graphics.DrawString(descripcion, fontDescripcion, Brushes.Black, rectDescripcion)
+        fontTitulo.Dispose()
+        fontDescripcion.Dispose()
+        sf.Dispose()
 
     End Sub
 
@@ -853,11 +858,12 @@ Public Class FrmPRINCIPAL
         filtroAtrasadas.agregarCondicion("Realizada", MGFiltro.Operador.Igual, False)
         filtroAtrasadas.agregarCondicion("Fecha", MGFiltro.Operador.Menor, Date.Today)
 
-        Dim tareasHOY As Collection
+        Dim tareasHOY As New Collection
         Try
             tareasHOY = CTarea.GetTareas(filtroPendientes)
         Catch ex As Exception
             Dim d As String = ex.Message
+            EscribirBitacora(ex)
         End Try
 
         Dim tareasProximas As Collection = CTarea.GetTareas(filtroHoy)
@@ -996,6 +1002,7 @@ Public Class FrmPRINCIPAL
     ''' 30 pixels above the bottom. Maximized at 1280 wide, posBotones = 1280 - 30 - 172 = 1078.
     ''' </summary>
     Protected Overrides Sub OnSizeChanged(ByVal e As System.EventArgs)
+        MyBase.OnSizeChanged(e)
         Dim marginX As Integer = 30
 
         posBotones = Me.ClientSize.Width - marginX - btnBuscador.Width
