@@ -27,6 +27,7 @@ Public Class InfoMessage
         ' The 500 cap limits the measured height, so the window stops growing for long messages.
         Dim sizef As SizeF = g.MeasureString(texto, Me.Font, New SizeF(Me.lblTexto.Width, 500), stringFormat)
         alto = CInt(sizef.Height)
+        g.Dispose()
 
         ' The 15 covers Panel2's dock padding (top 10 plus bottom 5). Example: a measured 32 gives
         ' 20 + 39 + 32 + 15 = 106.
@@ -97,6 +98,7 @@ Public Class InfoMessage
         Dim g As Graphics = Me.lblTexto.CreateGraphics
         Dim sizef As SizeF = g.MeasureString(texto, Me.Font, New SizeF(Me.lblTexto.Width, 500), stringFormat)
         alto = CInt(sizef.Height)
+        g.Dispose()
         Me.Height = Me.panelArriba.Height + Me.panelBotones.Height + alto + 15
         If pTitulo.Trim.Length > 0 Then
             Me.Label1.Text = " " + pTitulo
@@ -148,6 +150,7 @@ Public Class InfoMessage
         Dim g As Graphics = Me.lblTexto.CreateGraphics
         Dim sizef As SizeF = g.MeasureString(texto, Me.Font, New SizeF(Me.lblTexto.Width, 500), stringFormat)
         alto = CInt(sizef.Height)
+        g.Dispose()
 
         Me.Height = Me.panelArriba.Height + Me.panelBotones.Height + alto + 15
         Me.Label1.Text = "CRIO"
@@ -184,7 +187,10 @@ Public Class InfoMessage
         linGrBrush.Blend = blend
 
         pevent.Graphics.FillRectangle(linGrBrush, r)
-        pevent.Graphics.DrawRectangle(New Pen(Color.Black, 2), rRed)
+        Using borderPen As New Pen(Color.Black, 2)
+            pevent.Graphics.DrawRectangle(borderPen, rRed)
+        End Using
+        linGrBrush.Dispose()
     End Sub
     '----------------------------------------------------------------------------------------
 #End Region
@@ -224,11 +230,9 @@ Public Class InfoMessage
         If e.Button = MouseButtons.Left Then
             ' The offset is the negated grab point, so the window keeps the same spot under the
             ' cursor while dragging.
-            Dim x As Integer = 0 - e.X - _
-            SystemInformation.FrameBorderSize.Width
-            Dim y As Integer = 0 - e.Y - _
-            SystemInformation.CaptionHeight - _
-            SystemInformation.FrameBorderSize.Height
+            Dim grab As Point = Me.PointToClient(Me.Label1.PointToScreen(e.Location))
+            Dim x As Integer = 0 - grab.X
+            Dim y As Integer = 0 - grab.Y
             Me.mouseOffset = New Point(x, y)
             Me.isMouseDown = True
         End If
