@@ -63,7 +63,9 @@ Partial Public Class MGBitacora
         ' The extra line makes the measured height one text line taller than the notes.
         Dim observacionesEjercicio2 As String = observacionesEjercicio & Environment.NewLine & "                 _"
         ' Measured text wraps at the control width and is capped at 500 pixels high.
-        medidaobs = obsPanel.CreateGraphics.MeasureString(observacionesEjercicio2, Me.Font, New SizeF(Me.Width, 500), Me.strFormat)
+        Using g As System.Drawing.Graphics = obsPanel.CreateGraphics
+            medidaobs = g.MeasureString(observacionesEjercicio2, Me.Font, New SizeF(Me.Width, 500), Me.strFormat)
+        End Using
         altoObs = medidaobs.Height
 
         ' Adds 10 percent, e.g. 40 becomes 44.
@@ -108,6 +110,7 @@ Partial Public Class MGBitacora
         myLinearGradientBrush.Blend = myBlend
 
         e.Graphics.FillRectangle(myLinearGradientBrush, myRect)
+        myLinearGradientBrush.Dispose()
 
     End Sub
 
@@ -118,6 +121,7 @@ Partial Public Class MGBitacora
             myRect, Drawing.Color.LightSteelBlue, Drawing.Color.WhiteSmoke, _
             System.Drawing.Drawing2D.LinearGradientMode.BackwardDiagonal)
         e.Graphics.FillRectangle(myLinearGradientBrush, myRect)
+        myLinearGradientBrush.Dispose()
 
     End Sub
 
