@@ -71,7 +71,9 @@ Public Class MGBitacoraResistencia
             Label1.Text = _observacion
             ' The extra line of padded text adds one line of height below the observation. The
             ' label's width limits the wrapping, and the height is capped at 500.
-            altoObservacion = Label1.CreateGraphics.MeasureString(_observacion + System.Environment.NewLine + "                 _", Me.Font, New SizeF(Label1.Width, 500), strFormat).Height
+            Using g As Graphics = Label1.CreateGraphics
+                altoObservacion = g.MeasureString(_observacion + System.Environment.NewLine + "                 _", Label1.Font, New SizeF(Label1.Width, 500), strFormat).Height
+            End Using
             ' The panel is never shorter than the caption, so the caption is never clipped.
             If altoObservacion < lblObservaciones.Height Then
                 altoObservacion = lblObservaciones.Height
@@ -100,6 +102,7 @@ Public Class MGBitacoraResistencia
         linear.Blend = blend
 
         e.Graphics.FillRectangle(linear, rect)
+        linear.Dispose()
     End Sub
 
     Private Sub PanelBitacora_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles PanelBitacora.Paint
@@ -107,6 +110,7 @@ Public Class MGBitacoraResistencia
         Dim linear As New System.Drawing.Drawing2D.LinearGradientBrush(rect, Color.LightSteelBlue, Color.WhiteSmoke, System.Drawing.Drawing2D.LinearGradientMode.BackwardDiagonal)
 
         e.Graphics.FillRectangle(linear, rect)
+        linear.Dispose()
     End Sub
 
 End Class
