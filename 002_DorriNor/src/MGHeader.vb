@@ -90,6 +90,10 @@ Public Class MGHeader
         ' x 127.
         pevent.Graphics.DrawString(_text, f, Brushes.Black, leftOffset + 100 + 12, topOffset + 7)
         pevent.Graphics.DrawString(_text, f, Brushes.White, leftOffset + 100 + 11, topOffset + 6)
+        f.Dispose()
+        gp.Dispose()
+        p.Dispose()
+        br.Dispose()
     End Sub
 
     Private Sub MGHeader_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
