@@ -129,6 +129,7 @@ Public Class MGNavegador
                 Case "POTREROS"
                     MsgBox("POTREROS")
             End Select
+            If Not frmProx Is Nothing Then frmProx.Dispose()
 
             ' Raised for every value, including the no-parents case and unmatched values.
             RaiseEvent AccionEjecutada(Me)
