@@ -23,9 +23,9 @@ Partial Public Class frmIngresoMultipleSeñas
                 newS.Nombre = unRowS.Trim
                 newS.Tipo = tipoS
                 newS.CrearActualizarRegistro()
-                Me.Close()
             End If
         Next
+        Me.Close()
     End Sub
 
     Private Sub btnSalir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSalir.Click
