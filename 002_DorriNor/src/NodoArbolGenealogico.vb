@@ -184,6 +184,7 @@ Public Class NodoArbolGenealogico
             ' InvalidCastException.
             arbolg.inicializoVentanaArbolGen()
         End If
+        ingresoRapido.Dispose()
 
     End Sub
     Private Sub btnSeleccionar_Click(ByVal sender As Object, ByVal e As System.EventArgs) _
@@ -217,6 +218,7 @@ Public Class NodoArbolGenealogico
             Dim arbolg As IArbolGenealogico = ParentForm
             arbolg.inicializoVentanaArbolGen()
         End If
+        ingresoRapido.Dispose()
     End Sub
 
     Private Sub pnlCategoria_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) _
@@ -241,6 +243,7 @@ Public Class NodoArbolGenealogico
         brush.Blend = blend
 
         e.Graphics.FillRectangle(brush, rect)
+        brush.Dispose()
 
         If Not iconoCategoria Is Nothing Then
             ' The icon goes under the text, so the abbreviation stays readable over it.
@@ -253,7 +256,9 @@ Public Class NodoArbolGenealogico
             g.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
             Dim m As New Drawing2D.Matrix(0.25, 0, 0, 0.25, 1, 1)
             g.Transform = m
-            g.DrawString(txtCategoria, fontCategorias, New Drawing.SolidBrush(Drawing.Color.FromArgb(200, Drawing.Color.Black)), 0, 0, StringFormat.GenericTypographic)
+            Using sombra As New Drawing.SolidBrush(Drawing.Color.FromArgb(200, Drawing.Color.Black))
+                g.DrawString(txtCategoria, fontCategorias, sombra, 0, 0, StringFormat.GenericTypographic)
+            End Using
             g.Dispose()
             e.Graphics.InterpolationMode = Drawing2D.InterpolationMode.HighQualityBicubic
             e.Graphics.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
@@ -266,7 +271,9 @@ Public Class NodoArbolGenealogico
             g.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
             Dim m As New Drawing2D.Matrix(0.25, 0, 0, 0.25, 1, 1)
             g.Transform = m
-            g.DrawString(txtCategoria, fontCategorias, New Drawing.SolidBrush(Drawing.Color.FromArgb(200, Drawing.Color.Black)), 0, 0, StringFormat.GenericTypographic)
+            Using sombra As New Drawing.SolidBrush(Drawing.Color.FromArgb(200, Drawing.Color.Black))
+                g.DrawString(txtCategoria, fontCategorias, sombra, 0, 0, StringFormat.GenericTypographic)
+            End Using
             g.Dispose()
             e.Graphics.InterpolationMode = Drawing2D.InterpolationMode.HighQualityBicubic
             e.Graphics.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
