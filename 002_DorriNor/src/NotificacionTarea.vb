@@ -4,6 +4,7 @@ Public Class NotificacionTarea
     Private imgLuzApagada As Image
     Private imgLuz As Image
     Private imgLuzOver As Image
+    Private fntEtiqueta As Font
 
     Public Sub New()
 
@@ -51,12 +52,18 @@ Public Class NotificacionTarea
     Private Sub PicBoxPrioridad_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles PicBoxPrioridad.MouseEnter, lblDescripcionTarea.MouseEnter
         Me.PicBoxPrioridad.Image = imgLuzOver
         Me.lblDescripcionTarea.ForeColor = Color.DarkRed
-        Me.lblDescripcionTarea.Font = New Font(Me.Font, FontStyle.Bold)
+        Dim fntAnterior As Font = fntEtiqueta
+        fntEtiqueta = New Font(Me.Font, FontStyle.Bold)
+        Me.lblDescripcionTarea.Font = fntEtiqueta
+        If fntAnterior IsNot Nothing Then fntAnterior.Dispose()
     End Sub
     Private Sub PicBoxPrioridad_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles PicBoxPrioridad.MouseLeave, lblDescripcionTarea.MouseLeave
         Me.PicBoxPrioridad.Image = imgLuz
         Me.lblDescripcionTarea.ForeColor = Color.Black
-        Me.lblDescripcionTarea.Font = New Font(Me.Font, FontStyle.Regular)
+        Dim fntAnterior As Font = fntEtiqueta
+        fntEtiqueta = New Font(Me.Font, FontStyle.Regular)
+        Me.lblDescripcionTarea.Font = fntEtiqueta
+        If fntAnterior IsNot Nothing Then fntAnterior.Dispose()
     End Sub
     Private Sub lblDescripcionTarea_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictBoxVerTarea.Click, PicBoxPrioridad.Click, lblDescripcionTarea.Click
         ' Listeners get the row itself, not the task.
