@@ -137,7 +137,7 @@ Public Class SincronizadorWebEd
 
 				dt.Rows.Add(dr)
 			Catch ex As Exception
-				Dim msg As String = ex.Message
+				MsgBox(ex.Message)
 			End Try
 
 		End If
