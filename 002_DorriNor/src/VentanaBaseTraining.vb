@@ -26,6 +26,7 @@ Public Class VentanaBaseTraining
         myBrush.Blend = FillPat
 
         pevent.Graphics.FillRectangle(myBrush, rRect)
+        myBrush.Dispose()
 
     End Sub
 
