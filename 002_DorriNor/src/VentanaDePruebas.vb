@@ -28,7 +28,9 @@ Partial Public Class VentanaDePruebas
         Dim p As Point = New Point(20, 20)
         Dim gp As GraphicsPath = New GraphicsPath
 
-        gp.AddString("Text Halo", New FontFamily("Verdana"), 0, 100, p, StringFormat.GenericTypographic)
+        Dim ff As FontFamily = New FontFamily("Verdana")
+        gp.AddString("Text Halo", ff, 0, 100, p, StringFormat.GenericTypographic)
+        ff.Dispose()
 
         Dim g2 As Graphics = Graphics.FromImage(b)
         g2.SmoothingMode = SmoothingMode.AntiAlias
@@ -40,14 +42,19 @@ Partial Public Class VentanaDePruebas
         g2.DrawPath(wp, gp)
         g2.FillPath(System.Drawing.Brushes.Yellow, gp)
         g2.Dispose()
+        wp.Dispose()
+        m.Dispose()
 
-        e.Graphics.Transform = New Matrix(1, 0, 0, 1, 50, 50)
+        Dim m2 As Matrix = New Matrix(1, 0, 0, 1, 50, 50)
+        e.Graphics.Transform = m2
+        m2.Dispose()
         e.Graphics.SmoothingMode = SmoothingMode.AntiAlias
         e.Graphics.InterpolationMode = InterpolationMode.HighQualityBicubic
         e.Graphics.DrawImage(b, ClientRectangle, 0, 0, b.Width, b.Height, GraphicsUnit.Pixel)
 
         e.Graphics.FillPath(Brushes.Black, gp)
         gp.Dispose()
+        b.Dispose()
 
     End Sub
 
