@@ -57,7 +57,9 @@ Public Class VisorDeImagenes
 
         imagenes = Nothing
         imagenes = fotos
+        Dim imagenPrevia As Image = PictureBox1.Image
         PictureBox1.Image = Nothing
+        If imagenPrevia IsNot Nothing Then imagenPrevia.Dispose()
         PictureBox1.BackColor = Color.WhiteSmoke
         ButtonIzq.IconoBoton = imgIzquierda
         ' The first photo is shown, so there is never a previous one here. The empty branch relies
@@ -209,7 +211,9 @@ Public Class VisorDeImagenes
         nSza.Width = anchoOriginal
         PictureBox1.Size = nSza
 
+        Dim anterior As Image = PictureBox1.Image
         PictureBox1.Image = imagen
+        If anterior IsNot Nothing AndAlso anterior IsNot imagen Then anterior.Dispose()
 
         Dim dSza As New Size 'Tamaño del displacement
         Dim nSzi As New Size 'Tamaño de la imagen guardada
