@@ -456,6 +456,7 @@ Public Class frmABMEstablos
         'activar pnl configuracion
         pnlConfiguracion.Enabled = True
         pnlEjemplo.Enabled = True
+        btnEliminar.Enabled = False
     End Sub
 
     Private Sub btnEliminar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEliminar.Click
