@@ -70,6 +70,7 @@ Partial Public Class frmABMGrupos
         If f.ShowDialog = DialogResult.OK Then
             CargarListaGrupos()
         End If
+        f.Dispose()
 
     End Sub
 
@@ -80,6 +81,7 @@ Private Sub btnModificar_Click(ByVal sender As System.Object, ByVal e As System.
         If f.ShowDialog = DialogResult.OK Then
             CargarListaGrupos()
         End If
+        f.Dispose()
     End If
 
 End Sub
