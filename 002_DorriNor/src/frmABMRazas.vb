@@ -70,6 +70,7 @@ Public Class frmABMRazas
     Private Sub btnNueva_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNueva.Click
         Dim frmAgregar As New frmAgregarModificarRaza
         Dim result As DialogResult = frmAgregar.ShowDialog()
+        frmAgregar.Dispose()
         If result = Windows.Forms.DialogResult.OK Then
             CargarGrilla()
             CargarCombo()
@@ -82,6 +83,7 @@ Public Class frmABMRazas
 
         Dim frmModificar As New frmAgregarModificarRaza(lvRazas.SelectedItems(0).Tag)
         Dim result As DialogResult = frmModificar.ShowDialog()
+        frmModificar.Dispose()
         If result = Windows.Forms.DialogResult.OK Then
             CargarGrilla()
             CargarCombo()
@@ -111,6 +113,7 @@ Public Class frmABMRazas
     Private Sub lnkIngresoMasivo_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lnkIngresoMasivo.LinkClicked
         Dim frm As New frmIngresoMultipleRazas()
         frm.ShowDialog(Me)
+        frm.Dispose()
         ' Unlike add and edit, the grid and combo reload whatever the bulk-entry dialog returns.
         CargarGrilla()
         CargarCombo()
