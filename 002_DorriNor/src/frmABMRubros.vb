@@ -64,20 +64,22 @@ Partial Public Class frmABMRubros
         ' MultiSelect is off, so item 0 is the only selection. With no row selected, nothing
         ' happens.
         If Me.ListView1.SelectedItems.Count > 0 Then
-            Dim frmTemp As New frmAgregarModificarRubro(CType(Me.ListView1.SelectedItems(0).Tag, Rubro))
-            ' The list is reloaded only on OK. If the dialog is cancelled, the rows stay as they
-            ' are.
-            If frmTemp.ShowDialog(Me) = DialogResult.OK Then
-                cargarListaDeRubros()
-            End If
+            Using frmTemp As New frmAgregarModificarRubro(CType(Me.ListView1.SelectedItems(0).Tag, Rubro))
+                ' The list is reloaded only on OK. If the dialog is cancelled, the rows stay as they
+                ' are.
+                If frmTemp.ShowDialog(Me) = DialogResult.OK Then
+                    cargarListaDeRubros()
+                End If
+            End Using
         End If
     End Sub
 
     Private Sub btnAgregar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAgregar.Click
-        Dim frmTemp As New frmAgregarModificarRubro()
-        If frmTemp.ShowDialog(Me) = DialogResult.OK Then
-            cargarListaDeRubros()
-        End If
+        Using frmTemp As New frmAgregarModificarRubro()
+            If frmTemp.ShowDialog(Me) = DialogResult.OK Then
+                cargarListaDeRubros()
+            End If
+        End Using
     End Sub
 
     Private Sub btnEliminar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEliminar.Click
