@@ -148,6 +148,7 @@ Partial Public Class frmABMSeniasParticulares
                 CargarSeñasPatas()
             End If
         End If
+        frmNew.Dispose()
     End Sub
 
     ''' <summary>
@@ -183,6 +184,7 @@ Partial Public Class frmABMSeniasParticulares
                     CargarSeñasPatas()
                 End If
             End If
+            frmModif.Dispose()
         End If
 
     End Sub
@@ -232,18 +234,21 @@ Partial Public Class frmABMSeniasParticulares
         ' saved before a cancel still show.
         Dim frm As New frmIngresoMultipleSeñas(Senia.TipoSenia.cuerpo)
         frm.ShowDialog(Me)
+        frm.Dispose()
         CargarSeñasCuerpo()
     End Sub
 
     Private Sub lnkIngMasCabeza_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lnkIngMasCabeza.LinkClicked
         Dim frm As New frmIngresoMultipleSeñas(Senia.TipoSenia.Cabeza)
         frm.ShowDialog(Me)
+        frm.Dispose()
         CargarSeñasCabeza()
     End Sub
 
     Private Sub lnkIngMasPatas_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lnkIngMasPatas.LinkClicked
         Dim frm As New frmIngresoMultipleSeñas(Senia.TipoSenia.patas)
         frm.ShowDialog(Me)
+        frm.Dispose()
         CargarSeñasPatas()
     End Sub
 End Class
