@@ -88,8 +88,8 @@ Public Class frmAddAsiento
             If Not rubroSel.esEntrada Then
                 monto = -monto
             End If
-            ' A missing or empty collection falls through to a single general-ledger entry with no
-            ' horse.
+            ' A missing or empty collection falls through to a single entry, for caballoActual when
+            ' set, else a general-ledger entry with no horse.
             If Not Me.caballosInv Is Nothing AndAlso caballosInv.Count <> 0 Then
                 Dim idC As String = ""
                 If Me.esDividido Then
@@ -128,7 +128,7 @@ Public Class frmAddAsiento
                     .Fecha = CDate(Me.dtpFecha.Value.Date)
                     .Descripcion = Me.txbDescripcion.Text.Trim
                     ' An empty oidC means the entry belongs to no horse.
-                    .oidC = ""
+                    If Me.caballoActual Is Nothing Then .oidC = "" Else .oidC = Me.caballoActual.oid
                     .Monto = monto
                     .RubroAsiento = rubroSel
                     .CrearActualizarRegistro()
