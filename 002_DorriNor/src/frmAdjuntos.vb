@@ -32,7 +32,12 @@ Public Class frmAdjuntos
         Dim adjuntos As Collection = Adjunto.GetAdjuntos(filtro)
 
         ' Rebuilds the panel from scratch on every load, add or removal.
+        Dim controlesViejos(pnlAdjuntos.Controls.Count - 1) As Control
+        pnlAdjuntos.Controls.CopyTo(controlesViejos, 0)
         pnlAdjuntos.Controls.Clear()
+        For Each controlViejo As Control In controlesViejos
+            controlViejo.Dispose()
+        Next
         Dim unAdjunto As Adjunto
         If adjuntos.Count > 0 Then
             ' Shows at most five rows; AutoScroll scrolls the rest. For example, 3 attachments
@@ -71,8 +76,10 @@ Public Class frmAdjuntos
     End Sub
 
     Private Sub lnkAgregarAdjunto_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lnkAgregarAdjunto.LinkClicked
-        Dim agregadorNuevo As New frmAgregarModificarAdjunto(currentCaballo)
-        Dim result As DialogResult = agregadorNuevo.ShowDialog(Me)
+        Dim result As DialogResult
+        Using agregadorNuevo As New frmAgregarModificarAdjunto(currentCaballo)
+            result = agregadorNuevo.ShowDialog(Me)
+        End Using
         ' Cancelling the dialog leaves the list as it was.
         If result = DialogResult.OK Then
             Me.CargarListaAdjuntos()
