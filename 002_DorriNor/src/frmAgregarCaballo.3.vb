@@ -36,6 +36,7 @@ Partial Public Class frmAgregarCaballo
         Dim lstCategorias As Collection = Categoria.GetCategorias(Nothing)
         ' The blank first item, with index -1 and no tag, stands for "no category". The reset
         ' selects it with index 0.
+        ComboCategoria.Items.Clear()
         ComboCategoria.Items.Add(New ImageComboItem("", -1, False, Me.ForeColor, Nothing))
         For Each Categoria As Categoria In lstCategorias
             ComboCategoria.Items.Add(New ImageComboItem(Categoria.Nombre, Categoria.IndiceImagen, False, Me.ForeColor, Categoria))
@@ -278,7 +279,7 @@ Partial Public Class frmAgregarCaballo
                 caballoActual.Categoria = CType(CType(ComboCategoria.SelectedItem, ImageComboItem).Tag, Categoria)
             End If
             ' BU is "NO" whenever the horse is not registered or has no BU. EstaInscripto is
-            ' written only in the first two branches.
+            ' written in every branch.
             If Not CheckInscripto.Checked Then
                 caballoActual.BU = "NO"
                 caballoActual.EstaInscripto = False
@@ -288,10 +289,13 @@ Partial Public Class frmAgregarCaballo
                     caballoActual.EstaInscripto = True
                 Else
                     caballoActual.BU = "NO"
+                    caballoActual.EstaInscripto = True
                 End If
             End If
             caballoActual.RP = TBRP.Text
-            caballoActual.Pelo = CType(ComboPelos.SelectedItem, DataRowView).Item("Nombre")
+            If ComboPelos.SelectedItem IsNot Nothing Then
+                caballoActual.Pelo = CType(ComboPelos.SelectedItem, DataRowView).Item("Nombre")
+            End If
             caballoActual.Asociacion = CType(ComboAsociacion.SelectedItem, DataRowView).Item("Nombre")
             caballoActual.SeñasCabeza = CType(Me.ComboSeñasCabeza.SelectedItem, DataRowView).Item("Senia")
             caballoActual.SeñasCuerpo = CType(Me.ComboSeñasCuerpo.SelectedItem, DataRowView).Item("Senia")
@@ -389,6 +393,10 @@ Partial Public Class frmAgregarCaballo
         End If
         If Not CheckInscripto.Checked Then
             caballoActual.BU = "NO"
+            caballoActual.EstaInscripto = False
+        ElseIf CheckSinBU.Checked Then
+            caballoActual.BU = "NO"
+            caballoActual.EstaInscripto = True
         Else
             caballoActual.BU = TBBU.Text
             caballoActual.EstaInscripto = True
@@ -537,16 +545,20 @@ Partial Public Class frmAgregarCaballo
         If frmC.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
             ' Both combos are reloaded from the same list, so a new breeder also appears as a
             ' possible owner.
+            Dim propietarioPrevio As String = CStr(ComboPropietario.SelectedItem)
             cargoCombosCriadores()
             ComboCriador.SelectedIndex = ComboCriador.FindStringExact(frmC.ultimoCriador)
+            ComboPropietario.SelectedIndex = ComboPropietario.FindStringExact(propietarioPrevio)
         End If
     End Sub
 
     Private Sub btnAgregarPropietario_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAgregarPropietario.Click
         Dim frmC As New frmQuickCriador
         If frmC.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
+            Dim criadorPrevio As String = CStr(ComboCriador.SelectedItem)
             cargoCombosCriadores()
             ComboPropietario.SelectedIndex = ComboPropietario.FindStringExact(frmC.ultimoCriador)
+            ComboCriador.SelectedIndex = ComboCriador.FindStringExact(criadorPrevio)
         End If
     End Sub
 #End Region
