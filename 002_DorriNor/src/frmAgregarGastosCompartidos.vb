@@ -185,11 +185,12 @@ Public Class frmAgregarGastosCompartidos
             ' key.
             colCaballos.Add(c, c.oidCaballo)
         Next
-        Dim ifrm As New frmAddAsiento(colCaballos, True)
-        ' The form closes only on OK; on cancel the selection stays for another attempt.
-        If ifrm.ShowDialog(Me) = DialogResult.OK Then
-            Me.Close()
-        End If
+        Using ifrm As New frmAddAsiento(colCaballos, True)
+            ' The form closes only on OK; on cancel the selection stays for another attempt.
+            If ifrm.ShowDialog(Me) = DialogResult.OK Then
+                Me.Close()
+            End If
+        End Using
     End Sub
 
     Private Sub btnSalir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSalir.Click
@@ -197,16 +198,17 @@ Public Class frmAgregarGastosCompartidos
     End Sub
 
     Private Sub btnAgregarALista_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnAgregarALista.Click
-        Dim frmSelCaballo As New frmSeleccCaballo(True)
-        frmSelCaballo.ShowDialog(Me)
+        Using frmSelCaballo As New frmSeleccCaballo(True)
+            frmSelCaballo.ShowDialog(Me)
 
-        Dim c As GalriRel.CCaballo
-        For Each c In frmSelCaballo.ListaSeleccionados
-            ' Horses already in the set are skipped, so adding merges with the current list.
-            If Not hashCaballos.Contains(c.oidCaballo) Then
-                hashCaballos.Add(c.oidCaballo, c)
-            End If
-        Next
+            Dim c As GalriRel.CCaballo
+            For Each c In frmSelCaballo.ListaSeleccionados
+                ' Horses already in the set are skipped, so adding merges with the current list.
+                If Not hashCaballos.Contains(c.oidCaballo) Then
+                    hashCaballos.Add(c.oidCaballo, c)
+                End If
+            Next
+        End Using
         Me.CargarCaballos()
 
     End Sub
@@ -220,15 +222,16 @@ Public Class frmAgregarGastosCompartidos
     End Sub
 
     Private Sub lnkSeleccionarCaballos_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lnkSeleccionarCaballos.LinkClicked
-        Dim frmSelCaballo As New frmSeleccCaballo(True)
-        frmSelCaballo.ShowDialog(Me)
+        Using frmSelCaballo As New frmSeleccCaballo(True)
+            frmSelCaballo.ShowDialog(Me)
 
-        Dim c As GalriRel.CCaballo
-        For Each c In frmSelCaballo.ListaSeleccionados
-            If Not hashCaballos.Contains(c.oidCaballo) Then
-                hashCaballos.Add(c.oidCaballo, c)
-            End If
-        Next
+            Dim c As GalriRel.CCaballo
+            For Each c In frmSelCaballo.ListaSeleccionados
+                If Not hashCaballos.Contains(c.oidCaballo) Then
+                    hashCaballos.Add(c.oidCaballo, c)
+                End If
+            Next
+        End Using
         Me.CargarCaballos()
     End Sub
 End Class
