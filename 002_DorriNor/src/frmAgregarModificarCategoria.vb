@@ -41,9 +41,12 @@ Partial Public Class frmAgregarModificarCategoria
             objCategoria = New Categoria
         Else
             ' When editing, the fields below are written into the caller's own categoria before
-            ' saving, so they stay changed even if the save fails.
+            ' saving, and are put back if the save fails.
             objCategoria = Me.currentCategoria
         End If
+        Dim nombreAnterior As String = objCategoria.Nombre
+        Dim abreviaturaAnterior As String = objCategoria.Abreviatura
+        Dim indiceAnterior As Integer = objCategoria.IndiceImagen
 
         ' A name of only spaces counts as empty.
         If txbCategoria.Text.Trim.Length = 0 Then
@@ -73,6 +76,9 @@ Partial Public Class frmAgregarModificarCategoria
             Me.Close()
         Else
             Dim aviso As New InfoMessage(300, "CRIO", String.Format(MetodosShared.Traductor.GetTextFor("_intl_Categoria_YaExisteLaCategoria_"), objCategoria.Nombre), InfoMessage.ImagenAMostrar.Information, False, True)
+            objCategoria.Nombre = nombreAnterior
+            objCategoria.Abreviatura = abreviaturaAnterior
+            objCategoria.IndiceImagen = indiceAnterior
             txbCategoria.SelectAll()
             Exit Sub
         End If
