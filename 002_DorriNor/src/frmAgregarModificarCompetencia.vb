@@ -74,8 +74,8 @@ Public Class frmAgregarModificarCompetencia
             Me.DateTimePicker1.Value = compAMod.Fecha
             Me.txtJinete.Text = compAMod.Jinete
             Dim pos As Integer
-            pos = cbTipoCompetencia.FindString(compAMod.Tipo, -1)
-            ' FindString matches by prefix. When no match is found (-1), the first type is shown
+            pos = cbTipoCompetencia.FindStringExact(compAMod.Tipo, -1)
+            ' FindStringExact matches the whole name. When no match is found (-1), the first type is shown
             ' instead.
             If pos > 0 Then cbTipoCompetencia.SelectedItem = cbTipoCompetencia.Items(pos) Else cbTipoCompetencia.SelectedIndex = 0
         End If
@@ -92,6 +92,7 @@ Public Class frmAgregarModificarCompetencia
 
 
         End If
+        frmTiposComp.Dispose()
 
     End Sub
 End Class
