@@ -317,6 +317,7 @@ Public Class frmAgregarModificarDefinicion
 
         Else
 
+            e.CancelEdit = True
             e.Node.Text = e.Node.Text
         End If
 
