@@ -123,6 +123,15 @@ Public Class frmAgregarModificarHerrado
                     currentHerraje.oidCaballo = currentCaballo.oidCaballo
                 End If
             End If
+            Dim antCorreccion As Boolean = currentHerraje.EsCorreccionAplomos
+            Dim antAnterior As Boolean = currentHerraje.EsHerrajeAnterior
+            Dim antPosterior As Boolean = currentHerraje.EsHerrajePosterior
+            Dim antEspecial As Boolean = currentHerraje.EsHerrajeEspecial
+            Dim antDescripcion As String = currentHerraje.DescripcionHerrajeEspecial
+            Dim antFecha As Date = currentHerraje.Fecha
+            Dim antHerrador As String = currentHerraje.Herrador
+            Dim antObservaciones As String = currentHerraje.Observaciones
+            Dim antProximaFecha As Date = currentHerraje.ProximaFecha
             currentHerraje.EsCorreccionAplomos = Me.CheckCorreccion.Checked
             currentHerraje.EsHerrajeAnterior = Me.CheckAnteriores.Checked
             currentHerraje.EsHerrajePosterior = Me.CheckPosteriores.Checked
@@ -148,6 +157,15 @@ Public Class frmAgregarModificarHerrado
                 Else
                     ' The caller sees Cancel when the save fails, the same result as a plain
                     ' cancel.
+                    currentHerraje.EsCorreccionAplomos = antCorreccion
+                    currentHerraje.EsHerrajeAnterior = antAnterior
+                    currentHerraje.EsHerrajePosterior = antPosterior
+                    currentHerraje.EsHerrajeEspecial = antEspecial
+                    currentHerraje.DescripcionHerrajeEspecial = antDescripcion
+                    currentHerraje.Fecha = antFecha
+                    currentHerraje.Herrador = antHerrador
+                    currentHerraje.Observaciones = antObservaciones
+                    currentHerraje.ProximaFecha = antProximaFecha
                     Me.DialogResult = Windows.Forms.DialogResult.Cancel
                 End If
             Else
