@@ -80,7 +80,11 @@ Public Class frmAgregarModificarImagen
         tamañoOriginal.Height = 148
         tamañoOriginal.Width = 212
 
-        PictureBox1.Image = Drawing.Image.FromFile(ruta)
+        Dim imagenAnterior As Drawing.Image = PictureBox1.Image
+        PictureBox1.Image = Drawing.Image.FromStream(New MemoryStream(File.ReadAllBytes(ruta)))
+        If imagenAnterior IsNot Nothing Then
+            imagenAnterior.Dispose()
+        End If
 
         originalImageSize = PictureBox1.Image.Size
         scaleRatio = originalImageSize.Height / originalImageSize.Width
@@ -90,8 +94,9 @@ Public Class frmAgregarModificarImagen
             PictureBox1.Width = 212
             PictureBox1.Height = CInt(212 * scaleRatio)
         Else
-            ' Only the width changes here; the height keeps whatever value it had before.
+            ' The width is scaled and the height takes the full preview height.
             PictureBox1.Width = nAlturaEscalada
+            PictureBox1.Height = tamañoOriginal.Height
         End If
     End Sub
 
@@ -131,6 +136,13 @@ Public Class frmAgregarModificarImagen
                                             InfoMessage.ImagenAMostrar.Information, False, True)
 
 
+        End If
+    End Sub
+
+    Private Sub frmAgregarModificarImagen_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Disposed
+        If PictureBox1.Image IsNot Nothing Then
+            PictureBox1.Image.Dispose()
+            PictureBox1.Image = Nothing
         End If
     End Sub
 
