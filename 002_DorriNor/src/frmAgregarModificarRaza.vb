@@ -53,8 +53,8 @@ Public Class frmAgregarModificarRaza
         If (Me.currentRaza Is Nothing) Then
             raza = New Raza
         Else
-            ' Editing works on the caller's own instance, so its name and flag are changed even
-            ' when the save below fails.
+            ' Editing works on the caller's own instance; its name and flag are restored below
+            ' when the save fails.
             raza = Me.currentRaza
         End If
 
@@ -66,6 +66,9 @@ Public Class frmAgregarModificarRaza
             Me.txbRaza.SelectAll()
 
         Else
+
+            Dim nombreAnterior As String = raza.Nombre
+            Dim mostrarArribaAnterior As Boolean = raza.MostrarArriba
 
             'Seteo los atributos
             raza.Nombre = Me.txbRaza.Text.Trim()
@@ -84,6 +87,8 @@ Public Class frmAgregarModificarRaza
             Else
                 'Ya existe una raza con ese nombre
                 Dim message As New InfoMessage(300, "CRIO", String.Format(Traductor.GetTextFor("_intl_Breeds_YaExisteLaRaza_"), raza.Nombre), InfoMessage.ImagenAMostrar.Information, False, True)
+                raza.Nombre = nombreAnterior
+                raza.MostrarArriba = mostrarArribaAnterior
                 Me.txbRaza.SelectAll()
 
             End If
