@@ -146,9 +146,9 @@ Public Class frmAgregarModificarSanidad
             If dr.Length > 0 Then
                 nombre = CType(dr(0)("Nombre"), String)
             End If
-            ' FindString matches by prefix, so the first type whose name starts with this name is
+            ' FindStringExact matches the whole name, so the type with exactly this name is
             ' selected.
-            Dim index As Integer = cbTipoAntecedente.FindString(nombre)
+            Dim index As Integer = cbTipoAntecedente.FindStringExact(nombre)
             Me.cbTipoAntecedente.SelectedIndex = index
         End If
     End Sub
