@@ -58,6 +58,7 @@ Public Class frmAgregarModificarSeniasParticulares
             txbNombreSenia.SelectAll()
         Else
 
+            Dim nombreAnterior As String = tempSenia.Nombre
             tempSenia.Nombre = txbNombreSenia.Text.Trim
             tempSenia.Tipo = Me.tipoDeLaSenia
 
@@ -69,6 +70,7 @@ Public Class frmAgregarModificarSeniasParticulares
                 Me.Close()
             Else
                 Dim theInfoMessage As New InfoMessage(300, "CRIO", String.Format(MetodosShared.Traductor.GetTextFor("_intl_Senia_YaExisteLaSenia_"), tempSenia.Nombre), InfoMessage.ImagenAMostrar.Information, False, True)
+                tempSenia.Nombre = nombreAnterior
                 txbNombreSenia.SelectAll()
             End If
         End If
