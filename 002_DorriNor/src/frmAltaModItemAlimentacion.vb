@@ -181,7 +181,7 @@ Public Class frmAltaModItemAlimentacion
     Private Sub btnAgregarAlimentacion_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAgregarAlimentacion.Click
         Dim idCategoria As Integer = comboCategoria.SelectedValue
         If idCategoria <> -1 Then
-            Dim frmAlta As frmAltaModTipoAlimentacion = New frmAltaModTipoAlimentacion(idCategoria)
+            Using frmAlta As frmAltaModTipoAlimentacion = New frmAltaModTipoAlimentacion(idCategoria)
             If frmAlta.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
                 'Se agrego la cosa
                 comboAlimentacion.DisplayMember = "Nombre"
@@ -191,6 +191,7 @@ Public Class frmAltaModItemAlimentacion
                 ' the list puts it last.
                 comboAlimentacion.SelectedIndex = comboAlimentacion.Items.Count - 1
             End If
+            End Using
         Else
             Dim msg As InfoMessage = New InfoMessage(300, "CRIO", Traductor.GetTextFor("_intl_Feed_DebeSeleccionarUnaCategoria_"), InfoMessage.ImagenAMostrar.Information, False, True)
         End If
