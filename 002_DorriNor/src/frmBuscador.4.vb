@@ -133,7 +133,10 @@ Partial Public Class frmBuscador
         btnCancelarBusqueda.Enabled = True
         btnCancelarBusqueda.Focus()
         Me.PictureBuscando.Visible = True
-        cantchequeados = 0
+        If CheckAgregar.Checked Then
+            cantchequeados = ListaCaballos.CheckedItems.Count
+        Else : cantchequeados = 0
+        End If
 
         ' While searching, Enter no longer starts another search and Esc cancels. cargoLista
         ' restores AcceptButton when it finishes.
@@ -335,17 +338,20 @@ Partial Public Class frmBuscador
         Return c
     End Function
 
+    Private fuenteNegrita As Font
+    Private fuenteNormal As Font
+
     Private Sub ListaCaballos_ItemCheck(ByVal sender As Object, ByVal e As System.Windows.Forms.ItemCheckEventArgs) Handles ListaCaballos.ItemCheck
         ' ItemCheck fires before the state changes, so CurrentValue is the old state. Unchecked
         ' here means the row is becoming checked.
         If e.CurrentValue = Windows.Forms.CheckState.Unchecked Then
-            Dim fuente As New Font(Me.ListaCaballos.Font, FontStyle.Bold)
-            ListaCaballos.Items(e.Index).Font = fuente
+            If fuenteNegrita Is Nothing Then fuenteNegrita = New Font(Me.ListaCaballos.Font, FontStyle.Bold)
+            ListaCaballos.Items(e.Index).Font = fuenteNegrita
             cantchequeados += 1
         ElseIf e.CurrentValue = Windows.Forms.CheckState.Checked Then 'Des-Tildado, Pongo la letra en normal.
-            Dim fuente2 As New Font(Me.ListaCaballos.Font, FontStyle.Regular)
-            ListaCaballos.Items(e.Index).Font = fuente2
-            ' The counter never goes below zero. It is also reset to 0 when a search starts.
+            If fuenteNormal Is Nothing Then fuenteNormal = New Font(Me.ListaCaballos.Font, FontStyle.Regular)
+            ListaCaballos.Items(e.Index).Font = fuenteNormal
+            ' The counter never goes below zero. It is also recounted when a search starts.
             If cantchequeados <> 0 Then cantchequeados -= 1
         End If
         ' The buttons that act on checked horses need at least one checked row.
@@ -556,6 +562,7 @@ Partial Public Class frmBuscador
                 ListaCaballos.Items.RemoveAt(ListaCaballos.CheckedIndices.Item(i))
             Next
             ListaCaballos.Refresh()
+            cantchequeados = ListaCaballos.CheckedItems.Count
             If ListaCaballos.CheckedItems.Count = 0 Then
                 Me.btnTareas.Enabled = False
                 Me.btnQuitarDeLista.Enabled = False
