@@ -291,13 +291,15 @@ Partial Public Class frmBuscador
                     Try
                         Dim fileName As String
                         Dim tmpImg As Image
+                        Dim srcImg As Image
                         Dim indice As Integer = 1
                         'exportamos todas las imagenes
                         For Each imagen As PrintingHorse In coleccionCaballos
                             ' The file name is the horse's name in lower case with apostrophes
                             ' removed, so "Don Juan's" at scale 2 becomes "don juans_P.png".
                             fileName = CarpetaASalvaImag & IO.Path.DirectorySeparatorChar & imagen.Caballo.Nombre.Replace("'", "").ToLower & ".png"
-                            tmpImg = ImpresionGeneral.CaballoExportPedigreeImage()
+                            srcImg = ImpresionGeneral.CaballoExportPedigreeImage()
+                            tmpImg = srcImg
                             ' Exact comparison on a Single works here because 1.5 and 2 are
                             ' exactly representable. Any other scale, including 1, keeps the image
                             ' at full size with the "_G" suffix.
@@ -314,6 +316,8 @@ Partial Public Class frmBuscador
                                 fileName = CarpetaASalvaImag & IO.Path.DirectorySeparatorChar & imagen.Caballo.Nombre.Replace("'", "").ToLower & "_G.png"
                             End If
                             tmpImg.Save(fileName, System.Drawing.Imaging.ImageFormat.Png)
+                            If tmpImg IsNot srcImg Then tmpImg.Dispose()
+                            srcImg.Dispose()
                             indice += 1
 
                         Next
