@@ -28,6 +28,7 @@ Partial Public Class frmBuscador
             Dim cab As GalriRel.CCaballo = CType(Me.ListaCaballos.SelectedItems(0).Tag, GalriRel.CCaballo)
             Dim ventana As New frmEstadoActual(cab)
             ventana.ShowDialog(Me)
+            ventana.Dispose()
 
             ' The selection is read again after the dialog closes to refresh that row with the
             ' same horse object.
@@ -39,6 +40,7 @@ Partial Public Class frmBuscador
             Dim cab As GalriRel.CCaballo = CType(Me.ListaCaballos.SelectedItems(0).Tag, GalriRel.CCaballo)
             Dim ventana As New frmMedidas(cab)
             ventana.ShowDialog(Me)
+            ventana.Dispose()
         End If
     End Sub
     Private Sub toolbarReproduccion_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles toolbarReproduccion.Click
@@ -46,6 +48,7 @@ Partial Public Class frmBuscador
             Dim cab As GalriRel.CCaballo = CType(Me.ListaCaballos.SelectedItems(0).Tag, GalriRel.CCaballo)
             Dim ventana As New frmReproduccion(cab)
             ventana.ShowDialog(Me)
+            ventana.Dispose()
         End If
     End Sub
     Private Sub toolbarHerrajes_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles toolbarHerrajes.Click
@@ -53,6 +56,7 @@ Partial Public Class frmBuscador
             Dim cab As GalriRel.CCaballo = CType(Me.ListaCaballos.SelectedItems(0).Tag, GalriRel.CCaballo)
             Dim ventana As New frmHerraje(cab)
             ventana.ShowDialog(Me)
+            ventana.Dispose()
         End If
     End Sub
     Private Sub toolbarAdjuntos_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles toolbarAdjuntos.Click
@@ -60,6 +64,7 @@ Partial Public Class frmBuscador
             Dim cab As GalriRel.CCaballo = CType(Me.ListaCaballos.SelectedItems(0).Tag, GalriRel.CCaballo)
             Dim ventana As New frmAdjuntos(cab)
             ventana.ShowDialog(Me)
+            ventana.Dispose()
         End If
     End Sub
 
@@ -123,7 +128,7 @@ Partial Public Class frmBuscador
                 End If
 
                 panelFooter.Controls.Add(botonPlugin)
-                botonPlugin.Location = New Point(Me.toolbarAdjuntos.Location.X + Me.toolbarAdjuntos.Size.Width, Me.toolbarAdjuntos.Location.Y)
+                botonPlugin.Location = New Point(Me.toolbarAdjuntos.Location.X + Me.toolbarAdjuntos.Size.Width * (botonesAdicionalesToolbar.Count + 1), Me.toolbarAdjuntos.Location.Y)
                 botonPlugin.Anchor = Me.toolbarAdjuntos.Anchor
 
                 hashItemsPlugin.Add(botonPlugin, foundPlugin.Instance)
