@@ -78,6 +78,7 @@ Partial Public Class frmCompetencias
             Dim comp As frmMostrarCompetencia
             comp = New frmMostrarCompetencia(DirectCast(Me.lvCompetencias.SelectedItems(0).Tag, CCompetencia))
             comp.ShowDialog()
+            comp.Dispose()
         End If
     End Sub
 
@@ -166,7 +167,7 @@ Partial Public Class frmCompetencias
                     Me.PageSetupDialog1.AllowOrientation = False
 
                     If Me.PageSetupDialog1.ShowDialog(Me) = DialogResult.OK Then
-                        Dim PrintPreviewDialog1 As New PrintPreviewDialog
+                        Using PrintPreviewDialog1 As New PrintPreviewDialog
                         PrintPreviewDialog1.Icon = Me.Icon
                         ' The preview uses the same document that is printed below, so the page
                         ' settings chosen here also apply to the printout.
@@ -176,6 +177,7 @@ Partial Public Class frmCompetencias
                         If PrintPreviewDialog1.ShowDialog = DialogResult.OK Then
                             PrintingClass.PrintingDocument.Print()
                         End If
+                        End Using
                     End If
                 Else
                     Dim infoMessage As New InfoMessage(300, MetodosShared.Traductor.GetTextFor("_intl_dorriNor-ErrorEnImpresora_"), MetodosShared.Traductor.GetTextFor("_intl_ErrorEnImpresora_"), InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
