@@ -67,8 +67,9 @@ Public Class frmConfigExportImagen
     End Sub
 
     Private Sub pnlEjemplo_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles pnlEjemplo.Paint
-        Dim br As New LinearGradientBrush(e.ClipRectangle, pnlColor2.BackColor, pnlColor1.BackColor, LinearGradientMode.ForwardDiagonal)
-        e.Graphics.FillRectangle(br, e.ClipRectangle)
+        Using br As New LinearGradientBrush(e.ClipRectangle, pnlColor2.BackColor, pnlColor1.BackColor, LinearGradientMode.ForwardDiagonal)
+            e.Graphics.FillRectangle(br, e.ClipRectangle)
+        End Using
     End Sub
 
 End Class
