@@ -31,5 +31,8 @@ Public Class frmConfigListados
     Private Sub frmConfigListados_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         btnAceptar.IconoBoton = MetodosShared.GetEmbeddedImage("ok.png", 30, 30)
         btnCancelar.IconoBoton = MetodosShared.GetEmbeddedImage("eliminar.png", 30, 30)
+        txbLinea1.Text = printingL.Titulo1DelListado
+        txbLinea2.Text = printingL.Titulo2DelListado
+        RadioButton1.Checked = printingL.UsarInterlineadoEnListados
     End Sub
 End Class
