@@ -122,8 +122,11 @@ Public Class frmCuentaCaballo
         If ventanaAgregarAsiento.ShowDialog(Me) = DialogResult.OK Then
             CargarCuentaDelCaballo()
         End If
-        ' The categories are reloaded whatever the dialog returned.
+        ' The categories are reloaded whatever the dialog returned, keeping the selected one.
+        Dim rubroPrevio As Object = cbRubros.SelectedValue
         CargarComboRubros()
+        cbRubros.SelectedValue = rubroPrevio
+        CargarCuentaDelCaballo()
         Me.Cursor = Cursors.Default
     End Sub
 
@@ -173,13 +176,15 @@ Public Class frmCuentaCaballo
                 ventanaPrintPreview.Document = PageSetupDialog1.Document
                 ventanaPrintPreview.Text = Traductor.GetTextFor("")
                 ImprimirDesdeLaVistaPrevia(ventanaPrintPreview)
-                ' Preview or print errors are ignored, and the form stays open.
+                ' Preview or print errors show a message, and the form stays open.
                 Try
                     If ventanaPrintPreview.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
                         miImpresion.PrintingDocument.Print()
                     End If
                 Catch
                     'No pude imprimir
+                    Dim mensajeErrorImpresion As InfoMessage = New InfoMessage(300, "CRIO", Traductor.GetTextFor("_intl_ErrorEnImpresora_"), _
+                                                                                InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
                 End Try
 
             End If
@@ -285,7 +290,7 @@ Public Class frmCuentaCaballo
 
     Private Sub ExportarCuentaDelCaballo(ByVal archivo As String)
         Me.Cursor = Cursors.WaitCursor
-        filtroUsado = New MGFiltro
+        Dim filtroUsado As MGFiltro = New MGFiltro
         ' This query uses table-qualified column names. Keep these conditions in step with
         ' CargarCuentaDelCaballo.
         filtroUsado.agregarCondicion("Caballos.oidCaballo", MGFiltro.Operador.Igual, caballoActual.oidCaballo)
