@@ -224,6 +224,7 @@ Public Class frmDesempeñoResistencia
                     Me.zgcDesempeño.GraphPane.CurveList.Clear()
                     Me.zgcDesempeño.GraphPane.GraphObjList.Clear()
                     If w Is Me.XPDistancias Then
+                        If Me.rbDistancias.Checked = False Then Me.rbDistancias.Checked = True Else GraficarDistancias("Todos")
                     ElseIf w Is Me.XPPulsaciones Then
                         ' Setting Checked to True on a button that is already checked raises no
                         ' CheckedChanged, so the chart is drawn directly. Otherwise the handler
