@@ -132,6 +132,7 @@ Public Class frmDetalleBox
     End Sub
 
     Private Sub CargarListaAlimentaciones()
+        RemoveHandler comboAlimentaciones.SelectedIndexChanged, AddressOf comboAlimentaciones_SelectedIndexChanged
         Dim coleccion_De_VTPairs As New Collection
 
         ' The blank entry carries -1, which the selection handler treats as no feeding plan and
@@ -164,11 +165,15 @@ Public Class frmDetalleBox
         ' Width and height are reduced by 1 so that the outline at the far edge stays inside the
         ' panel.
         e.Graphics.FillEllipse(Brushes.Navy, 0, 0, Me.pnlNumeroCaballeriza.Width - 1, Me.pnlNumeroCaballeriza.Height - 1)
-        e.Graphics.DrawEllipse(New Pen(Color.Black, 1), 0, 0, Me.pnlNumeroCaballeriza.Width - 1, Me.pnlNumeroCaballeriza.Height - 1)
+        Using p As New Pen(Color.Black, 1)
+            e.Graphics.DrawEllipse(p, 0, 0, Me.pnlNumeroCaballeriza.Width - 1, Me.pnlNumeroCaballeriza.Height - 1)
+        End Using
 
         ' The "00" format pads to two digits, so 7 shows as "07". Three-digit numbers print in
         ' full.
         e.Graphics.DrawString(Me._numCab.ToString("00"), ft, Brushes.White, New RectangleF(0, 2, Me.pnlNumeroCaballeriza.Width, Me.pnlNumeroCaballeriza.Height), f)
+        ft.Dispose()
+        f.Dispose()
 
     End Sub
 
@@ -201,7 +206,9 @@ Public Class frmDetalleBox
 
 
                 Catch
+                    Dim msgError As New InfoMessage(300, Traductor.GetTextFor("_intl_dorriNor-ErrorEnImpresora_"), Traductor.GetTextFor("_intl_ErrorEnImpresora_"), InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
                 End Try
+                vistaPrevia.Dispose()
 
 
             End If
@@ -339,7 +346,11 @@ Public Class frmDetalleBox
         f.ShowDialog(Me)
 
         ' The list is reloaded so that a plan added in frmAlimentacion appears in the combo.
+        Dim seleccionPrevia As Object = Me.comboAlimentaciones.SelectedValue
         Me.CargarListaAlimentaciones()
+        If seleccionPrevia IsNot Nothing Then
+            Me.comboAlimentaciones.SelectedValue = seleccionPrevia
+        End If
 
     End Sub
 
