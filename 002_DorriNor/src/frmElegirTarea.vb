@@ -75,6 +75,7 @@ Public Class frmElegirTarea
                                                InfoMessage.ImagenAMostrar.Information, False, True)
             End If
         End If
+        Formulario.Dispose()
     End Sub
 
     Private Sub frmElegirTarea_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -163,6 +164,7 @@ Public Class frmElegirTarea
     End Sub
 
     Protected Overrides Sub OnResize(ByVal e As System.EventArgs)
+        MyBase.OnResize(e)
         Me.Invalidate()
     End Sub
 
@@ -177,6 +179,7 @@ Public Class frmElegirTarea
 
             Dim Formulario As New frmMostrarTarea(tareaActual, True)
             Formulario.ShowDialog(Me)
+            Formulario.Dispose()
             ' Reloads because the details dialog may have changed the task.
             CargoLista()
         End If
