@@ -66,6 +66,9 @@ Public Class frmEstablos
             ' drawn.
             Me.pnlContenedor.Visible = False
             Me.pnlContenedor.SuspendLayout()
+            While Me.pnlContenedor.Controls.Count > 0
+                Me.pnlContenedor.Controls(0).Dispose()
+            End While
             Me.pnlContenedor.Controls.Clear()
             ' A previous stable may have left the panel narrowed and recentred, so it is put back
             ' before measuring.
@@ -161,7 +164,7 @@ Public Class frmEstablos
                 sizeNodos.Height = 190
 
                 If (establoActual.CantidadHileras = 1) Then
-                    NivelHilera(0) = CType((Me.pnlContenedor.Height / 2) - (sizeNodos.Width / 2), Integer)
+                    NivelHilera(0) = CType((Me.pnlContenedor.Height / 2) - (sizeNodos.Height / 2), Integer)
                 Else
                     If (establoActual.Disposicion = Establo.TipoDeDisposicion.Layout_1_2_1) Then
                         ' Two Layout_1_2_1 rows meet at the panel's middle: 231 - 190 = 41 and 231.
@@ -257,6 +260,7 @@ Public Class frmEstablos
     Private Sub btnConfigurar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnConfigurar.Click
         Dim frm As New frmABMEstablos
         frm.ShowDialog(Me)
+        frm.Dispose()
         Me.cargarComboEstablos()
         Me.cargoLayoutEstablo()
     End Sub
@@ -286,7 +290,10 @@ Public Class frmEstablos
                         CapturePrinter.PrintingDocument.Print()
                     End If
                 Catch
-
+                    Dim avisoError As New InfoMessage(300, Traductor.GetTextFor("_intl_dorriNor-ErrorEnImpresora_"), _
+                                                      Traductor.GetTextFor("_intl_ErrorEnImpresora_"), InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
+                Finally
+                    Preview.Dispose()
                 End Try
             End If
         Else
