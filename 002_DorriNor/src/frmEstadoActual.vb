@@ -298,6 +298,7 @@ Partial Public Class frmEstadoActual
     ' can select.
     cargoCombosCriadores()
     ComboPropietario.Text = tmpFrmQuickCriador.TextBox1.Text
+    tmpFrmQuickCriador.Dispose()
   End Sub
 
   Private Sub cargoCombosCriadores()
