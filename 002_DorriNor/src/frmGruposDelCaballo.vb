@@ -107,6 +107,7 @@ Public Class frmGruposDelCaballo
         Dim ui As New frmAgregarModificarGrupo
 
         Dim formResult As DialogResult = ui.ShowDialog
+        ui.Dispose()
 
         If formResult = DialogResult.OK Then
             ' Reloading rebuilds the ticks from the stored membership, so any unsaved ticks made
