@@ -36,6 +36,7 @@ Public Class MultipleSetupParameters
     Private _filtroCuentas As GalriRel.MGFiltro
     Private _filtroSanidad As GalriRel.MGFiltro
     Private _filtroCompetencias As GalriRel.MGFiltro
+    Private _filtroListaEspera As GalriRel.MGFiltro
 
     ''' <summary>
     ''' Every property below is plain storage with no validation or side effects. The printing
@@ -65,6 +66,15 @@ Public Class MultipleSetupParameters
         End Get
         Set(ByVal Value As GalriRel.MGFiltro)
             _filtroCompetencias = Value
+        End Set
+    End Property
+
+    Public Property FiltroListaEspera() As GalriRel.MGFiltro
+        Get
+            Return _filtroListaEspera
+        End Get
+        Set(ByVal Value As GalriRel.MGFiltro)
+            _filtroListaEspera = Value
         End Set
     End Property
 

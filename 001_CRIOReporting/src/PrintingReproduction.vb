@@ -127,6 +127,8 @@ Public Class PrintingReproduction : Inherits PrintingBase
             ' The query runs only on page 1. Continuation pages depend on genCollection keeping
             ' the same records, in the same order, until the report ends.
             filtro.agregarCondicion("oidC", MGFiltro.Operador.Igual, CaballoEncabezadoDeListado.oidCaballo)
+            ' A multiple print lists only the dates chosen in its window.
+            If configuracionImpMultiple IsNot Nothing AndAlso configuracionImpMultiple.FiltroListaEspera IsNot Nothing Then filtro = configuracionImpMultiple.FiltroListaEspera
             genCollection = EsperaReproductor.GetListaDeEspera(filtro)
         Else ' Si no es la primera pagina
             ' Continuation pages skip the header block and start at a fixed y of 50, not at the

@@ -38,13 +38,13 @@ Public Class frmImpresionMultiple
                 Dim filtroLista As New GalriRel.MGFiltro
                 ' caballo must be set. A Nothing horse fails here or in the other filters as soon
                 ' as a date-filtered section is checked.
-                filtroLista.agregarCondicion("oidCaballo", GalriRel.MGFiltro.Operador.igual, caballo.oidCaballo)
+                filtroLista.agregarCondicion("oidC", GalriRel.MGFiltro.Operador.igual, caballo.oidCaballo)
                 ' Value.Date drops the time of day, so both bounds compare on whole days and each
                 ' range includes its end day.
                 filtroLista.agregarCondicion("Fecha", GalriRel.MGFiltro.Operador.MayorIgual, dtpListaEsperaFechaDesde.Value.Date)
                 filtroLista.agregarCondicion("Fecha", GalriRel.MGFiltro.Operador.MenorIgual, dtpListaEsperaFechaHasta.Value.Date)
                 filtroLista.ordenarPor("Fecha ASC")
-                parameters.FiltroCuentas = filtroLista.Clone
+                parameters.FiltroListaEspera = filtroLista.Clone
             End If
             ' This range is always the year back to today, e.g. today minus one year through
             ' today. It ignores all the date pickers.
@@ -97,6 +97,9 @@ Public Class frmImpresionMultiple
                             logic.PrintingDocument.Print()
                         End If
                     Catch ex As Exception
+                        Dim errMsg As InfoMessage = New InfoMessage(300, Traductor.GetTextFor("_intl_dorriNor-ErrorEnImpresora_"), Traductor.GetTextFor("_intl_ErrorEnImpresora_"), InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
+                    Finally
+                        printDialog.Dispose()
                     End Try
                 End If
             Else
