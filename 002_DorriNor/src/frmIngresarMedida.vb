@@ -96,8 +96,14 @@ Public Class frmIngresarMedida
                 Me.currentMedida = New Medida
                 If Not Me._esMultiple Then currentMedida.oidCaballo = Me.cab.oidCaballo
             End If
-            ' These values go into the record passed in, so if the save throws, the caller's
-            ' object already holds them.
+            ' These values go into the record passed in, so if the save throws, the previous
+            ' values are put back before the error is reported.
+            Dim fechaAnterior = Me.currentMedida.Fecha
+            Dim alturaAnterior = Me.currentMedida.Altura
+            Dim toraxAnterior = Me.currentMedida.Torax
+            Dim cañaAnterior = Me.currentMedida.Caña
+            Dim separacionAnterior = Me.currentMedida.SeparacionManos
+            Dim pesoAnterior = Me.currentMedida.Peso
             Me.currentMedida.Fecha = Me.dtpFecha.Value
             Me.currentMedida.Altura = Me.txtAltura.Value
             Me.currentMedida.Torax = Me.txtTorax.Value
@@ -105,7 +111,17 @@ Public Class frmIngresarMedida
             Me.currentMedida.SeparacionManos = Me.txtSeparacion.Value
             Me.currentMedida.Peso = Me.txtPeso.Value
             If Not Me._esMultiple Then
-                Me.currentMedida.CrearActualizarRegistro()
+                Try
+                    Me.currentMedida.CrearActualizarRegistro()
+                Catch
+                    Me.currentMedida.Fecha = fechaAnterior
+                    Me.currentMedida.Altura = alturaAnterior
+                    Me.currentMedida.Torax = toraxAnterior
+                    Me.currentMedida.Caña = cañaAnterior
+                    Me.currentMedida.SeparacionManos = separacionAnterior
+                    Me.currentMedida.Peso = pesoAnterior
+                    Throw
+                End Try
                 Me.DialogResult = DialogResult.OK
                 Me.Close()
             Else
