@@ -194,6 +194,7 @@ Public Class frmIngresarServicio
             currentPadre = frmSeleccCaballo.Seleccionado
             lblPadrillo.Text = currentPadre.Nombre
         End If
+        frmSeleccCaballo.Dispose()
     End Sub
 
     Private Sub btnSeleccionarYegua_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSeleccionarYegua.Click
@@ -204,6 +205,7 @@ Public Class frmIngresarServicio
             currentMadre = frmSeleccCaballo.Seleccionado
             lblYegua.Text = currentMadre.Nombre
         End If
+        frmSeleccCaballo.Dispose()
     End Sub
 
     Private Sub dtpFechaServicio_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dtpFechaServicioINI.ValueChanged
@@ -232,6 +234,7 @@ Public Class frmIngresarServicio
             lblPadrillo.Text = currentPadre.Nombre
         End If
         frmIngRap.Close()
+        frmIngRap.Dispose()
     End Sub
 
     Private Sub linkAgregarMadre_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles linkAgregarMadre.LinkClicked
@@ -242,6 +245,7 @@ Public Class frmIngresarServicio
             lblYegua.Text = currentMadre.Nombre
         End If
         frmIngRap.Close()
+        frmIngRap.Dispose()
     End Sub
 
     Private Sub btnSeleccionarProducto_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSeleccionarProducto.Click
@@ -255,6 +259,7 @@ Public Class frmIngresarServicio
                 currentProducto = frmBuscar.Seleccionado
                 lblProducto.Text = currentProducto.Nombre
             End If
+            frmBuscar.Dispose()
         End If
     End Sub
 
