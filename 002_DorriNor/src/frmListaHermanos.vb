@@ -188,6 +188,7 @@ Public Class frmListaHermanos
                         oPrintPreviewDialog.Text = Traductor.GetTextFor("_intl_PRINT_VistaPrevia_")
                         ImprimirDesdeLaVistaPrevia(oPrintPreviewDialog)
                         Dim r2 As DialogResult = oPrintPreviewDialog.ShowDialog()
+                        oPrintPreviewDialog.Dispose()
                         If r2 = Windows.Forms.DialogResult.OK Then
                             ' Prints only when the preview dialog returns OK.
                             Printing.PrintingDocument.Print()
