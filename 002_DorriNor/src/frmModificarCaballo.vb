@@ -120,6 +120,8 @@ Public Class frmModificarCaballo
     End Sub
 
     Private Sub cargoCombosCriadores()
+        Dim criadorPrevio As Object = Me.ComboCriador.SelectedItem
+        Dim propietarioPrevio As Object = Me.ComboPropietario.SelectedItem
         Me.ComboCriador.Items.Clear()
         Me.ComboPropietario.Items.Clear()
 
@@ -133,6 +135,8 @@ Public Class frmModificarCaballo
             Me.ComboCriador.Items.Add(cr.Nombre)
             Me.ComboPropietario.Items.Add(cr.Nombre)
         Next
+        If criadorPrevio IsNot Nothing Then Me.ComboCriador.SelectedIndex = Me.ComboCriador.FindStringExact(CType(criadorPrevio, String))
+        If propietarioPrevio IsNot Nothing Then Me.ComboPropietario.SelectedIndex = Me.ComboPropietario.FindStringExact(CType(propietarioPrevio, String))
     End Sub
 
     Private Sub CargarComboAsociaciones()
@@ -147,6 +151,7 @@ Public Class frmModificarCaballo
         Dim CoL As Collection = GalriRel.Categoria.GetCategorias(Nothing)
         ' The first entry has image -1 and Tag Nothing and stands for "no category". Every other
         ' entry carries its Categoria object in Tag, which guardoCaballo reads.
+        Me.ComboCategoria.Items.Clear()
         Me.ComboCategoria.Items.Add(New System.Windows.Forms.ImageComboItem("", -1, False, Me.ForeColor, Nothing))
 
         Dim cat As GalriRel.Categoria
@@ -199,10 +204,9 @@ Public Class frmModificarCaballo
         Me.TBLocalidad.Text = caballo.Localidad
 
 
-        Dim i As Integer = Me.ComboRazas.FindString(caballo.Raza)
-        ' FindString matches by prefix, without regard to case, so the first item whose text
-        ' starts with the stored name is picked. A match at index 0 and no match (-1) both end on
-        ' index 0, the leading blank row.
+        Dim i As Integer = Me.ComboRazas.FindStringExact(caballo.Raza)
+        ' FindStringExact matches the whole name, without regard to case. A match at index 0 and
+        ' no match (-1) both end on index 0, the leading blank row.
         If i > 0 Then
             Me.ComboRazas.SelectedItem = Me.ComboRazas.Items(i)
         Else
@@ -210,7 +214,7 @@ Public Class frmModificarCaballo
         End If
 
         If Not caballo.Categoria Is Nothing Then
-            i = Me.ComboCategoria.FindString(caballo.Categoria.Nombre)
+            i = Me.ComboCategoria.FindStringExact(caballo.Categoria.Nombre)
             If i > 0 Then
                 Me.ComboCategoria.SelectedItem = Me.ComboCategoria.Items(i)
             Else
@@ -220,7 +224,7 @@ Public Class frmModificarCaballo
             Me.ComboCategoria.SelectedIndex = 0
         End If
 
-        i = Me.ComboAsociacion.FindString(caballo.Asociacion)
+        i = Me.ComboAsociacion.FindStringExact(caballo.Asociacion)
         If i > 0 Then
             Me.ComboAsociacion.SelectedItem = Me.ComboAsociacion.Items(i)
         Else
@@ -260,9 +264,8 @@ Public Class frmModificarCaballo
                     Me.caballo.BU = Me.TBBU.Text
                     Me.caballo.EstaInscripto = True
                 Else
-                    ' "Sin BU" stores "NO" as the BU but leaves EstaInscripto as it was, unlike
-                    ' the unchecked Inscripto branch above.
                     Me.caballo.BU = "NO"
+                    Me.caballo.EstaInscripto = True
                 End If
 
             End If
@@ -315,6 +318,8 @@ Public Class frmModificarCaballo
             Return False
         ElseIf Me.ComboRazas.SelectedValue = 0 Or Me.ComboRazas.SelectedValue = -1 Then
             'chequear que esté seleccionada
+            Return False
+        ElseIf Me.ComboPelos.SelectedItem Is Nothing Then
             Return False
         Else
             Return True
