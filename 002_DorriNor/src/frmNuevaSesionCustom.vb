@@ -9,6 +9,7 @@ Public Class frmNuevaSesionCustom
 	''' Starts at -1 so the first node hovered always sets its tooltip.
 	''' </summary>
 	Private oldNodeIndex As Integer = -1
+	Private oldNode As TreeNode = Nothing
 	Private currentHorse As CCaballo
 	Private entrenamientoBase As CEntrenamiento
 	Private currentSession As SesionCustom
@@ -89,8 +90,9 @@ Public Class frmNuevaSesionCustom
 		Dim displayNode As TreeNode = Me.tvEjercicios.GetNodeAt(e.X, e.Y)
 		If Not displayNode Is Nothing Then
 			Dim currentIndex As Integer = displayNode.Index
-			If currentIndex <> oldNodeIndex Then
+			If currentIndex <> oldNodeIndex OrElse Not displayNode Is oldNode Then
 				oldNodeIndex = currentIndex
+				oldNode = displayNode
 				If Not Me.ToolTip1 Is Nothing _
 					And Me.ToolTip1.Active Then
 					Me.ToolTip1.Active = False
@@ -177,7 +179,7 @@ Public Class frmNuevaSesionCustom
 			' and panels of width w and height h, they go at (15,15), (30+w,15), (15,30+h),
 			' (30+w,30+h), and so on.
 			If e.Node.Parent Is Nothing And e.Node.GetNodeCount(False) > 0 Then
-				pnlNodos.Controls.Clear()
+				LimpiarPanelNodos()
 				Dim posicionX As Integer = 15
 				Dim addHoriz As Integer = posicionX
 				Dim addVert As Integer = posicionX
@@ -205,20 +207,29 @@ Public Class frmNuevaSesionCustom
 				Dim uc As New ucNodoEntrenamientoCustom
 				uc.Ejercicio = thisEj
 				uc.TextoLabel = thisEj.Nombre
-				Me.pnlNodos.Controls.Clear()
+				LimpiarPanelNodos()
 				Me.pnlNodos.Controls.Add(uc)
 				uc.Location = New Point(20, 20)
 			End If
 			pnlNodos.ResumeLayout()
 		Else
 			' With no node selected, the panel shows a centred prompt instead.
-			Me.pnlNodos.Controls.Clear()
+			LimpiarPanelNodos()
 			Dim objLbl As New Label
 			objLbl.Text = Traductor.GetTextFor("_intl_CE_SeleccionEjercicioDeLaIzquierda_")
 			objLbl.TextAlign = ContentAlignment.MiddleCenter
 			Me.pnlNodos.Controls.Add(objLbl)
 			objLbl.Dock = DockStyle.Fill
 		End If
+	End Sub
+
+	Private Sub LimpiarPanelNodos()
+		Dim oldControls(Me.pnlNodos.Controls.Count - 1) As Control
+		Me.pnlNodos.Controls.CopyTo(oldControls, 0)
+		Me.pnlNodos.Controls.Clear()
+		For Each c As Control In oldControls
+			c.Dispose()
+		Next
 	End Sub
 
 End Class
