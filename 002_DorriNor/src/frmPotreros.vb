@@ -28,6 +28,7 @@ Public Class frmPotreros
             ' The old tiles were replaced, so the selection no longer points at a shown tile.
             currentPotrero = Nothing
         End If
+        frm.Dispose()
     End Sub
 
     Private Sub frmPotreros_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -44,6 +45,9 @@ Public Class frmPotreros
     End Sub
 
     Private Sub CargarPotreros()
+        For i As Integer = Me.pnlPotreros.Controls.Count - 1 To 0 Step -1
+            Me.pnlPotreros.Controls(i).Dispose()
+        Next
         Me.pnlPotreros.Controls.Clear()
 
         Dim filtro As New MGFiltro
@@ -70,9 +74,9 @@ Public Class frmPotreros
 
             posx = posx + w + unidad
             ' Tiles are placed left to right and wrap to a new row 260 pixels lower. At width 924
-            ' the tiles sit at x = 10, 230, 450 and 670; the next x of 890 plus 250 exceeds 924,
+            ' the tiles sit at x = 10, 230, 450 and 670; the next x of 890 plus 210 exceeds 924,
             ' so a new row starts.
-            If posx + h > ClientSize.Width Then
+            If posx + w > ClientSize.Width Then
                 posx = unidad
                 offset = offset + h + unidad
             End If
@@ -160,6 +164,7 @@ Public Class frmPotreros
                 Me.CargarPotreros()
                 Me.currentPotrero = Nothing
             End If
+            frm.Dispose()
         End If
     End Sub
 
@@ -188,6 +193,7 @@ Public Class frmPotreros
                         pl.PrintingDocument.Print()
                     End If
                 Catch
+                    Dim msgError As New InfoMessage(300, Traductor.GetTextFor("_intl_dorriNor-ErrorEnImpresora_"), Traductor.GetTextFor("_intl_ErrorEnImpresora_"), InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
                 End Try
             End If
         Else
