@@ -43,14 +43,15 @@ Public Class frmPreferenciasDeUsuario
         End If
 
         MetodosShared.userConfigSettings.Idioma = ddlIdioma.SelectedValue
+        Dim formatoFechaActual As Object = ddlFormatoFecha.SelectedValue
 
         MetodosShared.cargoComboIdiomas(ddlIdioma)
         MetodosShared.cargoComboFormatosFecha(ddlFormatoFecha)
 
-        ' Refilling the combos resets both selections, so the chosen language and the stored date
+        ' Refilling the combos resets both selections, so the chosen language and the shown date
         ' format are put back here. The language was also stored before the refill for the same reason.
         ddlIdioma.SelectedValue = idiomaASetear
-        ddlFormatoFecha.SelectedValue = MetodosShared.userConfigSettings.FormatoFecha
+        ddlFormatoFecha.SelectedValue = formatoFechaActual
 
         ReTraducirPantalla()
         ' Requires the window to be shown with an FrmPRINCIPAL owner. Without one, this cast or
