@@ -20,5 +20,6 @@ Public Class frmPrintPreview
         Me.pageSetupForm.Document = Me.PrintPreviewControl1.Document
         Me.pageSetupForm.ShowDialog(Me)
         Me.pageSetupForm.Document = Me.PrintPreviewControl1.Document
+        Me.PrintPreviewControl1.InvalidatePreview()
     End Sub
 End Class
