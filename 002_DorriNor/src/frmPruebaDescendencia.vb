@@ -28,6 +28,8 @@ Public Class frmPruebaDescendencia
 
     Private indexNode As Integer = -1
 
+    Private nodePos As Integer = -1
+
     Private CurrentNode As TreeNode
 
     Private Sub frmPruebaDescendencia_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -167,6 +169,7 @@ Public Class frmPruebaDescendencia
         If Not currentHorse Is Nothing Then
             Dim frm As New frmImagenes(currentHorse)
             frm.ShowDialog(Me)
+            frm.Dispose()
         End If
     End Sub
 
@@ -186,12 +189,13 @@ Public Class frmPruebaDescendencia
         Dim nodoFound As TreeNode
         ' Nodes(0) is the root created in Load. Search runs depth-first from there and returns the
         ' first match.
+        nodePos = -1
         nodoFound = FindNode(TreeView1.Nodes(0), txtBusqueda.Text.Trim)
         If Not nodoFound Is Nothing Then
             TreeView1.SelectedNode = nodoFound
-            ' Later searches with the same text accept only nodes whose sibling position is
-            ' greater than this one.
-            indexNode = nodoFound.Index
+            ' Later searches with the same text accept only nodes whose depth-first position
+            ' in the tree is greater than this one.
+            indexNode = nodePos
         End If
     End Sub
 
@@ -209,9 +213,10 @@ Public Class frmPruebaDescendencia
         Dim foundNode As TreeNode
 
         ' A node matches only if its text starts with the search value, case-sensitively, and its
-        ' Index exceeds indexNode. Index is the position among its siblings, not in the whole
-        ' tree. With indexNode at -1, every node qualifies.
-        If ParentNode.Text.StartsWith(SearchVal) And ParentNode.Index > indexNode Then
+        ' depth-first position in the whole tree exceeds indexNode. With indexNode at -1, every
+        ' node qualifies.
+        nodePos += 1
+        If ParentNode.Text.StartsWith(SearchVal) And nodePos > indexNode Then
             Return ParentNode
 
         Else
