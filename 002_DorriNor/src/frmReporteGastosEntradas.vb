@@ -244,8 +244,8 @@ Public Class frmReporteGastosEntradas
                 mesActual = 12
             End If
             Dim cantMeses As String() = New String(11) {}
-            Dim montoEntradas As Double() = New Double(12) {}
-            Dim montoSalidas As Double() = New Double(12) {}
+            Dim montoEntradas As Double() = New Double(11) {}
+            Dim montoSalidas As Double() = New Double(11) {}
 
             Dim p As Integer = 0
 
@@ -338,6 +338,7 @@ Public Class frmReporteGastosEntradas
             form.FechaInicialDefault = dtpDesde.Value
             form.FechaFinalDefault = dtpHasta.Value
             form.ShowDialog(Me)
+            ActualizarTotales()
         End If
     End Sub
 
