@@ -50,7 +50,7 @@ Public Class frmSeleccionDeGrupo
     End Sub
 
     Private Sub btnAceptar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAceptar.Click
-        If cbGrupos.SelectedValue <> -1 Then
+        If cbGrupos.SelectedValue IsNot Nothing AndAlso cbGrupos.SelectedValue <> -1 Then
             selectedGroup = New Grupo(CType(cbGrupos.SelectedValue, String))
             Me.DialogResult = DialogResult.OK
             Me.Close()
@@ -74,10 +74,11 @@ Public Class frmSeleccionDeGrupo
             ' becomes -1 and the selection is cleared.
             cbGrupos.SelectedIndex = cbGrupos.FindStringExact(frm.ultimoGrupo)
         End If
+        frm.Dispose()
     End Sub
 
     Private Sub cbGrupos_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If cbGrupos.SelectedValue <> -1 Then
+        If cbGrupos.SelectedValue IsNot Nothing AndAlso cbGrupos.SelectedValue <> -1 Then
             Dim grupoSel As New Grupo(CStr(cbGrupos.SelectedValue))
             grupoSel.LeerRegistro()
             lblDesGrupo.Text = grupoSel.Descripcion
