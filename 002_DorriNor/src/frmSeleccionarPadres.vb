@@ -136,7 +136,7 @@ Public Class frmSeleccionarPadres
             pboxHembra.Image = GetEmbeddedImage("Hembra.png", 36, 36)
             LinkMadreS.Enabled = True
         End If
-        frm.Close()
+        frm.Dispose()
     End Sub
 
     Private Sub linkAgregarPadre_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles linkAgregarPadre.LinkClicked
@@ -152,7 +152,7 @@ Public Class frmSeleccionarPadres
 
             LinkPadreS.Enabled = True
         End If
-        frm.Close()
+        frm.Dispose()
     End Sub
 
     Private Sub btnSeleccionarPadrillo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSeleccionarPadrillo.Click
@@ -171,6 +171,7 @@ Public Class frmSeleccionarPadres
             pBoxMacho.Image = GetEmbeddedImage("Macho.png", 36, 36)
             LinkPadreS.Enabled = True
         End If
+        SeleccionarCaballo.Dispose()
     End Sub
 
     Private Sub btnSeleccionarYegua_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSeleccionarYegua.Click
@@ -185,5 +186,6 @@ Public Class frmSeleccionarPadres
             pboxHembra.Image = GetEmbeddedImage("Hembra.png", 36, 36)
             LinkMadreS.Enabled = True
         End If
+        SeleccionarCaballo.Dispose()
     End Sub
 End Class
