@@ -16,6 +16,7 @@ Public Class frmSeleccionarPotEst
         ' Blocks until the list window closes, and the caller's form owns it rather than this
         ' hidden dialog.
         myFrm.ShowDialog(Me._currentParentForm)
+        myFrm.Dispose()
         Me.Close()
     End Sub
 
@@ -23,6 +24,7 @@ Public Class frmSeleccionarPotEst
         Me.Visible = False
         Dim myFrm As New frmPotreros
         myFrm.ShowDialog(Me._currentParentForm)
+        myFrm.Dispose()
         Me.Close()
     End Sub
 
