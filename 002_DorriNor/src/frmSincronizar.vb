@@ -243,14 +243,18 @@ Public Class frmSincronizar
 
             If IO.File.Exists(strImg) Then
                 imgTmp = System.Drawing.Image.FromFile(strImg)
+                Using imgTmp
 
-                ims = New System.IO.MemoryStream
-                ' Saving in RawFormat sends the bytes in the file's own format instead of a fixed
-                ' one.
-                imgTmp.Save(ims, imgTmp.RawFormat)
+                    ims = New System.IO.MemoryStream
+                    Using ims
+                        ' Saving in RawFormat sends the bytes in the file's own format instead of a fixed
+                        ' one.
+                        imgTmp.Save(ims, imgTmp.RawFormat)
 
-                svc.AgregarImagen(ims.ToArray(), idUsuario, imagenActual.oidImagen, imagenActual.oidC, imagenActual.Ubicacion, imagenActual.Nombre, imagenActual.Secuencia, imagenActual.Fecha, imagenActual.Descripcion)
-                ims.Close()
+                        svc.AgregarImagen(ims.ToArray(), idUsuario, imagenActual.oidImagen, imagenActual.oidC, imagenActual.Ubicacion, imagenActual.Nombre, imagenActual.Secuencia, imagenActual.Fecha, imagenActual.Descripcion)
+                        ims.Close()
+                    End Using
+                End Using
             End If
         Next
 
