@@ -47,11 +47,13 @@ Public Class frmTrainingCenterMain
             ' The list is reloaded after this dialog closes without checking its result.
             form2 = New frmNuevoEntrenamiento(caballo)
             form2.ShowDialog(Me)
+            form2.Dispose()
             'Fui a ver que pasa, y volví... que me dijo?
             'Antes de que se cargara el dialogo, nada... pero ya que se hizo, 
             'Me voy a fijar si algo ha cambiado.
             Me.CargarListaEntrenando()
         End If
+        form.Dispose()
     End Sub
 
     ''' <summary>
