@@ -87,11 +87,13 @@ Public Class frmVerSesionesDeEntrenamiento
 
     Private Sub btnNuevaSesion_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnNuevaSesion.Click
         If currentTraining.TipoDeEntrenamiento = CEntrenamiento.TipoEntrenamiento.Resistencia Then
-            Dim frmNuevaSesionRes As New frmNuevaSesionResistencia(currentTraining.oidEntrenamiento)
-            frmNuevaSesionRes.ShowDialog(Me)
+            Using frmNuevaSesionRes As New frmNuevaSesionResistencia(currentTraining.oidEntrenamiento)
+                frmNuevaSesionRes.ShowDialog(Me)
+            End Using
         Else
-            Dim frmSesionCustom As New frmNuevaSesionCustom(currentTraining.oidEntrenamiento)
-            frmSesionCustom.ShowDialog(Me)
+            Using frmSesionCustom As New frmNuevaSesionCustom(currentTraining.oidEntrenamiento)
+                frmSesionCustom.ShowDialog(Me)
+            End Using
         End If
         ' This runs once the modal dialog closes, whatever its result, so the list always matches
         ' the stored sessions.
@@ -107,12 +109,14 @@ Public Class frmVerSesionesDeEntrenamiento
                 ' The Tag holds the session object that CargarLista stored. The cast only works
                 ' because the same training type picks both the list's contents and this branch.
                 Dim currentSession As SesionResistencia = lstvSesionesDeEntrenamiento.SelectedItems(0).Tag
-                Dim frmNuevaSesionRes As New frmNuevaSesionResistencia(currentTraining.oidEntrenamiento, currentSession)
-                frmNuevaSesionRes.ShowDialog(Me)
+                Using frmNuevaSesionRes As New frmNuevaSesionResistencia(currentTraining.oidEntrenamiento, currentSession)
+                    frmNuevaSesionRes.ShowDialog(Me)
+                End Using
             Else
                 Dim currentsessionCustom As SesionCustom = lstvSesionesDeEntrenamiento.SelectedItems(0).Tag
-                Dim frmSesionCustom As New frmNuevaSesionCustom(currentTraining.oidEntrenamiento, currentsessionCustom)
-                frmSesionCustom.ShowDialog(Me)
+                Using frmSesionCustom As New frmNuevaSesionCustom(currentTraining.oidEntrenamiento, currentsessionCustom)
+                    frmSesionCustom.ShowDialog(Me)
+                End Using
             End If
 
             CargarLista()
