@@ -93,6 +93,7 @@ Public Class frmVisorInfo
                 Me.ventana.inicializoVentanaArbolGen()
             End If
         End If
+        ventana.Dispose()
         Me.Close()
     End Sub
 
@@ -109,18 +110,21 @@ Public Class frmVisorInfo
         Me.Close()
         Dim ventana As New frmListaHijos(Me.caballo)
         ventana.ShowDialog(Me.ParentForm)
+        ventana.Dispose()
     End Sub
 
     Private Sub lnkVerHermanos_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lnkVerHermanos.LinkClicked
         Me.Close()
         Dim ventana As New frmListaHermanos(Me.caballo)
         ventana.ShowDialog(Me.ParentForm)
+        ventana.Dispose()
     End Sub
 
     Private Sub lnkVerAdjuntos_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lnkVerAdjuntos.LinkClicked
         Me.Close()
         Dim ventana As New frmAdjuntos(Me.caballo)
         ventana.ShowDialog(Me.ParentForm)
+        ventana.Dispose()
     End Sub
 
     ''' <summary>
