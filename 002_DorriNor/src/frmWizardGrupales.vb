@@ -148,6 +148,8 @@ Public Class frmWizardGrupales
                 Me.pnlPasos.Controls.Add(_wzPaso1)
                 _wzPaso1.Show()
                 Me.btnAnterior.Visible = False
+                Me.btnSiguiente.Text = MetodosShared.Traductor.GetTextFor("_intl_Siguiente_")
+                Me.btnSiguiente.IconoBoton = MetodosShared.GetEmbeddedImage("Derecha.png", 32, 32)
 
             Case PasoWZ.GrupoDeCaballos_2
                 If _wzPaso2 Is Nothing Then _wzPaso2 = New ucWzAccGrupalesP2
