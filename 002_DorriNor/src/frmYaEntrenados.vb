@@ -55,7 +55,7 @@ Partial Public Class frmYaEntrenados
 
             ' If Sexo is neither Hembra nor Macho, imgIndex stays 0 and the row shows the
             ' castrated-male icon.
-            Dim imgIndex As Integer
+            Dim imgIndex As Integer = 0
             If dr("Sexo") = "Hembra" Then
                 imgIndex = 2
             ElseIf dr("Sexo") = "Macho" And dr("Castrado") Then
