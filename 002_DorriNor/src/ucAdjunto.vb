@@ -88,12 +88,13 @@ Public Class ucAdjunto
         ' The edit dialog needs the owning horse, so it is read again from the attachment's oidC.
         Dim cabAdj As New CCaballo(currentAdjunto.oidC)
         cabAdj.LeerRegistro()
-        Dim frmAE As New frmAgregarModificarAdjunto(cabAdj, currentAdjunto)
-        If frmAE.ShowDialog(Me) = DialogResult.OK Then
-            ' Only this row refreshes from storage; the list is not rebuilt.
-            currentAdjunto.LeerRegistro()
-            Me.ActualizarControl()
-        End If
+        Using frmAE As New frmAgregarModificarAdjunto(cabAdj, currentAdjunto)
+            If frmAE.ShowDialog(Me) = DialogResult.OK Then
+                ' Only this row refreshes from storage; the list is not rebuilt.
+                currentAdjunto.LeerRegistro()
+                Me.ActualizarControl()
+            End If
+        End Using
 
     End Sub
 End Class
