@@ -221,7 +221,7 @@ Partial Public Class ucColectasReproductor
 
     Private Sub btnImprimir_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnImprimir.Click
         'listview no vacío?
-        If lvColectas.Items.Count > 0 Then
+        If lvColectas.Items.Count > 0 AndAlso Not _currentCaballo Is Nothing Then
             Dim f As New GalriRel.MGFiltro
             f.agregarCondicion("oidC", Operador.Igual, Me._currentCaballo.oidCaballo)
             f.ordenarPor("Fecha ASC")
@@ -252,6 +252,7 @@ Partial Public Class ucColectasReproductor
                             ' any other way prints nothing.
                             printingLogic.PrintingDocument.Print()
                         End If
+                        ppd.Dispose()
                     End If
                 Else
                     Dim infom As New InfoMessage(300, MetodosShared.Traductor.GetTextFor("_intl_dorriNor-ErrorEnImpresora_"), _
