@@ -55,8 +55,9 @@ Public Class ucCompetencias
         ' MultiSelect is off, so this is at most one row; double-clicking empty space selects
         ' nothing and is ignored.
         If lvCompetencias.SelectedItems.Count = 1 Then
-            Dim frm As New frmMostrarCompetencia(CType(lvCompetencias.SelectedItems(0).Tag, CCompetencia))
-            frm.ShowDialog()
+            Using frm As New frmMostrarCompetencia(CType(lvCompetencias.SelectedItems(0).Tag, CCompetencia))
+                frm.ShowDialog()
+            End Using
         End If
     End Sub
 End Class
