@@ -25,10 +25,11 @@ Public Class ucControlReproductivo
         End Get
         Set(ByVal Value As GalriRel.CCaballo)
             _currentCaballo = Value
-            ' Nothing is stored but triggers no reload, so the list keeps the previous horse's
-            ' rows.
+            ' Nothing is stored and clears the list, since there is no horse to load rows for.
             If Not _currentCaballo Is Nothing Then
                 CargarControlesReproductivos()
+            Else
+                lvRevisiones.Items.Clear()
             End If
         End Set
     End Property
@@ -97,6 +98,7 @@ Public Class ucControlReproductivo
         If ofrmAgregar.ShowDialog() = DialogResult.OK Then
             CargarControlesReproductivos()
         End If
+        ofrmAgregar.Dispose()
     End Sub
 
     Private Sub btnModificarEntrada_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnModificarEntrada.Click
@@ -106,6 +108,7 @@ Public Class ucControlReproductivo
             If ofrmAgregar.ShowDialog() = DialogResult.OK Then
                 CargarControlesReproductivos()
             End If
+            ofrmAgregar.Dispose()
         End If
     End Sub
 
@@ -135,6 +138,7 @@ Public Class ucControlReproductivo
         If lvRevisiones.SelectedItems.Count > 0 Then
             Dim oFrmMostrar As New frmMostrarControlReproductivo(CType(lvRevisiones.SelectedItems(0).Tag, GalriRel.ControlReproductivo))
             oFrmMostrar.ShowDialog()
+            oFrmMostrar.Dispose()
         End If
     End Sub
 
@@ -142,6 +146,7 @@ Public Class ucControlReproductivo
         If Not _currentCaballo Is Nothing Then
             Dim oFrmSanidad As New frmSanidad(_currentCaballo)
             oFrmSanidad.ShowDialog()
+            oFrmSanidad.Dispose()
         End If
     End Sub
 
@@ -181,6 +186,7 @@ Public Class ucControlReproductivo
                         If drPreview = DialogResult.OK Then
                             logic.PrintingDocument.Print()
                         End If
+                        myPrintPreviewDialog.Dispose()
                     End If
                 Else
                     Dim infoMSgBox As New InfoMessage(300, Traductor.GetTextFor("_intl_dorriNor-ErrorEnImpresora_"), Traductor.GetTextFor("_intl_ErrorEnImpresora_"), InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
