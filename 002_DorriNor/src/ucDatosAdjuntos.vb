@@ -42,14 +42,25 @@ Public Class ucDatosAdjuntos
 
     Private Sub lnkAgregarAdjunto_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lnkAgregarAdjunto.LinkClicked
         Dim frmAgrMod As New frmAgregarModificarAdjunto(Me._currentCaballo)
-        If frmAgrMod.ShowDialog(Me) = DialogResult.OK Then
-            CargarListaAdjuntos()
-        End If
+        Try
+            If frmAgrMod.ShowDialog(Me) = DialogResult.OK Then
+                CargarListaAdjuntos()
+            End If
+        Finally
+            frmAgrMod.Dispose()
+        End Try
     End Sub
     Private Sub CargarListaAdjuntos()
         Dim fil As New MGFiltro
         fil.agregarCondicion("oidC", MGFiltro.Operador.Igual, _currentCaballo.oidCaballo)
         Dim cadjuntos As Collection = Adjunto.GetAdjuntos(fil)
+        For i As Integer = Me.pnlAdjuntos.Controls.Count - 1 To 0 Step -1
+            Dim ctlViejo As Control = Me.pnlAdjuntos.Controls(i)
+            If TypeOf ctlViejo Is ucAdjunto Then
+                RemoveHandler DirectCast(ctlViejo, ucAdjunto).AdjuntoEliminado, AddressOf OnAdjuntoEliminado
+            End If
+            ctlViejo.Dispose()
+        Next
         Me.pnlAdjuntos.Controls.Clear()
         Dim adjuntoActual As Adjunto
         If cadjuntos.Count > 0 Then
