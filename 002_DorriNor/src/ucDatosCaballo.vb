@@ -156,14 +156,17 @@ Public Class ucDatosCaballo
             End If
             Me.LabelBU.Text = _caballo.BUaMostrar
 
-            ' With "Indefinido" the lookup is skipped and the box keeps whatever text it already
-            ' had.
+            ' With "Indefinido" the lookup is skipped and the box is cleared.
             If _caballo.Criador <> "Indefinido" Then
                 Me.LabelCriador.Text = CCriador.GetCriadorDeOID(_caballo.Criador).Nombre
+            Else
+                Me.LabelCriador.Text = ""
             End If
 
             If _caballo.Propietario <> "Indefinido" Then
                 Me.LabelPropietario.Text = CCriador.GetCriadorDeOID(_caballo.Propietario).Nombre
+            Else
+                Me.LabelPropietario.Text = ""
             End If
             Me.LabelCabaña.Text = _caballo.Cabaña
             Me.LabelDescripcion.Text = _caballo.Descripcion
@@ -249,6 +252,7 @@ Public Class ucDatosCaballo
         If frm.ShowDialog = Windows.Forms.DialogResult.OK Then
             CargarDatosCaballo()
         End If
+        frm.Dispose()
     End Sub
 
     Private Sub ucDatosCaballo_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
