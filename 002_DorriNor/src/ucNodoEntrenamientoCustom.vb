@@ -63,9 +63,11 @@ Public Class ucNodoEntrenamientoCustom
             If m_Ejercicio IsNot Nothing Then
                 ' The rating is matched as a string against the items "1" to "10". Setting these
                 ' controls can raise the change handlers below, which clear the saved flag and
-                ' enable the save button.
+                ' enable the save button, so both are set back below.
                 cbValoracion.SelectedItem = m_Ejercicio.ValueValoracion.ToString
                 txtComentario.Text = m_Ejercicio.ValueObservaciones
+                m_YaGuardado = True
+                btnGuardarNodo.Enabled = False
             End If
         End Set
     End Property
