@@ -57,8 +57,10 @@ Public Class ucNuevoEntrenamientoCustom
         ' The list is reloaded after the dialog closes so that any plan added there appears.
         ' Rebinding also resets the current selection.
         frmAlimentacion.ShowDialog(Me)
+        frmAlimentacion.Dispose()
 
         CargarListaAlimentaciones()
+        comboAlimentaciones_SelectedIndexChanged(comboAlimentaciones, EventArgs.Empty)
     End Sub
 
     Private Sub btnSalir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSalir.Click
@@ -103,6 +105,7 @@ Public Class ucNuevoEntrenamientoCustom
     Private Sub btnAgregarTipoPrueba1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnAgregarTipoPrueba2.Click
         Dim frmAgregarModificarTipoCompetencia As New frmAgregarModificarTipoCompetencia
         frmAgregarModificarTipoCompetencia.ShowDialog(Me)
+        frmAgregarModificarTipoCompetencia.Dispose()
         ' The types are re-queried so that one added in the dialog becomes selectable.
         Dim dt As DataTable = TipoCompetencia.GetTiposDeCompetenciasCombo()
         Me.cboxTipoPruebaCustom.DataSource = dt
@@ -155,9 +158,9 @@ Public Class ucNuevoEntrenamientoCustom
     End Function
 
     Private Sub CargoDatosDelEntrenamiento()
-        ' FindString matches the first item whose text starts with the given name, ignoring case.
+        ' FindStringExact matches the item whose text is the given name, ignoring case.
         ' It returns -1 when nothing matches, and the else branch selects index 0.
-        Dim PosPrueba As Integer = cboxTipoPruebaCustom.FindString(Me.currentTraining.TipoDePrueba)
+        Dim PosPrueba As Integer = cboxTipoPruebaCustom.FindStringExact(Me.currentTraining.TipoDePrueba)
         If PosPrueba > 0 Then
             cboxTipoPruebaCustom.SelectedItem = (cboxTipoPruebaCustom.Items(PosPrueba))
         Else
@@ -171,7 +174,7 @@ Public Class ucNuevoEntrenamientoCustom
         If idAlimentacionAct > 0 Then 'tiene alimentacion
             Dim unaAlimentacion As New Alimentacion(CStr(idAlimentacionAct))
             unaAlimentacion.LeerRegistro()
-            Dim PosPrueba1 As Integer = Me.comboAlimentaciones.FindString(unaAlimentacion.Nombre)
+            Dim PosPrueba1 As Integer = Me.comboAlimentaciones.FindStringExact(unaAlimentacion.Nombre)
             If PosPrueba1 > 0 Then
                 comboAlimentaciones.SelectedItem = (comboAlimentaciones.Items(PosPrueba1))
             Else
@@ -184,7 +187,7 @@ Public Class ucNuevoEntrenamientoCustom
 
         Dim defEnt As New DefinicionEntrenamiento(CStr(currentTraining.idDefinicion))
         defEnt.LeerRegistro()
-        Dim PosPrueba3 As Integer = bBoxDefiniciones.FindString(defEnt.Nombre)
+        Dim PosPrueba3 As Integer = bBoxDefiniciones.FindStringExact(defEnt.Nombre)
         If PosPrueba3 > 0 Then
             bBoxDefiniciones.SelectedItem = (bBoxDefiniciones.Items(PosPrueba3))
         Else
@@ -300,6 +303,7 @@ Public Class ucNuevoEntrenamientoCustom
     Private Sub btnAgregarDefinicion_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAgregarDefinicion.Click
         Dim frmAgregarModificarDefinicion As New frmAgregarModificarDefinicion
         frmAgregarModificarDefinicion.ShowDialog(Me)
+        frmAgregarModificarDefinicion.Dispose()
         CargarComboDefiniciones()
     End Sub
 
