@@ -24,11 +24,13 @@ Public Class ucSanidad
             Return _caballo
         End Get
         Set(ByVal Value As Object)
-            ' The value is narrowed to CCaballo, so anything else throws. Setting Nothing leaves
-            ' the previous horse's rows on screen.
+            ' The value is narrowed to CCaballo, so anything else throws. Setting Nothing clears
+            ' the list.
             _caballo = Value
             If Not _caballo Is Nothing Then
                 CargoLista()
+            Else
+                lvSanidad.Items.Clear()
             End If
         End Set
     End Property
@@ -58,8 +60,9 @@ Public Class ucSanidad
 
     Private Sub lvSanidad_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles lvSanidad.DoubleClick
         If lvSanidad.SelectedItems.Count <> 0 Then
-            Dim frmMostrar As New frmMostrarAntecedente(CType(lvSanidad.SelectedItems(0).Tag, GalriRel.CAntSanitario))
-            frmMostrar.ShowDialog()
+            Using frmMostrar As New frmMostrarAntecedente(CType(lvSanidad.SelectedItems(0).Tag, GalriRel.CAntSanitario))
+                frmMostrar.ShowDialog()
+            End Using
         End If
     End Sub
 
