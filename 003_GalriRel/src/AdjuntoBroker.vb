@@ -170,7 +170,7 @@ Public Class AdjuntoBroker
             .oid = pRow.Item("idAdjunto")
             .oidC = pRow.Item("oidC")
             .Ubicacion = pRow.Item("Ubicacion")
-            .Fecha = pRow.Item("Fecha")
+            If TypeOf (pRow.Item("Fecha")) Is System.DBNull Then .Fecha = DateTime.MinValue Else .Fecha = pRow.Item("Fecha")
             .Extension = pRow.Item("Extension")
             ' A NULL Nombre is read as an empty string.
             If TypeOf (pRow.Item("Nombre")) Is System.DBNull Then
@@ -182,8 +182,7 @@ Public Class AdjuntoBroker
     End Sub
 
     ''' <summary>
-    ''' A filtro passed here should not use ordenarPor, because this method appends its own ORDER BY
-    ''' Fecha after the filter text.
+    ''' Without an ordenarPor on the filtro, the list is ordered by Fecha.
     ''' </summary>
     Function Leer(ByVal filtro As MGFiltro) As Collection
 
@@ -199,7 +198,12 @@ Public Class AdjuntoBroker
         If filtro Is Nothing Then
             vSelectCommand.CommandText = "SELECT * FROM Adjuntos ORDER BY Fecha ASC"
         Else
-            vSelectCommand.CommandText = "SELECT * FROM Adjuntos " & filtro.GetSentenciaWHERE() & " ORDER BY Fecha ASC"
+            Dim sentencia As String = filtro.GetSentenciaWHERE()
+            If sentencia.ToUpper().Contains("ORDER BY") Then
+                vSelectCommand.CommandText = "SELECT * FROM Adjuntos " & sentencia
+            Else
+                vSelectCommand.CommandText = "SELECT * FROM Adjuntos " & sentencia & " ORDER BY Fecha ASC"
+            End If
         End If
 
         vDataAdapter.SelectCommand = vSelectCommand
