@@ -179,10 +179,14 @@ Public Class AntSanitarioBroker
         With pAntSanit
 
             .oid = pRow("oidAntSanit")
-            ' oidC, Fecha, Descripcion and Veterinario are assigned without a DBNull check, so
+            ' oidC, Descripcion and Veterinario are assigned without a DBNull check, so
             ' NULL in any of them makes the assignment throw.
             .oidC = pRow("oidC")
-            .Fecha = pRow("Fecha")
+            If (Not pRow("Fecha") Is DBNull.Value) Then
+            	.Fecha = pRow("Fecha")
+            Else
+            	.Fecha = Nothing
+            End If
             .Descripcion = pRow("Descripcion")
             .Veterinario = pRow("Veterinario")
             ' For these three columns a NULL leaves the object's current value in place, which for
