@@ -152,9 +152,12 @@ Public Class AsientoBroker
         Try
             With objAsiento
 
-                ' Unlike the insert, oidC goes in as given, so an empty string is written as an
-                ' empty string rather than NULL.
-                cmd.Parameters.Add("@oidCaballo", .oidC)
+                ' As in the insert, a blank or whitespace-only horse id is written as NULL.
+                If .oidC.Trim = "" Then
+                    cmd.Parameters.Add("@oidCaballo", DBNull.Value)
+                Else
+                    cmd.Parameters.Add("@oidCaballo", .oidC)
+                End If
                 cmd.Parameters.Add("@idRubro", .RubroAsiento.oid)
 
                 If .Fecha = Nothing Then
