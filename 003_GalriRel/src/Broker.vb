@@ -52,6 +52,7 @@ Public MustInherit Class Broker
 
   Public Overridable Function LeerRegistro(ByVal obj As ObjetoPersistente) As Boolean
     TablaAObjeto(obj)
+    LeerRegistro = True
   End Function
 
   ''' <summary>
