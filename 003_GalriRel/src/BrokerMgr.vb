@@ -33,7 +33,7 @@ Public Class BrokerMgr
   Private m_brokerTipoCompetencia As New TipoCompetenciaBroker
   Private m_brokerTipoAlimentacion As New TipoAlimentacionBroker
   Private m_brokerAsociacion As New AsociacionBroker
-  Private m_brokerPlugin As PluginBroker
+  Private m_brokerPlugin As New PluginBroker
   Private m_brokerPotrero As New PotreroBroker
   Private m_brokerCategoria As New CategoriaBroker
   Private m_brokerMedida As New MedidaBroker
