@@ -96,7 +96,7 @@ Public Class CCompetencia
 
     ''' <summary>
     ''' Inserts or overwrites the row keyed by oidComp. Jinete is not written. Exceptions are
-    ''' caught and dropped with no signal to the caller.
+    ''' passed on to the caller.
     ''' </summary>
     Public Sub saveUpdate() Implements IExportable.saveUpdate
         Try
@@ -117,6 +117,7 @@ Public Class CCompetencia
                 .Tipo = Tipo()
             End With
         Catch ex As Exception
+            Throw
 
         End Try
     End Sub
