@@ -104,8 +104,8 @@ Public Class CCriador
 #Region "Interface IExportable"
     ''' <summary>
     ''' Inserts or overwrites this breeder's row, looked up by oidCriador through the table's
-    ''' primary key. Observaciones is not written. Any exception is caught and dropped, so the
-    ''' caller gets no signal if the copy stops partway.
+    ''' primary key. Observaciones is not written. Any exception is passed on to the caller,
+    ''' so the caller learns if the copy stops partway.
     ''' </summary>
     Public Sub saveUpdate() Implements IExportable.saveUpdate
         Try
@@ -126,7 +126,7 @@ Public Class CCriador
                 .ciudad = Ciudad
             End With
         Catch ex As Exception
-
+            Throw
         End Try
     End Sub
 
