@@ -46,6 +46,7 @@ Public Class CaballoBroker
 
         comm.CommandText() = "DELETE FROM Caballos WHERE oidCaballo = @oidCaballo "
         comm.ExecuteNonQuery()
+        Return True
 
 
     End Function
