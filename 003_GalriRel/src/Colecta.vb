@@ -25,8 +25,9 @@ Public Class Colecta
     End Sub
     Public Sub New(ByVal idColecta As Integer)
         MyBase.New()
-        ' Only oid is set here. After New(5), oid is "5" while idColecta still reads 0.
+        ' Both oid and idColecta are set here. After New(5), oid is "5" and idColecta reads 5.
         Me.oid = CType(idColecta, String)
+        Me._idColecta = idColecta
     End Sub
 #End Region
 #Region "Metodos Redefinidos"
