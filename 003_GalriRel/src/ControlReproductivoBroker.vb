@@ -195,6 +195,7 @@ Public Class ControlReproductivoBroker
                 .Fecha = pRow.Item("Fecha")
             End If
             .idControlReproductivo = pRow.Item("idControl")
+            .oidCaballo = pRow.Item("oidC")
             .OvarioDerecho = pRow.Item("OD")
             .OvarioIzquierdo = pRow.Item("OI")
             .Utero = pRow.Item("Utero")
