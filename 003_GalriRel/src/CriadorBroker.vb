@@ -58,7 +58,7 @@ Public Class CriadorBroker
         ' A count of 0 skips the Return below, so the Boolean default False comes back.
         cantidadRegistros = comm.ExecuteScalar
         'Si ya existe un objeto con ese nombre en la BD devolvera True
-        If cantidadRegistros = 1 Then
+        If cantidadRegistros > 0 Then
             Return True
         End If
     End Function
@@ -74,7 +74,7 @@ Public Class CriadorBroker
 
         comm.CommandText = "DELETE FROM Criadores WHERE oidCriador = @oidCriador "
         comm.Parameters.Add("@oidCriador", criador.oid)
-        comm.ExecuteNonQuery()
+        Return comm.ExecuteNonQuery() > 0
 
 
     End Function
