@@ -117,6 +117,7 @@ Public Class DefinicionEntrenamientoBroker
             command.CommandText = "SELECT @@identity;"
             Dim id As Object = command.ExecuteScalar
             pDefinicion.oid = CType(id, Integer).ToString
+            pDefinicion.idDefinicion = CType(id, Integer)
         Catch ex As Exception
             Throw New Exception("Problemas al guardar Definición: " + ex.Message, ex)
         End Try
@@ -160,6 +161,7 @@ Public Class DefinicionEntrenamientoBroker
     ''' </summary>
     Private Sub RowToObjeto(ByVal pRow As DataRow, ByRef pDefinicion As DefinicionEntrenamiento)
         pDefinicion.idDefinicion = CType(pRow("idDefinicion"), Integer)
+        pDefinicion.oid = pDefinicion.idDefinicion.ToString
         pDefinicion.Descripcion = CType(pRow("Descripcion"), String)
         pDefinicion.Nombre = CType(pRow("Nombre"), String)
         pDefinicion.EstaActivo = CType(pRow("Activo"), Boolean)
