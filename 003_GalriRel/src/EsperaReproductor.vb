@@ -32,6 +32,7 @@ Public Class EsperaReproductor
         MyBase.New()
         ' CType turns the integer into its decimal text, for example 42 becomes "42".
         Me.oid = CType(idEspera, String)
+        Me._idEspera = idEspera
     End Sub
 #End Region
 #Region "Metodos Redefinidos"
