@@ -322,9 +322,9 @@ Public Class GrupoBroker
 
         ' Paso los campos a los parámetros del comando
 
-        oCmdSelect.CommandText = "SELECT caballo.* FROM Agrupaciones, Caballos " & _
+        oCmdSelect.CommandText = "SELECT Caballos.* FROM Agrupaciones, Caballos " & _
                                         "WHERE idGrupo = @idGrupo AND " & _
-                                        "caballos.oidCaballo = Agrupaciones.oidCaballos "
+                                        "Caballos.oidCaballo = Agrupaciones.oidCaballo "
 
         oDA.SelectCommand = oCmdSelect
         oDA.Fill(oDT)
