@@ -177,7 +177,12 @@ Public Class ImagenBroker
         If filtro Is Nothing Then
             command.CommandText = "SELECT * FROM Imagenes ORDER BY oidC, Secuencia ASC"
         Else
-            command.CommandText = "SELECT * FROM Imagenes " & filtro.GetSentenciaWHERE() & " ORDER BY Secuencia ASC"
+            Dim sentencia As String = filtro.GetSentenciaWHERE()
+            If sentencia.ToUpper().Contains("ORDER BY") Then
+                command.CommandText = "SELECT * FROM Imagenes " & sentencia
+            Else
+                command.CommandText = "SELECT * FROM Imagenes " & sentencia & " ORDER BY Secuencia ASC"
+            End If
         End If
 
 
