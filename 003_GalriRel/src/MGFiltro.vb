@@ -88,9 +88,9 @@ Public Class MGFiltro
 
         Dim lCadena As String
 
-        ' Double.ToString follows the current culture, so the decimal separator depends on
-        ' regional settings.
-        lCadena = pNombreCampo & GetStringDeOperador(pOperador) & pValor.ToString
+        ' The value is written with the invariant culture, so the decimal separator is always a
+        ' point.
+        lCadena = pNombreCampo & GetStringDeOperador(pOperador) & pValor.ToString(System.Globalization.CultureInfo.InvariantCulture)
 
         vArrayCondiciones.Add(lCadena)
     End Sub
@@ -166,7 +166,7 @@ Public Class MGFiltro
                         vSoloAgrego_ORdelPar = False
                     Else
                         'acá controlamos si agregra el not
-                        If lElem.IndexOf("(") <> -1 Or lElem.IndexOf(")") <> -1 Then
+                        If EsParentesis(lElem) Then
                             vSentencia.Append(lElem)
                             vSoloAgrego_NotDelPar = True
                         Else
@@ -230,5 +230,10 @@ Public Class MGFiltro
             Case Operador.Distinto
                 Return " <> "
         End Select
+    End Function
+
+    Private Shared Function EsParentesis(ByVal pElem As String) As Boolean
+        Return pElem = " AND ( " OrElse pElem = " OR ( " OrElse pElem = " ) AND " OrElse _
+            pElem = " ) OR " OrElse pElem = " ) " OrElse pElem = " ( "
     End Function
 End Class
