@@ -258,6 +258,7 @@ Public Class PotreroBroker
             End If
             cmd.Parameters.Add("@Observaciones", observaciones)
             cmd.ExecuteNonQuery()
+            Return True
         Catch ex As Exception
             Throw New Exception("Problemas al guardar ingreso potrero: " & ex.Message, ex)
         End Try
@@ -290,7 +291,7 @@ Public Class PotreroBroker
             cmd.Parameters.Add("@idPotrero", idPotrero)
             cmd.Parameters.Add("@idC", oidCaballo)
 
-            cmd.ExecuteNonQuery()
+            Return cmd.ExecuteNonQuery() > 0
 
         Catch ex As Exception
             Throw New Exception("Problemas al modificar datos ingreso potrero: " & ex.Message, ex)
