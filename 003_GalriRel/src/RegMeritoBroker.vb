@@ -46,7 +46,7 @@ Public Class RegMeritoBroker
         command.CommandText = "DELETE FROM RegMeritos WHERE oidMerito = @oidMerito "
         command.Parameters.Add("@oidMerito", regMerito.oid)
 
-        command.ExecuteNonQuery()
+        Return command.ExecuteNonQuery() > 0
 
     End Function
 
