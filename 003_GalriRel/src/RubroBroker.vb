@@ -205,8 +205,7 @@ Public Class RubroBroker
 
         Dim dataTable As New DataTable
 
-        ' Any error is swallowed, and the table is returned as it stands, possibly empty or partly
-        ' filled.
+        ' Any error is passed on to the caller.
         Try
             command.Connection = ManagerBD.GetInstance().GetCONEXION
             If filtro Is Nothing Then
@@ -222,7 +221,7 @@ Public Class RubroBroker
             dataAdapter.SelectCommand = command
             dataAdapter.Fill(dataTable)
         Catch exc As Exception
-            Dim msg As String = exc.Message
+            Throw New Exception("Problemas al obtener totales por Rubro: " & exc.Message, exc)
         End Try
         Return dataTable
     End Function
