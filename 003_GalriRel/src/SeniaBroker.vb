@@ -120,6 +120,10 @@ Public Class SeniaBroker
             End With
 
             cmdSenia.ExecuteNonQuery()
+
+            cmdSenia.Parameters.Clear()
+            cmdSenia.CommandText = "SELECT @@IDENTITY"
+            sen.oidSenia = cmdSenia.ExecuteScalar
         Catch Ex As Exception
             Throw New Exception("Problemas al guardar Seña: " & Ex.Message, Ex)
         End Try
