@@ -77,7 +77,7 @@ Partial Public Class MGButton
     End Set
   End Property
 
-  <DefaultValue(GetType(Color), "180, 207, 254")> _
+  <DefaultValue(GetType(Color), "Peru")> _
   Public Property ColorInicial() As Color
     Get
       Return _ColorInicial
@@ -88,7 +88,7 @@ Partial Public Class MGButton
     End Set
   End Property
 
-  <DefaultValue(GetType(Color), "216, 228, 248")> _
+  <DefaultValue(GetType(Color), "NavajoWhite")> _
   Public Property ColorFinal() As Color
     Get
       Return _ColorFinal
@@ -99,7 +99,7 @@ Partial Public Class MGButton
     End Set
   End Property
 
-  <DefaultValue(GetType(Color), "MediumTurquoise")> _
+  <DefaultValue(GetType(Color), "Black")> _
   Public Property ColorInicialOver() As Color
     Get
       Return _ColorInicialOver
@@ -110,7 +110,7 @@ Partial Public Class MGButton
     End Set
   End Property
 
-  <DefaultValue(GetType(Color), "PaleTurquoise")> _
+  <DefaultValue(GetType(Color), "WhiteSmoke")> _
   Public Property ColorFinalOver() As Color
     Get
       Return _ColorFinalOver
@@ -121,7 +121,7 @@ Partial Public Class MGButton
     End Set
   End Property
 
-  <DefaultValue(GetType(Color), "LightSteelBlue")> _
+  <DefaultValue(GetType(Color), "SeaShell")> _
   Public Property ColorInicialDisabled() As Color
     Get
       Return _ColorInicialDisabled
@@ -132,7 +132,7 @@ Partial Public Class MGButton
     End Set
   End Property
 
-  <DefaultValue(GetType(Color), "216, 228, 248")> _
+  <DefaultValue(GetType(Color), "Wheat")> _
   Public Property ColorFinalDisabled() As Color
     Get
       Return _ColorFinalDisabled
@@ -144,7 +144,7 @@ Partial Public Class MGButton
   End Property
 
 
-  <DefaultValue(GetType(Color), "180, 207, 254")> _
+  <DefaultValue(GetType(Color), "Black")> _
   Public Property ColorBorde() As Color
     Get
       Return _ColorBorde
@@ -155,7 +155,7 @@ Partial Public Class MGButton
     End Set
   End Property
 
-  <DefaultValue(GetType(Color), "MediumTurquoise")> _
+  <DefaultValue(GetType(Color), "Black")> _
   Public Property ColorBordeFocus() As Color
     Get
       Return _ColorBordeFocus
@@ -200,6 +200,7 @@ Partial Public Class MGButton
       ' Cleared so setearIconoSmooth takes the new icon instead of keeping the one cached for the
       ' previous icon.
       _IconoSmooth = Nothing
+      _IconoDesabilitado = Nothing
 
 
       ' setearIconoSmooth assigns icono.Image, and LayOutControls reads that image to size the
@@ -258,6 +259,7 @@ Partial Public Class MGButton
     ' Brackets the click so the control ends with _tieneFoco False and a repaint queued in the
     ' normal look. The second SetMouseLeave is the one that repaints, since clickHandler's own
     ' call only consumes _siguePresionado.
+    If Not Me.label.Enabled Then Exit Sub
     SetMouseOver()
     clickHandler(Me, Nothing)
     SetMouseLeave()
@@ -375,7 +377,7 @@ Partial Public Class MGButton
     ' A child reports Enabled False while its parent is disabled, so label.Enabled stands for the
     ' state of the whole button here and throughout this class.
     If Me.label.Enabled Then
-      If (indice > -1) And (indice < _Texto.Length) Then
+      If (indice > -1) And (indice < _Texto.Length - 1) Then
         Dim tecla As Char = _Texto.Chars(indice + 1)
         If Char.ToLower(tecla) = Char.ToLower(charCode) Then
           Me.PerformClick()
@@ -409,18 +411,28 @@ Partial Public Class MGButton
         e.Graphics.FillRectangle(fillBrushOver, ClientRectangle)
         ' Width - 1 and Height - 1 because DrawRectangle covers one pixel more than its size. This
         ' keeps the outline inside the client area.
-        e.Graphics.DrawRectangle(New Pen(Me._ColorBordeFocus), 0, 0, Me.Width - 1, Me.Height - 1)
+        Using bordeFocus As New Pen(Me._ColorBordeFocus)
+          e.Graphics.DrawRectangle(bordeFocus, 0, 0, Me.Width - 1, Me.Height - 1)
+        End Using
       Else
         e.Graphics.FillRectangle(fillBrush, ClientRectangle)
-        e.Graphics.DrawRectangle(New Pen(_ColorBorde), 0, 0, Me.Width - 1, Me.Height - 1)
+        Using borde As New Pen(_ColorBorde)
+          e.Graphics.DrawRectangle(borde, 0, 0, Me.Width - 1, Me.Height - 1)
+        End Using
       End If
     Else
 
       Me.icono.Enabled = False
 
       e.Graphics.FillRectangle(fillBrushDisabled, ClientRectangle)
-      e.Graphics.DrawRectangle(New Pen(Me._ColorBordeDisabled), 0, 0, Me.Width - 1, Me.Height - 1)
+      Using bordeDisabled As New Pen(Me._ColorBordeDisabled)
+        e.Graphics.DrawRectangle(bordeDisabled, 0, 0, Me.Width - 1, Me.Height - 1)
+      End Using
     End If
+
+    fillBrushOver.Dispose()
+    fillBrush.Dispose()
+    fillBrushDisabled.Dispose()
 
   End Sub
 
@@ -489,6 +501,8 @@ Partial Public Class MGButton
 
     attributes.SetColorMatrix(colorMatrix)
     g.DrawImage(image, New Rectangle(0, 0, image.Width, image.Height), 0, 0, image.Width, image.Height, GraphicsUnit.Pixel, attributes)
+    g.Dispose()
+    attributes.Dispose()
     Return imageGris
   End Function
 
@@ -527,7 +541,7 @@ Partial Public Class MGButton
   Private _ColorBorde, _ColorBordeFocus, _ColorBordeDisabled As Color
     Private _IconoNormal, _IconoSmooth, _IconoResaltado, _IconoPresionado, _IconoDesabilitado As Image
   Private _MargenIcono As Integer
-  Private _Texto As String
+  Private _Texto As String = String.Empty
   Private _tieneFoco As Boolean = False
   Private _siguePresionado As Boolean = False
   Private _dialogResult As System.Windows.Forms.DialogResult
