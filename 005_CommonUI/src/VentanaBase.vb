@@ -104,6 +104,7 @@ Public Class VentanaBase
 
         degradado.Blend = blend
         pevent.Graphics.FillRectangle(degradado, modelo) 'Rellene nuestro modelo con el pincel
+        degradado.Dispose()
 
     End Sub
 
