@@ -105,6 +105,42 @@ Public Class PrintingLogicTests
     End Sub
 
     ''' <summary>
+    ''' A row whose description is taller than a whole page, on an A4 page with margins of 100, is
+    ''' cut to the page and the print ends.
+    ''' </summary>
+    <Theory>
+    <InlineData(TI.ListadoCompetenciasCaballo), InlineData(TI.ListadoSanidadCaballo)>
+    Public Sub RowTallerThanAPageEndsThePrint(ByVal tipo As TI)
+        TestDatabase.Create()
+        Dim yegua As CCaballo = NuevoCaballo("Lucera", "Hembra")
+        Dim larga As String = String.Join(" ", Linq.Enumerable.Repeat("descripcion", 800))
+        Dim logica As PrintingLogic
+        If tipo = TI.ListadoCompetenciasCaballo Then
+            Dim competencia As New CCompetencia()
+            competencia.oidC = yegua.oid
+            competencia.Fecha = #1/2/2020#
+            competencia.Descripcion = larga
+            competencia.CrearActualizarRegistro()
+            Dim lista As New Collection
+            lista.Add(New PrintingHorse(yegua))
+            logica = New PrintingLogic(tipo, lista)
+        Else
+            Dim antecedente As New CAntSanitario()
+            antecedente.oidC = yegua.oid
+            antecedente.Fecha = #1/2/2020#
+            antecedente.IdTipoAntecedente = 2
+            antecedente.Descripcion = larga
+            antecedente.CrearActualizarRegistro()
+            Dim deLaYegua As New MGFiltro()
+            deLaYegua.agregarCondicion("oidC", MGFiltro.Operador.Igual, yegua.oid)
+            logica = New PrintingLogic(tipo, deLaYegua)
+        End If
+        logica.CaballoEncabezadoDeListado = yegua
+
+        Assert.Equal(2, PaginasDibujadas(logica.PrintingDocument, New Rectangle(100, 100, 627, 969)))
+    End Sub
+
+    ''' <summary>
     ''' A multiple print gets its page handler from ImprimirMultiple alone.
     ''' </summary>
     <Fact>
@@ -123,6 +159,10 @@ Public Class PrintingLogicTests
     ''' bitmap. Returns the number of pages that drew something.
     ''' </summary>
     Private Shared Function PaginasDibujadas(ByVal doc As PrintDocument) As Integer
+        Return PaginasDibujadas(doc, New Rectangle(50, 50, 727, 1069))
+    End Function
+
+    Private Shared Function PaginasDibujadas(ByVal doc As PrintDocument, ByVal margenes As Rectangle) As Integer
         Dim onPrintPage As MethodInfo = GetType(PrintDocument).GetMethod("OnPrintPage", BindingFlags.NonPublic Or BindingFlags.Instance)
         Dim dibujadas As Integer = 0
         Dim pagina As Integer = 0
@@ -132,7 +172,7 @@ Public Class PrintingLogicTests
                 Dim ev As PrintPageEventArgs
                 Using g As Graphics = Graphics.FromImage(bmp)
                     g.Clear(Color.White)
-                    ev = New PrintPageEventArgs(g, New Rectangle(50, 50, 727, 1069), New Rectangle(0, 0, 827, 1169), New PageSettings())
+                    ev = New PrintPageEventArgs(g, margenes, New Rectangle(0, 0, 827, 1169), New PageSettings())
                     onPrintPage.Invoke(doc, New Object() {ev})
                 End Using
                 If TieneTinta(bmp) Then dibujadas += 1
