@@ -77,6 +77,25 @@ Public Class JobsSearchWindowTests
 	End Sub
 
 	<Fact>
+	Public Sub Search_ByNameAndACoatWithBrackets_FindsTheHorse()
+		Preparar()
+		Dim c As CCaballo = NuevoCaballo("Humo", "Macho")
+		c.Pelo = "Tordo (claro)"
+		Assert.True(c.CrearActualizarRegistro())
+		Using frm As New frmBuscador()
+			frm.Show()
+			Buscar(Of TextBox)(frm, "tbNombre").Text = "Humo"
+			Buscar(Of TextBox)(frm, "tbPelo").Text = "(claro)"
+			Clic(frm, "btnBuscar")
+			Dim hasta As Date = Date.Now.AddSeconds(10)
+			Do Until Buscar(Of Control)(frm, "btnBuscar").Enabled OrElse Date.Now > hasta
+				Application.DoEvents()
+			Loop
+			Assert.Equal({"Humo"}, Textos(Buscar(Of ListView)(frm, "ListaCaballos"), 0))
+		End Using
+	End Sub
+
+	<Fact>
 	Public Sub RightClickDelete_LeavesTheOffspringWithoutThatParent()
 		Preparar()
 		Dim potro As CCaballo = Hijo("Potro", NuevoCaballo("Borrado", "Macho"), Nothing)
