@@ -66,6 +66,19 @@ Public Class JobsAccountsTrainingTests
 		Assert.Equal("", a.oidC)
 	End Sub
 
+	''' <summary>G4 from the wizard's one-by-one entry: the entry belongs to the horse it was opened for.</summary>
+	<Fact>
+	Public Sub AccountEntry_ForOneHorse_IsStoredOnThatHorse()
+		Preparar()
+		NuevoRubro("Forraje", False)
+		Dim caballo As CCaballo = NuevoCaballo("Unica", "Hembra")
+		Using d As New frmAddAsiento(caballo)
+			d.Show()
+			Ingresar(d, "Forraje", 100, False)
+		End Using
+		Assert.Equal(caballo.oid, CType(Asiento.GetAsientos(Nothing)(1), Asiento).oidC)
+	End Sub
+
 	' G3 -----------------------------------------------------------------------------------------
 
 	<Fact>
