@@ -59,6 +59,22 @@ Public Class JobsMainButtonsTests
 		End Using
 	End Sub
 
+	''' <summary>C1: a registered horse without a BU is stored as registered, with BU "NO".</summary>
+	<Fact>
+	Public Sub RegisterHorse_RegisteredWithoutBU_IsStoredAsRegistered()
+		Preparar()
+		NuevaRaza("Criolla")
+		Using frm As New frmAgregarCaballo
+			frm.Show()
+			Buscar(Of TextBox)(frm, "TBNombre").Text = "SinBU"
+			Buscar(Of CheckBox)(frm, "CheckSinBU").Checked = True
+			Buscar(Of ComboBox)(frm, "ComboBoxSexo").SelectedValue = "Hembra"
+			Clic(frm, "BotonAgregarCaballo")
+		End Using
+		Assert.Equal("NO", CStr(Fila("SELECT BU FROM Caballos WHERE Nombre = 'SinBU'")))
+		Assert.True(CBool(Fila("SELECT Inscripto FROM Caballos WHERE Nombre = 'SinBU'")))
+	End Sub
+
 	''' <summary>C1 quick add of a category: choosing "no image" clears the preview instead of failing.</summary>
 	<Fact>
 	Public Sub QuickCategory_NoImageItem_ClearsThePreview()
