@@ -265,6 +265,29 @@ Public Class JobsReproductionStablesTests
 	End Sub
 
 	<Fact>
+	Public Sub F4_BoxDetail_AfterAddingADiet_SavesTheHorsesDiet()
+		Preparar()
+		Dim caballo As CCaballo = NuevoCaballo("Huesped F4b", "Macho")
+		NuevoEstablo("Establo F4b", 1)
+		Dim box As Caballeriza = CType(Caballeriza.GetCaballerizas(Nothing)(1), Caballeriza)
+		box.oidCaballo = caballo.oidCaballo
+		box.CrearActualizarRegistro()
+		Dim dieta As New Alimentacion()
+		dieta.Nombre = "Engorde"
+		dieta.CrearActualizarRegistro()
+		caballo.AsignarAlimentacion(CInt(dieta.oid))
+		Using d As New frmDetalleBox(box, 1)
+			d.Show()
+			AlAbrirse(Of frmAlimentacion)(Sub(a) a.Close())
+			Clic(d, "btnAgregarAlimentacion")
+			Responder(DialogResult.Cancel)
+			Clic(d, "btnGuardarDatos")
+			SinFallos()
+		End Using
+		Assert.Equal(CInt(dieta.oid), caballo.GetIDAlimentacion())
+	End Sub
+
+	<Fact>
 	Public Sub F5_Paddock_IsCreated_ButNotWithoutAName_NorTwice()
 		Preparar()
 		Using frm As New frmPotreros()
