@@ -455,6 +455,26 @@ Public Class JobsHorseRecordsTests
 	End Sub
 
 	<Fact>
+	Public Sub D28_Account_PrintedAfterAnExport_ListsItsEntries()
+		Preparar()
+		Dim caballo As CCaballo = NuevoCaballo("Exportador", "Macho")
+		NuevoAsiento(caballo.oidCaballo, NuevoRubro("Premios", True), 200, "Premio Palermo")
+		Dim hoja As String = Path.Combine(Path.GetTempPath(), "W6_" & Guid.NewGuid().ToString("N") & ".xls")
+		Using frm As New frmCuentaCaballo(caballo)
+			frm.Show()
+			Lanzar(frm, "ExportarCuentaDelCaballo", hoja)
+			' The print button's document, as its preview renders it.
+			Dim filtro As MGFiltro = CType(frm.GetType().GetField("filtroUsado", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(frm), MGFiltro)
+			Dim impresion As New CRIOReporting.PrintingLogic(CRIOReporting.PrintingLogic.TipoImpresion.ResumenDeCuenta, filtro, "_TODOS_", Date.Today.AddYears(-1), Date.Today)
+			impresion.CaballoEncabezadoDeListado = caballo
+			impresion.PrintingDocument.PrintController = New PreviewPrintController()
+			impresion.PrintingDocument.Print()
+			Assert.NotEmpty(CType(impresion.PrintingDocument.PrintController, PreviewPrintController).GetPreviewPageInfo())
+		End Using
+		File.Delete(hoja)
+	End Sub
+
+	<Fact>
 	Public Sub D29_ReproductionHub_ShowsTheMaresOrTheStallionsPages()
 		Preparar()
 		Using frm As New frmReproduccion(NuevoCaballo("Madre", "Hembra"))
