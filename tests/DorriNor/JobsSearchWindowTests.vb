@@ -42,6 +42,33 @@ Public Class JobsSearchWindowTests
 	End Sub
 
 	<Fact>
+	Public Sub Modify_ABreederAddedThere_KeepsTheChosenOwner()
+		Preparar()
+		Dim raza As New Raza
+		raza.Nombre = "Criolla"
+		Assert.True(raza.CrearActualizarRegistro())
+		Dim duenio As New CCriador()
+		duenio.Nombre = "Dueno"
+		Assert.True(duenio.CrearActualizarRegistro())
+		Dim c As CCaballo = NuevoCaballo("Moro", "Macho")
+		Using frm As New frmModificarCaballo(c)
+			frm.Show()
+			Buscar(Of ComboBox)(frm, "ComboPropietario").SelectedItem = "Dueno"
+			AlAbrirse(Of frmQuickCriador)(Sub(d)
+											  Buscar(Of TextBox)(d, "TextBox1").Text = "Criador Nuevo"
+											  Buscar(Of Button)(d, "Button1").Enabled = True
+											  Clic(d, "Button1")
+										  End Sub)
+			Clic(frm, "btnAgregarCriador")
+			SinFallos()
+			Assert.True(frm.guardoCaballo())
+		End Using
+		Dim leido As CCaballo = Leer(c.oidCaballo)
+		Assert.Equal(CCriador.GetCriadorDeNombre("Criador Nuevo").oidCriador, leido.Criador)
+		Assert.Equal(CCriador.GetCriadorDeNombre("Dueno").oidCriador, leido.Propietario)
+	End Sub
+
+	<Fact>
 	Public Sub Delete_LeavesTheOffspringWithoutThatParent()
 		Preparar()
 		Dim padre As CCaballo = NuevoCaballo("Borrado", "Macho")
