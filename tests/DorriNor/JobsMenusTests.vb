@@ -295,6 +295,30 @@ Public Class JobsMenusTests
 		End Try
 	End Sub
 
+	''' <summary>Preferences (B6): a date format picked before a language change is the one saved.</summary>
+	<Fact>
+	Public Sub Preferences_ADateFormatPickedBeforeALanguageChange_IsSaved()
+		Preparar()
+		Dim config As String = Environment.GetEnvironmentVariable("XDG_CONFIG_HOME")
+		Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N")))
+		Dim principal As FrmPRINCIPAL = CType(Runtime.Serialization.FormatterServices.GetUninitializedObject(GetType(FrmPRINCIPAL)), FrmPRINCIPAL)
+		GetType(Form).GetConstructor(Type.EmptyTypes).Invoke(principal, Nothing)
+		GetType(FrmPRINCIPAL).GetMethod("InitializeComponent", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(principal, Nothing)
+		Try
+			Using frm As New frmPreferenciasDeUsuario()
+				frm.Show(principal)
+				Buscar(Of ComboBox)(frm, "ddlFormatoFecha").SelectedValue = "MM/dd/yyyy"
+				Clic(frm, "btnCambiarIdioma")
+				Clic(frm, "btnGuardarConfiguracion")
+			End Using
+			Assert.Equal("MM/dd/yyyy", MetodosShared.userConfigSettings.FormatoFecha)
+		Finally
+			MetodosShared.userConfigSettings.FormatoFecha = "dd/MM/yyyy"
+			Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", config)
+			principal.Dispose()
+		End Try
+	End Sub
+
 	''' <summary>Saves a feed type of the category through frmABMTipoAlimentacion.</summary>
 	Private Shared Sub NuevoTipo(ByVal frm As Form, ByVal categoria As Integer, ByVal nombre As String)
 		AlAbrirse(Of frmAltaModTipoAlimentacion)(Sub(d)
