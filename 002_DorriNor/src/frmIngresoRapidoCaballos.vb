@@ -76,9 +76,9 @@ Public Class frmIngresoRapidoCaballos
             ComboRaza.SelectedIndex = 0
             ComboRaza.Enabled = True
         Else
-            ' FindString matches by prefix, ignoring case, and returns -1 when nothing matches. A
-            ' match at index 0 lands on the same item as the fallback.
-            Dim pos As Integer = ComboRaza.FindString(pRaza)
+            ' FindStringExact matches the whole name, ignoring case, and returns -1 when nothing
+            ' matches. A match at index 0 lands on the same item as the fallback.
+            Dim pos As Integer = ComboRaza.FindStringExact(pRaza)
             If pos > 0 Then
                 ComboRaza.SelectedItem = ComboRaza.Items(pos)
             Else
