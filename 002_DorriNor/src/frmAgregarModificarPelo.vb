@@ -45,8 +45,8 @@ Public Class frmAgregarModificarPelo
         If currentPelo Is Nothing Then
             unPelo = New GalriRel.Pelo()
         Else
-            ' In edit mode the caller's object is changed in place, so it keeps the new name and
-            ' abbreviation even if saving then fails.
+            ' In edit mode the caller's object is changed in place; its name and abbreviation are
+            ' restored below when saving fails.
             unPelo = currentPelo
         End If
 
@@ -55,6 +55,9 @@ Public Class frmAgregarModificarPelo
             Dim msg As New InfoMessage(300, "CRIO", MetodosShared.Traductor.GetTextFor("_intl_Pelos_DebeIngresarElNombreDelPelo_"), InfoMessage.ImagenAMostrar.Information, False, True)
             txbPelo.SelectAll()
         Else
+            Dim nombreAnterior As String = unPelo.Nombre
+            Dim abreviaturaAnterior As String = unPelo.Abreviatura
+
             unPelo.Nombre = txbPelo.Text.Trim
             If txbPeloAbreviado.Text.Trim = "" Then
 
@@ -78,6 +81,8 @@ Public Class frmAgregarModificarPelo
                 Me.Close()
             Else
                 Dim msg As New InfoMessage(300, "CRIO", String.Format(MetodosShared.Traductor.GetTextFor("_intl_Pelo_YaExisteElPelo_"), unPelo.Nombre), InfoMessage.ImagenAMostrar.Information, False, True)
+                unPelo.Nombre = nombreAnterior
+                unPelo.Abreviatura = abreviaturaAnterior
                 txbPelo.SelectAll()
             End If
         End If
