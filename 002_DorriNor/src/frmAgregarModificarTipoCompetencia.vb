@@ -37,8 +37,8 @@ Partial Public Class frmAgregarModificarTipoCompetencia
         If Me.currentTipo Is Nothing Then
             tipo = New TipoCompetencia
         Else
-            ' In edit mode this is the caller's own object, so Nombre changes before the save
-            ' result is known.
+            ' In edit mode this is the caller's own object; Nombre is restored below when the
+            ' save fails.
             tipo = Me.currentTipo
         End If
 
@@ -47,6 +47,8 @@ Partial Public Class frmAgregarModificarTipoCompetencia
             Dim infoMessage As New InfoMessage(300, "CRIO", Traductor.GetTextFor("_intl_Config_DebeIngresarUnTipoDeCompetencia_"), InfoMessage.ImagenAMostrar.Information, False, True)
             txbTipoCompetencia.SelectAll()
         Else
+            Dim nombreAnterior As String = tipo.Nombre
+
             tipo.Nombre = txbTipoCompetencia.Text.Trim
             If tipo.CrearActualizarRegistro Then
                 Me.DialogResult = DialogResult.OK
@@ -56,6 +58,7 @@ Partial Public Class frmAgregarModificarTipoCompetencia
                 Me.Close()
             Else
                 Dim infoMessage As New InfoMessage(300, "CRIO", String.Format(Traductor.GetTextFor("_intl_Config_YaExisteElTipoDeCompetencia_"), tipo.Nombre), InfoMessage.ImagenAMostrar.Information, False, True)
+                tipo.Nombre = nombreAnterior
                 txbTipoCompetencia.SelectAll()
             End If
 
