@@ -52,8 +52,8 @@ Public Class frmAgregarModificarAsociacion
         If currentAsoc Is Nothing Then
             unaAsoc = New Asociacion
         Else
-            ' The instance passed in is edited directly, so the caller's object carries the new
-            ' name.
+            ' The instance passed in is edited directly; its name is restored below when the
+            ' save fails.
             unaAsoc = Me.currentAsoc
         End If
 
@@ -69,6 +69,7 @@ Public Class frmAgregarModificarAsociacion
         'Si llegue hasta aca, todos los datos estan ingresados
         'correctamente y puedo guardar la asociacion.
         'Actualizo el nombre de la asociacion con el del textbox.
+        Dim nombreAnterior As String = unaAsoc.Nombre
         unaAsoc.Nombre = Me.txbNombre.Text.Trim()
 
         'Ahora tengo que actualizar o insertar la asociacion en la base.
@@ -87,6 +88,7 @@ Public Class frmAgregarModificarAsociacion
             ' The translated text is used as a format string that receives the trimmed name. The
             ' dialog stays open so the user can retry.
             Dim msg As New InfoMessage(300, "CRIO", String.Format(mensaje, unaAsoc.Nombre), InfoMessage.ImagenAMostrar.Information, False, True)
+            unaAsoc.Nombre = nombreAnterior
             Me.txbNombre.SelectAll()
         End If
     End Sub
