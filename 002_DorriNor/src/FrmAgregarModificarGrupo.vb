@@ -35,10 +35,12 @@ Public Class frmAgregarModificarGrupo
             If currentGrupo Is Nothing Then
                 grupoNuevo = New Grupo
             Else
-                ' Edit mode changes the caller's Grupo in place, so Nombre and Descripcion stay
-                ' changed even if saving fails or the dialog is then cancelled.
+                ' Edit mode changes the caller's Grupo in place; Nombre and Descripcion are
+                ' restored below when saving fails.
                 grupoNuevo = currentGrupo
             End If
+            Dim nombreAnterior As String = grupoNuevo.Nombre
+            Dim descripcionAnterior As String = grupoNuevo.Descripcion
             grupoNuevo.Nombre = txbNombreGrupo.Text.Trim
             grupoNuevo.Descripcion = txbDescripcionGrupo.Text.Trim
             If grupoNuevo.CrearActualizarRegistro Then
@@ -50,6 +52,8 @@ Public Class frmAgregarModificarGrupo
                 'el grupo ya existe
                 msg = New InfoMessage(300, "CRIO", _
                     String.Format(MetodosShared.Traductor.GetTextFor("_intl_GRP_YaExisteElGrupoDeNombre_"), grupoNuevo.Nombre), InfoMessage.ImagenAMostrar.Information, False, True)
+                grupoNuevo.Nombre = nombreAnterior
+                grupoNuevo.Descripcion = descripcionAnterior
                 txbNombreGrupo.Focus()
                 txbNombreGrupo.SelectAll()
             End If
