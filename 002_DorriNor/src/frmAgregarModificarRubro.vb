@@ -76,13 +76,18 @@ Public Class frmAgregarModificarRubro
             If currentRubro Is Nothing Then
                 unaRubro = New Rubro()
             Else
-                ' The caller's object is edited in place, so it keeps the new values even when the
-                ' save below returns False.
+                ' The caller's object is edited in place; its values are restored below when the
+                ' save returns False.
                 unaRubro = currentRubro
             End If
 
             'Creamos los objetos para guardar
             Dim resultadoPersistencia As Boolean
+
+            Dim nombreAnterior As String = unaRubro.Nombre
+            Dim descripcionAnterior As String = unaRubro.Descripcion
+            Dim esEntradaAnterior As Boolean = unaRubro.esEntrada
+            Dim estaActivoAnterior As Boolean = unaRubro.estaActivo
 
             'Seteamos los valores del rubro
             unaRubro.Nombre = txbNombre.Text.Trim
@@ -101,6 +106,10 @@ Public Class frmAgregarModificarRubro
             Else
                 ' A False result is reported as the name already being in use.
                 Dim miInfoMessage As New InfoMessage(300, "CRIO", String.Format(MetodosShared.Traductor.GetTextFor("_intl_CTA_YaExisteUnRubroConElNombre_"), unaRubro.Nombre), InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
+                unaRubro.Nombre = nombreAnterior
+                unaRubro.Descripcion = descripcionAnterior
+                unaRubro.esEntrada = esEntradaAnterior
+                unaRubro.estaActivo = estaActivoAnterior
                 txbNombre.SelectAll()
             End If
 
