@@ -37,8 +37,8 @@ Partial Public Class frmAltaModTipoAlimentacion
         If currentTipo Is Nothing Then
             oNuevoTipo = New TipoAlimentacion
         Else
-            ' In edit mode this is the caller's own instance, so the new name and category are set
-            ' on it before saving and stay there even when the save fails.
+            ' In edit mode this is the caller's own instance; its name is restored below when the
+            ' save fails. Its category is the one it came with.
             oNuevoTipo = currentTipo
         End If
 
@@ -47,6 +47,8 @@ Partial Public Class frmAltaModTipoAlimentacion
             Dim nuevoInfoMessage As New InfoMessage(300, "CRIO", Traductor.GetTextFor("_intl_Feed_DebeIngresarUnTipoDeAlimentacion_"), InfoMessage.ImagenAMostrar.Information, False, True)
             txtNombreTipo.SelectAll()
         Else
+            Dim nombreAnterior As String = oNuevoTipo.Nombre
+
             oNuevoTipo.Nombre = txtNombreTipo.Text.Trim
             oNuevoTipo.Categoria = _categoria
             ' A False result is taken to mean the name already exists; the dialog stays open with
@@ -56,6 +58,7 @@ Partial Public Class frmAltaModTipoAlimentacion
                 Me.Close()
             Else
                 Dim nuevoInfoMessage As New InfoMessage(300, "CRIO", String.Format(Traductor.GetTextFor("_intl_Feed_YaExisteEseTipoDeAlimentacion_"), oNuevoTipo.Nombre), InfoMessage.ImagenAMostrar.Information, False, True)
+                oNuevoTipo.Nombre = nombreAnterior
                 txtNombreTipo.SelectAll()
                 Exit Sub
             End If
