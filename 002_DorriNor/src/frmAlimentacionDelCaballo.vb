@@ -39,6 +39,7 @@ Public Class frmAlimentacionDelCaballo
     End Sub
 
     Private Sub CargarListaAlimentaciones()
+        RemoveHandler comboAlimentaciones.SelectedIndexChanged, AddressOf Me.comboAlimentaciones_SelectedIndexChanged
         Dim fila As VTPair
         Dim alimentacion As GalriRel.Alimentacion
         Dim filas As New Collection
@@ -85,7 +86,11 @@ Public Class frmAlimentacionDelCaballo
         Dim f As New frmAlimentacion()
         f.ShowDialog(Me)
         ' The list is reloaded so that a plan added in frmAlimentacion appears in the combo.
+        Dim seleccionPrevia As Object = Me.comboAlimentaciones.SelectedValue
         Me.CargarListaAlimentaciones()
+        If seleccionPrevia IsNot Nothing Then
+            Me.comboAlimentaciones.SelectedValue = seleccionPrevia
+        End If
     End Sub
 
     Private Sub lnkDetalleBox_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lnkDetalleBox.LinkClicked
