@@ -156,7 +156,12 @@ Public Class MedidaBroker
         If filtro Is Nothing Then
             command.CommandText = "SELECT * FROM Medidas ORDER BY Fecha DESC"
         Else
-            command.CommandText = "SELECT * FROM Medidas " & filtro.GetSentenciaWHERE() & " ORDER BY Fecha DESC"
+            Dim sentencia As String = filtro.GetSentenciaWHERE()
+            If sentencia.ToUpper().Contains("ORDER BY") Then
+                command.CommandText = "SELECT * FROM Medidas " & sentencia
+            Else
+                command.CommandText = "SELECT * FROM Medidas " & sentencia & " ORDER BY Fecha DESC"
+            End If
         End If
 
 
