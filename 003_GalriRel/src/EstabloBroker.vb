@@ -278,9 +278,12 @@ Public Class EstabloBroker
         If filtro Is Nothing Then
             sqlQ.CommandText = "SELECT idEstablo, Nombre FROM Establos ORDER BY Nombre"
         Else
-            ' ORDER BY is appended after the filter, so the filter text must not have its own
-            ' ORDER BY.
-            sqlQ.CommandText = "SELECT idEstablo, Nombre FROM Establos " & filtro.GetSentenciaWHERE & " ORDER BY Nombre"
+            Dim sentencia As String = filtro.GetSentenciaWHERE()
+            If sentencia.ToUpper().Contains("ORDER BY") Then
+                sqlQ.CommandText = "SELECT idEstablo, Nombre FROM Establos " & sentencia
+            Else
+                sqlQ.CommandText = "SELECT idEstablo, Nombre FROM Establos " & sentencia & " ORDER BY Nombre"
+            End If
         End If
 
         sqlDA.SelectCommand = sqlQ
