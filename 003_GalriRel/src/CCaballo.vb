@@ -512,8 +512,8 @@ Public Class CCaballo
     ''' <summary>
     ''' Writes every exported field into this horse's row, adding the row first if it is absent.
     ''' Microchip, Asociacion, RegistroADN, the custom states, EstaActivo, EsSincronizable,
-    ''' Categoria, Imagenes and Competencias are not part of the row. Unlike the breeder and
-    ''' competition versions, exceptions here reach the caller.
+    ''' Categoria, Imagenes and Competencias are not part of the row. Exceptions reach the
+    ''' caller.
     ''' </summary>
     Public Sub saveUpdate() Implements IExportable.saveUpdate
         Dim row As DataRow = ds.Caballo.Rows.Find(oidCaballo)
