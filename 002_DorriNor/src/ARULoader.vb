@@ -74,10 +74,10 @@ Public Class ARULoader
     Private Sub btnComenzar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnComenzar.Click
         If txtArchivoAnimales.Text <> "" And txtArchivoCriadores.Text <> "" Then
             If IO.File.Exists(txtArchivoAnimales.Text) = False Then
-                Dim msg As New InfoMessage(300, "CRIO :: Archivo no encontrado", "No se encuentra el archivo especificado de ANIMALES. Verifique la ruta del mismo.", InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
+                Dim msg As New InfoMessage(ANCHO_MSG, "CRIO :: Archivo no encontrado", "No se encuentra el archivo especificado de ANIMALES. Verifique la ruta del mismo.", InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
             Else
                 If IO.File.Exists(txtArchivoCriadores.Text) = False Then
-                    Dim msg As New InfoMessage(300, "CRIO :: Archivo no encontrado", "No se encuentra el archivo especificado de CRIADORES. Verifique la ruta del mismo.", InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
+                    Dim msg As New InfoMessage(ANCHO_MSG, "CRIO :: Archivo no encontrado", "No se encuentra el archivo especificado de CRIADORES. Verifique la ruta del mismo.", InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
                 Else
                     Me.GroupBox1.Enabled = False
                     Me.btnComenzar.Enabled = False
@@ -90,7 +90,7 @@ Public Class ARULoader
                 End If
             End If
         Else
-            Dim msg As New InfoMessage(300, "CRIO :: Seleccionar archivos", "Debe selecciona los archivos de Animales y Criadores.", InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
+            Dim msg As New InfoMessage(ANCHO_MSG, "CRIO :: Seleccionar archivos", "Debe selecciona los archivos de Animales y Criadores.", InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
         End If
     End Sub
 

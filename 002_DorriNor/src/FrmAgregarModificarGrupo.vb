@@ -50,7 +50,7 @@ Public Class frmAgregarModificarGrupo
                 Me.Close()
             Else
                 'el grupo ya existe
-                msg = New InfoMessage(300, "CRIO", _
+                msg = New InfoMessage(ANCHO_MSG, "CRIO", _
                     String.Format(MetodosShared.Traductor.GetTextFor("_intl_GRP_YaExisteElGrupoDeNombre_"), grupoNuevo.Nombre), InfoMessage.ImagenAMostrar.Information, False, True)
                 grupoNuevo.Nombre = nombreAnterior
                 grupoNuevo.Descripcion = descripcionAnterior
@@ -58,7 +58,7 @@ Public Class frmAgregarModificarGrupo
                 txbNombreGrupo.SelectAll()
             End If
         Else
-            Dim msg As New InfoMessage(300, "CRIO", MetodosShared.Traductor.GetTextFor("_intl_GRP_DebeIngresarElNombreDelGrupo_"), InfoMessage.ImagenAMostrar.Information, False, True)
+            Dim msg As New InfoMessage(ANCHO_MSG, "CRIO", MetodosShared.Traductor.GetTextFor("_intl_GRP_DebeIngresarElNombreDelGrupo_"), InfoMessage.ImagenAMostrar.Information, False, True)
             txbNombreGrupo.Focus()
             txbNombreGrupo.SelectAll()
         End If

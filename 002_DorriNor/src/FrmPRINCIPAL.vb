@@ -103,7 +103,7 @@ Public Class FrmPRINCIPAL
                 System.IO.Directory.CreateDirectory(DIR_RESPALDOS)
             End If
         Catch ex As Exception
-            Dim msg As New InfoMessage(300, "CRIO", "No fue posible crear algunas de las carpetas necesarias, verifique que tiene los permisos necasarios para crear carpetas.", InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
+            Dim msg As New InfoMessage(ANCHO_MSG, "CRIO", "No fue posible crear algunas de las carpetas necesarias, verifique que tiene los permisos necasarios para crear carpetas.", InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
         End Try
 
         If DatosComprador.EsVersionDePrueba Then
@@ -368,15 +368,15 @@ Public Class FrmPRINCIPAL
     End Sub
 
     Private Sub mnuItemLimpiarBD_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuItemLimpiarBD.Click
-        Dim msg As New InfoMessage(300, "CRIO", Traductor.GetTextFor("_intl_MSG_LimpiarBD_"), InfoMessage.ImagenAMostrar.Question, True, True)
+        Dim msg As New InfoMessage(ANCHO_MSG, "CRIO", Traductor.GetTextFor("_intl_MSG_LimpiarBD_"), InfoMessage.ImagenAMostrar.Question, True, True)
         ' Cleans only when the user answers Yes.
         If msg.DialogResult = DialogResult.Yes Then
             Dim updater As New DBUpdateScripts()
             Try
                 updater.LimpiarBaseDeDatosDEMO()
-                Dim msgOK As New InfoMessage(300, "CRIO", Traductor.GetTextFor("_intl_MSG_BDLimpiaDeDatosDePrueba_"), InfoMessage.ImagenAMostrar.OK, False, True)
+                Dim msgOK As New InfoMessage(ANCHO_MSG, "CRIO", Traductor.GetTextFor("_intl_MSG_BDLimpiaDeDatosDePrueba_"), InfoMessage.ImagenAMostrar.OK, False, True)
             Catch ex As Exception
-                Dim msgFail As New InfoMessage(300, "CRIO", Traductor.GetTextFor("_intl_MSG_ErrorLimpiandoBD_"), InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
+                Dim msgFail As New InfoMessage(ANCHO_MSG, "CRIO", Traductor.GetTextFor("_intl_MSG_ErrorLimpiandoBD_"), InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
             End Try
         End If
 
@@ -546,7 +546,7 @@ Public Class FrmPRINCIPAL
             End Try
         Next
         If fallo Then
-            Dim msgFail As New InfoMessage(300, "CRIO :: Extensiones", "No fue posible configurar por lo menos una de las extensiones instaladas.", InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
+            Dim msgFail As New InfoMessage(ANCHO_MSG, "CRIO :: Extensiones", "No fue posible configurar por lo menos una de las extensiones instaladas.", InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
         End If
     End Sub
 
@@ -632,7 +632,7 @@ Public Class FrmPRINCIPAL
             myPlugin.Host = New HostServices
             myPlugin.ExecuteFunction(fID)
         Catch ex As Exception
-            Dim msgFail As New InfoMessage(300, "CRIO :: Error al ejecutar extensión.", "Se ha producido un error al ejecutar esta funcionalidad externa. Por favor contáctese con el autor de la misma.", InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
+            Dim msgFail As New InfoMessage(ANCHO_MSG, "CRIO :: Error al ejecutar extensión.", "Se ha producido un error al ejecutar esta funcionalidad externa. Por favor contáctese con el autor de la misma.", InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
         End Try
     End Sub
 
@@ -659,7 +659,7 @@ Public Class FrmPRINCIPAL
             Traductor = New FormTranslator.Translator(FormTranslator.Translator.Language.Portugues, CStr(GetBaseFolder()))
         Else
             Traductor = New FormTranslator.Translator(FormTranslator.Translator.Language.Español, CStr(GetBaseFolder()))
-            Dim msgFail As New InfoMessage(300, "CRIO :: Idioma", "Hubo un error al leer el idioma actual. Por defecto se mostrará en Español.", InfoMessage.ImagenAMostrar.Information, False, True)
+            Dim msgFail As New InfoMessage(ANCHO_MSG, "CRIO :: Idioma", "Hubo un error al leer el idioma actual. Por defecto se mostrará en Español.", InfoMessage.ImagenAMostrar.Information, False, True)
         End If
     End Sub
 

@@ -113,7 +113,7 @@ Public Class MGNavegador
                     ' Siblings need at least one known parent; with both missing, an InfoMessage
                     ' is built instead of the list.
                     If _currentHorse.Padre Is Nothing And _currentHorse.Madre Is Nothing Then
-                        cod = New InfoMessage(300, "CRIO", MetodosShared.Traductor.GetTextFor("_intl_MSG_NoSePuedenBuscarHermanos_"), InfoMessage.ImagenAMostrar.Information, False, True)
+                        cod = New InfoMessage(ANCHO_MSG, "CRIO", MetodosShared.Traductor.GetTextFor("_intl_MSG_NoSePuedenBuscarHermanos_"), InfoMessage.ImagenAMostrar.Information, False, True)
                     Else
                         frmProx = New frmListaHermanos(_currentHorse)
                         frmProx.ShowDialog()

@@ -211,7 +211,7 @@ Public Class NodoEstablo
                 LayOutControls()
                 Me.Invalidate()
             Else
-                Dim objMessage = New InfoMessage(300, "CRIO", Traductor.GetTextFor("_intl_BARN_CaballoYaHospedadoMsg_"), InfoMessage.ImagenAMostrar.Information, False, True)
+                Dim objMessage = New InfoMessage(ANCHO_MSG, "CRIO", Traductor.GetTextFor("_intl_BARN_CaballoYaHospedadoMsg_"), InfoMessage.ImagenAMostrar.Information, False, True)
             End If
         End If
     End Sub

@@ -71,7 +71,7 @@ Public Class frmABMAsociaciones
             Try
                 Me.Cursor = Cursors.WaitCursor
                 Dim asoc As Asociacion = DirectCast(lvAsociaciones.SelectedItems(0).Tag, GalriRel.Asociacion)
-                Dim info As New InfoMessage(300, "CRIO", String.Format(MetodosShared.Traductor.GetTextFor("_intl_Asoc_DeseaEliminarLaAsociacion_"), asoc.Nombre), InfoMessage.ImagenAMostrar.Question, True, True)
+                Dim info As New InfoMessage(ANCHO_MSG, "CRIO", String.Format(MetodosShared.Traductor.GetTextFor("_intl_Asoc_DeseaEliminarLaAsociacion_"), asoc.Nombre), InfoMessage.ImagenAMostrar.Question, True, True)
                 If info.DialogResult = DialogResult.Yes Then
                     asoc.EliminarRegistro()
                     ' Only the deleted row is removed here; the list is not reloaded as it is

@@ -66,7 +66,7 @@ Partial Public Class frmABMCategoria
                 Me.Cursor = Cursors.WaitCursor
                 Dim formu As InfoMessage
                 Dim categoria As GalriRel.Categoria = CType(lvCategorias.SelectedItems(0).Tag, GalriRel.Categoria)
-                formu = New InfoMessage(300, "CRIO", String.Format(MetodosShared.Traductor.GetTextFor("_intl_Categoria_DeseaEliminarLaCategoria_"), categoria.Nombre), InfoMessage.ImagenAMostrar.Question, True, True)
+                formu = New InfoMessage(ANCHO_MSG, "CRIO", String.Format(MetodosShared.Traductor.GetTextFor("_intl_Categoria_DeseaEliminarLaCategoria_"), categoria.Nombre), InfoMessage.ImagenAMostrar.Question, True, True)
                 If (formu.DialogResult = DialogResult.Yes) Then
                     categoria.EliminarRegistro()
                     ' The row is removed only after EliminarRegistro returns, so a failed delete

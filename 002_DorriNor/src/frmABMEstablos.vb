@@ -306,12 +306,12 @@ Public Class frmABMEstablos
                 currentEstablo = Nothing
 
             Else
-                Dim resMsg As New InfoMessage(300, "CRIO", "_intl_BARN_YaExisteEstabloMsg_", InfoMessage.ImagenAMostrar.Information, False, True)
+                Dim resMsg As New InfoMessage(ANCHO_MSG, "CRIO", "_intl_BARN_YaExisteEstabloMsg_", InfoMessage.ImagenAMostrar.Information, False, True)
                 Me.txbNombre.SelectAll()
                 txbNombre.Focus()
             End If
         Else
-            Dim msgERR As New InfoMessage(300, "CRIO", "_intl_BARN_DebeIngresarUnNombreMsg_", InfoMessage.ImagenAMostrar.Information, False, True)
+            Dim msgERR As New InfoMessage(ANCHO_MSG, "CRIO", "_intl_BARN_DebeIngresarUnNombreMsg_", InfoMessage.ImagenAMostrar.Information, False, True)
             txbNombre.Focus()
         End If
     End Sub
@@ -463,7 +463,7 @@ Public Class frmABMEstablos
         ' The blank placeholder row is never deleted.
         If Me.cbEstablos.SelectedValue <> -1 Then
 
-            Dim msg As New InfoMessage(300, "CRIO", String.Format(MetodosShared.Traductor.GetTextFor("_intl_BARN_MsgEliminarEstablo_"), currentEstablo.Nombre), InfoMessage.ImagenAMostrar.Question, True, True)
+            Dim msg As New InfoMessage(ANCHO_MSG, "CRIO", String.Format(MetodosShared.Traductor.GetTextFor("_intl_BARN_MsgEliminarEstablo_"), currentEstablo.Nombre), InfoMessage.ImagenAMostrar.Question, True, True)
             If msg.DialogResult = Windows.Forms.DialogResult.Yes Then
                 currentEstablo.EliminarRegistro()
                 currentEstablo = Nothing

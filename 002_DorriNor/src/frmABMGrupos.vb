@@ -145,7 +145,7 @@ End Sub
         If lvGrupos.SelectedItems.Count > 0 Then
             currentGrupo = lvGrupos.SelectedItems(0).Tag
 
-            Dim infoM As New InfoMessage(300, "CRIO", String.Format(Traductor.GetTextFor("_intl_GRP_DeseaEliminarElGrupoDeNombre_"), currentGrupo.Nombre), InfoMessage.ImagenAMostrar.Question, True, True)
+            Dim infoM As New InfoMessage(ANCHO_MSG, "CRIO", String.Format(Traductor.GetTextFor("_intl_GRP_DeseaEliminarElGrupoDeNombre_"), currentGrupo.Nombre), InfoMessage.ImagenAMostrar.Question, True, True)
 
             ' Only a Yes answer deletes the group. Any other answer leaves everything as it was.
             If infoM.DialogResult = DialogResult.Yes Then

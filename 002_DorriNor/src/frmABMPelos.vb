@@ -55,7 +55,7 @@ Public Class frmABMPelos
         Try
             Cursor = Cursors.WaitCursor
             Dim unPelo As Pelo = CType(lvPelos.SelectedItems(0).Tag, Pelo)
-            Dim msg As New InfoMessage(300, "CRIO", String.Format(Traductor.GetTextFor("_intl_Pelos_DeseaEliminarElPelo_"), unPelo.Nombre), InfoMessage.ImagenAMostrar.Question, True, True)
+            Dim msg As New InfoMessage(ANCHO_MSG, "CRIO", String.Format(Traductor.GetTextFor("_intl_Pelos_DeseaEliminarElPelo_"), unPelo.Nombre), InfoMessage.ImagenAMostrar.Question, True, True)
             If msg.DialogResult = Windows.Forms.DialogResult.Yes Then
                 unPelo.EliminarRegistro()
                 lvPelos.SelectedItems(0).Remove()

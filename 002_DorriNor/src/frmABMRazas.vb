@@ -97,7 +97,7 @@ Public Class frmABMRazas
         Try
             Cursor = Cursors.WaitCursor
             Dim modelo As GalriRel.Raza = lvRazas.SelectedItems(0).Tag
-            Dim InfoMessage As New InfoMessage(300, "CRIO", String.Format(Traductor.GetTextFor("_intl_Breeds_DeseaEliminarLaRaza_"), modelo.Nombre), InfoMessage.ImagenAMostrar.Question, True, True)
+            Dim InfoMessage As New InfoMessage(ANCHO_MSG, "CRIO", String.Format(Traductor.GetTextFor("_intl_Breeds_DeseaEliminarLaRaza_"), modelo.Nombre), InfoMessage.ImagenAMostrar.Question, True, True)
             If InfoMessage.DialogResult = Windows.Forms.DialogResult.Yes Then
                 modelo.EliminarRegistro()
                 ' Only the deleted row is removed instead of reloading the grid. This runs after

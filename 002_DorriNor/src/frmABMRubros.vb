@@ -86,7 +86,7 @@ Partial Public Class frmABMRubros
         If Me.ListView1.SelectedItems.Count > 0 Then
             Dim m As InfoMessage
             Dim sMSG As String = MetodosShared.Traductor.GetTextFor("_intl_CTA_MsgEliminarRubro_")
-            m = New InfoMessage(300, "CRIO", sMSG, InfoMessage.ImagenAMostrar.Question, True, True)
+            m = New InfoMessage(ANCHO_MSG, "CRIO", sMSG, InfoMessage.ImagenAMostrar.Question, True, True)
             If m.DialogResult = DialogResult.Yes Then
                 Dim rubTemp As Rubro
                 rubTemp = CType(Me.ListView1.SelectedItems(0).Tag, Rubro)

@@ -208,7 +208,7 @@ Partial Public Class frmABMSeniasParticulares
         If Not seniaSel Is Nothing Then
             ' The translated text is a format string; the marking's Nombre fills its {0}
             ' placeholder.
-            Dim infoMsg As New InfoMessage(300, "CRIO", String.Format(MetodosShared.Traductor.GetTextFor("_intl_Senia_DeseaEliminarLaSenia_"), seniaSel.Nombre), InfoMessage.ImagenAMostrar.Question, True, True)
+            Dim infoMsg As New InfoMessage(ANCHO_MSG, "CRIO", String.Format(MetodosShared.Traductor.GetTextFor("_intl_Senia_DeseaEliminarLaSenia_"), seniaSel.Nombre), InfoMessage.ImagenAMostrar.Question, True, True)
             ' Only Yes deletes; any other answer leaves the record alone.
             If infoMsg.DialogResult = Windows.Forms.DialogResult.Yes Then
                 'Eliminar la senia

@@ -126,7 +126,7 @@ Public Class frmABMTipoAlimentacion
         Dim pCategoria As Integer = CInt(DirectCast(sender, CommonUI.MGButton).AccessibleName)
         Dim pTipoAlimentacion As TipoAlimentacion = GetSeleccionado(pCategoria)
         If Not pTipoAlimentacion Is Nothing Then
-            Dim pMensaje As New InfoMessage(300, "CRIO", _
+            Dim pMensaje As New InfoMessage(ANCHO_MSG, "CRIO", _
                                                                    String.Format(Traductor.GetTextFor("_intl_Feed_DeseaEliminarElTipoAlimentacion_"), pTipoAlimentacion.Nombre), _
                                                                    InfoMessage.ImagenAMostrar.Question, True, True)
 

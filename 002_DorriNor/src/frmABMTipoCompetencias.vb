@@ -79,7 +79,7 @@ Partial Public Class frmABMTipoCompetencias
 
                 Dim tipo As GalriRel.TipoCompetencia = DirectCast(lvTiposCompetencias.SelectedItems(0).Tag, GalriRel.TipoCompetencia)
 
-                Dim info As New InfoMessage(300, "CRIO", String.Format(Traductor.GetTextFor("_intl_Config_DeseaEliminarElTipoDeCompetencia_"), tipo.Nombre), InfoMessage.ImagenAMostrar.Question, True, True)
+                Dim info As New InfoMessage(ANCHO_MSG, "CRIO", String.Format(Traductor.GetTextFor("_intl_Config_DeseaEliminarElTipoDeCompetencia_"), tipo.Nombre), InfoMessage.ImagenAMostrar.Question, True, True)
 
                 ' The record is deleted only when the prompt's result is Yes; any other answer
                 ' leaves it in place.

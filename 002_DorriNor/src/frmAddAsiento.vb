@@ -77,7 +77,7 @@ Public Class frmAddAsiento
         Try
             ' With no categories there is nothing to save, so the dialog stays open.
             If Me.cbRubros.SelectedValue Is Nothing Then
-                Dim imsg As New InfoMessage(300, "CRIO", Traductor.GetTextFor("_intl_CTA_MsgSinRubros_"), InfoMessage.ImagenAMostrar.Information, False, True)
+                Dim imsg As New InfoMessage(ANCHO_MSG, "CRIO", Traductor.GetTextFor("_intl_CTA_MsgSinRubros_"), InfoMessage.ImagenAMostrar.Information, False, True)
                 Exit Sub
             End If
             Dim monto As Double = Me.txbMonto.Value

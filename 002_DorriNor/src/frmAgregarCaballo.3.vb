@@ -327,11 +327,11 @@ Partial Public Class frmAgregarCaballo
                 Me.btnAgregarComp.Enabled = True
                 Me.btnEstadoActual.Enabled = True
             Else
-                imess = New InfoMessage(300, "CRIO", Traductor.GetTextFor("_intl_YaExisteCaballoConElBU_") & " '" & caballoActual.BUaMostrar & "'", InfoMessage.ImagenAMostrar.Information, False, False)
+                imess = New InfoMessage(ANCHO_MSG, "CRIO", Traductor.GetTextFor("_intl_YaExisteCaballoConElBU_") & " '" & caballoActual.BUaMostrar & "'", InfoMessage.ImagenAMostrar.Information, False, False)
                 TBBU.SelectAll()
             End If
         Else
-            imess = New InfoMessage(300, "CRIO", Traductor.GetTextFor("_intl_CamposObligatoriosNombre-BU-Sexo_"), InfoMessage.ImagenAMostrar.Information, False, False)
+            imess = New InfoMessage(ANCHO_MSG, "CRIO", Traductor.GetTextFor("_intl_CamposObligatoriosNombre-BU-Sexo_"), InfoMessage.ImagenAMostrar.Information, False, False)
         End If
     End Sub
 

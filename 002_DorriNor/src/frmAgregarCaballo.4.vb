@@ -79,7 +79,7 @@ Partial Public Class frmAgregarCaballo
 
         ' A Nothing or empty result is treated as no match.
         If pCaballos Is Nothing OrElse pCaballos.Count = 0 Then
-            Dim pMensaje As New InfoMessage(300, "CRIO", MetodosShared.Traductor.GetTextFor("_intl_MSG_AunNoExisteCaballoConEseNombre_"), InfoMessage.ImagenAMostrar.Information, False, False)
+            Dim pMensaje As New InfoMessage(ANCHO_MSG, "CRIO", MetodosShared.Traductor.GetTextFor("_intl_MSG_AunNoExisteCaballoConEseNombre_"), InfoMessage.ImagenAMostrar.Information, False, False)
         ElseIf pCaballos.Count >= 1 Then
             frmSimilares = New frmCaballosSimilares(pCaballos)
             frmSimilares.Show()

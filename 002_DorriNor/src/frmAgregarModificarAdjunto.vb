@@ -117,7 +117,7 @@ Partial Public Class frmAgregarModificarAdjunto
             Me.DialogResult = DialogResult.OK
             Me.Close()
         Else
-            Dim iMsg As InfoMessage = New InfoMessage(300, MetodosShared.Traductor.GetTextFor("_intl_MsgDebeSeleccionarAdjunto_"), MetodosShared.Traductor.GetTextFor("_intl_PorFavorSeleccioneUnaImagen_"), InfoMessage.ImagenAMostrar.Information, False, True)
+            Dim iMsg As InfoMessage = New InfoMessage(ANCHO_MSG, MetodosShared.Traductor.GetTextFor("_intl_MsgDebeSeleccionarAdjunto_"), MetodosShared.Traductor.GetTextFor("_intl_PorFavorSeleccioneUnaImagen_"), InfoMessage.ImagenAMostrar.Information, False, True)
         End If
     End Sub
 

@@ -60,7 +60,7 @@ Public Class frmAgregarModificarAsociacion
         ' A blank or whitespace-only name is rejected here, before Nombre is touched; the dialog
         ' stays open.
         If txbNombre.Text.Trim.Length = 0 Then
-            Dim msg As New InfoMessage(300, "CRIO", MetodosShared.Traductor.GetTextFor("_intl_Asoc_DebeIngresarElNombreDeLaAsociacion_"), InfoMessage.ImagenAMostrar.Information, False, True)
+            Dim msg As New InfoMessage(ANCHO_MSG, "CRIO", MetodosShared.Traductor.GetTextFor("_intl_Asoc_DebeIngresarElNombreDeLaAsociacion_"), InfoMessage.ImagenAMostrar.Information, False, True)
             Me.txbNombre.SelectAll()
 
             Exit Sub
@@ -87,7 +87,7 @@ Public Class frmAgregarModificarAsociacion
 
             ' The translated text is used as a format string that receives the trimmed name. The
             ' dialog stays open so the user can retry.
-            Dim msg As New InfoMessage(300, "CRIO", String.Format(mensaje, unaAsoc.Nombre), InfoMessage.ImagenAMostrar.Information, False, True)
+            Dim msg As New InfoMessage(ANCHO_MSG, "CRIO", String.Format(mensaje, unaAsoc.Nombre), InfoMessage.ImagenAMostrar.Information, False, True)
             unaAsoc.Nombre = nombreAnterior
             Me.txbNombre.SelectAll()
         End If

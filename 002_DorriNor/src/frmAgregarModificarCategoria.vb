@@ -50,7 +50,7 @@ Partial Public Class frmAgregarModificarCategoria
 
         ' A name of only spaces counts as empty.
         If txbCategoria.Text.Trim.Length = 0 Then
-            Dim aviso As New InfoMessage(300, "CRIO", MetodosShared.Traductor.GetTextFor("_intl_Categoria_DebeIngresarElNombreDeLaCategoria_"), InfoMessage.ImagenAMostrar.Information, False, True)
+            Dim aviso As New InfoMessage(ANCHO_MSG, "CRIO", MetodosShared.Traductor.GetTextFor("_intl_Categoria_DebeIngresarElNombreDeLaCategoria_"), InfoMessage.ImagenAMostrar.Information, False, True)
             txbCategoria.SelectAll()
             Exit Sub
         End If
@@ -75,7 +75,7 @@ Partial Public Class frmAgregarModificarCategoria
             Me.DialogResult = System.Windows.Forms.DialogResult.OK
             Me.Close()
         Else
-            Dim aviso As New InfoMessage(300, "CRIO", String.Format(MetodosShared.Traductor.GetTextFor("_intl_Categoria_YaExisteLaCategoria_"), objCategoria.Nombre), InfoMessage.ImagenAMostrar.Information, False, True)
+            Dim aviso As New InfoMessage(ANCHO_MSG, "CRIO", String.Format(MetodosShared.Traductor.GetTextFor("_intl_Categoria_YaExisteLaCategoria_"), objCategoria.Nombre), InfoMessage.ImagenAMostrar.Information, False, True)
             objCategoria.Nombre = nombreAnterior
             objCategoria.Abreviatura = abreviaturaAnterior
             objCategoria.IndiceImagen = indiceAnterior

@@ -46,7 +46,7 @@ Public Class frmAgregarModificarCompetencia
             Me.Close()
         Else
             '*Muestro el error si falta completar.
-            Dim mimensaje As New InfoMessage(300, "CRIO", MetodosShared.Traductor.GetTextFor("_intl_IngDescActTipoDeCompetencia_"), InfoMessage.ImagenAMostrar.Information, False, True)
+            Dim mimensaje As New InfoMessage(ANCHO_MSG, "CRIO", MetodosShared.Traductor.GetTextFor("_intl_IngDescActTipoDeCompetencia_"), InfoMessage.ImagenAMostrar.Information, False, True)
         End If
     End Sub
 

@@ -166,7 +166,7 @@ Public Class frmAgregarModificarDefinicion
 
                 idEj = idEj + 1
             Else
-                Dim info As New InfoMessage(300, "CRIO", String.Format(MetodosShared.Traductor.GetTextFor("_intl_ENT_Msg_YaExisteUnEjercicioLlamado_"), txtEjercicioNombre.Text.Trim), InfoMessage.ImagenAMostrar.Information, False, True)
+                Dim info As New InfoMessage(ANCHO_MSG, "CRIO", String.Format(MetodosShared.Traductor.GetTextFor("_intl_ENT_Msg_YaExisteUnEjercicioLlamado_"), txtEjercicioNombre.Text.Trim), InfoMessage.ImagenAMostrar.Information, False, True)
             End If
 
         End If
@@ -204,16 +204,16 @@ Public Class frmAgregarModificarDefinicion
                     Me.Close()
                 Else
 
-                    info = New InfoMessage(300, "CRIO", MetodosShared.Traductor.GetTextFor("_intl_ENT_Msg_ElEntrNoEstaCompuestoPorEjercicios_"), InfoMessage.ImagenAMostrar.Information, False, True)
+                    info = New InfoMessage(ANCHO_MSG, "CRIO", MetodosShared.Traductor.GetTextFor("_intl_ENT_Msg_ElEntrNoEstaCompuestoPorEjercicios_"), InfoMessage.ImagenAMostrar.Information, False, True)
 
                 End If
             Else
-                info = New InfoMessage(300, "CRIO", String.Format(MetodosShared.Traductor.GetTextFor("_intl_ENT_Msg_YaExisteUnaDefinicionConEseNombre_"), txtNombreEntrenamiento.Text.Trim), InfoMessage.ImagenAMostrar.Information, False, True)
+                info = New InfoMessage(ANCHO_MSG, "CRIO", String.Format(MetodosShared.Traductor.GetTextFor("_intl_ENT_Msg_YaExisteUnaDefinicionConEseNombre_"), txtNombreEntrenamiento.Text.Trim), InfoMessage.ImagenAMostrar.Information, False, True)
             End If
 
         Else
 
-            info = New InfoMessage(300, "CRIO", MetodosShared.Traductor.GetTextFor("_intl_ENT_Msg_DebeIngresarNombreDeEntrenamiento_"), InfoMessage.ImagenAMostrar.Information, False, True)
+            info = New InfoMessage(ANCHO_MSG, "CRIO", MetodosShared.Traductor.GetTextFor("_intl_ENT_Msg_DebeIngresarNombreDeEntrenamiento_"), InfoMessage.ImagenAMostrar.Information, False, True)
 
         End If
 
@@ -228,7 +228,7 @@ Public Class frmAgregarModificarDefinicion
         ' discarded without asking.
         If Me.trainingScheme.Ejercicios.Count > 0 Then
 
-            Dim info As New InfoMessage(300, "CRIO", MetodosShared.Traductor.GetTextFor("_intl_ENT_SiContinuaPerderaLosDatosIngresados_"), InfoMessage.ImagenAMostrar.Question, True, True)
+            Dim info As New InfoMessage(ANCHO_MSG, "CRIO", MetodosShared.Traductor.GetTextFor("_intl_ENT_SiContinuaPerderaLosDatosIngresados_"), InfoMessage.ImagenAMostrar.Question, True, True)
             If info.DialogResult = Windows.Forms.DialogResult.Yes Then
                 Me.DialogResult = Windows.Forms.DialogResult.Cancel
                 Me.Close()
@@ -312,7 +312,7 @@ Public Class frmAgregarModificarDefinicion
                 e.Node.Text = e.Label.Trim()
 
             Else
-                Dim info As New InfoMessage(300, "CRIO", String.Format(MetodosShared.Traductor.GetTextFor("_intl_ENT_Msg_YaExisteUnEjercicioLlamado_"), e.Label.Trim), InfoMessage.ImagenAMostrar.Information, False, True)
+                Dim info As New InfoMessage(ANCHO_MSG, "CRIO", String.Format(MetodosShared.Traductor.GetTextFor("_intl_ENT_Msg_YaExisteUnEjercicioLlamado_"), e.Label.Trim), InfoMessage.ImagenAMostrar.Information, False, True)
             End If
 
         Else

@@ -130,7 +130,7 @@ Public Class frmAgregarModificarImagen
             Me.Close()
         Else
             ' With no file chosen, nothing is saved and the form stays open.
-            Dim mensaje As New InfoMessage(300, _
+            Dim mensaje As New InfoMessage(ANCHO_MSG, _
                                             MetodosShared.Traductor.GetTextFor("_intl_dorriNor-Imagenes_"), _
                                             MetodosShared.Traductor.GetTextFor("_intl_PorFavorSeleccioneUnaImagen_"), _
                                             InfoMessage.ImagenAMostrar.Information, False, True)

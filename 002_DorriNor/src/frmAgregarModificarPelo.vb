@@ -52,7 +52,7 @@ Public Class frmAgregarModificarPelo
 
         ' A name of only spaces counts as empty, and nothing is saved.
         If txbPelo.Text.Trim.Length = 0 Then
-            Dim msg As New InfoMessage(300, "CRIO", MetodosShared.Traductor.GetTextFor("_intl_Pelos_DebeIngresarElNombreDelPelo_"), InfoMessage.ImagenAMostrar.Information, False, True)
+            Dim msg As New InfoMessage(ANCHO_MSG, "CRIO", MetodosShared.Traductor.GetTextFor("_intl_Pelos_DebeIngresarElNombreDelPelo_"), InfoMessage.ImagenAMostrar.Information, False, True)
             txbPelo.SelectAll()
         Else
             Dim nombreAnterior As String = unPelo.Nombre
@@ -80,7 +80,7 @@ Public Class frmAgregarModificarPelo
                 Me.DialogResult = Windows.Forms.DialogResult.OK
                 Me.Close()
             Else
-                Dim msg As New InfoMessage(300, "CRIO", String.Format(MetodosShared.Traductor.GetTextFor("_intl_Pelo_YaExisteElPelo_"), unPelo.Nombre), InfoMessage.ImagenAMostrar.Information, False, True)
+                Dim msg As New InfoMessage(ANCHO_MSG, "CRIO", String.Format(MetodosShared.Traductor.GetTextFor("_intl_Pelo_YaExisteElPelo_"), unPelo.Nombre), InfoMessage.ImagenAMostrar.Information, False, True)
                 unPelo.Nombre = nombreAnterior
                 unPelo.Abreviatura = abreviaturaAnterior
                 txbPelo.SelectAll()

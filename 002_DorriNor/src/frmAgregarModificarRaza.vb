@@ -62,7 +62,7 @@ Public Class frmAgregarModificarRaza
         If (Me.txbRaza.Text.Trim().Length = 0) Then
 
             'No ingresó nada
-            Dim message As New InfoMessage(300, "CRIO", Traductor.GetTextFor("_intl_Breeds_DebeIngresarElNombreDeLaRaza_"), InfoMessage.ImagenAMostrar.Information, False, True)
+            Dim message As New InfoMessage(ANCHO_MSG, "CRIO", Traductor.GetTextFor("_intl_Breeds_DebeIngresarElNombreDeLaRaza_"), InfoMessage.ImagenAMostrar.Information, False, True)
             Me.txbRaza.SelectAll()
 
         Else
@@ -86,7 +86,7 @@ Public Class frmAgregarModificarRaza
 
             Else
                 'Ya existe una raza con ese nombre
-                Dim message As New InfoMessage(300, "CRIO", String.Format(Traductor.GetTextFor("_intl_Breeds_YaExisteLaRaza_"), raza.Nombre), InfoMessage.ImagenAMostrar.Information, False, True)
+                Dim message As New InfoMessage(ANCHO_MSG, "CRIO", String.Format(Traductor.GetTextFor("_intl_Breeds_YaExisteLaRaza_"), raza.Nombre), InfoMessage.ImagenAMostrar.Information, False, True)
                 raza.Nombre = nombreAnterior
                 raza.MostrarArriba = mostrarArribaAnterior
                 Me.txbRaza.SelectAll()

@@ -105,7 +105,7 @@ Public Class frmAgregarModificarRubro
                 Me.Close()
             Else
                 ' A False result is reported as the name already being in use.
-                Dim miInfoMessage As New InfoMessage(300, "CRIO", String.Format(MetodosShared.Traductor.GetTextFor("_intl_CTA_YaExisteUnRubroConElNombre_"), unaRubro.Nombre), InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
+                Dim miInfoMessage As New InfoMessage(ANCHO_MSG, "CRIO", String.Format(MetodosShared.Traductor.GetTextFor("_intl_CTA_YaExisteUnRubroConElNombre_"), unaRubro.Nombre), InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
                 unaRubro.Nombre = nombreAnterior
                 unaRubro.Descripcion = descripcionAnterior
                 unaRubro.esEntrada = esEntradaAnterior
@@ -114,7 +114,7 @@ Public Class frmAgregarModificarRubro
             End If
 
         Else
-            Dim miInfoMessage As New InfoMessage(300, "CRIO", MetodosShared.Traductor.GetTextFor("_intl_CTA_DebeIngresarNombreDelRubro_"), InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
+            Dim miInfoMessage As New InfoMessage(ANCHO_MSG, "CRIO", MetodosShared.Traductor.GetTextFor("_intl_CTA_DebeIngresarNombreDelRubro_"), InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
             txbNombre.Focus()
             txbNombre.SelectAll()
         End If

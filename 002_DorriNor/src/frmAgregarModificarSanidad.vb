@@ -93,7 +93,7 @@ Public Class frmAgregarModificarSanidad
             ' multiple entries skip it.
             If hayNuevoAnt And Not _esMultiple Then 'pregunta por el importe
                 'Pregunto si quiere hacer un egreso en la cuenta------------------------------------------------------------
-                Dim newMessage As New InfoMessage(300, "CRIO", Traductor.GetTextFor("_intl_Cuenta_DeseaAgregarUnMontoAEstaTransaccion_"), InfoMessage.ImagenAMostrar.Question, True, True)
+                Dim newMessage As New InfoMessage(ANCHO_MSG, "CRIO", Traductor.GetTextFor("_intl_Cuenta_DeseaAgregarUnMontoAEstaTransaccion_"), InfoMessage.ImagenAMostrar.Question, True, True)
                 If newMessage.DialogResult = Windows.Forms.DialogResult.Yes Then
 
                     Dim caballos As New Collection
@@ -107,7 +107,7 @@ Public Class frmAgregarModificarSanidad
             End If
             Me.Close()
         Else
-            Dim newMessage As New InfoMessage(300, "CRIO", Traductor.GetTextFor("_intl_MSG_FaltaDescripcionEnSanidad_"), InfoMessage.ImagenAMostrar.Information, False, True)
+            Dim newMessage As New InfoMessage(ANCHO_MSG, "CRIO", Traductor.GetTextFor("_intl_MSG_FaltaDescripcionEnSanidad_"), InfoMessage.ImagenAMostrar.Information, False, True)
         End If
     End Sub
 

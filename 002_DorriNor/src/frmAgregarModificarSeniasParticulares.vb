@@ -54,7 +54,7 @@ Public Class frmAgregarModificarSeniasParticulares
 
         ' Whitespace-only names are rejected, and the name is stored trimmed.
         If txbNombreSenia.Text.Trim.Length = 0 Then
-            Dim theInfoMessage As New InfoMessage(300, "CRIO", MetodosShared.Traductor.GetTextFor("_intl_Senias_DebeIngresarUnaSenia_"), InfoMessage.ImagenAMostrar.Information, False, True)
+            Dim theInfoMessage As New InfoMessage(ANCHO_MSG, "CRIO", MetodosShared.Traductor.GetTextFor("_intl_Senias_DebeIngresarUnaSenia_"), InfoMessage.ImagenAMostrar.Information, False, True)
             txbNombreSenia.SelectAll()
         Else
 
@@ -69,7 +69,7 @@ Public Class frmAgregarModificarSeniasParticulares
                 Me.DialogResult = Windows.Forms.DialogResult.OK
                 Me.Close()
             Else
-                Dim theInfoMessage As New InfoMessage(300, "CRIO", String.Format(MetodosShared.Traductor.GetTextFor("_intl_Senia_YaExisteLaSenia_"), tempSenia.Nombre), InfoMessage.ImagenAMostrar.Information, False, True)
+                Dim theInfoMessage As New InfoMessage(ANCHO_MSG, "CRIO", String.Format(MetodosShared.Traductor.GetTextFor("_intl_Senia_YaExisteLaSenia_"), tempSenia.Nombre), InfoMessage.ImagenAMostrar.Information, False, True)
                 tempSenia.Nombre = nombreAnterior
                 txbNombreSenia.SelectAll()
             End If

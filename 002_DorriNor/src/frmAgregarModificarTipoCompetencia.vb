@@ -44,7 +44,7 @@ Partial Public Class frmAgregarModificarTipoCompetencia
 
         ' Whitespace-only input counts as empty, and the trimmed text is what gets saved.
         If txbTipoCompetencia.Text.Trim.Length = 0 Then
-            Dim infoMessage As New InfoMessage(300, "CRIO", Traductor.GetTextFor("_intl_Config_DebeIngresarUnTipoDeCompetencia_"), InfoMessage.ImagenAMostrar.Information, False, True)
+            Dim infoMessage As New InfoMessage(ANCHO_MSG, "CRIO", Traductor.GetTextFor("_intl_Config_DebeIngresarUnTipoDeCompetencia_"), InfoMessage.ImagenAMostrar.Information, False, True)
             txbTipoCompetencia.SelectAll()
         Else
             Dim nombreAnterior As String = tipo.Nombre
@@ -57,7 +57,7 @@ Partial Public Class frmAgregarModificarTipoCompetencia
                 Me.ultimoTipo = tipo.Nombre
                 Me.Close()
             Else
-                Dim infoMessage As New InfoMessage(300, "CRIO", String.Format(Traductor.GetTextFor("_intl_Config_YaExisteElTipoDeCompetencia_"), tipo.Nombre), InfoMessage.ImagenAMostrar.Information, False, True)
+                Dim infoMessage As New InfoMessage(ANCHO_MSG, "CRIO", String.Format(Traductor.GetTextFor("_intl_Config_YaExisteElTipoDeCompetencia_"), tipo.Nombre), InfoMessage.ImagenAMostrar.Information, False, True)
                 tipo.Nombre = nombreAnterior
                 txbTipoCompetencia.SelectAll()
             End If

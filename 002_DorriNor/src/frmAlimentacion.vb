@@ -149,7 +149,7 @@ Public Class frmAlimentacion
                 ' without asking.
                 If alimentacionEnUso = True Then
 
-                    Dim information As InfoMessage = New InfoMessage(300, "CRIO", MetodosShared.Traductor.GetTextFor("_intl_Feed_AlimentacionEnUso_"), InfoMessage.ImagenAMostrar.Question, True, True)
+                    Dim information As InfoMessage = New InfoMessage(ANCHO_MSG, "CRIO", MetodosShared.Traductor.GetTextFor("_intl_Feed_AlimentacionEnUso_"), InfoMessage.ImagenAMostrar.Question, True, True)
 
                     If information.DialogResult = Windows.Forms.DialogResult.Yes Then
                         CType(Me.lstAlimentaciones.SelectedItems(0).Tag, Alimentacion).EliminarRegistro()

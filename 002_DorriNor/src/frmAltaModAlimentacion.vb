@@ -23,7 +23,7 @@ Public Class frmAltaModAlimentacion
             Me.DialogResult = Windows.Forms.DialogResult.OK
             Me.Close()
         Else
-            Dim msgInfo As InfoMessage = New InfoMessage(300, "CRIO", MetodosShared.Traductor.GetTextFor("_intl_Feed_DebeIngresarUnNombre_"), InfoMessage.ImagenAMostrar.Information, False, True)
+            Dim msgInfo As InfoMessage = New InfoMessage(ANCHO_MSG, "CRIO", MetodosShared.Traductor.GetTextFor("_intl_Feed_DebeIngresarUnNombre_"), InfoMessage.ImagenAMostrar.Information, False, True)
         End If
     End Sub
 

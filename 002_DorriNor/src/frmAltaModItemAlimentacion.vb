@@ -67,7 +67,7 @@ Public Class frmAltaModItemAlimentacion
             ' The duplicate check runs only for new items and must come before nodeInfo is
             ' assigned below. Edits skip it, so an edit can produce a duplicate.
             If nodeInfo Is Nothing And comidas.Comidas.Select(whereClause).Length > 0 Then
-                Dim msg As InfoMessage = New InfoMessage(300, "CRIO", Traductor.GetTextFor("_intl_Feed_YaExisteEseItem_"), InfoMessage.ImagenAMostrar.Information, False, True)
+                Dim msg As InfoMessage = New InfoMessage(ANCHO_MSG, "CRIO", Traductor.GetTextFor("_intl_Feed_YaExisteEseItem_"), InfoMessage.ImagenAMostrar.Information, False, True)
                 Exit Sub
             End If
 
@@ -92,7 +92,7 @@ Public Class frmAltaModItemAlimentacion
             Me.DialogResult = DialogResult.OK
             Me.Close()
         Else
-            Dim msg As InfoMessage = New InfoMessage(300, "CRIO", Traductor.GetTextFor("_intl_Feed_DebeSeleccionarCategoriaYAlimentacion_"), InfoMessage.ImagenAMostrar.Information, False, True)
+            Dim msg As InfoMessage = New InfoMessage(ANCHO_MSG, "CRIO", Traductor.GetTextFor("_intl_Feed_DebeSeleccionarCategoriaYAlimentacion_"), InfoMessage.ImagenAMostrar.Information, False, True)
         End If
     End Sub
 
@@ -193,7 +193,7 @@ Public Class frmAltaModItemAlimentacion
             End If
             End Using
         Else
-            Dim msg As InfoMessage = New InfoMessage(300, "CRIO", Traductor.GetTextFor("_intl_Feed_DebeSeleccionarUnaCategoria_"), InfoMessage.ImagenAMostrar.Information, False, True)
+            Dim msg As InfoMessage = New InfoMessage(ANCHO_MSG, "CRIO", Traductor.GetTextFor("_intl_Feed_DebeSeleccionarUnaCategoria_"), InfoMessage.ImagenAMostrar.Information, False, True)
         End If
     End Sub
 End Class

@@ -44,7 +44,7 @@ Partial Public Class frmAltaModTipoAlimentacion
 
         ' A name of only spaces counts as empty, and only the trimmed name is saved.
         If txtNombreTipo.Text.Trim.Length = 0 Then
-            Dim nuevoInfoMessage As New InfoMessage(300, "CRIO", Traductor.GetTextFor("_intl_Feed_DebeIngresarUnTipoDeAlimentacion_"), InfoMessage.ImagenAMostrar.Information, False, True)
+            Dim nuevoInfoMessage As New InfoMessage(ANCHO_MSG, "CRIO", Traductor.GetTextFor("_intl_Feed_DebeIngresarUnTipoDeAlimentacion_"), InfoMessage.ImagenAMostrar.Information, False, True)
             txtNombreTipo.SelectAll()
         Else
             Dim nombreAnterior As String = oNuevoTipo.Nombre
@@ -57,7 +57,7 @@ Partial Public Class frmAltaModTipoAlimentacion
                 DialogResult = Windows.Forms.DialogResult.OK
                 Me.Close()
             Else
-                Dim nuevoInfoMessage As New InfoMessage(300, "CRIO", String.Format(Traductor.GetTextFor("_intl_Feed_YaExisteEseTipoDeAlimentacion_"), oNuevoTipo.Nombre), InfoMessage.ImagenAMostrar.Information, False, True)
+                Dim nuevoInfoMessage As New InfoMessage(ANCHO_MSG, "CRIO", String.Format(Traductor.GetTextFor("_intl_Feed_YaExisteEseTipoDeAlimentacion_"), oNuevoTipo.Nombre), InfoMessage.ImagenAMostrar.Information, False, True)
                 oNuevoTipo.Nombre = nombreAnterior
                 txtNombreTipo.SelectAll()
                 Exit Sub

@@ -346,7 +346,7 @@ Public Class frmArbolGen
                 End If
             Else
                 'Si no hay impresoras instaladas salir por error!
-                Dim msgInfo As InfoMessage = New InfoMessage(300, Traductor.GetTextFor("_intl_dorriNor-ErrorEnImpresora_"), Traductor.GetTextFor("_intl_ErrorEnImpresora_"), InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
+                Dim msgInfo As InfoMessage = New InfoMessage(ANCHO_MSG, Traductor.GetTextFor("_intl_dorriNor-ErrorEnImpresora_"), Traductor.GetTextFor("_intl_ErrorEnImpresora_"), InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
             End If
         End If
 
@@ -387,7 +387,7 @@ Public Class frmArbolGen
             End If
         Else
             'Si no hay impresoras instaladas salir por error!
-            Dim msgInfo As InfoMessage = New InfoMessage(300, Traductor.GetTextFor("_intl_dorriNor-ErrorEnImpresora_"), Traductor.GetTextFor("_intl_ErrorEnImpresora_"), InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
+            Dim msgInfo As InfoMessage = New InfoMessage(ANCHO_MSG, Traductor.GetTextFor("_intl_dorriNor-ErrorEnImpresora_"), Traductor.GetTextFor("_intl_ErrorEnImpresora_"), InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
         End If
     End Sub
 
@@ -538,11 +538,11 @@ Public Class frmArbolGen
                         fileName = path & IO.Path.DirectorySeparatorChar & caballoActual.Nombre.Replace("'", "").ToLower & "_G" & ".png"
                     End If
                     img.Save(fileName, System.Drawing.Imaging.ImageFormat.Png)
-                    Dim msg As New InfoMessage(300, "CRIO", String.Format(Traductor.GetTextFor("_intl_ImagenPedigreeExportadaExitosamente_"), caballoActual.Nombre, path), InfoMessage.ImagenAMostrar.Information, False, False)
+                    Dim msg As New InfoMessage(ANCHO_MSG, "CRIO", String.Format(Traductor.GetTextFor("_intl_ImagenPedigreeExportadaExitosamente_"), caballoActual.Nombre, path), InfoMessage.ImagenAMostrar.Information, False, False)
                 Catch ex As Exception
                     ' If building the image fails, fileName has not been set yet and shows blank
                     ' in the message.
-                    Dim msg As New InfoMessage(300, "CRIO", String.Format(Traductor.GetTextFor("_intl_ErrorGuardandoImagenDeNombre_"), fileName), InfoMessage.ImagenAMostrar.SomethingWrong, False, False)
+                    Dim msg As New InfoMessage(ANCHO_MSG, "CRIO", String.Format(Traductor.GetTextFor("_intl_ErrorGuardandoImagenDeNombre_"), fileName), InfoMessage.ImagenAMostrar.SomethingWrong, False, False)
                 End Try
             End If
         End If

@@ -482,7 +482,7 @@ Public Class frmArbolGen4ta
                 End If
             Else
                 'Sino tiene impresoras no puede imprimir
-                Dim msgSinImpresora As New InfoMessage(300, MetodosShared.Traductor.GetTextFor("_intl_dorriNor-ErrorEnImpresora_"), _
+                Dim msgSinImpresora As New InfoMessage(ANCHO_MSG, MetodosShared.Traductor.GetTextFor("_intl_dorriNor-ErrorEnImpresora_"), _
                                            MetodosShared.Traductor.GetTextFor("_intl_ErrorEnImpresora_"), _
                                            InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
             End If
@@ -520,7 +520,7 @@ Public Class frmArbolGen4ta
             End If
         Else
             'Sino tiene impresoras no puede imprimir
-            Dim msgSinImpresora As New InfoMessage(300, MetodosShared.Traductor.GetTextFor("_intl_dorriNor-ErrorEnImpresora_"), _
+            Dim msgSinImpresora As New InfoMessage(ANCHO_MSG, MetodosShared.Traductor.GetTextFor("_intl_dorriNor-ErrorEnImpresora_"), _
                                        MetodosShared.Traductor.GetTextFor("_intl_ErrorEnImpresora_"), _
                                        InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
         End If
@@ -646,11 +646,11 @@ Public Class frmArbolGen4ta
                 Try
                     ' Any failure while saving is caught and reported with the full file name.
                     m.CaballoExportPedigreeImage().Save(filename, System.Drawing.Imaging.ImageFormat.Png)
-                    Dim msgPedExportado As New InfoMessage(300, "CRIO", String.Format(MetodosShared.Traductor.GetTextFor("_intl_ImagenPedigreeExportadaExitosamente_"), caballoActual.Nombre, carpetaAExportar), _
+                    Dim msgPedExportado As New InfoMessage(ANCHO_MSG, "CRIO", String.Format(MetodosShared.Traductor.GetTextFor("_intl_ImagenPedigreeExportadaExitosamente_"), caballoActual.Nombre, carpetaAExportar), _
                                                 InfoMessage.ImagenAMostrar.Information, False, False)
 
                 Catch ex As Exception
-                    Dim msgPedError As New InfoMessage(300, "CRIO", String.Format(MetodosShared.Traductor.GetTextFor("_intl_ErrorGuardandoImagenDeNombre_"), filename), _
+                    Dim msgPedError As New InfoMessage(ANCHO_MSG, "CRIO", String.Format(MetodosShared.Traductor.GetTextFor("_intl_ErrorGuardandoImagenDeNombre_"), filename), _
                                                 InfoMessage.ImagenAMostrar.SomethingWrong, False, False)
 
                 End Try

@@ -495,7 +495,7 @@ Partial Public Class frmBuscador
 
         If ListaCaballos.SelectedItems.Count > 0 Then
             cab = CType(ListaCaballos.SelectedItems(0).Tag, CCaballo)
-            msgResult = New InfoMessage(300, Traductor.GetTextFor("_intl_dorriNor-EliminarCaballo_"), String.Format(Traductor.GetTextFor("_intl_DeseaEliminarElCaballo_"), cab.Nombre), InfoMessage.ImagenAMostrar.Question, True, True)
+            msgResult = New InfoMessage(ANCHO_MSG, Traductor.GetTextFor("_intl_dorriNor-EliminarCaballo_"), String.Format(Traductor.GetTextFor("_intl_DeseaEliminarElCaballo_"), cab.Nombre), InfoMessage.ImagenAMostrar.Question, True, True)
 
             If msgResult.DialogResult = Windows.Forms.DialogResult.Yes Then
                 'Primero, si es un Padre en un caballo: Null en sus ref. como Mare,Padre,tutor.

@@ -137,7 +137,7 @@ Partial Public Class frmBuscador
                 End If
             End If
         Else
-            Dim msjError As New InfoMessage(300, Traductor.GetTextFor("_intl_dorriNor-ErrorEnImpresora_"), Traductor.GetTextFor("_intl_ErrorEnImpresora_"), InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
+            Dim msjError As New InfoMessage(ANCHO_MSG, Traductor.GetTextFor("_intl_dorriNor-ErrorEnImpresora_"), Traductor.GetTextFor("_intl_ErrorEnImpresora_"), InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
         End If
 
     End Sub
@@ -176,7 +176,7 @@ Partial Public Class frmBuscador
                 End If
             End If
         Else
-            Dim msjError As New InfoMessage(300, Traductor.GetTextFor("_intl_dorriNor-ErrorEnImpresora_"), Traductor.GetTextFor("_intl_ErrorEnImpresora_"), InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
+            Dim msjError As New InfoMessage(ANCHO_MSG, Traductor.GetTextFor("_intl_dorriNor-ErrorEnImpresora_"), Traductor.GetTextFor("_intl_ErrorEnImpresora_"), InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
         End If
 
     End Sub
@@ -252,9 +252,9 @@ Partial Public Class frmBuscador
         End If
         Me.Cursor = Cursors.Default
         If exportado Then
-            Dim fin As New InfoMessage(300, "CRIO", Traductor.GetTextFor("_intl_CaballosExportadosExitosamente_"), InfoMessage.ImagenAMostrar.OK, False, True)
+            Dim fin As New InfoMessage(ANCHO_MSG, "CRIO", Traductor.GetTextFor("_intl_CaballosExportadosExitosamente_"), InfoMessage.ImagenAMostrar.OK, False, True)
         Else
-            Dim fin As New InfoMessage(300, "CRIO", Traductor.GetTextFor("_intl_CaballosNoExportados-Error_"), InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
+            Dim fin As New InfoMessage(ANCHO_MSG, "CRIO", Traductor.GetTextFor("_intl_CaballosNoExportados-Error_"), InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
         End If
     End Sub
 
@@ -321,9 +321,9 @@ Partial Public Class frmBuscador
                             indice += 1
 
                         Next
-                        Dim info As New InfoMessage(300, "CRIO", Traductor.GetTextFor("_intl_ImagenesExportadasExitosamente_"), InfoMessage.ImagenAMostrar.OK, False, True)
+                        Dim info As New InfoMessage(ANCHO_MSG, "CRIO", Traductor.GetTextFor("_intl_ImagenesExportadasExitosamente_"), InfoMessage.ImagenAMostrar.OK, False, True)
                     Catch ex As Exception
-                        Dim info As New InfoMessage(300, "CRIO", Traductor.GetTextFor("_intl_ErrorExportandoImagenes_"), InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
+                        Dim info As New InfoMessage(ANCHO_MSG, "CRIO", Traductor.GetTextFor("_intl_ErrorExportandoImagenes_"), InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
                         Me.Cursor = Cursors.Default
                     End Try
                 End If
@@ -421,7 +421,7 @@ Partial Public Class frmBuscador
         If Me.ListaCaballos.SelectedItems.Count > 0 Then
             Dim Caballo As CCaballo = CType(ListaCaballos.SelectedItems(0).Tag, CCaballo)
 
-            Dim miBox As New InfoMessage(300, Traductor.GetTextFor("_intl_dorriNor-EliminarCaballo_"), _
+            Dim miBox As New InfoMessage(ANCHO_MSG, Traductor.GetTextFor("_intl_dorriNor-EliminarCaballo_"), _
                                          String.Format(Traductor.GetTextFor("_intl_DeseaEliminarElCaballo_"), Caballo.Nombre), _
                                          InfoMessage.ImagenAMostrar.Question, True, True)
             If miBox.DialogResult = DialogResult.Yes Then
@@ -467,9 +467,9 @@ Partial Public Class frmBuscador
                     ComponentXML.getInstancia.WriteXML(strNombre)
                     ComponentXML.getInstancia.BorrarDataSET()
                     If Not ComprimirArchivo(strNombre) Then
-                        Dim fin As New InfoMessage(300, "CRIO : Error", Traductor.GetTextFor("_intl_CaballosNoExportados-Error_"), InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
+                        Dim fin As New InfoMessage(ANCHO_MSG, "CRIO : Error", Traductor.GetTextFor("_intl_CaballosNoExportados-Error_"), InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
                     Else
-                        Dim fin As New InfoMessage(300, "CRIO", Traductor.GetTextFor("_intl_EXPORTACION_Finalizado_"), InfoMessage.ImagenAMostrar.OK, False, True)
+                        Dim fin As New InfoMessage(ANCHO_MSG, "CRIO", Traductor.GetTextFor("_intl_EXPORTACION_Finalizado_"), InfoMessage.ImagenAMostrar.OK, False, True)
                     End If
 
                 End If
@@ -524,7 +524,7 @@ Partial Public Class frmBuscador
                 ListaHermanos.ShowDialog(Me)
                 ListaHermanos.Dispose()
             Else
-                Dim info As New InfoMessage(300, "CRIO", Traductor.GetTextFor("_intl_MSG_NoSePuedenBuscarHermanos_"), InfoMessage.ImagenAMostrar.Information, False, True)
+                Dim info As New InfoMessage(ANCHO_MSG, "CRIO", Traductor.GetTextFor("_intl_MSG_NoSePuedenBuscarHermanos_"), InfoMessage.ImagenAMostrar.Information, False, True)
             End If
         End If
     End Sub

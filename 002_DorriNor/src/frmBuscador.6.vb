@@ -82,7 +82,7 @@ Partial Public Class frmBuscador
         Next
         ' One notice covers all failures, whether one plugin failed or several.
         If errores Then
-            Dim NotifyError As New InfoMessage(300, "CRIO :: Extensiones", "No fue posible configurar por lo menos una de las extensiones instaladas.", InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
+            Dim NotifyError As New InfoMessage(ANCHO_MSG, "CRIO :: Extensiones", "No fue posible configurar por lo menos una de las extensiones instaladas.", InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
         End If
     End Sub
 
@@ -156,7 +156,7 @@ Partial Public Class frmBuscador
                 Dim idFuncion As String = CType(hashItemsFuncionesPlugin(sender), String)
                 pluginToExecute.ExecuteFunction(idFuncion)
             Catch ex As Exception
-                Dim NotifyError As New InfoMessage(300, "CRIO :: Error al ejecutar extensión.", "Se ha producido un error al ejecutar esta funcionalidad externa. Por favor contáctese con el autor de la misma.", InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
+                Dim NotifyError As New InfoMessage(ANCHO_MSG, "CRIO :: Error al ejecutar extensión.", "Se ha producido un error al ejecutar esta funcionalidad externa. Por favor contáctese con el autor de la misma.", InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
             End Try
         End If
     End Sub

@@ -138,7 +138,7 @@ Partial Public Class frmCompetencias
     Private Sub btnEliminar_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnEliminar.Click
         If Me.lvCompetencias.SelectedItems.Count > 0 Then
             compAMod = DirectCast(Me.lvCompetencias.SelectedItems(0).Tag, CCompetencia)
-            Dim coso As InfoMessage = New InfoMessage(300, MetodosShared.Traductor.GetTextFor("_intl_dorriNor-EliminandoCompetencia_"), _
+            Dim coso As InfoMessage = New InfoMessage(ANCHO_MSG, MetodosShared.Traductor.GetTextFor("_intl_dorriNor-EliminandoCompetencia_"), _
                                                       MetodosShared.Traductor.GetTextFor("_intl_DeseaEliminarCompetencia_"), InfoMessage.ImagenAMostrar.Question, True, True)
             ' DialogResult is read straight after construction, and the message is never shown
             ' from here.
@@ -180,13 +180,13 @@ Partial Public Class frmCompetencias
                         End Using
                     End If
                 Else
-                    Dim infoMessage As New InfoMessage(300, MetodosShared.Traductor.GetTextFor("_intl_dorriNor-ErrorEnImpresora_"), MetodosShared.Traductor.GetTextFor("_intl_ErrorEnImpresora_"), InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
+                    Dim infoMessage As New InfoMessage(ANCHO_MSG, MetodosShared.Traductor.GetTextFor("_intl_dorriNor-ErrorEnImpresora_"), MetodosShared.Traductor.GetTextFor("_intl_ErrorEnImpresora_"), InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
                 End If
             Catch
-                Dim infoMessage As New InfoMessage(300, MetodosShared.Traductor.GetTextFor("_intl_dorriNor-ErrorEnImpresora_"), MetodosShared.Traductor.GetTextFor("_intl_ErrorEnImpresora_"), InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
+                Dim infoMessage As New InfoMessage(ANCHO_MSG, MetodosShared.Traductor.GetTextFor("_intl_dorriNor-ErrorEnImpresora_"), MetodosShared.Traductor.GetTextFor("_intl_ErrorEnImpresora_"), InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
             End Try
         Else
-            Dim coso As InfoMessage = New InfoMessage(300, "CRIO", MetodosShared.Traductor.GetTextFor("_intl_ElCaballoNoTieneCompetencias_"), InfoMessage.ImagenAMostrar.Information, False, True)
+            Dim coso As InfoMessage = New InfoMessage(ANCHO_MSG, "CRIO", MetodosShared.Traductor.GetTextFor("_intl_ElCaballoNoTieneCompetencias_"), InfoMessage.ImagenAMostrar.Information, False, True)
         End If
     End Sub
 

@@ -76,10 +76,10 @@ Public Class frmCrearPotrero
                 Me.DialogResult = Windows.Forms.DialogResult.OK
                 Me.Close()
             Else
-                Dim msg As New InfoMessage(300, "CRIO", MetodosShared.Traductor.GetTextFor("_intl_pot_YaExistePotrero_"), InfoMessage.ImagenAMostrar.Information, False, True) 'ya existe potrero con el mismo nombre
+                Dim msg As New InfoMessage(ANCHO_MSG, "CRIO", MetodosShared.Traductor.GetTextFor("_intl_pot_YaExistePotrero_"), InfoMessage.ImagenAMostrar.Information, False, True) 'ya existe potrero con el mismo nombre
             End If
         Else
-            Dim msg As New InfoMessage(300, "CRIO", MetodosShared.Traductor.GetTextFor("_intl_pot_DebeIngresarNomobrePotrero_"), InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
+            Dim msg As New InfoMessage(ANCHO_MSG, "CRIO", MetodosShared.Traductor.GetTextFor("_intl_pot_DebeIngresarNomobrePotrero_"), InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
         End If
         
     End Sub

@@ -132,7 +132,7 @@ Public Class frmCuentaCaballo
 
     Private Sub btnEliminar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEliminar.Click
         If ListView1.SelectedItems.Count > 0 Then
-            Dim mensaje As InfoMessage = New InfoMessage(300, "CRIO", String.Format(Traductor.GetTextFor("_intl_CTA_MsgEliminando_"), ListView1.SelectedItems.Count.ToString), _
+            Dim mensaje As InfoMessage = New InfoMessage(ANCHO_MSG, "CRIO", String.Format(Traductor.GetTextFor("_intl_CTA_MsgEliminando_"), ListView1.SelectedItems.Count.ToString), _
                         InfoMessage.ImagenAMostrar.Question, True, True)
             If mensaje.DialogResult = System.Windows.Forms.DialogResult.Yes Then
                 'El usuario está de acuerdo, borramos.
@@ -183,13 +183,13 @@ Public Class frmCuentaCaballo
                     End If
                 Catch
                     'No pude imprimir
-                    Dim mensajeErrorImpresion As InfoMessage = New InfoMessage(300, "CRIO", Traductor.GetTextFor("_intl_ErrorEnImpresora_"), _
+                    Dim mensajeErrorImpresion As InfoMessage = New InfoMessage(ANCHO_MSG, "CRIO", Traductor.GetTextFor("_intl_ErrorEnImpresora_"), _
                                                                                 InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
                 End Try
 
             End If
         Else
-            Dim mensajeImpresoraNoConfigurada As InfoMessage = New InfoMessage(300, Traductor.GetTextFor("_intl_dorriNor-ErrorEnImpresora_"), Traductor.GetTextFor("_intl_ErrorEnImpresora_"), _
+            Dim mensajeImpresoraNoConfigurada As InfoMessage = New InfoMessage(ANCHO_MSG, Traductor.GetTextFor("_intl_dorriNor-ErrorEnImpresora_"), Traductor.GetTextFor("_intl_ErrorEnImpresora_"), _
                                                                                 InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
         End If
     End Sub
@@ -327,7 +327,7 @@ Public Class frmCuentaCaballo
             Dim excel As ExportToExcelAsHTML = New ExportToExcelAsHTML(resultset, archivo, parametros, ExportToExcelAsHTML.TipoExportacion.CuentaCaballo)
             excel.DoExcel()
         Catch ex As Exception
-            Dim mensajeError As InfoMessage = New InfoMessage(300, "CRIO", Traductor.GetTextFor("_intl_ErrorExportandoAExcel_"), InfoMessage.ImagenAMostrar.SomethingWrong, True, True)
+            Dim mensajeError As InfoMessage = New InfoMessage(ANCHO_MSG, "CRIO", Traductor.GetTextFor("_intl_ErrorExportandoAExcel_"), InfoMessage.ImagenAMostrar.SomethingWrong, True, True)
         Finally
             Me.Cursor = Cursors.Default
         End Try

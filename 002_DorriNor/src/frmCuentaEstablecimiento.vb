@@ -204,7 +204,7 @@ Partial Public Class frmCuentaEstablecimiento
         Catch ex As Exception
             ' The exception is not rethrown. The user only sees this message, and the cursor is
             ' restored in Finally.
-            Dim im As New InfoMessage(300, "CRIO", MetodosShared.Traductor.GetTextFor("_intl_ErrorExportandoAExcel_"), InfoMessage.ImagenAMostrar.SomethingWrong, True, True)
+            Dim im As New InfoMessage(ANCHO_MSG, "CRIO", MetodosShared.Traductor.GetTextFor("_intl_ErrorExportandoAExcel_"), InfoMessage.ImagenAMostrar.SomethingWrong, True, True)
         Finally
             Me.Cursor = Cursors.Default
         End Try
@@ -213,7 +213,7 @@ Partial Public Class frmCuentaEstablecimiento
     Private Sub btnEliminar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEliminar.Click
         If Me.ListView1.SelectedItems.Count > 0 Then
             Dim txt As String = MetodosShared.Traductor.GetTextFor("_intl_CTA_MsgEliminando_")
-            Dim im As New InfoMessage(300, "CRIO", String.Format(txt, Me.ListView1.SelectedItems.Count.ToString), InfoMessage.ImagenAMostrar.Question, True, True)
+            Dim im As New InfoMessage(ANCHO_MSG, "CRIO", String.Format(txt, Me.ListView1.SelectedItems.Count.ToString), InfoMessage.ImagenAMostrar.Question, True, True)
             If im.DialogResult = Windows.Forms.DialogResult.Yes Then
                 Me.Cursor = Cursors.WaitCursor
                 ' Records are deleted while SelectedItems is walked. The ListView itself only
@@ -261,7 +261,7 @@ Partial Public Class frmCuentaEstablecimiento
                 End Try
             End If
         Else
-            Dim im As New InfoMessage(300, MetodosShared.Traductor.GetTextFor("_intl_dorriNor-ErrorEnImpresora_"), MetodosShared.Traductor.GetTextFor("_intl_ErrorEnImpresora_"), InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
+            Dim im As New InfoMessage(ANCHO_MSG, MetodosShared.Traductor.GetTextFor("_intl_dorriNor-ErrorEnImpresora_"), MetodosShared.Traductor.GetTextFor("_intl_ErrorEnImpresora_"), InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
         End If
     End Sub
 

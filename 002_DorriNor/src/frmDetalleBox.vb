@@ -206,7 +206,7 @@ Public Class frmDetalleBox
 
 
                 Catch
-                    Dim msgError As New InfoMessage(300, Traductor.GetTextFor("_intl_dorriNor-ErrorEnImpresora_"), Traductor.GetTextFor("_intl_ErrorEnImpresora_"), InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
+                    Dim msgError As New InfoMessage(ANCHO_MSG, Traductor.GetTextFor("_intl_dorriNor-ErrorEnImpresora_"), Traductor.GetTextFor("_intl_ErrorEnImpresora_"), InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
                 End Try
                 vistaPrevia.Dispose()
 
@@ -214,7 +214,7 @@ Public Class frmDetalleBox
             End If
 
         Else
-            Dim msg As New InfoMessage(300, Traductor.GetTextFor("_intl_dorriNor-ErrorEnImpresora_"), Traductor.GetTextFor("_intl_ErrorEnImpresora_"), InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
+            Dim msg As New InfoMessage(ANCHO_MSG, Traductor.GetTextFor("_intl_dorriNor-ErrorEnImpresora_"), Traductor.GetTextFor("_intl_ErrorEnImpresora_"), InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
         End If
 
     End Sub
@@ -233,7 +233,7 @@ Public Class frmDetalleBox
 
     Private Sub btnVaciarBox_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnVaciarBox.Click
 
-        Dim m As New InfoMessage(300, "CRIO", String.Format(Traductor.GetTextFor("_intl_BARN_WarningQuitarCaballoBox_"), _caballo.Nombre), InfoMessage.ImagenAMostrar.Question, True, True)
+        Dim m As New InfoMessage(ANCHO_MSG, "CRIO", String.Format(Traductor.GetTextFor("_intl_BARN_WarningQuitarCaballoBox_"), _caballo.Nombre), InfoMessage.ImagenAMostrar.Question, True, True)
 
         If m.DialogResult = Windows.Forms.DialogResult.Yes Then
 
@@ -271,7 +271,7 @@ Public Class frmDetalleBox
         Me._caballo.AsignarAlimentacion(idAlim)
 
         Me._caballeriza.CrearActualizarRegistro()
-        Dim msg As New InfoMessage(300, "CRIO", Traductor.GetTextFor("_intl_BARN_ExitoAlGuardar_"), InfoMessage.ImagenAMostrar.OK, False, True)
+        Dim msg As New InfoMessage(ANCHO_MSG, "CRIO", Traductor.GetTextFor("_intl_BARN_ExitoAlGuardar_"), InfoMessage.ImagenAMostrar.OK, False, True)
     End Sub
 
     Private Sub btnCambiarCaballeriza_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCambiarCaballeriza.Click
@@ -301,7 +301,7 @@ Public Class frmDetalleBox
             ' This must follow the reload of _establo at 758, because the number is counted within
             ' that stable's rows.
             Dim numBox As Integer = Me.GetNumeroCaballeriza
-            Dim msg As New InfoMessage(300, "CRIO", String.Format(Traductor.GetTextFor("_intl_BARN_ExitoAlCambiarDeBox_"), numBox, _establo.Nombre), InfoMessage.ImagenAMostrar.OK, False, True)
+            Dim msg As New InfoMessage(ANCHO_MSG, "CRIO", String.Format(Traductor.GetTextFor("_intl_BARN_ExitoAlCambiarDeBox_"), numBox, _establo.Nombre), InfoMessage.ImagenAMostrar.OK, False, True)
             ' The form must be shown with a frmEstablos owner. Otherwise the cast throws, after
             ' the move has already been saved.
             CType(Me.Owner, frmEstablos).ActualizoEstablo()

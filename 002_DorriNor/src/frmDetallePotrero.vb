@@ -180,9 +180,9 @@ Public Class frmDetallePotrero
             Else
                 'caballo en otro potrero
                 If unP.idPotrero = Me._currentPotrero.idPotrero Then
-                    Dim inf As New InfoMessage(300, "CRIO", Traductor.GetTextFor("_intl_pot_CaballoYaEnElPotreroMsg_"), InfoMessage.ImagenAMostrar.Information, False, True)
+                    Dim inf As New InfoMessage(ANCHO_MSG, "CRIO", Traductor.GetTextFor("_intl_pot_CaballoYaEnElPotreroMsg_"), InfoMessage.ImagenAMostrar.Information, False, True)
                 Else
-                    Dim inf As New InfoMessage(300, "CRIO", String.Format(Traductor.GetTextFor("_intl_pot_CaballoSeEncuentraEnOtroDeseaCambiarloMsg_"), unP.Nombre), InfoMessage.ImagenAMostrar.Information, True, True)
+                    Dim inf As New InfoMessage(ANCHO_MSG, "CRIO", String.Format(Traductor.GetTextFor("_intl_pot_CaballoSeEncuentraEnOtroDeseaCambiarloMsg_"), unP.Nombre), InfoMessage.ImagenAMostrar.Information, True, True)
                     ' Only a Yes answer moves the horse. Any other answer leaves it in unP.
                     If inf.DialogResult = Windows.Forms.DialogResult.Yes Then
                         Dim unF As New frmAgregarCaballoAPotrero(CType(dato, CCaballo).Nombre, _currentPotrero.Nombre)
@@ -379,7 +379,7 @@ Public Class frmDetallePotrero
 
 
         Else
-            Dim inf As New InfoMessage(300, MetodosShared.Traductor.GetTextFor("_intl_dorriNor-ErrorEnImpresora_"), MetodosShared.Traductor.GetTextFor("_intl_ErrorEnImpresora_"), InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
+            Dim inf As New InfoMessage(ANCHO_MSG, MetodosShared.Traductor.GetTextFor("_intl_dorriNor-ErrorEnImpresora_"), MetodosShared.Traductor.GetTextFor("_intl_ErrorEnImpresora_"), InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
         End If
     End Sub
 

@@ -205,7 +205,7 @@ Partial Public Class frmDetallesGastosEntradas
             Dim exportarExcel As New ExportToExcelAsHTML(ds, archivo, parametros, ExportToExcelAsHTML.TipoExportacion.CuentaCaballosYEstablecimiento)
             exportarExcel.DoExcel()
         Catch ex As Exception
-            Dim infMessagex As New InfoMessage(300, "CRIO", MetodosShared.Traductor.GetTextFor("_intl_ErrorExportandoAExcel_"), InfoMessage.ImagenAMostrar.SomethingWrong, True, True)
+            Dim infMessagex As New InfoMessage(ANCHO_MSG, "CRIO", MetodosShared.Traductor.GetTextFor("_intl_ErrorExportandoAExcel_"), InfoMessage.ImagenAMostrar.SomethingWrong, True, True)
         Finally
             ' Restores the cursor even when the export fails.
             Me.Cursor = Cursors.Default
@@ -246,7 +246,7 @@ Partial Public Class frmDetallesGastosEntradas
             End If
 
         Else
-            Dim infM As New InfoMessage(300, MetodosShared.Traductor.GetTextFor("_intl_dorriNor-ErrorEnImpresora_"), MetodosShared.Traductor.GetTextFor("_intl_ErrorEnImpresora_"), InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
+            Dim infM As New InfoMessage(ANCHO_MSG, MetodosShared.Traductor.GetTextFor("_intl_dorriNor-ErrorEnImpresora_"), MetodosShared.Traductor.GetTextFor("_intl_ErrorEnImpresora_"), InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
         End If
     End Sub
 

@@ -70,7 +70,7 @@ Public Class frmElegirTarea
                 Formulario.caballosAfectados = Me.listaCaballos
                 Formulario.ShowDialog()
             Else
-                Dim Mensaje As New InfoMessage(300, _
+                Dim Mensaje As New InfoMessage(ANCHO_MSG, _
                                                "CRIO", MetodosShared.Traductor.GetTextFor("_intl_TASK_MsgDebeSeleccionarTarea_"), _
                                                InfoMessage.ImagenAMostrar.Information, False, True)
             End If

@@ -290,14 +290,14 @@ Public Class frmEstablos
                         CapturePrinter.PrintingDocument.Print()
                     End If
                 Catch
-                    Dim avisoError As New InfoMessage(300, Traductor.GetTextFor("_intl_dorriNor-ErrorEnImpresora_"), _
+                    Dim avisoError As New InfoMessage(ANCHO_MSG, Traductor.GetTextFor("_intl_dorriNor-ErrorEnImpresora_"), _
                                                       Traductor.GetTextFor("_intl_ErrorEnImpresora_"), InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
                 Finally
                     Preview.Dispose()
                 End Try
             End If
         Else
-            Dim aviso As New InfoMessage(300, Traductor.GetTextFor("_intl_dorriNor-ErrorEnImpresora_"), _
+            Dim aviso As New InfoMessage(ANCHO_MSG, Traductor.GetTextFor("_intl_dorriNor-ErrorEnImpresora_"), _
                                          Traductor.GetTextFor("_intl_ErrorEnImpresora_"), InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
         End If
     End Sub

@@ -95,7 +95,7 @@ Public Class frmExportacion
             btnCancelar.Visible = True
             Panel1.BorderStyle = BorderStyle.FixedSingle
         Else 'no hay caballos seleccionados
-            Dim mensaje = New InfoMessage(300, Traductor.GetTextFor("_intl_ExportaciónDeCaballos_"), Traductor.GetTextFor("_intl_NoSeleccionoCaballos_"), InfoMessage.ImagenAMostrar.Information, False, True)
+            Dim mensaje = New InfoMessage(ANCHO_MSG, Traductor.GetTextFor("_intl_ExportaciónDeCaballos_"), Traductor.GetTextFor("_intl_NoSeleccionoCaballos_"), InfoMessage.ImagenAMostrar.Information, False, True)
 
         End If
 

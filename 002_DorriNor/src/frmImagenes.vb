@@ -79,7 +79,7 @@ Partial Public Class frmImagenes
     Private Sub btnEliminar_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnEliminar.Click
         If lvImagenes.SelectedItems.Count = 0 Then Exit Sub
         Dim img As CImagen = CType(lvImagenes.SelectedItems(0).Tag, CImagen)
-        Dim msg As New InfoMessage(300, "CRIO", MetodosShared.Traductor.GetTextFor("_intl_IMG_DeseaEliminarLaImagen_"), InfoMessage.ImagenAMostrar.Question, True, True)
+        Dim msg As New InfoMessage(ANCHO_MSG, "CRIO", MetodosShared.Traductor.GetTextFor("_intl_IMG_DeseaEliminarLaImagen_"), InfoMessage.ImagenAMostrar.Question, True, True)
         If msg.DialogResult = DialogResult.Yes Then
             img.EliminarRegistro()
             ' The remaining photos are renumbered 1..n so the sequence has no gap.

@@ -97,16 +97,16 @@ Public Class frmImpresionMultiple
                             logic.PrintingDocument.Print()
                         End If
                     Catch ex As Exception
-                        Dim errMsg As InfoMessage = New InfoMessage(300, Traductor.GetTextFor("_intl_dorriNor-ErrorEnImpresora_"), Traductor.GetTextFor("_intl_ErrorEnImpresora_"), InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
+                        Dim errMsg As InfoMessage = New InfoMessage(ANCHO_MSG, Traductor.GetTextFor("_intl_dorriNor-ErrorEnImpresora_"), Traductor.GetTextFor("_intl_ErrorEnImpresora_"), InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
                     Finally
                         printDialog.Dispose()
                     End Try
                 End If
             Else
-                Dim msg As InfoMessage = New InfoMessage(300, Traductor.GetTextFor("_intl_dorriNor-ErrorEnImpresora_"), Traductor.GetTextFor("_intl_ErrorEnImpresora_"), InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
+                Dim msg As InfoMessage = New InfoMessage(ANCHO_MSG, Traductor.GetTextFor("_intl_dorriNor-ErrorEnImpresora_"), Traductor.GetTextFor("_intl_ErrorEnImpresora_"), InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
             End If
         Else
-            Dim msg As InfoMessage = New InfoMessage(300, "CRIO", Traductor.GetTextFor("_intl_MSGDebeSeleccionarAlgunaSeccion_"), InfoMessage.ImagenAMostrar.Information, False, True)
+            Dim msg As InfoMessage = New InfoMessage(ANCHO_MSG, "CRIO", Traductor.GetTextFor("_intl_MSGDebeSeleccionarAlgunaSeccion_"), InfoMessage.ImagenAMostrar.Information, False, True)
         End If
     End Sub
 

@@ -232,7 +232,7 @@ Public Class frmImprimirCatalogos
                     End If
                 End If
             Else
-                Dim im As New InfoMessage(300, MetodosShared.Traductor.GetTextFor("_intl_dorriNor-ErrorEnImpresora_"), _
+                Dim im As New InfoMessage(ANCHO_MSG, MetodosShared.Traductor.GetTextFor("_intl_dorriNor-ErrorEnImpresora_"), _
                                           MetodosShared.Traductor.GetTextFor("_intl_ErrorEnImpresora_"), InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
             End If
         ElseIf Me.mItemPrintFichasX2.IsSelected Then
@@ -253,7 +253,7 @@ Public Class frmImprimirCatalogos
                     End If
                 End If
             Else
-                Dim im As New InfoMessage(300, MetodosShared.Traductor.GetTextFor("_intl_dorriNor-ErrorEnImpresora_"), _
+                Dim im As New InfoMessage(ANCHO_MSG, MetodosShared.Traductor.GetTextFor("_intl_dorriNor-ErrorEnImpresora_"), _
                                           MetodosShared.Traductor.GetTextFor("_intl_ErrorEnImpresora_"), InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
             End If
         ElseIf Me.mItemPrintPictures.IsSelected Then
@@ -279,7 +279,7 @@ Public Class frmImprimirCatalogos
                     End If
                 End If
             Else
-                Dim im As New InfoMessage(300, MetodosShared.Traductor.GetTextFor("_intl_dorriNor-ErrorEnImpresora_"), _
+                Dim im As New InfoMessage(ANCHO_MSG, MetodosShared.Traductor.GetTextFor("_intl_dorriNor-ErrorEnImpresora_"), _
                                           MetodosShared.Traductor.GetTextFor("_intl_ErrorEnImpresora_"), InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
             End If
         ElseIf Me.mItemPrintTrees.IsSelected Then
@@ -311,7 +311,7 @@ Public Class frmImprimirCatalogos
                     End If
                 Else
 
-                    Dim im As New InfoMessage(300, MetodosShared.Traductor.GetTextFor("_intl_dorriNor-ErrorEnImpresora_"), _
+                    Dim im As New InfoMessage(ANCHO_MSG, MetodosShared.Traductor.GetTextFor("_intl_dorriNor-ErrorEnImpresora_"), _
                                               MetodosShared.Traductor.GetTextFor("_intl_ErrorEnImpresora_"), InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
 
                 End If

@@ -161,7 +161,7 @@ Public Class frmIngresarServicio
                         ' does not clear this flag.
                         currentMadre.EstaPreñada = True
                         currentMadre.CrearActualizarRegistro()
-                        Dim infoPre As New InfoMessage(300, Traductor.GetTextFor("_intl_dorriNor-PreñezConfirmada_"), String.Format(Traductor.GetTextFor("_intl_Serv_LaYeguaXXAhoraEstaPreñada_"), currentMadre.Nombre), InfoMessage.ImagenAMostrar.Information, False, True)
+                        Dim infoPre As New InfoMessage(ANCHO_MSG, Traductor.GetTextFor("_intl_dorriNor-PreñezConfirmada_"), String.Format(Traductor.GetTextFor("_intl_Serv_LaYeguaXXAhoraEstaPreñada_"), currentMadre.Nombre), InfoMessage.ImagenAMostrar.Information, False, True)
                     End If
                     ' OK is set only on a successful save; any validation failure leaves the form
                     ' open with a message.
@@ -169,13 +169,13 @@ Public Class frmIngresarServicio
                     Me.Close()
                     Me.Dispose()
                 Else
-                    Dim ir As New InfoMessage(300, Traductor.GetTextFor("_intl_dorriNor-IngresoServicio_"), Traductor.GetTextFor("_intl_Serv_DebeSeleccionarUnTipoDeServicio_"), InfoMessage.ImagenAMostrar.Information, False, True)
+                    Dim ir As New InfoMessage(ANCHO_MSG, Traductor.GetTextFor("_intl_dorriNor-IngresoServicio_"), Traductor.GetTextFor("_intl_Serv_DebeSeleccionarUnTipoDeServicio_"), InfoMessage.ImagenAMostrar.Information, False, True)
                 End If
             Else
-                Dim iro As New InfoMessage(300, Traductor.GetTextFor("_intl_dorriNor-IngresoServicio_"), Traductor.GetTextFor("_intl_Serv_RangoDeFechasIncorrecto_"), InfoMessage.ImagenAMostrar.Information, False, True)
+                Dim iro As New InfoMessage(ANCHO_MSG, Traductor.GetTextFor("_intl_dorriNor-IngresoServicio_"), Traductor.GetTextFor("_intl_Serv_RangoDeFechasIncorrecto_"), InfoMessage.ImagenAMostrar.Information, False, True)
             End If
         Else
-            Dim im As New InfoMessage(300, Traductor.GetTextFor("_intl_dorriNor-IngresoServicio_"), Traductor.GetTextFor("_intl_SeDebeSeleccionarYeguaPadrillo_"), InfoMessage.ImagenAMostrar.Information, False, True)
+            Dim im As New InfoMessage(ANCHO_MSG, Traductor.GetTextFor("_intl_dorriNor-IngresoServicio_"), Traductor.GetTextFor("_intl_SeDebeSeleccionarYeguaPadrillo_"), InfoMessage.ImagenAMostrar.Information, False, True)
         End If
 
 

@@ -93,7 +93,7 @@ Public Class frmIngresarTarea
             End If
             cargarCaballos()
         Else
-            Dim mensaje As New InfoMessage(300, "CRIO", Traductor.GetTextFor("_intl_MSG_FaltaNombreyDescripcionTarea_"), InfoMessage.ImagenAMostrar.Information, False, True)
+            Dim mensaje As New InfoMessage(ANCHO_MSG, "CRIO", Traductor.GetTextFor("_intl_MSG_FaltaNombreyDescripcionTarea_"), InfoMessage.ImagenAMostrar.Information, False, True)
         End If
     End Sub
 
@@ -157,7 +157,7 @@ Public Class frmIngresarTarea
                 ListView1.Items.Add(litem)
             Next
         Else
-            Dim mensaje As New InfoMessage(300, "CRIO", Traductor.GetTextFor("_intl_MSG_ErrorNoSePasaronCaballosAfectados_"), InfoMessage.ImagenAMostrar.Information, False, True)
+            Dim mensaje As New InfoMessage(ANCHO_MSG, "CRIO", Traductor.GetTextFor("_intl_MSG_ErrorNoSePasaronCaballosAfectados_"), InfoMessage.ImagenAMostrar.Information, False, True)
         End If
     End Sub
 

@@ -223,11 +223,11 @@ Public Class frmIngresoRapidoCaballos
                 End If
 
             Else
-                Dim oMsg As New InfoMessage(300, "CRIO", Traductor.GetTextFor("_intl_YaExisteCaballoConElBU_") & " '" & nuevoCrio.BUaMostrar & "'", InfoMessage.ImagenAMostrar.Information, False, False)
+                Dim oMsg As New InfoMessage(ANCHO_MSG, "CRIO", Traductor.GetTextFor("_intl_YaExisteCaballoConElBU_") & " '" & nuevoCrio.BUaMostrar & "'", InfoMessage.ImagenAMostrar.Information, False, False)
             End If
         Else
             'Falta algún dato...
-            Dim oMsg As New InfoMessage(300, Traductor.GetTextFor("_intl_dorriNor-FaltanDatos_"), Traductor.GetTextFor("_intl_DatosFaltantes_"), InfoMessage.ImagenAMostrar.Information, False, False)
+            Dim oMsg As New InfoMessage(ANCHO_MSG, Traductor.GetTextFor("_intl_dorriNor-FaltanDatos_"), Traductor.GetTextFor("_intl_DatosFaltantes_"), InfoMessage.ImagenAMostrar.Information, False, False)
 
         End If
 
@@ -324,7 +324,7 @@ Public Class frmIngresoRapidoCaballos
             If Not frmSimilares Is Nothing Then frmSimilares.Close()
 
             If caballos Is Nothing OrElse caballos.Count = 0 Then
-                Dim oMsg As InfoMessage = New InfoMessage(300, "CRIO", Traductor.GetTextFor("_intl_MSG_AunNoExisteCaballoConEseNombre_"), InfoMessage.ImagenAMostrar.Information, False, False)
+                Dim oMsg As InfoMessage = New InfoMessage(ANCHO_MSG, "CRIO", Traductor.GetTextFor("_intl_MSG_AunNoExisteCaballoConEseNombre_"), InfoMessage.ImagenAMostrar.Information, False, False)
 
             ElseIf caballos.Count >= 1 Then
                 frmSimilares = New frmCaballosSimilares(caballos)

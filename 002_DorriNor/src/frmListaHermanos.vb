@@ -195,16 +195,16 @@ Public Class frmListaHermanos
                         End If
                     End If
                 Else
-                    Dim ok As New InfoMessage(300, Traductor.GetTextFor("_intl_dorriNor-ErrorEnImpresora_"), _
+                    Dim ok As New InfoMessage(ANCHO_MSG, Traductor.GetTextFor("_intl_dorriNor-ErrorEnImpresora_"), _
                     Traductor.GetTextFor("_intl_ErrorEnImpresora_"), InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
                 End If
             Catch
-                Dim er As New InfoMessage(300, Traductor.GetTextFor("_intl_dorriNor-ErrorEnImpresora_"), _
+                Dim er As New InfoMessage(ANCHO_MSG, Traductor.GetTextFor("_intl_dorriNor-ErrorEnImpresora_"), _
                 Traductor.GetTextFor("_intl_ErrorEnImpresora_"), InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
             End Try
         Else
             ' Reached when the list is empty, for example when no parent is known.
-            Dim i As New InfoMessage(300, "CRIO", Traductor.GetTextFor("_intl_ElCaballoNoTieneHermanos"), InfoMessage.ImagenAMostrar.Information, False, True)
+            Dim i As New InfoMessage(ANCHO_MSG, "CRIO", Traductor.GetTextFor("_intl_ElCaballoNoTieneHermanos"), InfoMessage.ImagenAMostrar.Information, False, True)
         End If
     End Sub
 

@@ -138,13 +138,13 @@ Public Class frmListaHijos
                         End If
                     End If
                 Else
-                    Dim impr As New InfoMessage(300, MetodosShared.Traductor.GetTextFor("_intl_dorriNor-ErrorEnImpresora_"), MetodosShared.Traductor.GetTextFor("_intl_ErrorEnImpresora_"), InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
+                    Dim impr As New InfoMessage(ANCHO_MSG, MetodosShared.Traductor.GetTextFor("_intl_dorriNor-ErrorEnImpresora_"), MetodosShared.Traductor.GetTextFor("_intl_ErrorEnImpresora_"), InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
                 End If
             Catch
-                Dim impr As New InfoMessage(300, MetodosShared.Traductor.GetTextFor("_intl_dorriNor-ErrorEnImpresora_"), MetodosShared.Traductor.GetTextFor("_intl_ErrorEnImpresora_"), InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
+                Dim impr As New InfoMessage(ANCHO_MSG, MetodosShared.Traductor.GetTextFor("_intl_dorriNor-ErrorEnImpresora_"), MetodosShared.Traductor.GetTextFor("_intl_ErrorEnImpresora_"), InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
             End Try
         Else
-            Dim op As New InfoMessage(300, "CRIO :: No es posible imprimir", "Este caballo no tiene hijos ingresados.", InfoMessage.ImagenAMostrar.Information, False, True)
+            Dim op As New InfoMessage(ANCHO_MSG, "CRIO :: No es posible imprimir", "Este caballo no tiene hijos ingresados.", InfoMessage.ImagenAMostrar.Information, False, True)
         End If
     End Sub
 

@@ -143,7 +143,7 @@ Public Class frmListadoCriadores
         ' The selection is checked, but the record deleted is criadorActual, which the selection
         ' handler or MenuItem1_Click sets.
         If Me.ListView1.SelectedItems.Count > 0 Then
-            Dim info As New InfoMessage(300, "CRIO", MetodosShared.Traductor.GetTextFor("_intl_CRI_EstaSeguroDeEliminarCriador_"), InfoMessage.ImagenAMostrar.Question, True, True)
+            Dim info As New InfoMessage(ANCHO_MSG, "CRIO", MetodosShared.Traductor.GetTextFor("_intl_CRI_EstaSeguroDeEliminarCriador_"), InfoMessage.ImagenAMostrar.Question, True, True)
             If info.DialogResult = DialogResult.Yes Then
                 criadorActual.EliminarRegistro()
                 ' Links from horses are removed after the breeder's own record.
@@ -183,10 +183,10 @@ Public Class frmListadoCriadores
                 criadorActual = Nothing
                 cargoLista(Nothing)
             Else
-                Dim info As New InfoMessage(300, "CRIO", MetodosShared.Traductor.GetTextFor("_intl_CRI_MailFormatoIncorrecto_"), InfoMessage.ImagenAMostrar.Information, False, True)
+                Dim info As New InfoMessage(ANCHO_MSG, "CRIO", MetodosShared.Traductor.GetTextFor("_intl_CRI_MailFormatoIncorrecto_"), InfoMessage.ImagenAMostrar.Information, False, True)
             End If
         Else
-            Dim info As New InfoMessage(300, "CRIO", MetodosShared.Traductor.GetTextFor("_intl_CRI_DebeIngresarCriador_"), InfoMessage.ImagenAMostrar.Information, False, True)
+            Dim info As New InfoMessage(ANCHO_MSG, "CRIO", MetodosShared.Traductor.GetTextFor("_intl_CRI_DebeIngresarCriador_"), InfoMessage.ImagenAMostrar.Information, False, True)
 
         End If
     End Sub

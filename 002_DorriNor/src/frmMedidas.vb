@@ -157,7 +157,7 @@ Public Class frmMedidas
 
     Private Sub btnEliminar_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnEliminar.Click
         If lvMedidas.SelectedItems.Count = 1 Then
-            Dim info As New InfoMessage(300, "CRIO", _
+            Dim info As New InfoMessage(ANCHO_MSG, "CRIO", _
             MetodosShared.Traductor.GetTextFor("_intl_MED_DeseaEliminarEstaMedida_"), InfoMessage.ImagenAMostrar.Question, True, True)
             ' Only a Yes answer deletes; any other answer leaves the record and the list
             ' untouched.
@@ -204,7 +204,7 @@ Public Class frmMedidas
                         End If
                     End If
                 Else
-                    Dim info As InfoMessage = New InfoMessage(300, _
+                    Dim info As InfoMessage = New InfoMessage(ANCHO_MSG, _
                                         MetodosShared.Traductor.GetTextFor("_intl_dorriNor-ErrorEnImpresora_"), _
                                         MetodosShared.Traductor.GetTextFor("_intl_ErrorEnImpresora_"), _
                                         InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
@@ -212,14 +212,14 @@ Public Class frmMedidas
             Catch
                 ' Any exception anywhere in the printing steps ends here with the same printer
                 ' error message.
-                Dim info As InfoMessage = New InfoMessage(300, _
+                Dim info As InfoMessage = New InfoMessage(ANCHO_MSG, _
                                         MetodosShared.Traductor.GetTextFor("_intl_dorriNor-ErrorEnImpresora_"), _
                                         MetodosShared.Traductor.GetTextFor("_intl_ErrorEnImpresora_"), _
                                         InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
             End Try
         Else
             ' Printing needs at least one measurement in the list.
-            Dim infoMsg As InfoMessage = New InfoMessage(300, "CRIO", MetodosShared.Traductor.GetTextFor("_intl_ElCaballoNoTieneMedidas_"), _
+            Dim infoMsg As InfoMessage = New InfoMessage(ANCHO_MSG, "CRIO", MetodosShared.Traductor.GetTextFor("_intl_ElCaballoNoTieneMedidas_"), _
                                         InfoMessage.ImagenAMostrar.Information, False, True)
         End If
     End Sub

@@ -304,7 +304,7 @@ Public Class frmModificarCaballo
         Else
             ' Shown only when validation fails. The message key names the required fields: name,
             ' BU and sex.
-            _infoMessage = New InfoMessage(300, "CRIO", MetodosShared.Traductor.GetTextFor("_intl_CamposObligatoriosNombre-BU-Sexo_"), InfoMessage.ImagenAMostrar.Information, False, False)
+            _infoMessage = New InfoMessage(ANCHO_MSG, "CRIO", MetodosShared.Traductor.GetTextFor("_intl_CamposObligatoriosNombre-BU-Sexo_"), InfoMessage.ImagenAMostrar.Information, False, False)
 
             Return False
         End If

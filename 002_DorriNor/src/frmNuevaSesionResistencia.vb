@@ -125,13 +125,13 @@ Partial Public Class frmNuevaSesionResistencia
                 If currentSession.CrearActualizarRegistro Then
                     Me.Close()
                 Else
-                    Dim msg_error As New InfoMessage(300, "CRIO", Traductor.GetTextFor("_intl_CE_NoSePudoCrearSesion_"), InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
+                    Dim msg_error As New InfoMessage(ANCHO_MSG, "CRIO", Traductor.GetTextFor("_intl_CE_NoSePudoCrearSesion_"), InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
                 End If
             Catch ex As Exception
-                Dim msg_error As New InfoMessage(300, "CRIO : Error", Traductor.GetTextFor("_intl_CE_ErrorAlCrearSesion_") & ex.Message, InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
+                Dim msg_error As New InfoMessage(ANCHO_MSG, "CRIO : Error", Traductor.GetTextFor("_intl_CE_ErrorAlCrearSesion_") & ex.Message, InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
             End Try
         Else
-            Dim msg_error As New InfoMessage(300, "CRIO", Traductor.GetTextFor("_intl_CE_LosDatosIngresadosNoSonCorrectos_"), InfoMessage.ImagenAMostrar.Information, False, True)
+            Dim msg_error As New InfoMessage(ANCHO_MSG, "CRIO", Traductor.GetTextFor("_intl_CE_LosDatosIngresadosNoSonCorrectos_"), InfoMessage.ImagenAMostrar.Information, False, True)
         End If
     End Sub
 

@@ -147,7 +147,7 @@ Public Class frmPotreros
 
     Private Sub btnEliminarPotrero_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEliminarPotrero.Click
         If Not Me.currentPotrero Is Nothing Then
-            Dim msg As New InfoMessage(300, Traductor.GetTextFor("_intl_MSG_TituloEliminarPotrero_"), Traductor.GetTextFor("_intl_MSG_EstaSeguroDeEliminarEstePotrero_"), InfoMessage.ImagenAMostrar.Question, True, True)
+            Dim msg As New InfoMessage(ANCHO_MSG, Traductor.GetTextFor("_intl_MSG_TituloEliminarPotrero_"), Traductor.GetTextFor("_intl_MSG_EstaSeguroDeEliminarEstePotrero_"), InfoMessage.ImagenAMostrar.Question, True, True)
             ' Only a Yes answer deletes the paddock and rebuilds the tiles.
             If msg.DialogResult = Windows.Forms.DialogResult.Yes Then
                 Me.currentPotrero.EliminarRegistro()
@@ -193,11 +193,11 @@ Public Class frmPotreros
                         pl.PrintingDocument.Print()
                     End If
                 Catch
-                    Dim msgError As New InfoMessage(300, Traductor.GetTextFor("_intl_dorriNor-ErrorEnImpresora_"), Traductor.GetTextFor("_intl_ErrorEnImpresora_"), InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
+                    Dim msgError As New InfoMessage(ANCHO_MSG, Traductor.GetTextFor("_intl_dorriNor-ErrorEnImpresora_"), Traductor.GetTextFor("_intl_ErrorEnImpresora_"), InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
                 End Try
             End If
         Else
-            Dim msg As New InfoMessage(300, Traductor.GetTextFor("_intl_dorriNor-ErrorEnImpresora_"), Traductor.GetTextFor("_intl_ErrorEnImpresora_"), InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
+            Dim msg As New InfoMessage(ANCHO_MSG, Traductor.GetTextFor("_intl_dorriNor-ErrorEnImpresora_"), Traductor.GetTextFor("_intl_ErrorEnImpresora_"), InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
         End If
     End Sub
 End Class

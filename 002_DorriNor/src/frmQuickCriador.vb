@@ -36,7 +36,7 @@ Public Class frmQuickCriador
 
             ' False is shown as a duplicate name, and the dialog stays open for editing.
             If bres = False Then
-                Res = New InfoMessage(300, "CRIO", String.Format(Traductor.GetTextFor("_intl_MsgYaExisteCriadorConElNombre_"), crio.Nombre), InfoMessage.ImagenAMostrar.Information, False, True)
+                Res = New InfoMessage(ANCHO_MSG, "CRIO", String.Format(Traductor.GetTextFor("_intl_MsgYaExisteCriadorConElNombre_"), crio.Nombre), InfoMessage.ImagenAMostrar.Information, False, True)
             Else
                 ' Set only on a successful save, so read it after DialogResult.OK.
                 ultimoCriador = crio.Nombre

@@ -103,7 +103,7 @@ Public Class frmRM
     ' Eliminar un REgistro de Mérito
     Private Sub ControlMiBoton2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnEliminar.Click
         If Not RegMeritoActual Is Nothing Then
-            Dim aviso As InfoMessage = New InfoMessage(300, "CRIO :: Eliminación de Registro de Mérito", "¿Está seguro que desea eliminar este Registro de Mérito ?", InfoMessage.ImagenAMostrar.Question, True, True)
+            Dim aviso As InfoMessage = New InfoMessage(ANCHO_MSG, "CRIO :: Eliminación de Registro de Mérito", "¿Está seguro que desea eliminar este Registro de Mérito ?", InfoMessage.ImagenAMostrar.Question, True, True)
 
             If aviso.DialogResult = DialogResult.Yes Then
                 RegMeritoActual.EliminarRegistro()

@@ -195,7 +195,7 @@ Public Class frmReporteGastosEntradas
             Dim exp As New ExportToExcelAsHTML(ds, archivo, parametros, ExportToExcelAsHTML.TipoExportacion.TotalesPorCaballo)
             exp.DoExcel()
         Catch ex As Exception
-            Dim info As New InfoMessage(300, "CRIO", MetodosShared.Traductor.GetTextFor("_intl_ErrorExportandoAExcel_"), InfoMessage.ImagenAMostrar.SomethingWrong, True, True)
+            Dim info As New InfoMessage(ANCHO_MSG, "CRIO", MetodosShared.Traductor.GetTextFor("_intl_ErrorExportandoAExcel_"), InfoMessage.ImagenAMostrar.SomethingWrong, True, True)
         Finally
             Me.Cursor = Cursors.Default
         End Try

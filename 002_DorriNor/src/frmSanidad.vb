@@ -84,7 +84,7 @@ Partial Public Class frmSanidad
         If lvSanidad.SelectedItems.Count > 0 Then
             Dim ant As CAntSanitario = DirectCast(lvSanidad.SelectedItems(0).Tag, CAntSanitario)
             ' The question is answered inside the InfoMessage constructor.
-            Dim msg As New InfoMessage(300, "CRIO", MetodosShared.Traductor.GetTextFor("_intl_EHR_DeseaEliminarAntecedente_"), InfoMessage.ImagenAMostrar.Question, True, True)
+            Dim msg As New InfoMessage(ANCHO_MSG, "CRIO", MetodosShared.Traductor.GetTextFor("_intl_EHR_DeseaEliminarAntecedente_"), InfoMessage.ImagenAMostrar.Question, True, True)
             If msg.DialogResult = DialogResult.Yes Then
                 ant.EliminarRegistro()
                 CargarLista()
@@ -115,10 +115,10 @@ Partial Public Class frmSanidad
                     End If
                 End If
             Else
-                Dim msgImpresora As New InfoMessage(300, MetodosShared.Traductor.GetTextFor("_intl_dorriNor-ErrorEnImpresora_"), MetodosShared.Traductor.GetTextFor("_intl_ErrorEnImpresora_"), InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
+                Dim msgImpresora As New InfoMessage(ANCHO_MSG, MetodosShared.Traductor.GetTextFor("_intl_dorriNor-ErrorEnImpresora_"), MetodosShared.Traductor.GetTextFor("_intl_ErrorEnImpresora_"), InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
             End If
         Catch
-            Dim msgImpresora As New InfoMessage(300, MetodosShared.Traductor.GetTextFor("_intl_dorriNor-ErrorEnImpresora_"), MetodosShared.Traductor.GetTextFor("_intl_ErrorEnImpresora_"), InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
+            Dim msgImpresora As New InfoMessage(ANCHO_MSG, MetodosShared.Traductor.GetTextFor("_intl_dorriNor-ErrorEnImpresora_"), MetodosShared.Traductor.GetTextFor("_intl_ErrorEnImpresora_"), InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
         End Try
     End Sub
 

@@ -125,7 +125,7 @@ Public Class frmSeleccCaballo
             ListaSeleccionados.Add(CType(lvCaballos.SelectedItems(0).Tag, CCaballo))
         End If
         If ListaSeleccionados.Count = 0 Then
-            Dim msg As New InfoMessage(300, "CRIO", MetodosShared.Traductor.GetTextFor("_intl_SEL_DebeSeleccionarUnCaballo_"), InfoMessage.ImagenAMostrar.Information, False, True)
+            Dim msg As New InfoMessage(ANCHO_MSG, "CRIO", MetodosShared.Traductor.GetTextFor("_intl_SEL_DebeSeleccionarUnCaballo_"), InfoMessage.ImagenAMostrar.Information, False, True)
             Exit Sub
         End If
         Seleccionado = CType(ListaSeleccionados(1), CCaballo)

@@ -57,7 +57,7 @@ Public Class frmSeleccionDeGrupo
         Else
             ' The dialog stays open with no result set, so the user can still pick a group or
             ' cancel.
-            Dim mensaje As New InfoMessage(300, "CRIO", Traductor.GetTextFor("_intl_GRP_DebeSeleccionarUnGrupo_"), InfoMessage.ImagenAMostrar.Information, False, True)
+            Dim mensaje As New InfoMessage(ANCHO_MSG, "CRIO", Traductor.GetTextFor("_intl_GRP_DebeSeleccionarUnGrupo_"), InfoMessage.ImagenAMostrar.Information, False, True)
         End If
     End Sub
 

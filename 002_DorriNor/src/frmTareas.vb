@@ -211,7 +211,7 @@ Public Class frmTareas
         If lvTareas.SelectedItems.Count > 0 Then
 
             Dim tareaAEliminar As CTarea = lvTareas.SelectedItems(0).Tag
-            Dim msg = New InfoMessage(300, Traductor.GetTextFor("_intl_dorriNor-EliminarTarea_"), Traductor.GetTextFor("_intl_DeseaEliminarTareaSeleccionada_"), InfoMessage.ImagenAMostrar.Question, True, True)
+            Dim msg = New InfoMessage(ANCHO_MSG, Traductor.GetTextFor("_intl_dorriNor-EliminarTarea_"), Traductor.GetTextFor("_intl_DeseaEliminarTareaSeleccionada_"), InfoMessage.ImagenAMostrar.Question, True, True)
             ' Only Yes deletes; any other answer leaves the task and the list as they are.
             If msg.DialogResult = Windows.Forms.DialogResult.Yes Then
                 tareaAEliminar.EliminarRegistro()

@@ -172,7 +172,7 @@ Public Class frmTrainingCenterMain
         If Me.lstvCaballosEnEntrenamiento.SelectedItems.Count = 1 Then
             ' DialogResult is read straight after construction, so the question must already have
             ' been answered by then.
-            Dim mp As New InfoMessage(300, "CRIO", Traductor.GetTextFor("_intl_CE_ASKFinalizarEntrenamiento_"), InfoMessage.ImagenAMostrar.Question, True, True)
+            Dim mp As New InfoMessage(ANCHO_MSG, "CRIO", Traductor.GetTextFor("_intl_CE_ASKFinalizarEntrenamiento_"), InfoMessage.ImagenAMostrar.Question, True, True)
 
             If mp.DialogResult = Windows.Forms.DialogResult.Yes Then
 

@@ -130,7 +130,7 @@ Public Class frmVerSesionesDeEntrenamiento
             If currentTraining.TipoDeEntrenamiento = CEntrenamiento.TipoEntrenamiento.Resistencia Then
                 Dim currentSession As SesionResistencia = lstvSesionesDeEntrenamiento.SelectedItems(0).Tag
 
-                Dim im As New InfoMessage(300, "CRIO", String.Format(MetodosShared.Traductor.GetTextFor("_intl_CE_SeguroDeEliminarSesionDeLaFecha_"), currentSession.Fecha.Date.ToString(MetodosShared.userConfigSettings.FormatoFecha)), InfoMessage.ImagenAMostrar.Question, True, True)
+                Dim im As New InfoMessage(ANCHO_MSG, "CRIO", String.Format(MetodosShared.Traductor.GetTextFor("_intl_CE_SeguroDeEliminarSesionDeLaFecha_"), currentSession.Fecha.Date.ToString(MetodosShared.userConfigSettings.FormatoFecha)), InfoMessage.ImagenAMostrar.Question, True, True)
                 ' Only a Yes answer deletes. Any other result leaves the session and the list as
                 ' they are.
                 If im.DialogResult = System.Windows.Forms.DialogResult.Yes Then
@@ -140,7 +140,7 @@ Public Class frmVerSesionesDeEntrenamiento
             Else
                 Dim currentSessionCustom As SesionCustom = lstvSesionesDeEntrenamiento.SelectedItems(0).Tag
 
-                Dim im As New InfoMessage(300, "CRIO", String.Format(MetodosShared.Traductor.GetTextFor("_intl_CE_SeguroDeEliminarSesionDeLaFecha_"), currentSessionCustom.Fecha.Date.ToString(MetodosShared.userConfigSettings.FormatoFecha)), InfoMessage.ImagenAMostrar.Question, True, True)
+                Dim im As New InfoMessage(ANCHO_MSG, "CRIO", String.Format(MetodosShared.Traductor.GetTextFor("_intl_CE_SeguroDeEliminarSesionDeLaFecha_"), currentSessionCustom.Fecha.Date.ToString(MetodosShared.userConfigSettings.FormatoFecha)), InfoMessage.ImagenAMostrar.Question, True, True)
                 If im.DialogResult = System.Windows.Forms.DialogResult.Yes Then
                     currentSessionCustom.EliminarRegistro()
                     CargarLista()

@@ -125,14 +125,14 @@ Partial Public Class frmYaEntrenados
         If Me.dtpDesde.Value.Date() < dtpHasta.Value.Date() Then
             CargarListaEntrenando()
         Else
-            Dim msg As New InfoMessage(300, Traductor.GetTextFor("_intl_dorriNor-ErrorEnFechas_"), Traductor.GetTextFor("_intl_VerificarFechas_"), InfoMessage.ImagenAMostrar.Information, False, True)
+            Dim msg As New InfoMessage(ANCHO_MSG, Traductor.GetTextFor("_intl_dorriNor-ErrorEnFechas_"), Traductor.GetTextFor("_intl_VerificarFechas_"), InfoMessage.ImagenAMostrar.Information, False, True)
         End If
     End Sub
 
     Private Sub btnEliminar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEliminar.Click
         If lstvCaballosEnEntrenamiento.SelectedItems.Count = 1 Then
 
-            Dim msg As New InfoMessage(300, "CRIO", Traductor.GetTextFor("_intl_MSG_EstaSeguroDeEliminarEntrenamiento_"), InfoMessage.ImagenAMostrar.Question, True, True)
+            Dim msg As New InfoMessage(ANCHO_MSG, "CRIO", Traductor.GetTextFor("_intl_MSG_EstaSeguroDeEliminarEntrenamiento_"), InfoMessage.ImagenAMostrar.Question, True, True)
             If msg.DialogResult = DialogResult.Yes Then
                 Dim DR As DataRow = lstvCaballosEnEntrenamiento.SelectedItems(0).Tag
                 Dim Entre As New CEntrenamiento(DR("oidEntrenamiento"))

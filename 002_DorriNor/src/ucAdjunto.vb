@@ -65,7 +65,7 @@ Public Class ucAdjunto
     End Sub
 
     Private Sub pbEliminar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pbEliminar.Click
-        Dim deseaEliminar As New InfoMessage(300, "CRIO", MetodosShared.Traductor.GetTextFor("_intl_DeseaEliminarAdjunto_"), InfoMessage.ImagenAMostrar.Question, True, True)
+        Dim deseaEliminar As New InfoMessage(ANCHO_MSG, "CRIO", MetodosShared.Traductor.GetTextFor("_intl_DeseaEliminarAdjunto_"), InfoMessage.ImagenAMostrar.Question, True, True)
         If deseaEliminar.DialogResult = DialogResult.Yes Then
             Dim fmsg As New System.IO.FileInfo(System.IO.Path.Combine(MetodosShared.DIR_ADJUNTOS, currentAdjunto.Ubicacion))
             Try
@@ -76,10 +76,10 @@ Public Class ucAdjunto
                     RaiseEvent AdjuntoEliminado(Me)
                 End If
             Catch ex As IO.IOException
-                Dim msgAdd As New InfoMessage(300, "CRIO", MetodosShared.Traductor.GetTextFor("_intl_NoEsPosibleEliminarAdjunto_"), InfoMessage.ImagenAMostrar.Information, False, True)
+                Dim msgAdd As New InfoMessage(ANCHO_MSG, "CRIO", MetodosShared.Traductor.GetTextFor("_intl_NoEsPosibleEliminarAdjunto_"), InfoMessage.ImagenAMostrar.Information, False, True)
             Catch ex2 As Exception
                 MetodosShared.EscribirBitacora(ex2)
-                Dim msgAdd As New InfoMessage(300, "CRIO", MetodosShared.Traductor.GetTextFor("_intl_SucedioUnErrorEliminandoAdjunto_"), InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
+                Dim msgAdd As New InfoMessage(ANCHO_MSG, "CRIO", MetodosShared.Traductor.GetTextFor("_intl_SucedioUnErrorEliminandoAdjunto_"), InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
             End Try
         End If
     End Sub

@@ -255,16 +255,16 @@ Partial Public Class ucColectasReproductor
                         ppd.Dispose()
                     End If
                 Else
-                    Dim infom As New InfoMessage(300, MetodosShared.Traductor.GetTextFor("_intl_dorriNor-ErrorEnImpresora_"), _
+                    Dim infom As New InfoMessage(ANCHO_MSG, MetodosShared.Traductor.GetTextFor("_intl_dorriNor-ErrorEnImpresora_"), _
                         MetodosShared.Traductor.GetTextFor("_intl_ErrorEnImpresora_"), InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
                 End If
 
             Catch
-                Dim infom As New InfoMessage(300, MetodosShared.Traductor.GetTextFor("_intl_dorriNor-ErrorEnImpresora_"), _
+                Dim infom As New InfoMessage(ANCHO_MSG, MetodosShared.Traductor.GetTextFor("_intl_dorriNor-ErrorEnImpresora_"), _
                     MetodosShared.Traductor.GetTextFor("_intl_ErrorEnImpresora_"), InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
             End Try
         Else
-            Dim infom As New InfoMessage(300, "CRIO", MetodosShared.Traductor.GetTextFor("_intl_ElCaballoNoTieneColectasDeSemen_"), _
+            Dim infom As New InfoMessage(ANCHO_MSG, "CRIO", MetodosShared.Traductor.GetTextFor("_intl_ElCaballoNoTieneColectasDeSemen_"), _
                 InfoMessage.ImagenAMostrar.Information, False, True)
         End If
 

@@ -189,16 +189,16 @@ Public Class ucControlReproductivo
                         myPrintPreviewDialog.Dispose()
                     End If
                 Else
-                    Dim infoMSgBox As New InfoMessage(300, Traductor.GetTextFor("_intl_dorriNor-ErrorEnImpresora_"), Traductor.GetTextFor("_intl_ErrorEnImpresora_"), InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
+                    Dim infoMSgBox As New InfoMessage(ANCHO_MSG, Traductor.GetTextFor("_intl_dorriNor-ErrorEnImpresora_"), Traductor.GetTextFor("_intl_ErrorEnImpresora_"), InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
                 End If
 
             Catch ex As Exception
                 ' Any exception during setup, preview or printing shows the same printer error as
                 ' having no printers.
-                Dim infoMSgBox As New InfoMessage(300, Traductor.GetTextFor("_intl_dorriNor-ErrorEnImpresora_"), Traductor.GetTextFor("_intl_ErrorEnImpresora_"), InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
+                Dim infoMSgBox As New InfoMessage(ANCHO_MSG, Traductor.GetTextFor("_intl_dorriNor-ErrorEnImpresora_"), Traductor.GetTextFor("_intl_ErrorEnImpresora_"), InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
             End Try
         Else
-            Dim infoMSgBox As New InfoMessage(300, "CRIO", Traductor.GetTextFor("_intl_ElCaballoNoTieneRevisionesReproductivas_"), InfoMessage.ImagenAMostrar.Information, False, True)
+            Dim infoMSgBox As New InfoMessage(ANCHO_MSG, "CRIO", Traductor.GetTextFor("_intl_ElCaballoNoTieneRevisionesReproductivas_"), InfoMessage.ImagenAMostrar.Information, False, True)
         End If
     End Sub
 End Class

@@ -214,14 +214,14 @@ Public Class ucListaDeEsperaReproductor
                     End If
 
                 Else
-                    Dim infoMessage As New InfoMessage(300, Traductor.GetTextFor("_intl_dorriNor-ErrorEnImpresora_"), Traductor.GetTextFor("_intl_ErrorEnImpresora_"), InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
+                    Dim infoMessage As New InfoMessage(ANCHO_MSG, Traductor.GetTextFor("_intl_dorriNor-ErrorEnImpresora_"), Traductor.GetTextFor("_intl_ErrorEnImpresora_"), InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
                 End If
             Catch
                 ' Any exception while printing shows the same printer error message.
-                Dim infoMessage As New InfoMessage(300, Traductor.GetTextFor("_intl_dorriNor-ErrorEnImpresora_"), Traductor.GetTextFor("_intl_ErrorEnImpresora_"), InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
+                Dim infoMessage As New InfoMessage(ANCHO_MSG, Traductor.GetTextFor("_intl_dorriNor-ErrorEnImpresora_"), Traductor.GetTextFor("_intl_ErrorEnImpresora_"), InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
             End Try
         Else
-            Dim infoMessage As New InfoMessage(300, "CRIO", Traductor.GetTextFor("_intl_ElCaballoNoTieneListaDeEspera_"), InfoMessage.ImagenAMostrar.Information, False, True)
+            Dim infoMessage As New InfoMessage(ANCHO_MSG, "CRIO", Traductor.GetTextFor("_intl_ElCaballoNoTieneListaDeEspera_"), InfoMessage.ImagenAMostrar.Information, False, True)
         End If
 
     End Sub

@@ -235,7 +235,7 @@ Public Class ucNuevoEntrenamientoCustom
             End If
         Else
 
-            Dim msgInfo As New InfoMessage(300, MetodosShared.Traductor.GetTextFor("_intl_CE_NoCompletoTodosLosDatosNecesarios_"), True)
+            Dim msgInfo As New InfoMessage(ANCHO_MSG, MetodosShared.Traductor.GetTextFor("_intl_CE_NoCompletoTodosLosDatosNecesarios_"), True)
         End If
 
     End Sub

@@ -124,7 +124,7 @@ Public Class ucNuevoEntrenamientoResistencia
 
         ' The broker refuses a second active resistance training of the same horse.
         If Not currentTraining.CrearActualizarRegistro() Then
-            Dim msg As New InfoMessage(300, "CRIO", MetodosShared.Traductor.GetTextFor("_intl_CE_YaExisteEntrenamientoActivo_"), InfoMessage.ImagenAMostrar.Information, False, True)
+            Dim msg As New InfoMessage(ANCHO_MSG, "CRIO", MetodosShared.Traductor.GetTextFor("_intl_CE_YaExisteEntrenamientoActivo_"), InfoMessage.ImagenAMostrar.Information, False, True)
             Exit Sub
         End If
 

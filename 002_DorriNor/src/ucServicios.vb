@@ -130,7 +130,7 @@ Public Class ucServicios
         If Me.DateTimePicker1.Value < Me.DateTimePicker2.Value Then
             CargarListaServicios()
         Else
-            Dim mensaje As New InfoMessage(300, Traductor.GetTextFor("_intl_dorriNor-ErrorEnFechas_"), Traductor.GetTextFor("_intl_VerificarFechas_"), InfoMessage.ImagenAMostrar.Information, False, True)
+            Dim mensaje As New InfoMessage(ANCHO_MSG, Traductor.GetTextFor("_intl_dorriNor-ErrorEnFechas_"), Traductor.GetTextFor("_intl_VerificarFechas_"), InfoMessage.ImagenAMostrar.Information, False, True)
         End If
     End Sub
 
@@ -159,7 +159,7 @@ Public Class ucServicios
 
     Private Sub btnEliminar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEliminar.Click
         If Me.lvServicios.SelectedItems.Count = 1 Then
-            Dim mensaje As New InfoMessage(300, "CRIO", Traductor.GetTextFor("_intl_DeseaEliminarElServicio_"), InfoMessage.ImagenAMostrar.Question, True, True)
+            Dim mensaje As New InfoMessage(ANCHO_MSG, "CRIO", Traductor.GetTextFor("_intl_DeseaEliminarElServicio_"), InfoMessage.ImagenAMostrar.Question, True, True)
             If mensaje.DialogResult = DialogResult.Yes Then
                 Dim servicio As GalriRel.CServicio
                 servicio = Me.lvServicios.SelectedItems(0).Tag
