@@ -1,5 +1,5 @@
 ''' <summary>
-''' Indexes of the sex images in the ImageList that frmABMGrupos.CargarImageList fills, in its order.
+''' Indexes of the sex images in the ImageLists filled Hembra, Macho, MachoCastrado in this order.
 ''' </summary>
 Public Enum ListImageEnum
     Hembra = 0

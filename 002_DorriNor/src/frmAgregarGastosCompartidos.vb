@@ -72,11 +72,11 @@ Public Class frmAgregarGastosCompartidos
             li = New ListViewItem
             li.Text = c.Nombre
             If c.Sexo = "Hembra" Then
-                li.ImageIndex = 0
+                li.ImageIndex = ListImageEnum.Hembra
             ElseIf c.Sexo = "Macho" And c.EstaCastrado Then
-                li.ImageIndex = 2
+                li.ImageIndex = ListImageEnum.MachoCastrado
             ElseIf c.Sexo = "Macho" Then
-                li.ImageIndex = 1
+                li.ImageIndex = ListImageEnum.Macho
             End If
             ' The Tag carries the hashCaballos key, which btnQuitarLista_Click uses to remove the
             ' horse.

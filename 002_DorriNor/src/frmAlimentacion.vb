@@ -93,11 +93,11 @@ Public Class frmAlimentacion
                     lvi.Text = cab.Nombre
                     lvi.Tag = cab
                     If cab.Sexo = "Hembra" Then
-                        lvi.ImageIndex = 0 ' indice fijo de la imagen de la hembra
+                        lvi.ImageIndex = ListImageEnum.Hembra ' indice fijo de la imagen de la hembra
                     ElseIf cab.Sexo = "Macho" And cab.EstaCastrado Then
-                        lvi.ImageIndex = 2 'indice fijo de la imagen del macho castrado
+                        lvi.ImageIndex = ListImageEnum.MachoCastrado 'indice fijo de la imagen del macho castrado
                     ElseIf cab.Sexo = "Macho" Then
-                        lvi.ImageIndex = 1 'indice fijo de la imagen del macho
+                        lvi.ImageIndex = ListImageEnum.Macho 'indice fijo de la imagen del macho
                     End If
 
                     Me.lvCaballos.Items.Add(lvi)

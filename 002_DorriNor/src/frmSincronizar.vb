@@ -95,11 +95,11 @@ Public Class frmSincronizar
                 ' castrated male. The castrated test comes before the plain male test because both
                 ' have Sexo "Macho". Any other Sexo gets no icon.
                 If caballoActual.Sexo = "Hembra" Then
-                    item.ImageIndex = 0
+                    item.ImageIndex = ListImageEnum.Hembra
                 ElseIf caballoActual.Sexo = "Macho" And caballoActual.EstaCastrado Then
-                    item.ImageIndex = 2
+                    item.ImageIndex = ListImageEnum.MachoCastrado
                 ElseIf caballoActual.Sexo = "Macho" Then
-                    item.ImageIndex = 1
+                    item.ImageIndex = ListImageEnum.Macho
                 End If
 
                 item.Tag = caballoActual
