@@ -231,14 +231,14 @@ Public MustInherit Class PrintingBase
         Dim y As Integer
         Dim imgToPaint As Image
 
-        Dim ghh As New Size
-        ghh = pImage.Size
+        Dim tamañoImagen As New Size
+        tamañoImagen = pImage.Size
         Dim dRatio As Double
         dRatio = 0.0
         ' Square and wide images take this branch and are fitted to the width first.
-        If ghh.Width >= ghh.Height Then
+        If tamañoImagen.Width >= tamañoImagen.Height Then
             'primero calculo ratio del siguiente modo (tam real dividido entrada)
-            dRatio = ghh.Height / ghh.Width 'parejo porque ancho>alto
+            dRatio = tamañoImagen.Height / tamañoImagen.Width 'parejo porque ancho>alto
             w = pAncho  'fijo ancho a la pagina mas solo tomo el multiplicador
             h = pAncho * dRatio
             'obtengo la base o x
@@ -259,10 +259,10 @@ Public MustInherit Class PrintingBase
             Else
                 y = pCoordY
             End If
-        ElseIf ghh.Width < ghh.Height Then
+        ElseIf tamañoImagen.Width < tamañoImagen.Height Then
             ' Tall images are fitted to the height and centered horizontally. For example, 100x200
             ' in a 150x40 box gives w = 20 and x = pCoordX + 65.
-            dRatio = ghh.Width / ghh.Height
+            dRatio = tamañoImagen.Width / tamañoImagen.Height
             h = pAlto  'fijo alto y solo tomo el multiplicador
             w = h * dRatio
             x = pCoordX + ((pAncho / 2) - (w / 2))

@@ -1051,8 +1051,8 @@ Public Class FrmPRINCIPAL
         Dim qty As Integer = 5
         Dim selectedReportColumns() As Integer = {0, 1, 2, 3, 4, 5, 6, 7, 8, 9, 10, 11, 12, 13, 14, 15, 16}
 
-        Dim eee As New HelperFunctions.CSVExport
-        eee.ExportDetails(ds.Tables(0), selectedReportColumns, HelperFunctions.CSVExport.ExportFormat.AllAvailableColumns, "c:\prueba.csv")
+        Dim exportador As New HelperFunctions.CSVExport
+        exportador.ExportDetails(ds.Tables(0), selectedReportColumns, HelperFunctions.CSVExport.ExportFormat.AllAvailableColumns, "c:\prueba.csv")
     End Sub
 
     Private Sub mnuItemImportar_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuItemImportar.Click

@@ -123,8 +123,8 @@ Public Class frmAddAsiento
                 Me.Close()
             Else
 
-                Dim moo As New Asiento
-                With moo
+                Dim nuevoAsiento As New Asiento
+                With nuevoAsiento
                     .Fecha = CDate(Me.dtpFecha.Value.Date)
                     .Descripcion = Me.txbDescripcion.Text.Trim
                     ' An empty oidC means the entry belongs to no horse.

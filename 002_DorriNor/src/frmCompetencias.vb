@@ -138,11 +138,11 @@ Partial Public Class frmCompetencias
     Private Sub btnEliminar_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnEliminar.Click
         If Me.lvCompetencias.SelectedItems.Count > 0 Then
             compAMod = DirectCast(Me.lvCompetencias.SelectedItems(0).Tag, CCompetencia)
-            Dim coso As InfoMessage = New InfoMessage(ANCHO_MSG, MetodosShared.Traductor.GetTextFor("_intl_dorriNor-EliminandoCompetencia_"), _
+            Dim mensaje As InfoMessage = New InfoMessage(ANCHO_MSG, MetodosShared.Traductor.GetTextFor("_intl_dorriNor-EliminandoCompetencia_"), _
                                                       MetodosShared.Traductor.GetTextFor("_intl_DeseaEliminarCompetencia_"), InfoMessage.ImagenAMostrar.Question, True, True)
             ' DialogResult is read straight after construction, and the message is never shown
             ' from here.
-            If coso.DialogResult = DialogResult.Yes Then
+            If mensaje.DialogResult = DialogResult.Yes Then
                 compAMod.EliminarRegistro()
                 ' The deleted competition is released so that it is not kept after the list is
                 ' reloaded.
@@ -186,7 +186,7 @@ Partial Public Class frmCompetencias
                 Dim infoMessage As New InfoMessage(ANCHO_MSG, MetodosShared.Traductor.GetTextFor("_intl_dorriNor-ErrorEnImpresora_"), MetodosShared.Traductor.GetTextFor("_intl_ErrorEnImpresora_"), InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
             End Try
         Else
-            Dim coso As InfoMessage = New InfoMessage(ANCHO_MSG, "CRIO", MetodosShared.Traductor.GetTextFor("_intl_ElCaballoNoTieneCompetencias_"), InfoMessage.ImagenAMostrar.Information, False, True)
+            Dim mensaje As InfoMessage = New InfoMessage(ANCHO_MSG, "CRIO", MetodosShared.Traductor.GetTextFor("_intl_ElCaballoNoTieneCompetencias_"), InfoMessage.ImagenAMostrar.Information, False, True)
         End If
     End Sub
 
