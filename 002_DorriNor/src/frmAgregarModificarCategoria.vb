@@ -106,7 +106,7 @@ Partial Public Class frmAgregarModificarCategoria
                 ' 1: IndiceImagen 2 selects item 3. IndiceImagen -1 means no image and leaves the
                 ' combo unselected.
                 Me.comboImagenes.SelectedItem = Me.comboImagenes.Items(currentCategoria.IndiceImagen + 1)
-                Me.pbImagen.Image = MetodosShared.GetEmbeddedImage(CStr(currentCategoria.IndiceImagen & "B.png"))
+                Me.pbImagen.Image = MetodosShared.GetEmbeddedImage(currentCategoria.IndiceImagen & "B.png")
             Else
                 Me.pbImagen.Image = Nothing
             End If
@@ -126,7 +126,7 @@ Partial Public Class frmAgregarModificarCategoria
         If indice = -1 Then
             Me.pbImagen.Image = Nothing
         Else
-            Me.pbImagen.Image = MetodosShared.GetEmbeddedImage(CStr(indice & "B.png"))
+            Me.pbImagen.Image = MetodosShared.GetEmbeddedImage(indice & "B.png")
         End If
     End Sub
 End Class

@@ -155,7 +155,7 @@ Public Class frmListaHijos
         ' gives 145x97, and a 200x300 logo gives 117x175.
         If img.Width >= img.Height Then
             'Está acostada
-            Me.PictureBox1.Width = CInt(145)
+            Me.PictureBox1.Width = 145
             Me.PictureBox1.Height = CInt(145 * (img.Height / img.Width))
         Else
             'Está parada
