@@ -5,7 +5,7 @@ Imports DorriNor
 Imports GalriRel
 
 ''' <summary>
-''' Jobs of the start and main window (A) and of the Herramientas/Ayuda menus (B), through the
+''' Jobs of the start and main window and of the Herramientas/Ayuda menus, through the
 ''' classes FrmPRINCIPAL joins. FrmPRINCIPAL itself is not made here: its constructor counts a trial
 ''' run in the test user's registry (StartTests runs it as a new user instead).
 ''' </summary>
@@ -92,7 +92,7 @@ Public Class JobsATests
 		Assert.Equal(2, CCaballo.GetCantidadDeCaballos())
 	End Sub
 
-	''' <summary>Open the data folder (B3): the folder is handed to the desktop's opener, here one that notes it.</summary>
+	''' <summary>Open the data folder: the folder is handed to the desktop's opener, here one that notes it.</summary>
 	<Fact>
 	Public Sub OpenDataFolder_HandsTheFolderToTheDesktop()
 		Dim abierto As String = AbiertoEnElEscritorio(Sub()

@@ -4,7 +4,7 @@ Imports DorriNor
 Imports GalriRel
 
 ''' <summary>
-''' Jobs G (accounts) and H (training), driven through their windows as the main window and the
+''' The accounts and training jobs, driven through their windows as the main window and the
 ''' training centre open them, on a database made from the schema.
 ''' </summary>
 Public Class JobsAccountsTrainingTests
@@ -42,7 +42,7 @@ Public Class JobsAccountsTrainingTests
 		Return CType(DefinicionEntrenamiento.GetDeficionesDeEntrenamientos(Nothing)(1), DefinicionEntrenamiento)
 	End Function
 
-	' G4 -----------------------------------------------------------------------------------------
+	' frmAddAsiento ------------------------------------------------------------------------------
 
 	<Fact>
 	Public Sub AccountEntry_WithoutCategories_IsRefused_ThenAnExpenseIsStoredNegativeWithNoHorse()
@@ -66,7 +66,7 @@ Public Class JobsAccountsTrainingTests
 		Assert.Equal("", a.oidC)
 	End Sub
 
-	''' <summary>G4 from the wizard's one-by-one entry: the entry belongs to the horse it was opened for.</summary>
+	''' <summary>An account entry from the wizard's one-by-one entry: the entry belongs to the horse it was opened for.</summary>
 	<Fact>
 	Public Sub AccountEntry_ForOneHorse_IsStoredOnThatHorse()
 		Preparar()
@@ -79,7 +79,7 @@ Public Class JobsAccountsTrainingTests
 		Assert.Equal(caballo.oid, CType(Asiento.GetAsientos(Nothing)(1), Asiento).oidC)
 	End Sub
 
-	' G3 -----------------------------------------------------------------------------------------
+	' frmAgregarGastosCompartidos ----------------------------------------------------------------
 
 	<Fact>
 	Public Sub SharedExpense_SplitOverTheActiveHorses_GivesEachAShareWithOneSharedId()
@@ -110,7 +110,7 @@ Public Class JobsAccountsTrainingTests
 		Assert.NotEqual(a1.oidC, a2.oidC)
 	End Sub
 
-	' G1 -----------------------------------------------------------------------------------------
+	' frmCuentaEstablecimiento -------------------------------------------------------------------
 
 	<Fact>
 	Public Sub EstablishmentAccount_ListsOnlyEntriesWithNoHorse_AndDeletesAfterYes()
@@ -158,7 +158,7 @@ Public Class JobsAccountsTrainingTests
 		End Using
 	End Sub
 
-	' G2 -----------------------------------------------------------------------------------------
+	' frmDetallesGastosEntradas ------------------------------------------------------------------
 
 	<Fact>
 	Public Sub DetailedMovements_ShowHorseNames_AndFilterByTheNameTyped()
@@ -180,7 +180,7 @@ Public Class JobsAccountsTrainingTests
 		End Using
 	End Sub
 
-	' H7 -----------------------------------------------------------------------------------------
+	' frmAgregarModificarDefinicion --------------------------------------------------------------
 
 	<Fact>
 	Public Sub TrainingDefinition_RefusesRepeatedExerciseAndDefinitionNames()
@@ -208,7 +208,7 @@ Public Class JobsAccountsTrainingTests
 		Assert.Equal(2, DefinicionEntrenamiento.GetDeficionesDeEntrenamientos(Nothing).Count)
 	End Sub
 
-	' H1 -----------------------------------------------------------------------------------------
+	' frmNuevoEntrenamiento ----------------------------------------------------------------------
 
 	<Fact>
 	Public Sub CustomTraining_NeedsADefinition_ThenIsSavedAndReopensWithIt()
@@ -242,7 +242,7 @@ Public Class JobsAccountsTrainingTests
 		End Using
 	End Sub
 
-	' H2, H3 -------------------------------------------------------------------------------------
+	' frmVerSesionesDeEntrenamiento --------------------------------------------------------------
 
 	<Fact>
 	Public Sub ResistanceSession_KeepsItsTimeAndEffort_WhenSavedAndEditedFromTheList()
@@ -311,7 +311,7 @@ Public Class JobsAccountsTrainingTests
 		End Using
 	End Sub
 
-	' H4, H5, H6 ---------------------------------------------------------------------------------
+	' frmTrainingCenterMain, frmDesempeñoResistencia, frmYaEntrenados ----------------------------
 
 	<Fact>
 	Public Sub FinishedTraining_LeavesTheCentre_AndIsListedWithItsChartAmongThePastOnes()

@@ -2,7 +2,7 @@ Imports DorriNor
 Imports GalriRel
 
 ''' <summary>
-''' Follow-ups of jobs E (reproduction hub) and F (stables), driven through the program's windows.
+''' Follow-up cases for the reproduction hub and the stables, driven through the program's windows.
 ''' </summary>
 Public Class JobsFollowUpTests
 

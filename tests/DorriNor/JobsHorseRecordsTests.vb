@@ -6,7 +6,7 @@ Imports DorriNor
 Imports GalriRel
 
 ''' <summary>
-''' The search window's per-horse records (jobs D16-D29): each window made as frmBuscador makes it,
+''' The search window's per-horse records: each window made as frmBuscador makes it,
 ''' its fields set and its buttons clicked; the dialogs it opens answered by AlAbrirse.
 ''' </summary>
 Public Class JobsHorseRecordsTests

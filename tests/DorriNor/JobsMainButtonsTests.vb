@@ -3,7 +3,7 @@ Imports DorriNor
 Imports GalriRel
 
 ''' <summary>
-''' The main window's buttons (section C of the job list): each window made as FrmPRINCIPAL's
+''' The main window's buttons: each window made as FrmPRINCIPAL's
 ''' ClickBoton makes it, driven through its own buttons on a database made from the schema.
 ''' </summary>
 Public Class JobsMainButtonsTests
@@ -21,7 +21,7 @@ Public Class JobsMainButtonsTests
 		Return cmd.ExecuteScalar()
 	End Function
 
-	''' <summary>C1 + C2: a mare registered, then her parents assigned; the second BU of the breed is refused.</summary>
+	''' <summary>A mare registered, then her parents assigned; the second BU of the breed is refused.</summary>
 	<Fact>
 	Public Sub RegisterHorse_ThenParents_KeepsTheSexValue_AndRefusesADuplicateBU()
 		Preparar()
@@ -59,7 +59,7 @@ Public Class JobsMainButtonsTests
 		End Using
 	End Sub
 
-	''' <summary>C1: a registered horse without a BU is stored as registered, with BU "NO".</summary>
+	''' <summary>A registered horse without a BU is stored as registered, with BU "NO".</summary>
 	<Fact>
 	Public Sub RegisterHorse_RegisteredWithoutBU_IsStoredAsRegistered()
 		Preparar()
@@ -75,7 +75,7 @@ Public Class JobsMainButtonsTests
 		Assert.True(CBool(Fila("SELECT Inscripto FROM Caballos WHERE Nombre = 'SinBU'")))
 	End Sub
 
-	''' <summary>C1 quick add of a category: choosing "no image" clears the preview instead of failing.</summary>
+	''' <summary>Quick add of a category: choosing "no image" clears the preview instead of failing.</summary>
 	<Fact>
 	Public Sub QuickCategory_NoImageItem_ClearsThePreview()
 		Preparar()
@@ -89,7 +89,7 @@ Public Class JobsMainButtonsTests
 		End Using
 	End Sub
 
-	''' <summary>C3: a BU already used in the breed is refused; horses without BU ("No") never clash.</summary>
+	''' <summary>A BU already used in the breed is refused; horses without BU ("No") never clash.</summary>
 	<Fact>
 	Public Sub QuickEntry_RefusesDuplicateBU_ButNotUnregisteredHorses()
 		Preparar()
@@ -110,7 +110,7 @@ Public Class JobsMainButtonsTests
 		Assert.Equal(2, CInt(Fila("SELECT COUNT(*) FROM Caballos WHERE BU = 'No'")))
 	End Sub
 
-	''' <summary>C4 + C5: a task saved with two horses, reopened, one horse removed, saved again.</summary>
+	''' <summary>A task saved with two horses, reopened, one horse removed, saved again.</summary>
 	<Fact>
 	Public Sub Task_SavedWithHorses_ThenEdited_KeepsTheRemainingHorse()
 		Preparar()
@@ -144,7 +144,7 @@ Public Class JobsMainButtonsTests
 		Assert.Equal("'" & b.oid & "'", CStr(Fila("SELECT Involucrados FROM Tareas WHERE oidTarea = '" & oid & "'")))
 	End Sub
 
-	''' <summary>C8: stallion and mare picked in SEL; without a type the service is refused with a message, with one it is saved.</summary>
+	''' <summary>Stallion and mare picked in the selector; without a type the service is refused with a message, with one it is saved.</summary>
 	<Fact>
 	Public Sub Service_PickedInTheSelector_NeedsAType_ThenIsSaved()
 		Preparar()
@@ -177,7 +177,7 @@ Public Class JobsMainButtonsTests
 		Next
 	End Sub
 
-	''' <summary>C2 quick add: the sire's "or enter a new one" link opens the quick entry and its new horse is assigned.</summary>
+	''' <summary>Quick add from the parents window: the sire's "or enter a new one" link opens the quick entry and its new horse is assigned.</summary>
 	<Fact>
 	Public Sub Parents_QuickAddLink_AssignsTheNewSire()
 		Preparar()
@@ -199,7 +199,7 @@ Public Class JobsMainButtonsTests
 		Assert.Equal("NUEVO", CStr(Fila("SELECT p.Nombre FROM Caballos h JOIN Caballos p ON p.oidCaballo = h.oidPadre WHERE h.oidCaballo = '" & hijo.oid & "'")))
 	End Sub
 
-	''' <summary>Pedigree tree image export (D11): the PNG is written inside the folder chosen, not beside it.</summary>
+	''' <summary>Pedigree tree image export: the PNG is written inside the folder chosen, not beside it.</summary>
 	<Fact>
 	Public Sub TreeImageExport_WritesIntoTheChosenFolder()
 		Preparar()
@@ -233,7 +233,7 @@ Public Class JobsMainButtonsTests
 		Assert.True(IO.File.Exists(IO.Path.Combine(carpeta, "retrato_G.png")))
 	End Sub
 
-	''' <summary>C5 from the agenda: the task's view lists its horses and its state button saves the toggled state.</summary>
+	''' <summary>From the agenda: the task's view lists its horses and its state button saves the toggled state.</summary>
 	<Fact>
 	Public Sub TaskView_ListsItsHorses_AndSavesTheToggledState()
 		Preparar()
@@ -254,7 +254,7 @@ Public Class JobsMainButtonsTests
 		Assert.True(CType(CTarea.GetTareas(Nothing)(1), CTarea).fueRealizada)
 	End Sub
 
-	''' <summary>C4: two tasks saved in a row in one window; the second, its hour untouched, is stored and listed with no time.</summary>
+	''' <summary>Two tasks saved in a row in one window; the second, its hour untouched, is stored and listed with no time.</summary>
 	<Fact>
 	Public Sub Task_TwoSavedInARow_TheSecondHasNoTime()
 		Preparar()
@@ -275,7 +275,7 @@ Public Class JobsMainButtonsTests
 		End Using
 	End Sub
 
-	''' <summary>C4 from the agenda: a task saved with no horses is listed with 0 horses there and in the search window's task list.</summary>
+	''' <summary>From the agenda: a task saved with no horses is listed with 0 horses there and in the search window's task list.</summary>
 	<Fact>
 	Public Sub Task_WithNoHorses_IsListedWithZero()
 		Preparar()
@@ -297,7 +297,7 @@ Public Class JobsMainButtonsTests
 		End Using
 	End Sub
 
-	''' <summary>C4: "Realizadas" with a date lists the done tasks of that date alone.</summary>
+	''' <summary>"Realizadas" with a date lists the done tasks of that date alone.</summary>
 	<Fact>
 	Public Sub TaskAgenda_DoneOnADate_ListsThatDatesDoneTasks()
 		Preparar()
@@ -350,7 +350,7 @@ Public Class JobsMainButtonsTests
 		Assert.Equal("'" & a.oid & "','" & b.oid & "'", CStr(Fila("SELECT Involucrados FROM Tareas")))
 	End Sub
 
-	''' <summary>C9: the per-horse totals are listed and exported to the spreadsheet file with the horse's name and amount.</summary>
+	''' <summary>The per-horse totals are listed and exported to the spreadsheet file with the horse's name and amount.</summary>
 	<Fact>
 	Public Sub IncomeAndExpenses_ListsAndExportsTheTotalsPerHorse()
 		Preparar()

@@ -5,7 +5,7 @@ Imports DorriNor
 Imports GalriRel
 
 ''' <summary>
-''' Jobs of the main window's menus (JOBS.md B1, B2, B7-B12), driven through their windows as
+''' Jobs of the main window's menus, driven through their windows as
 ''' FrmPRINCIPAL opens them, on a database made from the schema.
 ''' </summary>
 Public Class JobsMenusTests
@@ -264,7 +264,7 @@ Public Class JobsMenusTests
 		Assert.Equal(0, Grupo.GetGrupos(Nothing).Count)
 	End Sub
 
-	''' <summary>Preferences (B5, B6): the stored category name and date format are shown, kept through a language change and saved.</summary>
+	''' <summary>Preferences: the stored category name and date format are shown, kept through a language change and saved.</summary>
 	<Fact>
 	Public Sub Preferences_KeepTheStoredCategoryAndDateFormat_ThroughALanguageChange()
 		Preparar()
@@ -295,7 +295,7 @@ Public Class JobsMenusTests
 		End Try
 	End Sub
 
-	''' <summary>Preferences (B6): a date format picked before a language change is the one saved.</summary>
+	''' <summary>Preferences: a date format picked before a language change is the one saved.</summary>
 	<Fact>
 	Public Sub Preferences_ADateFormatPickedBeforeALanguageChange_IsSaved()
 		Preparar()

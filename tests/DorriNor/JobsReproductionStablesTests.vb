@@ -3,7 +3,7 @@ Imports DorriNor
 Imports GalriRel
 
 ''' <summary>
-''' Jobs E (the reproduction tabs of frmReproduccion) and F (stables and paddocks), driven through
+''' The reproduction tabs of frmReproduccion and the stables and paddocks, driven through
 ''' their windows' own handlers on a database made from the schema.
 ''' </summary>
 Public Class JobsReproductionStablesTests
@@ -14,7 +14,7 @@ Public Class JobsReproductionStablesTests
 		Return f
 	End Function
 
-	''' <summary>Designs a stable through B7 frmABMEstablos, as the user does before F1.</summary>
+	''' <summary>Designs a stable through frmABMEstablos, as the user does before opening the stable map.</summary>
 	Private Shared Function NuevoEstablo(ByVal nombre As String, ByVal boxes As Integer) As Integer
 		Using frm As New frmABMEstablos()
 			frm.Show()

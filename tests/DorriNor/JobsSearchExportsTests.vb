@@ -6,7 +6,7 @@ Imports DorriNor
 Imports GalriRel
 
 ''' <summary>
-''' The search window's copy, export, catalogue and group-action jobs (JOBS.md D4-D6, D8, D10),
+''' The search window's copy, export, catalogue and group-action jobs,
 ''' driven through the windows frmBuscador opens. The preview test needs a printer queue
 ''' (scripts/printer.sh).
 ''' </summary>
@@ -84,7 +84,7 @@ Public Class JobsSearchExportsTests
 		Assert.Equal(3, datos.Tables("Caballo").Rows.Count)
 	End Sub
 
-	''' <summary>The export window (C7): a refused export and a cancelled save dialog leave its buttons as they were.</summary>
+	''' <summary>The export window: a refused export and a cancelled save dialog leave its buttons as they were.</summary>
 	<Fact>
 	Public Sub C7_ExportWindow_RefusedOrCancelled_LeavesItsButtonsAsTheyWere()
 		Preparar()

@@ -5,7 +5,7 @@ Imports DorriNor
 Imports GalriRel
 
 ''' <summary>
-''' The search window's per-horse jobs (JOBS.md section D), driven through the windows that
+''' The search window's per-horse jobs, driven through the windows that
 ''' frmBuscador opens. The print tests need a printer queue (scripts/printer.sh).
 ''' </summary>
 Public Class JobsSearchWindowTests

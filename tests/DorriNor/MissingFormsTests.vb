@@ -5,8 +5,9 @@ Imports DorriNor
 Imports GalriRel
 
 ''' <summary>
-''' The forms issue 9 adds, driven as a user drives them: through their buttons, on a database made
-''' from the schema. Dialogs a button opens are answered by a timer that runs inside their modal
+''' The horse picker, the full record, the photo, health and coat-colour forms and the resistance
+''' training entry, driven as a user drives them: through their buttons, on a database made from the
+''' schema. Dialogs a button opens are answered by a timer that runs inside their modal
 ''' loop.
 ''' </summary>
 Public Class MissingFormsTests
