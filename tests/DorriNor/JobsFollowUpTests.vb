@@ -7,7 +7,7 @@ Imports GalriRel
 Public Class JobsFollowUpTests
 
 	<Fact>
-	Public Sub E_NewCollection_TakesTheFirstTypedStrawCount()
+	Public Sub NewCollection_TakesTheFirstTypedStrawCount()
 		Preparar()
 		Using frm As New frmAgregarModificarColecta(NuevoCaballo("Padrillo W12", "Macho").oid)
 			frm.Show()

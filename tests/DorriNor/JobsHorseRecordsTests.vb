@@ -28,7 +28,7 @@ Public Class JobsHorseRecordsTests
 	End Function
 
 	<Fact>
-	Public Sub D16_Competition_EmptyEntryIsRefused_ThenSavedWithANewType()
+	Public Sub Competition_EmptyEntryIsRefused_ThenSavedWithANewType()
 		Preparar()
 		Dim caballo As CCaballo = NuevoCaballo("Competidor", "Macho")
 		' The start's culture, with the month-first date format the preferences offer.
@@ -67,7 +67,7 @@ Public Class JobsHorseRecordsTests
 	End Sub
 
 	<Fact>
-	Public Sub D18_HealthRecord_WithACost_IsBookedAsAnExpense()
+	Public Sub HealthRecord_WithACost_IsBookedAsAnExpense()
 		Preparar()
 		Dim caballo As CCaballo = NuevoCaballo("Vacunada", "Hembra")
 		NuevoRubro("Veterinario", False)
@@ -94,7 +94,7 @@ Public Class JobsHorseRecordsTests
 	End Sub
 
 	<Fact>
-	Public Sub D17_HealthRecord_Modified_KeepsItsTypeAndAsksNoCost()
+	Public Sub HealthRecord_Modified_KeepsItsTypeAndAsksNoCost()
 		Preparar()
 		Dim caballo As CCaballo = NuevoCaballo("Tratada", "Hembra")
 		Dim ant As New CAntSanitario()
@@ -121,7 +121,7 @@ Public Class JobsHorseRecordsTests
 	End Sub
 
 	<Fact>
-	Public Sub D19_Photos_DeletingTheFirst_RenumbersTheRest_AndDoubleClickEnlarges()
+	Public Sub Photos_DeletingTheFirst_RenumbersTheRest_AndDoubleClickEnlarges()
 		Preparar()
 		Dim caballo As CCaballo = NuevoCaballo("Fotogenica", "Hembra")
 		Directory.CreateDirectory(MetodosShared.DIR_IMG)
@@ -155,7 +155,7 @@ Public Class JobsHorseRecordsTests
 	End Sub
 
 	<Fact>
-	Public Sub D20_Attachment_IsCopiedUnderTheHorse_AndDeletedWithItsFile()
+	Public Sub Attachment_IsCopiedUnderTheHorse_AndDeletedWithItsFile()
 		Preparar()
 		Dim caballo As CCaballo = NuevoCaballo("Documentada", "Hembra")
 		Dim origen As String = Path.Combine(Path.GetTempPath(), "W6_" & Guid.NewGuid().ToString("N") & ".pdf")
@@ -187,7 +187,7 @@ Public Class JobsHorseRecordsTests
 
 	''' <summary>Clicking an attachment's name hands its file to the desktop's opener, here one that notes it.</summary>
 	<Fact>
-	Public Sub D20_Attachment_ItsNameOpensTheFileOnTheDesktop()
+	Public Sub Attachment_ItsNameOpensTheFileOnTheDesktop()
 		Preparar()
 		Dim origen As String = Path.Combine(Path.GetTempPath(), "informe_" & Guid.NewGuid().ToString("N") & ".pdf")
 		File.WriteAllText(origen, "informe")
@@ -213,7 +213,7 @@ Public Class JobsHorseRecordsTests
 	End Sub
 
 	<Fact>
-	Public Sub D21_CurrentState_SoldToAnOwner_KeepsTheOwnerWhenSavedAgain()
+	Public Sub CurrentState_SoldToAnOwner_KeepsTheOwnerWhenSavedAgain()
 		Preparar()
 		Dim comprador As New CCriador()
 		comprador.Nombre = "Comprador"
@@ -237,7 +237,7 @@ Public Class JobsHorseRecordsTests
 	End Sub
 
 	<Fact>
-	Public Sub D22_PregnancyConfirmation_FlipsTheMareAndSavesIt()
+	Public Sub PregnancyConfirmation_FlipsTheMareAndSavesIt()
 		Preparar()
 		Dim yegua As CCaballo = NuevoCaballo("Servida", "Hembra")
 		Using frm As New frmComfirmacionPreñez(yegua)
@@ -250,7 +250,7 @@ Public Class JobsHorseRecordsTests
 	End Sub
 
 	<Fact>
-	Public Sub D23_MeritRegister_NeedsACountry_AndASecondScoreForItReplacesTheFirst()
+	Public Sub MeritRegister_NeedsACountry_AndASecondScoreForItReplacesTheFirst()
 		Preparar()
 		Dim caballo As CCaballo = NuevoCaballo("Meritorio", "Macho")
 		Dim filtro As New MGFiltro
@@ -275,7 +275,7 @@ Public Class JobsHorseRecordsTests
 	End Sub
 
 	<Fact>
-	Public Sub D24_GroupsOfAHorse_CheckedGroupsAreSavedAndShownChecked()
+	Public Sub GroupsOfAHorse_CheckedGroupsAreSavedAndShownChecked()
 		Preparar()
 		Dim caballo As CCaballo = NuevoCaballo("Agrupado", "Macho")
 		For Each nombre As String In {"Potros", "Venta"}
@@ -299,7 +299,7 @@ Public Class JobsHorseRecordsTests
 	End Sub
 
 	<Fact>
-	Public Sub D25_Diet_Assigned_IsShownWhenReopened()
+	Public Sub Diet_Assigned_IsShownWhenReopened()
 		Preparar()
 		Dim caballo As CCaballo = NuevoCaballo("Comilon", "Macho")
 		Dim dieta As New Alimentacion()
@@ -318,7 +318,7 @@ Public Class JobsHorseRecordsTests
 
 	''' <summary>The diet's "+" opens the diets window; a diet added there is offered on return.</summary>
 	<Fact>
-	Public Sub D25_Diet_PlusOpensTheDietsWindow_AndOffersTheDietAddedThere()
+	Public Sub Diet_PlusOpensTheDietsWindow_AndOffersTheDietAddedThere()
 		Preparar()
 		Using frm As New frmAlimentacionDelCaballo(NuevoCaballo("Goloso", "Macho"))
 			frm.Show()
@@ -336,7 +336,7 @@ Public Class JobsHorseRecordsTests
 	End Sub
 
 	<Fact>
-	Public Sub D26_Measurements_TheNextEntryStartsFromTheLatest()
+	Public Sub Measurements_TheNextEntryStartsFromTheLatest()
 		Preparar()
 		Dim caballo As CCaballo = NuevoCaballo("Medido", "Macho")
 		Using frm As New frmMedidas(caballo)
@@ -360,7 +360,7 @@ Public Class JobsHorseRecordsTests
 	End Sub
 
 	<Fact>
-	Public Sub D27_Shoeing_WithoutANextDate_ListsNoneAndReopensUnchecked()
+	Public Sub Shoeing_WithoutANextDate_ListsNoneAndReopensUnchecked()
 		Preparar()
 		Dim caballo As CCaballo = NuevoCaballo("Herrado", "Macho")
 		Using frm As New frmHerraje(caballo)
@@ -386,7 +386,7 @@ Public Class JobsHorseRecordsTests
 	End Sub
 
 	<Fact>
-	Public Sub D27_Shoeing_PreviewsPrintButton_PrintsTheList()
+	Public Sub Shoeing_PreviewsPrintButton_PrintsTheList()
 		Preparar()
 		Dim impresas As Integer = 0
 		Dim antes As Integer = UltimoTrabajo()
@@ -423,7 +423,7 @@ Public Class JobsHorseRecordsTests
 	End Sub
 
 	<Fact>
-	Public Sub D28_Account_EntryAdded_IsTotalled_Previewed_AndExported()
+	Public Sub Account_EntryAdded_IsTotalled_Previewed_AndExported()
 		Preparar()
 		Dim caballo As CCaballo = NuevoCaballo("Premiado", "Macho")
 		NuevoRubro("Premios", True)
@@ -455,7 +455,7 @@ Public Class JobsHorseRecordsTests
 	End Sub
 
 	<Fact>
-	Public Sub D28_Account_PrintedAfterAnExport_ListsItsEntries()
+	Public Sub Account_PrintedAfterAnExport_ListsItsEntries()
 		Preparar()
 		Dim caballo As CCaballo = NuevoCaballo("Exportador", "Macho")
 		NuevoAsiento(caballo.oidCaballo, NuevoRubro("Premios", True), 200, "Premio Palermo")
@@ -475,7 +475,7 @@ Public Class JobsHorseRecordsTests
 	End Sub
 
 	<Fact>
-	Public Sub D29_ReproductionHub_ShowsTheMaresOrTheStallionsPages()
+	Public Sub ReproductionHub_ShowsTheMaresOrTheStallionsPages()
 		Preparar()
 		Using frm As New frmReproduccion(NuevoCaballo("Madre", "Hembra"))
 			frm.Show()

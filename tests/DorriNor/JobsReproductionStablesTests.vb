@@ -31,7 +31,7 @@ Public Class JobsReproductionStablesTests
 	End Function
 
 	<Fact>
-	Public Sub E1_Service_AddedFromTheMaresTab_IsListed_AndConfirmsPregnancy()
+	Public Sub Service_AddedFromTheMaresTab_IsListed_AndConfirmsPregnancy()
 		Preparar()
 		Dim yegua As CCaballo = NuevoCaballo("Yegua E1", "Hembra")
 		NuevoCaballo("Padrillo E1", "Macho")
@@ -62,7 +62,7 @@ Public Class JobsReproductionStablesTests
 	End Sub
 
 	<Fact>
-	Public Sub E1_Service_IsRefused_WithoutStallion_OrType()
+	Public Sub Service_IsRefused_WithoutStallion_OrType()
 		Preparar()
 		Dim yegua As CCaballo = NuevoCaballo("Yegua E1b", "Hembra")
 		Using d As New frmIngresarServicio(yegua)
@@ -84,7 +84,7 @@ Public Class JobsReproductionStablesTests
 	End Sub
 
 	<Fact>
-	Public Sub E2_WaitingListEntry_IsListed_AndTheDoneFilterHidesIt()
+	Public Sub WaitingListEntry_IsListed_AndTheDoneFilterHidesIt()
 		Preparar()
 		Dim padrillo As CCaballo = NuevoCaballo("Padrillo E2", "Macho")
 		Using frm As New frmReproduccion(padrillo)
@@ -111,7 +111,7 @@ Public Class JobsReproductionStablesTests
 	End Sub
 
 	<Fact>
-	Public Sub E3_MareCheck_IsListed_AndPregnantExcludesTheOtherFlags()
+	Public Sub MareCheck_IsListed_AndPregnantExcludesTheOtherFlags()
 		Preparar()
 		Dim yegua As CCaballo = NuevoCaballo("Yegua E3", "Hembra")
 		Using frm As New frmReproduccion(yegua)
@@ -137,7 +137,7 @@ Public Class JobsReproductionStablesTests
 	End Sub
 
 	<Fact>
-	Public Sub E4_Collection_MakesItsStraws_AndAnEditAddsOnlyTheNewOnes()
+	Public Sub Collection_MakesItsStraws_AndAnEditAddsOnlyTheNewOnes()
 		Preparar()
 		Dim padrillo As CCaballo = NuevoCaballo("Padrillo E4", "Macho")
 		Using frm As New frmReproduccion(padrillo)
@@ -166,7 +166,7 @@ Public Class JobsReproductionStablesTests
 	End Sub
 
 	<Fact>
-	Public Sub F1_F2_StableMap_ShowsEveryBox_AndAHorsePutInABoxIsSaved()
+	Public Sub StableMap_ShowsEveryBox_AndAHorsePutInABoxIsSaved()
 		Preparar()
 		Dim caballo As CCaballo = NuevoCaballo("Huesped F2", "Macho")
 		NuevoEstablo("Establo F1", 3)
@@ -193,7 +193,7 @@ Public Class JobsReproductionStablesTests
 	End Sub
 
 	<Fact>
-	Public Sub F3_BoxMarkedForAnotherUse_KeepsItsName()
+	Public Sub BoxMarkedForAnotherUse_KeepsItsName()
 		Preparar()
 		NuevoEstablo("Establo F3", 1)
 		Using frm As New frmEstablos()
@@ -213,7 +213,7 @@ Public Class JobsReproductionStablesTests
 	End Sub
 
 	<Fact>
-	Public Sub F3_BoxMarkedForAnotherUse_LosesItWhenAHorseGoesIn()
+	Public Sub BoxMarkedForAnotherUse_LosesItWhenAHorseGoesIn()
 		Preparar()
 		Dim caballo As CCaballo = NuevoCaballo("Huesped F3", "Macho")
 		NuevoEstablo("Establo F3b", 1)
@@ -237,7 +237,7 @@ Public Class JobsReproductionStablesTests
 	End Sub
 
 	<Fact>
-	Public Sub F4_BoxDetail_SavesItsData_AndEmptyingTheBoxRedrawsTheMap()
+	Public Sub BoxDetail_SavesItsData_AndEmptyingTheBoxRedrawsTheMap()
 		Preparar()
 		Dim caballo As CCaballo = NuevoCaballo("Huesped F4", "Hembra")
 		NuevoEstablo("Establo F4", 1)
@@ -265,7 +265,7 @@ Public Class JobsReproductionStablesTests
 	End Sub
 
 	<Fact>
-	Public Sub F4_BoxDetail_AfterAddingADiet_SavesTheHorsesDiet()
+	Public Sub BoxDetail_AfterAddingADiet_SavesTheHorsesDiet()
 		Preparar()
 		Dim caballo As CCaballo = NuevoCaballo("Huesped F4b", "Macho")
 		NuevoEstablo("Establo F4b", 1)
@@ -288,7 +288,7 @@ Public Class JobsReproductionStablesTests
 	End Sub
 
 	<Fact>
-	Public Sub F5_Paddock_IsCreated_ButNotWithoutAName_NorTwice()
+	Public Sub Paddock_IsCreated_ButNotWithoutAName_NorTwice()
 		Preparar()
 		Using frm As New frmPotreros()
 			frm.Show()
@@ -310,7 +310,7 @@ Public Class JobsReproductionStablesTests
 	End Sub
 
 	<Fact>
-	Public Sub F5_PaddockTopography_IsSaved_AndReadBackInTheEditAndDetailWindows()
+	Public Sub PaddockTopography_IsSaved_AndReadBackInTheEditAndDetailWindows()
 		Preparar()
 		Using frm As New frmPotreros()
 			frm.Show()
@@ -345,7 +345,7 @@ Public Class JobsReproductionStablesTests
 	End Sub
 
 	<Fact>
-	Public Sub F6_PaddockDetail_ListsTheHorsePutInIt()
+	Public Sub PaddockDetail_ListsTheHorsePutInIt()
 		Preparar()
 		Dim caballo As CCaballo = NuevoCaballo("Pastor F6", "Macho")
 		Dim p As New Potrero
@@ -371,7 +371,7 @@ Public Class JobsReproductionStablesTests
 	End Sub
 
 	<Fact>
-	Public Sub F6_PaddockDetail_CancelInTheHorseDialog_AddsNoHorse()
+	Public Sub PaddockDetail_CancelInTheHorseDialog_AddsNoHorse()
 		Preparar()
 		Dim caballo As CCaballo = NuevoCaballo("Pastor F6b", "Macho")
 		Dim p As New Potrero

@@ -42,7 +42,7 @@ Public Class JobsSearchExportsTests
 	End Function
 
 	<Fact>
-	Public Sub D4_Copy_PutsOneLinePerSelectedHorseOnTheClipboard()
+	Public Sub Copy_PutsOneLinePerSelectedHorseOnTheClipboard()
 		Preparar()
 		Caballos("Alfa", "Beta", "Gama")
 		Using frm As New frmBuscador()
@@ -60,7 +60,7 @@ Public Class JobsSearchExportsTests
 	End Sub
 
 	<Fact>
-	Public Sub D5_Export_OneFileHoldsTheCheckedHorsesAndTheirAncestorsOnce()
+	Public Sub Export_OneFileHoldsTheCheckedHorsesAndTheirAncestorsOnce()
 		Preparar()
 		Dim padre As CCaballo = NuevoCaballo("Padre", "Macho")
 		Dim potro As CCaballo = NuevoCaballo("Potro", "Macho")
@@ -86,7 +86,7 @@ Public Class JobsSearchExportsTests
 
 	''' <summary>The export window: a refused export and a cancelled save dialog leave its buttons as they were.</summary>
 	<Fact>
-	Public Sub C7_ExportWindow_RefusedOrCancelled_LeavesItsButtonsAsTheyWere()
+	Public Sub ExportWindow_RefusedOrCancelled_LeavesItsButtonsAsTheyWere()
 		Preparar()
 		NuevoCaballo("Exportable", "Macho")
 		Using frm As New frmExportacion()
@@ -121,7 +121,7 @@ Public Class JobsSearchExportsTests
 	End Sub
 
 	<Fact>
-	Public Sub D6_PedigreeImages_DrawEachHorseOfTheList_AtTheChosenSize()
+	Public Sub PedigreeImages_DrawEachHorseOfTheList_AtTheChosenSize()
 		Preparar()
 		Dim logica As New PrintingLogic(PrintingLogic.TipoImagen.ArbolGenealogico, Caballos("Uno", "Dos"))
 		Using frm As New frmConfigExportImagen(logica)
@@ -142,7 +142,7 @@ Public Class JobsSearchExportsTests
 	End Sub
 
 	<Fact>
-	Public Sub D8_Catalogues_CountTheSheetsOfTheRowsLeft()
+	Public Sub Catalogues_CountTheSheetsOfTheRowsLeft()
 		Preparar()
 		Using frm As New frmImprimirCatalogos(Caballos("Uno", "Dos", "Tres"))
 			frm.Show()
@@ -161,7 +161,7 @@ Public Class JobsSearchExportsTests
 	End Sub
 
 	<Fact>
-	Public Sub D8_Preview_ShowsTreesLandscape_AndSheetsPortrait()
+	Public Sub Preview_ShowsTreesLandscape_AndSheetsPortrait()
 		Preparar()
 		Assert.True(PrinterSettings.InstalledPrinters.Count > 0, "no printer: run scripts/printer.sh")
 		For Each tipo As PrintingLogic.TipoImpresion In {PrintingLogic.TipoImpresion.ArbolGenealogico, PrintingLogic.TipoImpresion.Catalogo1x}
@@ -182,7 +182,7 @@ Public Class JobsSearchExportsTests
 	End Sub
 
 	<Fact>
-	Public Sub D10_Wizard_CopiesTheHealthRecordToEveryHorse()
+	Public Sub Wizard_CopiesTheHealthRecordToEveryHorse()
 		Preparar()
 		Dim lista As New Collection
 		lista.Add(NuevoCaballo("Uno", "Macho"))
@@ -203,7 +203,7 @@ Public Class JobsSearchExportsTests
 	End Sub
 
 	<Fact>
-	Public Sub D10_Wizard_OneByOne_CountsTheSavedRecord_AfterAnEmptyDescription()
+	Public Sub Wizard_OneByOne_CountsTheSavedRecord_AfterAnEmptyDescription()
 		Preparar()
 		Dim lista As New Collection
 		lista.Add(NuevoCaballo("Solo", "Macho"))
