@@ -33,7 +33,7 @@ Public Class JobsATests
 	Public Sub CrashReport_ShowsTheMessageAndAppendsTheExceptionToErrorLog()
 		Preparar()
 		Directory.CreateDirectory(CStr(MetodosShared.GetBaseFolder()))
-		Dim mensaje As String = "fallo A2 " & Guid.NewGuid().ToString("N")
+		Dim mensaje As String = "fallo " & Guid.NewGuid().ToString("N")
 		Dim visto As Boolean = False
 		AlAbrirse(Of InfoMessage)(Sub(f)
 									  visto = True

@@ -14,7 +14,7 @@ Public Class JobsAccountsTrainingTests
 		Dim combo As ComboBox = Buscar(Of ComboBox)(d, "cbRubros")
 		combo.SelectedIndex = combo.FindStringExact(rubro)
 		Buscar(Of NumericTextControl)(d, "txbMonto").Value = monto
-		Buscar(Of TextBox)(d, "txbDescripcion").Text = "W8 " & rubro
+		Buscar(Of TextBox)(d, "txbDescripcion").Text = rubro
 		Buscar(Of RadioButton)(d, "rbDividir").Checked = dividir
 		Clic(d, "btnIngresar")
 	End Sub

@@ -9,7 +9,7 @@ Public Class JobsFollowUpTests
 	<Fact>
 	Public Sub NewCollection_TakesTheFirstTypedStrawCount()
 		Preparar()
-		Using frm As New frmAgregarModificarColecta(NuevoCaballo("Padrillo W12", "Macho").oid)
+		Using frm As New frmAgregarModificarColecta(NuevoCaballo("Padrillo", "Macho").oid)
 			frm.Show()
 			Dim nud As NumericUpDown = Buscar(Of NumericUpDown)(frm, "nudPajuelas")
 			' The key goes to the box inside the NumericUpDown as a typed character (WM_CHAR) does.

@@ -33,8 +33,8 @@ Public Class JobsReproductionStablesTests
 	<Fact>
 	Public Sub Service_AddedFromTheMaresTab_IsListed_AndConfirmsPregnancy()
 		Preparar()
-		Dim yegua As CCaballo = NuevoCaballo("Yegua E1", "Hembra")
-		NuevoCaballo("Padrillo E1", "Macho")
+		Dim yegua As CCaballo = NuevoCaballo("Yegua", "Hembra")
+		NuevoCaballo("Padrillo", "Macho")
 		Using frm As New frmReproduccion(yegua)
 			frm.Show()
 			Dim uc As ucServicios = Buscar(Of ucServicios)(frm, "UcServicios1")
@@ -53,7 +53,7 @@ Public Class JobsReproductionStablesTests
 			SinFallos()
 			Dim lista As ListView = Buscar(Of ListView)(uc, "lvServicios")
 			Assert.Equal(1, lista.Items.Count)
-			Assert.Equal("Padrillo E1", lista.Items(0).Text)
+			Assert.Equal("Padrillo", lista.Items(0).Text)
 		End Using
 		Dim servicio As CServicio = CType(CServicio.GetServicios(Filtro("OidYegua", yegua.oidCaballo))(1), CServicio)
 		Assert.Equal(2, servicio.Tipo)
@@ -64,7 +64,7 @@ Public Class JobsReproductionStablesTests
 	<Fact>
 	Public Sub Service_IsRefused_WithoutStallion_OrType()
 		Preparar()
-		Dim yegua As CCaballo = NuevoCaballo("Yegua E1b", "Hembra")
+		Dim yegua As CCaballo = NuevoCaballo("Yegua", "Hembra")
 		Using d As New frmIngresarServicio(yegua)
 			d.Show()
 			Responder(DialogResult.Cancel)
@@ -86,12 +86,12 @@ Public Class JobsReproductionStablesTests
 	<Fact>
 	Public Sub WaitingListEntry_IsListed_AndTheDoneFilterHidesIt()
 		Preparar()
-		Dim padrillo As CCaballo = NuevoCaballo("Padrillo E2", "Macho")
+		Dim padrillo As CCaballo = NuevoCaballo("Padrillo", "Macho")
 		Using frm As New frmReproduccion(padrillo)
 			frm.Show()
 			Dim uc As ucListaDeEsperaReproductor = Buscar(Of ucListaDeEsperaReproductor)(frm, "UcListaDeEsperaReproductor1")
 			AlAbrirse(Of frmAgregarModificarEntradaListaEspera)(Sub(d)
-																	Buscar(Of TextBox)(d, "txtCliente").Text = "Cliente E2"
+																	Buscar(Of TextBox)(d, "txtCliente").Text = "Cliente"
 																	Buscar(Of ComboBox)(d, "cbTipoServicio").SelectedIndex = 1
 																	Clic(d, "btnAceptar")
 																End Sub)
@@ -99,7 +99,7 @@ Public Class JobsReproductionStablesTests
 			SinFallos()
 			Dim lista As ListView = Buscar(Of ListView)(uc, "lvListaEspera")
 			Assert.Equal(1, lista.Items.Count)
-			Assert.Equal("Cliente E2", lista.Items(0).SubItems(3).Text)
+			Assert.Equal("Cliente", lista.Items(0).SubItems(3).Text)
 			Buscar(Of RadioButton)(uc, "rbListas").Checked = True
 			Assert.Equal(0, lista.Items.Count)
 			Buscar(Of RadioButton)(uc, "rbPendientes").Checked = True
@@ -113,12 +113,12 @@ Public Class JobsReproductionStablesTests
 	<Fact>
 	Public Sub MareCheck_IsListed_AndPregnantExcludesTheOtherFlags()
 		Preparar()
-		Dim yegua As CCaballo = NuevoCaballo("Yegua E3", "Hembra")
+		Dim yegua As CCaballo = NuevoCaballo("Yegua", "Hembra")
 		Using frm As New frmReproduccion(yegua)
 			frm.Show()
 			Dim uc As ucControlReproductivo = Buscar(Of ucControlReproductivo)(frm, "UcControlReproductivo1")
 			AlAbrirse(Of frmAgregarModificarControlReproductivo)(Sub(d)
-																	 Buscar(Of TextBox)(d, "txtVeterinario").Text = "Vet E3"
+																	 Buscar(Of TextBox)(d, "txtVeterinario").Text = "Vet"
 																	 Buscar(Of CheckBox)(d, "checkFoliculo").Checked = True
 																	 Buscar(Of CheckBox)(d, "checkOvulo").Checked = True
 																	 Buscar(Of CheckBox)(d, "checkPreñada").Checked = True
@@ -129,7 +129,7 @@ Public Class JobsReproductionStablesTests
 			SinFallos()
 			Dim lista As ListView = Buscar(Of ListView)(uc, "lvRevisiones")
 			Assert.Equal(1, lista.Items.Count)
-			Assert.Equal("Vet E3", lista.Items(0).SubItems(5).Text)
+			Assert.Equal("Vet", lista.Items(0).SubItems(5).Text)
 		End Using
 		Dim c As ControlReproductivo = CType(ControlReproductivo.GetControlesReproductivos(Filtro("oidC", yegua.oidCaballo))(1), ControlReproductivo)
 		Assert.True(c.StatusVacia)
@@ -139,7 +139,7 @@ Public Class JobsReproductionStablesTests
 	<Fact>
 	Public Sub Collection_MakesItsStraws_AndAnEditAddsOnlyTheNewOnes()
 		Preparar()
-		Dim padrillo As CCaballo = NuevoCaballo("Padrillo E4", "Macho")
+		Dim padrillo As CCaballo = NuevoCaballo("Padrillo", "Macho")
 		Using frm As New frmReproduccion(padrillo)
 			frm.Show()
 			Dim tabs As TabControl = Buscar(Of TabControl)(frm, "TabControlReproduccion")
@@ -168,8 +168,8 @@ Public Class JobsReproductionStablesTests
 	<Fact>
 	Public Sub StableMap_ShowsEveryBox_AndAHorsePutInABoxIsSaved()
 		Preparar()
-		Dim caballo As CCaballo = NuevoCaballo("Huesped F2", "Macho")
-		NuevoEstablo("Establo F1", 3)
+		Dim caballo As CCaballo = NuevoCaballo("Huesped", "Macho")
+		NuevoEstablo("Establo", 3)
 		Using frm As New frmEstablos()
 			frm.Show()
 			Dim nodos As Control.ControlCollection = Buscar(Of Panel)(frm, "pnlContenedor").Controls
@@ -195,7 +195,7 @@ Public Class JobsReproductionStablesTests
 	<Fact>
 	Public Sub BoxMarkedForAnotherUse_KeepsItsName()
 		Preparar()
-		NuevoEstablo("Establo F3", 1)
+		NuevoEstablo("Establo", 1)
 		Using frm As New frmEstablos()
 			frm.Show()
 			Dim nodo As NodoEstablo = CType(Buscar(Of Panel)(frm, "pnlContenedor").Controls(0), NodoEstablo)
@@ -215,8 +215,8 @@ Public Class JobsReproductionStablesTests
 	<Fact>
 	Public Sub BoxMarkedForAnotherUse_LosesItWhenAHorseGoesIn()
 		Preparar()
-		Dim caballo As CCaballo = NuevoCaballo("Huesped F3", "Macho")
-		NuevoEstablo("Establo F3b", 1)
+		Dim caballo As CCaballo = NuevoCaballo("Huesped", "Macho")
+		NuevoEstablo("Establo", 1)
 		Dim box As Caballeriza = CType(Caballeriza.GetCaballerizas(Nothing)(1), Caballeriza)
 		box.TieneOtraFuncion = True
 		box.NombreOtraFuncion = "Monturas"
@@ -239,8 +239,8 @@ Public Class JobsReproductionStablesTests
 	<Fact>
 	Public Sub BoxDetail_SavesItsData_AndEmptyingTheBoxRedrawsTheMap()
 		Preparar()
-		Dim caballo As CCaballo = NuevoCaballo("Huesped F4", "Hembra")
-		NuevoEstablo("Establo F4", 1)
+		Dim caballo As CCaballo = NuevoCaballo("Huesped", "Hembra")
+		NuevoEstablo("Establo", 1)
 		Dim box As Caballeriza = CType(Caballeriza.GetCaballerizas(Nothing)(1), Caballeriza)
 		box.oidCaballo = caballo.oidCaballo
 		box.CrearActualizarRegistro()
@@ -248,7 +248,7 @@ Public Class JobsReproductionStablesTests
 			frm.Show()
 			Dim nodo As NodoEstablo = CType(Buscar(Of Panel)(frm, "pnlContenedor").Controls(0), NodoEstablo)
 			AlAbrirse(Of frmDetalleBox)(Sub(d)
-											Buscar(Of TextBox)(d, "txbResponsable").Text = "Capataz F4"
+											Buscar(Of TextBox)(d, "txbResponsable").Text = "Capataz"
 											Responder(DialogResult.Cancel)
 											Clic(d, "btnGuardarDatos")
 											AlAbrirse(Of InfoMessage)(Sub(m)
@@ -267,8 +267,8 @@ Public Class JobsReproductionStablesTests
 	<Fact>
 	Public Sub BoxDetail_AfterAddingADiet_SavesTheHorsesDiet()
 		Preparar()
-		Dim caballo As CCaballo = NuevoCaballo("Huesped F4b", "Macho")
-		NuevoEstablo("Establo F4b", 1)
+		Dim caballo As CCaballo = NuevoCaballo("Huesped", "Macho")
+		NuevoEstablo("Establo", 1)
 		Dim box As Caballeriza = CType(Caballeriza.GetCaballerizas(Nothing)(1), Caballeriza)
 		box.oidCaballo = caballo.oidCaballo
 		box.CrearActualizarRegistro()
@@ -292,7 +292,7 @@ Public Class JobsReproductionStablesTests
 		Preparar()
 		Using frm As New frmPotreros()
 			frm.Show()
-			For Each nombre As String In {"", "Potrero F5", "Potrero F5"}
+			For Each nombre As String In {"", "Potrero", "Potrero"}
 				AlAbrirse(Of frmCrearPotrero)(Sub(d)
 												  Buscar(Of TextBox)(d, "txtNombre").Text = nombre
 												  If nombre = "" OrElse Potrero.GetPotreros(New MGFiltro).Count > 0 Then Responder(DialogResult.Cancel)
@@ -315,7 +315,7 @@ Public Class JobsReproductionStablesTests
 		Using frm As New frmPotreros()
 			frm.Show()
 			AlAbrirse(Of frmCrearPotrero)(Sub(d)
-											  Buscar(Of TextBox)(d, "txtNombre").Text = "Potrero F5b"
+											  Buscar(Of TextBox)(d, "txtNombre").Text = "Potrero"
 											  Buscar(Of TextBox)(d, "txtTopografia").Text = "Ondulada"
 											  Clic(d, "btnAceptar")
 										  End Sub)
@@ -347,9 +347,9 @@ Public Class JobsReproductionStablesTests
 	<Fact>
 	Public Sub PaddockDetail_ListsTheHorsePutInIt()
 		Preparar()
-		Dim caballo As CCaballo = NuevoCaballo("Pastor F6", "Macho")
+		Dim caballo As CCaballo = NuevoCaballo("Pastor", "Macho")
 		Dim p As New Potrero
-		p.Nombre = "Potrero F6"
+		p.Nombre = "Potrero"
 		p.Superficie = 4
 		Assert.True(DirectCast(p, ObjetoPersistente).CrearActualizarRegistro())
 		p = CType(Potrero.GetPotreros(New MGFiltro)(1), Potrero)
@@ -364,7 +364,7 @@ Public Class JobsReproductionStablesTests
 			SinFallos()
 			Dim lista As ListView = Buscar(Of ListView)(d, "lvCaballos")
 			Assert.Equal(1, lista.Items.Count)
-			Assert.Equal("Pastor F6", lista.Items(0).Text)
+			Assert.Equal("Pastor", lista.Items(0).Text)
 			Assert.Equal("0.25", Buscar(Of Label)(d, "lblAnimalesXHa").Text.Replace(",", "."))
 		End Using
 		Assert.Equal(p.idPotrero, Potrero.GetPotreroDelCaballo(caballo.oidCaballo).idPotrero)
@@ -373,9 +373,9 @@ Public Class JobsReproductionStablesTests
 	<Fact>
 	Public Sub PaddockDetail_CancelInTheHorseDialog_AddsNoHorse()
 		Preparar()
-		Dim caballo As CCaballo = NuevoCaballo("Pastor F6b", "Macho")
+		Dim caballo As CCaballo = NuevoCaballo("Pastor", "Macho")
 		Dim p As New Potrero
-		p.Nombre = "Potrero F6b"
+		p.Nombre = "Potrero"
 		Assert.True(DirectCast(p, ObjetoPersistente).CrearActualizarRegistro())
 		p = CType(Potrero.GetPotreros(New MGFiltro)(1), Potrero)
 		Using d As New frmDetallePotrero(p)
