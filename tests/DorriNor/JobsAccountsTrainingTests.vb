@@ -38,7 +38,7 @@ Public Class JobsAccountsTrainingTests
 		Dim d As New DefinicionEntrenamiento
 		d.Nombre = nombre
 		d.Esquema = esquema
-		CType(d, ObjetoPersistente).CrearActualizarRegistro()
+		d.CrearActualizarRegistro()
 		Return CType(DefinicionEntrenamiento.GetDeficionesDeEntrenamientos(Nothing)(1), DefinicionEntrenamiento)
 	End Function
 

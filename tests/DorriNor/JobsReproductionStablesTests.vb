@@ -351,7 +351,7 @@ Public Class JobsReproductionStablesTests
 		Dim p As New Potrero
 		p.Nombre = "Potrero"
 		p.Superficie = 4
-		Assert.True(DirectCast(p, ObjetoPersistente).CrearActualizarRegistro())
+		Assert.True(p.CrearActualizarRegistro())
 		p = CType(Potrero.GetPotreros(New MGFiltro)(1), Potrero)
 		Using d As New frmDetallePotrero(p)
 			d.Show()
@@ -376,7 +376,7 @@ Public Class JobsReproductionStablesTests
 		Dim caballo As CCaballo = NuevoCaballo("Pastor", "Macho")
 		Dim p As New Potrero
 		p.Nombre = "Potrero"
-		Assert.True(DirectCast(p, ObjetoPersistente).CrearActualizarRegistro())
+		Assert.True(p.CrearActualizarRegistro())
 		p = CType(Potrero.GetPotreros(New MGFiltro)(1), Potrero)
 		Using d As New frmDetallePotrero(p)
 			d.Show()
