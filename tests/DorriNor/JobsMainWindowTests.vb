@@ -9,7 +9,7 @@ Imports GalriRel
 ''' classes FrmPRINCIPAL joins. FrmPRINCIPAL itself is not made here: its constructor counts a trial
 ''' run in the test user's registry (StartTests runs it as a new user instead).
 ''' </summary>
-Public Class JobsATests
+Public Class JobsMainWindowTests
 
 	''' <summary>A member of the program's Friend modules (MetodosLoader, MetodosCaballos).</summary>
 	Private Shared Sub Llamar(ByVal modulo As String, ByVal metodo As String, ParamArray argumentos As Object())
