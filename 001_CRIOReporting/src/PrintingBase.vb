@@ -213,9 +213,11 @@ Public MustInherit Class PrintingBase
         canvas.DrawString(Titulo3DelListado, fontTitulo3, Brushes.DimGray, line3Rect, minif)
 
         'Fecha de Impresión
-        rect = New RectangleF(leftMargin + newWidth + 10, topMargin + newWidth - 25, anchoHoja - newWidth - 20, 20)
+        rect = New RectangleF(leftMargin + newWidth + 10, topMargin + altoEncabezado - 25, anchoHoja - newWidth - 20, 20)
         canvas.DrawString(Date.Today.ToString(PrintingLogicCommon.PrintFormatoFecha), fontTitulo2, Brushes.DimGray, rect, minif)
 
+        fontFechaHoy.Dispose()
+        minif.Dispose()
     End Sub
 
     ''' <summary>
@@ -229,14 +231,14 @@ Public MustInherit Class PrintingBase
         Dim y As Integer
         Dim imgToPaint As Image
 
-        Dim ghh As New Size
-        ghh = pImage.Size
+        Dim tamañoImagen As New Size
+        tamañoImagen = pImage.Size
         Dim dRatio As Double
         dRatio = 0.0
         ' Square and wide images take this branch and are fitted to the width first.
-        If ghh.Width >= ghh.Height Then
+        If tamañoImagen.Width >= tamañoImagen.Height Then
             'primero calculo ratio del siguiente modo (tam real dividido entrada)
-            dRatio = ghh.Height / ghh.Width 'parejo porque ancho>alto
+            dRatio = tamañoImagen.Height / tamañoImagen.Width 'parejo porque ancho>alto
             w = pAncho  'fijo ancho a la pagina mas solo tomo el multiplicador
             h = pAncho * dRatio
             'obtengo la base o x
@@ -257,10 +259,10 @@ Public MustInherit Class PrintingBase
             Else
                 y = pCoordY
             End If
-        ElseIf ghh.Width < ghh.Height Then
+        ElseIf tamañoImagen.Width < tamañoImagen.Height Then
             ' Tall images are fitted to the height and centered horizontally. For example, 100x200
             ' in a 150x40 box gives w = 20 and x = pCoordX + 65.
-            dRatio = ghh.Width / ghh.Height
+            dRatio = tamañoImagen.Width / tamañoImagen.Height
             h = pAlto  'fijo alto y solo tomo el multiplicador
             w = h * dRatio
             x = pCoordX + ((pAncho / 2) - (w / 2))
@@ -269,6 +271,7 @@ Public MustInherit Class PrintingBase
         ' The thumbnail call rounds w and h to whole pixels.
         imgToPaint = pImage.GetThumbnailImage(w, h, Nothing, Nothing)
         g.DrawImage(imgToPaint, x, y, w, h)
+        imgToPaint.Dispose()
 
         If centradaVerticalmente Then
             Return w
@@ -291,7 +294,7 @@ Public MustInherit Class PrintingBase
         ' The width is measured on the local page text and used to right-align both variants. In a
         ' multiple job, + binds tighter than &, so 3 earlier pages and local page 2 print as page
         ' 5.
-        stringSize = g.MeasureString(cadena, footerFont2)
+        stringSize = g.MeasureString(cadena, footerFont)
         ' NEW: para imprimir multiple
         If Me.globalPageNumber > 0 And Not Me.configuracionImpMultiple Is Nothing Then
             ' si
@@ -317,6 +320,9 @@ Public MustInherit Class PrintingBase
 
         End If
 
+        footerFont.Dispose()
+        footerFont2.Dispose()
+        fontVencimiento.Dispose()
     End Sub
 
 End Class

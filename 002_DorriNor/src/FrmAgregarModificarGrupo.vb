@@ -35,10 +35,12 @@ Public Class frmAgregarModificarGrupo
             If currentGrupo Is Nothing Then
                 grupoNuevo = New Grupo
             Else
-                ' Edit mode changes the caller's Grupo in place, so Nombre and Descripcion stay
-                ' changed even if saving fails or the dialog is then cancelled.
+                ' Edit mode changes the caller's Grupo in place; Nombre and Descripcion are
+                ' restored below when saving fails.
                 grupoNuevo = currentGrupo
             End If
+            Dim nombreAnterior As String = grupoNuevo.Nombre
+            Dim descripcionAnterior As String = grupoNuevo.Descripcion
             grupoNuevo.Nombre = txbNombreGrupo.Text.Trim
             grupoNuevo.Descripcion = txbDescripcionGrupo.Text.Trim
             If grupoNuevo.CrearActualizarRegistro Then
@@ -48,13 +50,15 @@ Public Class frmAgregarModificarGrupo
                 Me.Close()
             Else
                 'el grupo ya existe
-                msg = New InfoMessage(300, "CRIO", _
+                msg = New InfoMessage(ANCHO_MSG, "CRIO", _
                     String.Format(MetodosShared.Traductor.GetTextFor("_intl_GRP_YaExisteElGrupoDeNombre_"), grupoNuevo.Nombre), InfoMessage.ImagenAMostrar.Information, False, True)
+                grupoNuevo.Nombre = nombreAnterior
+                grupoNuevo.Descripcion = descripcionAnterior
                 txbNombreGrupo.Focus()
                 txbNombreGrupo.SelectAll()
             End If
         Else
-            Dim msg As New InfoMessage(300, "CRIO", MetodosShared.Traductor.GetTextFor("_intl_GRP_DebeIngresarElNombreDelGrupo_"), InfoMessage.ImagenAMostrar.Information, False, True)
+            Dim msg As New InfoMessage(ANCHO_MSG, "CRIO", MetodosShared.Traductor.GetTextFor("_intl_GRP_DebeIngresarElNombreDelGrupo_"), InfoMessage.ImagenAMostrar.Information, False, True)
             txbNombreGrupo.Focus()
             txbNombreGrupo.SelectAll()
         End If

@@ -47,6 +47,7 @@ Public Class FrmPRINCIPAL
                 Application.DoEvents()
                 ' Exceptions on the UI thread go to UnhandledExceptionCatcher through this event
                 ' instead of ending Run. The Catch below sees only what this event does not take.
+                RemoveHandler Application.ThreadException, AddressOf UnhandledExceptionCatcher
                 AddHandler Application.ThreadException, AddressOf UnhandledExceptionCatcher
                 Application.Run(New FrmPRINCIPAL)
                 done = True
@@ -102,7 +103,7 @@ Public Class FrmPRINCIPAL
                 System.IO.Directory.CreateDirectory(DIR_RESPALDOS)
             End If
         Catch ex As Exception
-            Dim msg As New InfoMessage(300, "CRIO", "No fue posible crear algunas de las carpetas necesarias, verifique que tiene los permisos necasarios para crear carpetas.", InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
+            Dim msg As New InfoMessage(ANCHO_MSG, "CRIO", "No fue posible crear algunas de las carpetas necesarias, verifique que tiene los permisos necasarios para crear carpetas.", InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
         End Try
 
         If DatosComprador.EsVersionDePrueba Then
@@ -367,15 +368,15 @@ Public Class FrmPRINCIPAL
     End Sub
 
     Private Sub mnuItemLimpiarBD_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuItemLimpiarBD.Click
-        Dim msg As New InfoMessage(300, "CRIO", Traductor.GetTextFor("_intl_MSG_LimpiarBD_"), InfoMessage.ImagenAMostrar.Question, True, True)
+        Dim msg As New InfoMessage(ANCHO_MSG, "CRIO", Traductor.GetTextFor("_intl_MSG_LimpiarBD_"), InfoMessage.ImagenAMostrar.Question, True, True)
         ' Cleans only when the user answers Yes.
         If msg.DialogResult = DialogResult.Yes Then
             Dim updater As New DBUpdateScripts()
             Try
                 updater.LimpiarBaseDeDatosDEMO()
-                Dim msgOK As New InfoMessage(300, "CRIO", Traductor.GetTextFor("_intl_MSG_BDLimpiaDeDatosDePrueba_"), InfoMessage.ImagenAMostrar.OK, False, True)
+                Dim msgOK As New InfoMessage(ANCHO_MSG, "CRIO", Traductor.GetTextFor("_intl_MSG_BDLimpiaDeDatosDePrueba_"), InfoMessage.ImagenAMostrar.OK, False, True)
             Catch ex As Exception
-                Dim msgFail As New InfoMessage(300, "CRIO", Traductor.GetTextFor("_intl_MSG_ErrorLimpiandoBD_"), InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
+                Dim msgFail As New InfoMessage(ANCHO_MSG, "CRIO", Traductor.GetTextFor("_intl_MSG_ErrorLimpiandoBD_"), InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
             End Try
         End If
 
@@ -545,7 +546,7 @@ Public Class FrmPRINCIPAL
             End Try
         Next
         If fallo Then
-            Dim msgFail As New InfoMessage(300, "CRIO :: Extensiones", "No fue posible configurar por lo menos una de las extensiones instaladas.", InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
+            Dim msgFail As New InfoMessage(ANCHO_MSG, "CRIO :: Extensiones", "No fue posible configurar por lo menos una de las extensiones instaladas.", InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
         End If
     End Sub
 
@@ -631,7 +632,7 @@ Public Class FrmPRINCIPAL
             myPlugin.Host = New HostServices
             myPlugin.ExecuteFunction(fID)
         Catch ex As Exception
-            Dim msgFail As New InfoMessage(300, "CRIO :: Error al ejecutar extensión.", "Se ha producido un error al ejecutar esta funcionalidad externa. Por favor contáctese con el autor de la misma.", InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
+            Dim msgFail As New InfoMessage(ANCHO_MSG, "CRIO :: Error al ejecutar extensión.", "Se ha producido un error al ejecutar esta funcionalidad externa. Por favor contáctese con el autor de la misma.", InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
         End Try
     End Sub
 
@@ -658,7 +659,7 @@ Public Class FrmPRINCIPAL
             Traductor = New FormTranslator.Translator(FormTranslator.Translator.Language.Portugues, CStr(GetBaseFolder()))
         Else
             Traductor = New FormTranslator.Translator(FormTranslator.Translator.Language.Español, CStr(GetBaseFolder()))
-            Dim msgFail As New InfoMessage(300, "CRIO :: Idioma", "Hubo un error al leer el idioma actual. Por defecto se mostrará en Español.", InfoMessage.ImagenAMostrar.Information, False, True)
+            Dim msgFail As New InfoMessage(ANCHO_MSG, "CRIO :: Idioma", "Hubo un error al leer el idioma actual. Por defecto se mostrará en Español.", InfoMessage.ImagenAMostrar.Information, False, True)
         End If
     End Sub
 
@@ -758,6 +759,7 @@ Public Class FrmPRINCIPAL
 
         b.Blend = MyBlend
         pevent.Graphics.FillRectangle(b, bound)
+        b.Dispose()
 
         Dim anchoImagen As Int32 = Me.ClientSize.Width
         Dim altoImagen As Int32 = Me.ClientSize.Height
@@ -805,6 +807,9 @@ Public Class FrmPRINCIPAL
         pevent.Graphics.DrawImage(imageDesc, rectDescripcion.X, rectDescripcion.Y + rectDescripcion.Height - 60, 64, 64)
 
         pevent.Graphics.DrawString(descripcion, fontDescripcion, Brushes.Black, rectDescripcion)
+        fontTitulo.Dispose()
+        fontDescripcion.Dispose()
+        sf.Dispose()
 
     End Sub
 
@@ -853,11 +858,12 @@ Public Class FrmPRINCIPAL
         filtroAtrasadas.agregarCondicion("Realizada", MGFiltro.Operador.Igual, False)
         filtroAtrasadas.agregarCondicion("Fecha", MGFiltro.Operador.Menor, Date.Today)
 
-        Dim tareasHOY As Collection
+        Dim tareasHOY As New Collection
         Try
             tareasHOY = CTarea.GetTareas(filtroPendientes)
         Catch ex As Exception
             Dim d As String = ex.Message
+            EscribirBitacora(ex)
         End Try
 
         Dim tareasProximas As Collection = CTarea.GetTareas(filtroHoy)
@@ -996,6 +1002,7 @@ Public Class FrmPRINCIPAL
     ''' 30 pixels above the bottom. Maximized at 1280 wide, posBotones = 1280 - 30 - 172 = 1078.
     ''' </summary>
     Protected Overrides Sub OnSizeChanged(ByVal e As System.EventArgs)
+        MyBase.OnSizeChanged(e)
         Dim marginX As Integer = 30
 
         posBotones = Me.ClientSize.Width - marginX - btnBuscador.Width
@@ -1044,8 +1051,8 @@ Public Class FrmPRINCIPAL
         Dim qty As Integer = 5
         Dim selectedReportColumns() As Integer = {0, 1, 2, 3, 4, 5, 6, 7, 8, 9, 10, 11, 12, 13, 14, 15, 16}
 
-        Dim eee As New HelperFunctions.CSVExport
-        eee.ExportDetails(ds.Tables(0), selectedReportColumns, HelperFunctions.CSVExport.ExportFormat.AllAvailableColumns, "c:\prueba.csv")
+        Dim exportador As New HelperFunctions.CSVExport
+        exportador.ExportDetails(ds.Tables(0), selectedReportColumns, HelperFunctions.CSVExport.ExportFormat.AllAvailableColumns, "c:\prueba.csv")
     End Sub
 
     Private Sub mnuItemImportar_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuItemImportar.Click

@@ -70,6 +70,7 @@ Partial Public Class frmABMGrupos
         If f.ShowDialog = DialogResult.OK Then
             CargarListaGrupos()
         End If
+        f.Dispose()
 
     End Sub
 
@@ -80,6 +81,7 @@ Private Sub btnModificar_Click(ByVal sender As System.Object, ByVal e As System.
         If f.ShowDialog = DialogResult.OK Then
             CargarListaGrupos()
         End If
+        f.Dispose()
     End If
 
 End Sub
@@ -143,7 +145,7 @@ End Sub
         If lvGrupos.SelectedItems.Count > 0 Then
             currentGrupo = lvGrupos.SelectedItems(0).Tag
 
-            Dim infoM As New InfoMessage(300, "CRIO", String.Format(Traductor.GetTextFor("_intl_GRP_DeseaEliminarElGrupoDeNombre_"), currentGrupo.Nombre), InfoMessage.ImagenAMostrar.Question, True, True)
+            Dim infoM As New InfoMessage(ANCHO_MSG, "CRIO", String.Format(Traductor.GetTextFor("_intl_GRP_DeseaEliminarElGrupoDeNombre_"), currentGrupo.Nombre), InfoMessage.ImagenAMostrar.Question, True, True)
 
             ' Only a Yes answer deletes the group. Any other answer leaves everything as it was.
             If infoM.DialogResult = DialogResult.Yes Then

@@ -77,7 +77,7 @@ Public Class frmAddAsiento
         Try
             ' With no categories there is nothing to save, so the dialog stays open.
             If Me.cbRubros.SelectedValue Is Nothing Then
-                Dim imsg As New InfoMessage(300, "CRIO", Traductor.GetTextFor("_intl_CTA_MsgSinRubros_"), InfoMessage.ImagenAMostrar.Information, False, True)
+                Dim imsg As New InfoMessage(ANCHO_MSG, "CRIO", Traductor.GetTextFor("_intl_CTA_MsgSinRubros_"), InfoMessage.ImagenAMostrar.Information, False, True)
                 Exit Sub
             End If
             Dim monto As Double = Me.txbMonto.Value
@@ -88,8 +88,8 @@ Public Class frmAddAsiento
             If Not rubroSel.esEntrada Then
                 monto = -monto
             End If
-            ' A missing or empty collection falls through to a single general-ledger entry with no
-            ' horse.
+            ' A missing or empty collection falls through to a single entry, for caballoActual when
+            ' set, else a general-ledger entry with no horse.
             If Not Me.caballosInv Is Nothing AndAlso caballosInv.Count <> 0 Then
                 Dim idC As String = ""
                 If Me.esDividido Then
@@ -123,12 +123,12 @@ Public Class frmAddAsiento
                 Me.Close()
             Else
 
-                Dim moo As New Asiento
-                With moo
+                Dim nuevoAsiento As New Asiento
+                With nuevoAsiento
                     .Fecha = CDate(Me.dtpFecha.Value.Date)
                     .Descripcion = Me.txbDescripcion.Text.Trim
                     ' An empty oidC means the entry belongs to no horse.
-                    .oidC = ""
+                    If Me.caballoActual Is Nothing Then .oidC = "" Else .oidC = Me.caballoActual.oid
                     .Monto = monto
                     .RubroAsiento = rubroSel
                     .CrearActualizarRegistro()

@@ -52,15 +52,15 @@ Public Class frmAgregarModificarAsociacion
         If currentAsoc Is Nothing Then
             unaAsoc = New Asociacion
         Else
-            ' The instance passed in is edited directly, so the caller's object carries the new
-            ' name.
+            ' The instance passed in is edited directly; its name is restored below when the
+            ' save fails.
             unaAsoc = Me.currentAsoc
         End If
 
         ' A blank or whitespace-only name is rejected here, before Nombre is touched; the dialog
         ' stays open.
         If txbNombre.Text.Trim.Length = 0 Then
-            Dim msg As New InfoMessage(300, "CRIO", MetodosShared.Traductor.GetTextFor("_intl_Asoc_DebeIngresarElNombreDeLaAsociacion_"), InfoMessage.ImagenAMostrar.Information, False, True)
+            Dim msg As New InfoMessage(ANCHO_MSG, "CRIO", MetodosShared.Traductor.GetTextFor("_intl_Asoc_DebeIngresarElNombreDeLaAsociacion_"), InfoMessage.ImagenAMostrar.Information, False, True)
             Me.txbNombre.SelectAll()
 
             Exit Sub
@@ -69,6 +69,7 @@ Public Class frmAgregarModificarAsociacion
         'Si llegue hasta aca, todos los datos estan ingresados
         'correctamente y puedo guardar la asociacion.
         'Actualizo el nombre de la asociacion con el del textbox.
+        Dim nombreAnterior As String = unaAsoc.Nombre
         unaAsoc.Nombre = Me.txbNombre.Text.Trim()
 
         'Ahora tengo que actualizar o insertar la asociacion en la base.
@@ -86,7 +87,8 @@ Public Class frmAgregarModificarAsociacion
 
             ' The translated text is used as a format string that receives the trimmed name. The
             ' dialog stays open so the user can retry.
-            Dim msg As New InfoMessage(300, "CRIO", String.Format(mensaje, unaAsoc.Nombre), InfoMessage.ImagenAMostrar.Information, False, True)
+            Dim msg As New InfoMessage(ANCHO_MSG, "CRIO", String.Format(mensaje, unaAsoc.Nombre), InfoMessage.ImagenAMostrar.Information, False, True)
+            unaAsoc.Nombre = nombreAnterior
             Me.txbNombre.SelectAll()
         End If
     End Sub

@@ -41,13 +41,16 @@ Partial Public Class frmAgregarModificarCategoria
             objCategoria = New Categoria
         Else
             ' When editing, the fields below are written into the caller's own categoria before
-            ' saving, so they stay changed even if the save fails.
+            ' saving, and are put back if the save fails.
             objCategoria = Me.currentCategoria
         End If
+        Dim nombreAnterior As String = objCategoria.Nombre
+        Dim abreviaturaAnterior As String = objCategoria.Abreviatura
+        Dim indiceAnterior As Integer = objCategoria.IndiceImagen
 
         ' A name of only spaces counts as empty.
         If txbCategoria.Text.Trim.Length = 0 Then
-            Dim aviso As New InfoMessage(300, "CRIO", MetodosShared.Traductor.GetTextFor("_intl_Categoria_DebeIngresarElNombreDeLaCategoria_"), InfoMessage.ImagenAMostrar.Information, False, True)
+            Dim aviso As New InfoMessage(ANCHO_MSG, "CRIO", MetodosShared.Traductor.GetTextFor("_intl_Categoria_DebeIngresarElNombreDeLaCategoria_"), InfoMessage.ImagenAMostrar.Information, False, True)
             txbCategoria.SelectAll()
             Exit Sub
         End If
@@ -72,7 +75,10 @@ Partial Public Class frmAgregarModificarCategoria
             Me.DialogResult = System.Windows.Forms.DialogResult.OK
             Me.Close()
         Else
-            Dim aviso As New InfoMessage(300, "CRIO", String.Format(MetodosShared.Traductor.GetTextFor("_intl_Categoria_YaExisteLaCategoria_"), objCategoria.Nombre), InfoMessage.ImagenAMostrar.Information, False, True)
+            Dim aviso As New InfoMessage(ANCHO_MSG, "CRIO", String.Format(MetodosShared.Traductor.GetTextFor("_intl_Categoria_YaExisteLaCategoria_"), objCategoria.Nombre), InfoMessage.ImagenAMostrar.Information, False, True)
+            objCategoria.Nombre = nombreAnterior
+            objCategoria.Abreviatura = abreviaturaAnterior
+            objCategoria.IndiceImagen = indiceAnterior
             txbCategoria.SelectAll()
             Exit Sub
         End If
@@ -100,7 +106,7 @@ Partial Public Class frmAgregarModificarCategoria
                 ' 1: IndiceImagen 2 selects item 3. IndiceImagen -1 means no image and leaves the
                 ' combo unselected.
                 Me.comboImagenes.SelectedItem = Me.comboImagenes.Items(currentCategoria.IndiceImagen + 1)
-                Me.pbImagen.Image = MetodosShared.GetEmbeddedImage(CStr(currentCategoria.IndiceImagen & "B.png"))
+                Me.pbImagen.Image = MetodosShared.GetEmbeddedImage(currentCategoria.IndiceImagen & "B.png")
             Else
                 Me.pbImagen.Image = Nothing
             End If
@@ -120,7 +126,7 @@ Partial Public Class frmAgregarModificarCategoria
         If indice = -1 Then
             Me.pbImagen.Image = Nothing
         Else
-            Me.pbImagen.Image = MetodosShared.GetEmbeddedImage(CStr(indice & "B.png"))
+            Me.pbImagen.Image = MetodosShared.GetEmbeddedImage(indice & "B.png")
         End If
     End Sub
 End Class

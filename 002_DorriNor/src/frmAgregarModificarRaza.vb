@@ -53,8 +53,8 @@ Public Class frmAgregarModificarRaza
         If (Me.currentRaza Is Nothing) Then
             raza = New Raza
         Else
-            ' Editing works on the caller's own instance, so its name and flag are changed even
-            ' when the save below fails.
+            ' Editing works on the caller's own instance; its name and flag are restored below
+            ' when the save fails.
             raza = Me.currentRaza
         End If
 
@@ -62,10 +62,13 @@ Public Class frmAgregarModificarRaza
         If (Me.txbRaza.Text.Trim().Length = 0) Then
 
             'No ingresó nada
-            Dim message As New InfoMessage(300, "CRIO", Traductor.GetTextFor("_intl_Breeds_DebeIngresarElNombreDeLaRaza_"), InfoMessage.ImagenAMostrar.Information, False, True)
+            Dim message As New InfoMessage(ANCHO_MSG, "CRIO", Traductor.GetTextFor("_intl_Breeds_DebeIngresarElNombreDeLaRaza_"), InfoMessage.ImagenAMostrar.Information, False, True)
             Me.txbRaza.SelectAll()
 
         Else
+
+            Dim nombreAnterior As String = raza.Nombre
+            Dim mostrarArribaAnterior As Boolean = raza.MostrarArriba
 
             'Seteo los atributos
             raza.Nombre = Me.txbRaza.Text.Trim()
@@ -83,7 +86,9 @@ Public Class frmAgregarModificarRaza
 
             Else
                 'Ya existe una raza con ese nombre
-                Dim message As New InfoMessage(300, "CRIO", String.Format(Traductor.GetTextFor("_intl_Breeds_YaExisteLaRaza_"), raza.Nombre), InfoMessage.ImagenAMostrar.Information, False, True)
+                Dim message As New InfoMessage(ANCHO_MSG, "CRIO", String.Format(Traductor.GetTextFor("_intl_Breeds_YaExisteLaRaza_"), raza.Nombre), InfoMessage.ImagenAMostrar.Information, False, True)
+                raza.Nombre = nombreAnterior
+                raza.MostrarArriba = mostrarArribaAnterior
                 Me.txbRaza.SelectAll()
 
             End If

@@ -54,10 +54,11 @@ Public Class frmAgregarModificarSeniasParticulares
 
         ' Whitespace-only names are rejected, and the name is stored trimmed.
         If txbNombreSenia.Text.Trim.Length = 0 Then
-            Dim theInfoMessage As New InfoMessage(300, "CRIO", MetodosShared.Traductor.GetTextFor("_intl_Senias_DebeIngresarUnaSenia_"), InfoMessage.ImagenAMostrar.Information, False, True)
+            Dim theInfoMessage As New InfoMessage(ANCHO_MSG, "CRIO", MetodosShared.Traductor.GetTextFor("_intl_Senias_DebeIngresarUnaSenia_"), InfoMessage.ImagenAMostrar.Information, False, True)
             txbNombreSenia.SelectAll()
         Else
 
+            Dim nombreAnterior As String = tempSenia.Nombre
             tempSenia.Nombre = txbNombreSenia.Text.Trim
             tempSenia.Tipo = Me.tipoDeLaSenia
 
@@ -68,7 +69,8 @@ Public Class frmAgregarModificarSeniasParticulares
                 Me.DialogResult = Windows.Forms.DialogResult.OK
                 Me.Close()
             Else
-                Dim theInfoMessage As New InfoMessage(300, "CRIO", String.Format(MetodosShared.Traductor.GetTextFor("_intl_Senia_YaExisteLaSenia_"), tempSenia.Nombre), InfoMessage.ImagenAMostrar.Information, False, True)
+                Dim theInfoMessage As New InfoMessage(ANCHO_MSG, "CRIO", String.Format(MetodosShared.Traductor.GetTextFor("_intl_Senia_YaExisteLaSenia_"), tempSenia.Nombre), InfoMessage.ImagenAMostrar.Information, False, True)
+                tempSenia.Nombre = nombreAnterior
                 txbNombreSenia.SelectAll()
             End If
         End If

@@ -37,16 +37,18 @@ Partial Public Class frmAgregarModificarTipoCompetencia
         If Me.currentTipo Is Nothing Then
             tipo = New TipoCompetencia
         Else
-            ' In edit mode this is the caller's own object, so Nombre changes before the save
-            ' result is known.
+            ' In edit mode this is the caller's own object; Nombre is restored below when the
+            ' save fails.
             tipo = Me.currentTipo
         End If
 
         ' Whitespace-only input counts as empty, and the trimmed text is what gets saved.
         If txbTipoCompetencia.Text.Trim.Length = 0 Then
-            Dim infoMessage As New InfoMessage(300, "CRIO", Traductor.GetTextFor("_intl_Config_DebeIngresarUnTipoDeCompetencia_"), InfoMessage.ImagenAMostrar.Information, False, True)
+            Dim infoMessage As New InfoMessage(ANCHO_MSG, "CRIO", Traductor.GetTextFor("_intl_Config_DebeIngresarUnTipoDeCompetencia_"), InfoMessage.ImagenAMostrar.Information, False, True)
             txbTipoCompetencia.SelectAll()
         Else
+            Dim nombreAnterior As String = tipo.Nombre
+
             tipo.Nombre = txbTipoCompetencia.Text.Trim
             If tipo.CrearActualizarRegistro Then
                 Me.DialogResult = DialogResult.OK
@@ -55,7 +57,8 @@ Partial Public Class frmAgregarModificarTipoCompetencia
                 Me.ultimoTipo = tipo.Nombre
                 Me.Close()
             Else
-                Dim infoMessage As New InfoMessage(300, "CRIO", String.Format(Traductor.GetTextFor("_intl_Config_YaExisteElTipoDeCompetencia_"), tipo.Nombre), InfoMessage.ImagenAMostrar.Information, False, True)
+                Dim infoMessage As New InfoMessage(ANCHO_MSG, "CRIO", String.Format(Traductor.GetTextFor("_intl_Config_YaExisteElTipoDeCompetencia_"), tipo.Nombre), InfoMessage.ImagenAMostrar.Information, False, True)
+                tipo.Nombre = nombreAnterior
                 txbTipoCompetencia.SelectAll()
             End If
 

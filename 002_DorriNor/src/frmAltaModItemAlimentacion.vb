@@ -67,7 +67,7 @@ Public Class frmAltaModItemAlimentacion
             ' The duplicate check runs only for new items and must come before nodeInfo is
             ' assigned below. Edits skip it, so an edit can produce a duplicate.
             If nodeInfo Is Nothing And comidas.Comidas.Select(whereClause).Length > 0 Then
-                Dim msg As InfoMessage = New InfoMessage(300, "CRIO", Traductor.GetTextFor("_intl_Feed_YaExisteEseItem_"), InfoMessage.ImagenAMostrar.Information, False, True)
+                Dim msg As InfoMessage = New InfoMessage(ANCHO_MSG, "CRIO", Traductor.GetTextFor("_intl_Feed_YaExisteEseItem_"), InfoMessage.ImagenAMostrar.Information, False, True)
                 Exit Sub
             End If
 
@@ -92,7 +92,7 @@ Public Class frmAltaModItemAlimentacion
             Me.DialogResult = DialogResult.OK
             Me.Close()
         Else
-            Dim msg As InfoMessage = New InfoMessage(300, "CRIO", Traductor.GetTextFor("_intl_Feed_DebeSeleccionarCategoriaYAlimentacion_"), InfoMessage.ImagenAMostrar.Information, False, True)
+            Dim msg As InfoMessage = New InfoMessage(ANCHO_MSG, "CRIO", Traductor.GetTextFor("_intl_Feed_DebeSeleccionarCategoriaYAlimentacion_"), InfoMessage.ImagenAMostrar.Information, False, True)
         End If
     End Sub
 
@@ -181,7 +181,7 @@ Public Class frmAltaModItemAlimentacion
     Private Sub btnAgregarAlimentacion_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAgregarAlimentacion.Click
         Dim idCategoria As Integer = comboCategoria.SelectedValue
         If idCategoria <> -1 Then
-            Dim frmAlta As frmAltaModTipoAlimentacion = New frmAltaModTipoAlimentacion(idCategoria)
+            Using frmAlta As frmAltaModTipoAlimentacion = New frmAltaModTipoAlimentacion(idCategoria)
             If frmAlta.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
                 'Se agrego la cosa
                 comboAlimentacion.DisplayMember = "Nombre"
@@ -191,8 +191,9 @@ Public Class frmAltaModItemAlimentacion
                 ' the list puts it last.
                 comboAlimentacion.SelectedIndex = comboAlimentacion.Items.Count - 1
             End If
+            End Using
         Else
-            Dim msg As InfoMessage = New InfoMessage(300, "CRIO", Traductor.GetTextFor("_intl_Feed_DebeSeleccionarUnaCategoria_"), InfoMessage.ImagenAMostrar.Information, False, True)
+            Dim msg As InfoMessage = New InfoMessage(ANCHO_MSG, "CRIO", Traductor.GetTextFor("_intl_Feed_DebeSeleccionarUnaCategoria_"), InfoMessage.ImagenAMostrar.Information, False, True)
         End If
     End Sub
 End Class

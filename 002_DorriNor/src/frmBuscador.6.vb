@@ -28,6 +28,7 @@ Partial Public Class frmBuscador
             Dim cab As GalriRel.CCaballo = CType(Me.ListaCaballos.SelectedItems(0).Tag, GalriRel.CCaballo)
             Dim ventana As New frmEstadoActual(cab)
             ventana.ShowDialog(Me)
+            ventana.Dispose()
 
             ' The selection is read again after the dialog closes to refresh that row with the
             ' same horse object.
@@ -39,6 +40,7 @@ Partial Public Class frmBuscador
             Dim cab As GalriRel.CCaballo = CType(Me.ListaCaballos.SelectedItems(0).Tag, GalriRel.CCaballo)
             Dim ventana As New frmMedidas(cab)
             ventana.ShowDialog(Me)
+            ventana.Dispose()
         End If
     End Sub
     Private Sub toolbarReproduccion_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles toolbarReproduccion.Click
@@ -46,6 +48,7 @@ Partial Public Class frmBuscador
             Dim cab As GalriRel.CCaballo = CType(Me.ListaCaballos.SelectedItems(0).Tag, GalriRel.CCaballo)
             Dim ventana As New frmReproduccion(cab)
             ventana.ShowDialog(Me)
+            ventana.Dispose()
         End If
     End Sub
     Private Sub toolbarHerrajes_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles toolbarHerrajes.Click
@@ -53,6 +56,7 @@ Partial Public Class frmBuscador
             Dim cab As GalriRel.CCaballo = CType(Me.ListaCaballos.SelectedItems(0).Tag, GalriRel.CCaballo)
             Dim ventana As New frmHerraje(cab)
             ventana.ShowDialog(Me)
+            ventana.Dispose()
         End If
     End Sub
     Private Sub toolbarAdjuntos_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles toolbarAdjuntos.Click
@@ -60,6 +64,7 @@ Partial Public Class frmBuscador
             Dim cab As GalriRel.CCaballo = CType(Me.ListaCaballos.SelectedItems(0).Tag, GalriRel.CCaballo)
             Dim ventana As New frmAdjuntos(cab)
             ventana.ShowDialog(Me)
+            ventana.Dispose()
         End If
     End Sub
 
@@ -77,7 +82,7 @@ Partial Public Class frmBuscador
         Next
         ' One notice covers all failures, whether one plugin failed or several.
         If errores Then
-            Dim NotifyError As New InfoMessage(300, "CRIO :: Extensiones", "No fue posible configurar por lo menos una de las extensiones instaladas.", InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
+            Dim NotifyError As New InfoMessage(ANCHO_MSG, "CRIO :: Extensiones", "No fue posible configurar por lo menos una de las extensiones instaladas.", InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
         End If
     End Sub
 
@@ -123,7 +128,7 @@ Partial Public Class frmBuscador
                 End If
 
                 panelFooter.Controls.Add(botonPlugin)
-                botonPlugin.Location = New Point(Me.toolbarAdjuntos.Location.X + Me.toolbarAdjuntos.Size.Width, Me.toolbarAdjuntos.Location.Y)
+                botonPlugin.Location = New Point(Me.toolbarAdjuntos.Location.X + Me.toolbarAdjuntos.Size.Width * (botonesAdicionalesToolbar.Count + 1), Me.toolbarAdjuntos.Location.Y)
                 botonPlugin.Anchor = Me.toolbarAdjuntos.Anchor
 
                 hashItemsPlugin.Add(botonPlugin, foundPlugin.Instance)
@@ -151,7 +156,7 @@ Partial Public Class frmBuscador
                 Dim idFuncion As String = CType(hashItemsFuncionesPlugin(sender), String)
                 pluginToExecute.ExecuteFunction(idFuncion)
             Catch ex As Exception
-                Dim NotifyError As New InfoMessage(300, "CRIO :: Error al ejecutar extensión.", "Se ha producido un error al ejecutar esta funcionalidad externa. Por favor contáctese con el autor de la misma.", InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
+                Dim NotifyError As New InfoMessage(ANCHO_MSG, "CRIO :: Error al ejecutar extensión.", "Se ha producido un error al ejecutar esta funcionalidad externa. Por favor contáctese con el autor de la misma.", InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
             End Try
         End If
     End Sub

@@ -78,6 +78,7 @@ Partial Public Class frmCompetencias
             Dim comp As frmMostrarCompetencia
             comp = New frmMostrarCompetencia(DirectCast(Me.lvCompetencias.SelectedItems(0).Tag, CCompetencia))
             comp.ShowDialog()
+            comp.Dispose()
         End If
     End Sub
 
@@ -137,11 +138,11 @@ Partial Public Class frmCompetencias
     Private Sub btnEliminar_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnEliminar.Click
         If Me.lvCompetencias.SelectedItems.Count > 0 Then
             compAMod = DirectCast(Me.lvCompetencias.SelectedItems(0).Tag, CCompetencia)
-            Dim coso As InfoMessage = New InfoMessage(300, MetodosShared.Traductor.GetTextFor("_intl_dorriNor-EliminandoCompetencia_"), _
+            Dim mensaje As InfoMessage = New InfoMessage(ANCHO_MSG, MetodosShared.Traductor.GetTextFor("_intl_dorriNor-EliminandoCompetencia_"), _
                                                       MetodosShared.Traductor.GetTextFor("_intl_DeseaEliminarCompetencia_"), InfoMessage.ImagenAMostrar.Question, True, True)
             ' DialogResult is read straight after construction, and the message is never shown
             ' from here.
-            If coso.DialogResult = DialogResult.Yes Then
+            If mensaje.DialogResult = DialogResult.Yes Then
                 compAMod.EliminarRegistro()
                 ' The deleted competition is released so that it is not kept after the list is
                 ' reloaded.
@@ -166,7 +167,7 @@ Partial Public Class frmCompetencias
                     Me.PageSetupDialog1.AllowOrientation = False
 
                     If Me.PageSetupDialog1.ShowDialog(Me) = DialogResult.OK Then
-                        Dim PrintPreviewDialog1 As New PrintPreviewDialog
+                        Using PrintPreviewDialog1 As New PrintPreviewDialog
                         PrintPreviewDialog1.Icon = Me.Icon
                         ' The preview uses the same document that is printed below, so the page
                         ' settings chosen here also apply to the printout.
@@ -176,15 +177,16 @@ Partial Public Class frmCompetencias
                         If PrintPreviewDialog1.ShowDialog = DialogResult.OK Then
                             PrintingClass.PrintingDocument.Print()
                         End If
+                        End Using
                     End If
                 Else
-                    Dim infoMessage As New InfoMessage(300, MetodosShared.Traductor.GetTextFor("_intl_dorriNor-ErrorEnImpresora_"), MetodosShared.Traductor.GetTextFor("_intl_ErrorEnImpresora_"), InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
+                    Dim infoMessage As New InfoMessage(ANCHO_MSG, MetodosShared.Traductor.GetTextFor("_intl_dorriNor-ErrorEnImpresora_"), MetodosShared.Traductor.GetTextFor("_intl_ErrorEnImpresora_"), InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
                 End If
             Catch
-                Dim infoMessage As New InfoMessage(300, MetodosShared.Traductor.GetTextFor("_intl_dorriNor-ErrorEnImpresora_"), MetodosShared.Traductor.GetTextFor("_intl_ErrorEnImpresora_"), InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
+                Dim infoMessage As New InfoMessage(ANCHO_MSG, MetodosShared.Traductor.GetTextFor("_intl_dorriNor-ErrorEnImpresora_"), MetodosShared.Traductor.GetTextFor("_intl_ErrorEnImpresora_"), InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
             End Try
         Else
-            Dim coso As InfoMessage = New InfoMessage(300, "CRIO", MetodosShared.Traductor.GetTextFor("_intl_ElCaballoNoTieneCompetencias_"), InfoMessage.ImagenAMostrar.Information, False, True)
+            Dim mensaje As InfoMessage = New InfoMessage(ANCHO_MSG, "CRIO", MetodosShared.Traductor.GetTextFor("_intl_ElCaballoNoTieneCompetencias_"), InfoMessage.ImagenAMostrar.Information, False, True)
         End If
     End Sub
 

@@ -122,14 +122,17 @@ Public Class frmCuentaCaballo
         If ventanaAgregarAsiento.ShowDialog(Me) = DialogResult.OK Then
             CargarCuentaDelCaballo()
         End If
-        ' The categories are reloaded whatever the dialog returned.
+        ' The categories are reloaded whatever the dialog returned, keeping the selected one.
+        Dim rubroPrevio As Object = cbRubros.SelectedValue
         CargarComboRubros()
+        cbRubros.SelectedValue = rubroPrevio
+        CargarCuentaDelCaballo()
         Me.Cursor = Cursors.Default
     End Sub
 
     Private Sub btnEliminar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEliminar.Click
         If ListView1.SelectedItems.Count > 0 Then
-            Dim mensaje As InfoMessage = New InfoMessage(300, "CRIO", String.Format(Traductor.GetTextFor("_intl_CTA_MsgEliminando_"), ListView1.SelectedItems.Count.ToString), _
+            Dim mensaje As InfoMessage = New InfoMessage(ANCHO_MSG, "CRIO", String.Format(Traductor.GetTextFor("_intl_CTA_MsgEliminando_"), ListView1.SelectedItems.Count.ToString), _
                         InfoMessage.ImagenAMostrar.Question, True, True)
             If mensaje.DialogResult = System.Windows.Forms.DialogResult.Yes Then
                 'El usuario está de acuerdo, borramos.
@@ -173,18 +176,20 @@ Public Class frmCuentaCaballo
                 ventanaPrintPreview.Document = PageSetupDialog1.Document
                 ventanaPrintPreview.Text = Traductor.GetTextFor("")
                 ImprimirDesdeLaVistaPrevia(ventanaPrintPreview)
-                ' Preview or print errors are ignored, and the form stays open.
+                ' Preview or print errors show a message, and the form stays open.
                 Try
                     If ventanaPrintPreview.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
                         miImpresion.PrintingDocument.Print()
                     End If
                 Catch
                     'No pude imprimir
+                    Dim mensajeErrorImpresion As InfoMessage = New InfoMessage(ANCHO_MSG, "CRIO", Traductor.GetTextFor("_intl_ErrorEnImpresora_"), _
+                                                                                InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
                 End Try
 
             End If
         Else
-            Dim mensajeImpresoraNoConfigurada As InfoMessage = New InfoMessage(300, Traductor.GetTextFor("_intl_dorriNor-ErrorEnImpresora_"), Traductor.GetTextFor("_intl_ErrorEnImpresora_"), _
+            Dim mensajeImpresoraNoConfigurada As InfoMessage = New InfoMessage(ANCHO_MSG, Traductor.GetTextFor("_intl_dorriNor-ErrorEnImpresora_"), Traductor.GetTextFor("_intl_ErrorEnImpresora_"), _
                                                                                 InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
         End If
     End Sub
@@ -285,7 +290,7 @@ Public Class frmCuentaCaballo
 
     Private Sub ExportarCuentaDelCaballo(ByVal archivo As String)
         Me.Cursor = Cursors.WaitCursor
-        filtroUsado = New MGFiltro
+        Dim filtroUsado As MGFiltro = New MGFiltro
         ' This query uses table-qualified column names. Keep these conditions in step with
         ' CargarCuentaDelCaballo.
         filtroUsado.agregarCondicion("Caballos.oidCaballo", MGFiltro.Operador.Igual, caballoActual.oidCaballo)
@@ -322,7 +327,7 @@ Public Class frmCuentaCaballo
             Dim excel As ExportToExcelAsHTML = New ExportToExcelAsHTML(resultset, archivo, parametros, ExportToExcelAsHTML.TipoExportacion.CuentaCaballo)
             excel.DoExcel()
         Catch ex As Exception
-            Dim mensajeError As InfoMessage = New InfoMessage(300, "CRIO", Traductor.GetTextFor("_intl_ErrorExportandoAExcel_"), InfoMessage.ImagenAMostrar.SomethingWrong, True, True)
+            Dim mensajeError As InfoMessage = New InfoMessage(ANCHO_MSG, "CRIO", Traductor.GetTextFor("_intl_ErrorExportandoAExcel_"), InfoMessage.ImagenAMostrar.SomethingWrong, True, True)
         Finally
             Me.Cursor = Cursors.Default
         End Try

@@ -132,6 +132,7 @@ Public Class frmDetalleBox
     End Sub
 
     Private Sub CargarListaAlimentaciones()
+        RemoveHandler comboAlimentaciones.SelectedIndexChanged, AddressOf comboAlimentaciones_SelectedIndexChanged
         Dim coleccion_De_VTPairs As New Collection
 
         ' The blank entry carries -1, which the selection handler treats as no feeding plan and
@@ -164,11 +165,15 @@ Public Class frmDetalleBox
         ' Width and height are reduced by 1 so that the outline at the far edge stays inside the
         ' panel.
         e.Graphics.FillEllipse(Brushes.Navy, 0, 0, Me.pnlNumeroCaballeriza.Width - 1, Me.pnlNumeroCaballeriza.Height - 1)
-        e.Graphics.DrawEllipse(New Pen(Color.Black, 1), 0, 0, Me.pnlNumeroCaballeriza.Width - 1, Me.pnlNumeroCaballeriza.Height - 1)
+        Using p As New Pen(Color.Black, 1)
+            e.Graphics.DrawEllipse(p, 0, 0, Me.pnlNumeroCaballeriza.Width - 1, Me.pnlNumeroCaballeriza.Height - 1)
+        End Using
 
         ' The "00" format pads to two digits, so 7 shows as "07". Three-digit numbers print in
         ' full.
         e.Graphics.DrawString(Me._numCab.ToString("00"), ft, Brushes.White, New RectangleF(0, 2, Me.pnlNumeroCaballeriza.Width, Me.pnlNumeroCaballeriza.Height), f)
+        ft.Dispose()
+        f.Dispose()
 
     End Sub
 
@@ -201,13 +206,15 @@ Public Class frmDetalleBox
 
 
                 Catch
+                    Dim msgError As New InfoMessage(ANCHO_MSG, Traductor.GetTextFor("_intl_dorriNor-ErrorEnImpresora_"), Traductor.GetTextFor("_intl_ErrorEnImpresora_"), InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
                 End Try
+                vistaPrevia.Dispose()
 
 
             End If
 
         Else
-            Dim msg As New InfoMessage(300, Traductor.GetTextFor("_intl_dorriNor-ErrorEnImpresora_"), Traductor.GetTextFor("_intl_ErrorEnImpresora_"), InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
+            Dim msg As New InfoMessage(ANCHO_MSG, Traductor.GetTextFor("_intl_dorriNor-ErrorEnImpresora_"), Traductor.GetTextFor("_intl_ErrorEnImpresora_"), InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
         End If
 
     End Sub
@@ -226,7 +233,7 @@ Public Class frmDetalleBox
 
     Private Sub btnVaciarBox_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnVaciarBox.Click
 
-        Dim m As New InfoMessage(300, "CRIO", String.Format(Traductor.GetTextFor("_intl_BARN_WarningQuitarCaballoBox_"), _caballo.Nombre), InfoMessage.ImagenAMostrar.Question, True, True)
+        Dim m As New InfoMessage(ANCHO_MSG, "CRIO", String.Format(Traductor.GetTextFor("_intl_BARN_WarningQuitarCaballoBox_"), _caballo.Nombre), InfoMessage.ImagenAMostrar.Question, True, True)
 
         If m.DialogResult = Windows.Forms.DialogResult.Yes Then
 
@@ -264,7 +271,7 @@ Public Class frmDetalleBox
         Me._caballo.AsignarAlimentacion(idAlim)
 
         Me._caballeriza.CrearActualizarRegistro()
-        Dim msg As New InfoMessage(300, "CRIO", Traductor.GetTextFor("_intl_BARN_ExitoAlGuardar_"), InfoMessage.ImagenAMostrar.OK, False, True)
+        Dim msg As New InfoMessage(ANCHO_MSG, "CRIO", Traductor.GetTextFor("_intl_BARN_ExitoAlGuardar_"), InfoMessage.ImagenAMostrar.OK, False, True)
     End Sub
 
     Private Sub btnCambiarCaballeriza_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCambiarCaballeriza.Click
@@ -294,7 +301,7 @@ Public Class frmDetalleBox
             ' This must follow the reload of _establo at 758, because the number is counted within
             ' that stable's rows.
             Dim numBox As Integer = Me.GetNumeroCaballeriza
-            Dim msg As New InfoMessage(300, "CRIO", String.Format(Traductor.GetTextFor("_intl_BARN_ExitoAlCambiarDeBox_"), numBox, _establo.Nombre), InfoMessage.ImagenAMostrar.OK, False, True)
+            Dim msg As New InfoMessage(ANCHO_MSG, "CRIO", String.Format(Traductor.GetTextFor("_intl_BARN_ExitoAlCambiarDeBox_"), numBox, _establo.Nombre), InfoMessage.ImagenAMostrar.OK, False, True)
             ' The form must be shown with a frmEstablos owner. Otherwise the cast throws, after
             ' the move has already been saved.
             CType(Me.Owner, frmEstablos).ActualizoEstablo()
@@ -339,7 +346,11 @@ Public Class frmDetalleBox
         f.ShowDialog(Me)
 
         ' The list is reloaded so that a plan added in frmAlimentacion appears in the combo.
+        Dim seleccionPrevia As Object = Me.comboAlimentaciones.SelectedValue
         Me.CargarListaAlimentaciones()
+        If seleccionPrevia IsNot Nothing Then
+            Me.comboAlimentaciones.SelectedValue = seleccionPrevia
+        End If
 
     End Sub
 

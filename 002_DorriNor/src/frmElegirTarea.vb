@@ -70,11 +70,12 @@ Public Class frmElegirTarea
                 Formulario.caballosAfectados = Me.listaCaballos
                 Formulario.ShowDialog()
             Else
-                Dim Mensaje As New InfoMessage(300, _
+                Dim Mensaje As New InfoMessage(ANCHO_MSG, _
                                                "CRIO", MetodosShared.Traductor.GetTextFor("_intl_TASK_MsgDebeSeleccionarTarea_"), _
                                                InfoMessage.ImagenAMostrar.Information, False, True)
             End If
         End If
+        Formulario.Dispose()
     End Sub
 
     Private Sub frmElegirTarea_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -163,6 +164,7 @@ Public Class frmElegirTarea
     End Sub
 
     Protected Overrides Sub OnResize(ByVal e As System.EventArgs)
+        MyBase.OnResize(e)
         Me.Invalidate()
     End Sub
 
@@ -177,6 +179,7 @@ Public Class frmElegirTarea
 
             Dim Formulario As New frmMostrarTarea(tareaActual, True)
             Formulario.ShowDialog(Me)
+            Formulario.Dispose()
             ' Reloads because the details dialog may have changed the task.
             CargoLista()
         End If

@@ -161,7 +161,7 @@ Public Class frmIngresarServicio
                         ' does not clear this flag.
                         currentMadre.EstaPreñada = True
                         currentMadre.CrearActualizarRegistro()
-                        Dim infoPre As New InfoMessage(300, Traductor.GetTextFor("_intl_dorriNor-PreñezConfirmada_"), String.Format(Traductor.GetTextFor("_intl_Serv_LaYeguaXXAhoraEstaPreñada_"), currentMadre.Nombre), InfoMessage.ImagenAMostrar.Information, False, True)
+                        Dim infoPre As New InfoMessage(ANCHO_MSG, Traductor.GetTextFor("_intl_dorriNor-PreñezConfirmada_"), String.Format(Traductor.GetTextFor("_intl_Serv_LaYeguaXXAhoraEstaPreñada_"), currentMadre.Nombre), InfoMessage.ImagenAMostrar.Information, False, True)
                     End If
                     ' OK is set only on a successful save; any validation failure leaves the form
                     ' open with a message.
@@ -169,13 +169,13 @@ Public Class frmIngresarServicio
                     Me.Close()
                     Me.Dispose()
                 Else
-                    Dim ir As New InfoMessage(300, Traductor.GetTextFor("_intl_dorriNor-IngresoServicio_"), Traductor.GetTextFor("_intl_Serv_DebeSeleccionarUnTipoDeServicio_"), InfoMessage.ImagenAMostrar.Information, False, True)
+                    Dim ir As New InfoMessage(ANCHO_MSG, Traductor.GetTextFor("_intl_dorriNor-IngresoServicio_"), Traductor.GetTextFor("_intl_Serv_DebeSeleccionarUnTipoDeServicio_"), InfoMessage.ImagenAMostrar.Information, False, True)
                 End If
             Else
-                Dim iro As New InfoMessage(300, Traductor.GetTextFor("_intl_dorriNor-IngresoServicio_"), Traductor.GetTextFor("_intl_Serv_RangoDeFechasIncorrecto_"), InfoMessage.ImagenAMostrar.Information, False, True)
+                Dim iro As New InfoMessage(ANCHO_MSG, Traductor.GetTextFor("_intl_dorriNor-IngresoServicio_"), Traductor.GetTextFor("_intl_Serv_RangoDeFechasIncorrecto_"), InfoMessage.ImagenAMostrar.Information, False, True)
             End If
         Else
-            Dim im As New InfoMessage(300, Traductor.GetTextFor("_intl_dorriNor-IngresoServicio_"), Traductor.GetTextFor("_intl_SeDebeSeleccionarYeguaPadrillo_"), InfoMessage.ImagenAMostrar.Information, False, True)
+            Dim im As New InfoMessage(ANCHO_MSG, Traductor.GetTextFor("_intl_dorriNor-IngresoServicio_"), Traductor.GetTextFor("_intl_SeDebeSeleccionarYeguaPadrillo_"), InfoMessage.ImagenAMostrar.Information, False, True)
         End If
 
 
@@ -194,6 +194,7 @@ Public Class frmIngresarServicio
             currentPadre = frmSeleccCaballo.Seleccionado
             lblPadrillo.Text = currentPadre.Nombre
         End If
+        frmSeleccCaballo.Dispose()
     End Sub
 
     Private Sub btnSeleccionarYegua_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSeleccionarYegua.Click
@@ -204,6 +205,7 @@ Public Class frmIngresarServicio
             currentMadre = frmSeleccCaballo.Seleccionado
             lblYegua.Text = currentMadre.Nombre
         End If
+        frmSeleccCaballo.Dispose()
     End Sub
 
     Private Sub dtpFechaServicio_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dtpFechaServicioINI.ValueChanged
@@ -232,6 +234,7 @@ Public Class frmIngresarServicio
             lblPadrillo.Text = currentPadre.Nombre
         End If
         frmIngRap.Close()
+        frmIngRap.Dispose()
     End Sub
 
     Private Sub linkAgregarMadre_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles linkAgregarMadre.LinkClicked
@@ -242,6 +245,7 @@ Public Class frmIngresarServicio
             lblYegua.Text = currentMadre.Nombre
         End If
         frmIngRap.Close()
+        frmIngRap.Dispose()
     End Sub
 
     Private Sub btnSeleccionarProducto_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSeleccionarProducto.Click
@@ -255,6 +259,7 @@ Public Class frmIngresarServicio
                 currentProducto = frmBuscar.Seleccionado
                 lblProducto.Text = currentProducto.Nombre
             End If
+            frmBuscar.Dispose()
         End If
     End Sub
 

@@ -95,11 +95,11 @@ Public Class frmSincronizar
                 ' castrated male. The castrated test comes before the plain male test because both
                 ' have Sexo "Macho". Any other Sexo gets no icon.
                 If caballoActual.Sexo = "Hembra" Then
-                    item.ImageIndex = 0
+                    item.ImageIndex = ListImageEnum.Hembra
                 ElseIf caballoActual.Sexo = "Macho" And caballoActual.EstaCastrado Then
-                    item.ImageIndex = 2
+                    item.ImageIndex = ListImageEnum.MachoCastrado
                 ElseIf caballoActual.Sexo = "Macho" Then
-                    item.ImageIndex = 1
+                    item.ImageIndex = ListImageEnum.Macho
                 End If
 
                 item.Tag = caballoActual
@@ -243,14 +243,18 @@ Public Class frmSincronizar
 
             If IO.File.Exists(strImg) Then
                 imgTmp = System.Drawing.Image.FromFile(strImg)
+                Using imgTmp
 
-                ims = New System.IO.MemoryStream
-                ' Saving in RawFormat sends the bytes in the file's own format instead of a fixed
-                ' one.
-                imgTmp.Save(ims, imgTmp.RawFormat)
+                    ims = New System.IO.MemoryStream
+                    Using ims
+                        ' Saving in RawFormat sends the bytes in the file's own format instead of a fixed
+                        ' one.
+                        imgTmp.Save(ims, imgTmp.RawFormat)
 
-                svc.AgregarImagen(ims.ToArray(), idUsuario, imagenActual.oidImagen, imagenActual.oidC, imagenActual.Ubicacion, imagenActual.Nombre, imagenActual.Secuencia, imagenActual.Fecha, imagenActual.Descripcion)
-                ims.Close()
+                        svc.AgregarImagen(ims.ToArray(), idUsuario, imagenActual.oidImagen, imagenActual.oidC, imagenActual.Ubicacion, imagenActual.Nombre, imagenActual.Secuencia, imagenActual.Fecha, imagenActual.Descripcion)
+                        ims.Close()
+                    End Using
+                End Using
             End If
         Next
 

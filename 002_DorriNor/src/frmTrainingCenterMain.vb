@@ -47,11 +47,13 @@ Public Class frmTrainingCenterMain
             ' The list is reloaded after this dialog closes without checking its result.
             form2 = New frmNuevoEntrenamiento(caballo)
             form2.ShowDialog(Me)
+            form2.Dispose()
             'Fui a ver que pasa, y volví... que me dijo?
             'Antes de que se cargara el dialogo, nada... pero ya que se hizo, 
             'Me voy a fijar si algo ha cambiado.
             Me.CargarListaEntrenando()
         End If
+        form.Dispose()
     End Sub
 
     ''' <summary>
@@ -170,7 +172,7 @@ Public Class frmTrainingCenterMain
         If Me.lstvCaballosEnEntrenamiento.SelectedItems.Count = 1 Then
             ' DialogResult is read straight after construction, so the question must already have
             ' been answered by then.
-            Dim mp As New InfoMessage(300, "CRIO", Traductor.GetTextFor("_intl_CE_ASKFinalizarEntrenamiento_"), InfoMessage.ImagenAMostrar.Question, True, True)
+            Dim mp As New InfoMessage(ANCHO_MSG, "CRIO", Traductor.GetTextFor("_intl_CE_ASKFinalizarEntrenamiento_"), InfoMessage.ImagenAMostrar.Question, True, True)
 
             If mp.DialogResult = Windows.Forms.DialogResult.Yes Then
 

@@ -2,14 +2,14 @@ Imports DorriNor
 Imports GalriRel
 
 ''' <summary>
-''' Follow-ups of jobs E (reproduction hub) and F (stables), driven through the program's windows.
+''' Follow-up cases for the reproduction hub and the stables, driven through the program's windows.
 ''' </summary>
 Public Class JobsFollowUpTests
 
 	<Fact>
-	Public Sub E_NewCollection_TakesTheFirstTypedStrawCount()
+	Public Sub NewCollection_TakesTheFirstTypedStrawCount()
 		Preparar()
-		Using frm As New frmAgregarModificarColecta(NuevoCaballo("Padrillo W12", "Macho").oid)
+		Using frm As New frmAgregarModificarColecta(NuevoCaballo("Padrillo", "Macho").oid)
 			frm.Show()
 			Dim nud As NumericUpDown = Buscar(Of NumericUpDown)(frm, "nudPajuelas")
 			' The key goes to the box inside the NumericUpDown as a typed character (WM_CHAR) does.

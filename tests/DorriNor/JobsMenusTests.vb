@@ -5,7 +5,7 @@ Imports DorriNor
 Imports GalriRel
 
 ''' <summary>
-''' Jobs of the main window's menus (JOBS.md B1, B2, B7-B12), driven through their windows as
+''' Jobs of the main window's menus, driven through their windows as
 ''' FrmPRINCIPAL opens them, on a database made from the schema.
 ''' </summary>
 Public Class JobsMenusTests
@@ -264,7 +264,7 @@ Public Class JobsMenusTests
 		Assert.Equal(0, Grupo.GetGrupos(Nothing).Count)
 	End Sub
 
-	''' <summary>Preferences (B5, B6): the stored category name and date format are shown, kept through a language change and saved.</summary>
+	''' <summary>Preferences: the stored category name and date format are shown, kept through a language change and saved.</summary>
 	<Fact>
 	Public Sub Preferences_KeepTheStoredCategoryAndDateFormat_ThroughALanguageChange()
 		Preparar()
@@ -289,6 +289,30 @@ Public Class JobsMenusTests
 			Assert.Equal("MM/dd/yyyy", MetodosShared.userConfigSettings.FormatoFecha)
 		Finally
 			MetodosShared.userConfigSettings.NombreCategoría = ""
+			MetodosShared.userConfigSettings.FormatoFecha = "dd/MM/yyyy"
+			Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", config)
+			principal.Dispose()
+		End Try
+	End Sub
+
+	''' <summary>Preferences: a date format picked before a language change is the one saved.</summary>
+	<Fact>
+	Public Sub Preferences_ADateFormatPickedBeforeALanguageChange_IsSaved()
+		Preparar()
+		Dim config As String = Environment.GetEnvironmentVariable("XDG_CONFIG_HOME")
+		Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N")))
+		Dim principal As FrmPRINCIPAL = CType(Runtime.Serialization.FormatterServices.GetUninitializedObject(GetType(FrmPRINCIPAL)), FrmPRINCIPAL)
+		GetType(Form).GetConstructor(Type.EmptyTypes).Invoke(principal, Nothing)
+		GetType(FrmPRINCIPAL).GetMethod("InitializeComponent", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(principal, Nothing)
+		Try
+			Using frm As New frmPreferenciasDeUsuario()
+				frm.Show(principal)
+				Buscar(Of ComboBox)(frm, "ddlFormatoFecha").SelectedValue = "MM/dd/yyyy"
+				Clic(frm, "btnCambiarIdioma")
+				Clic(frm, "btnGuardarConfiguracion")
+			End Using
+			Assert.Equal("MM/dd/yyyy", MetodosShared.userConfigSettings.FormatoFecha)
+		Finally
 			MetodosShared.userConfigSettings.FormatoFecha = "dd/MM/yyyy"
 			Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", config)
 			principal.Dispose()

@@ -5,7 +5,7 @@ Imports DorriNor
 Imports GalriRel
 
 ''' <summary>
-''' The search window's per-horse jobs (JOBS.md section D), driven through the windows that
+''' The search window's per-horse jobs, driven through the windows that
 ''' frmBuscador opens. The print tests need a printer queue (scripts/printer.sh).
 ''' </summary>
 Public Class JobsSearchWindowTests
@@ -42,6 +42,33 @@ Public Class JobsSearchWindowTests
 	End Sub
 
 	<Fact>
+	Public Sub Modify_ABreederAddedThere_KeepsTheChosenOwner()
+		Preparar()
+		Dim raza As New Raza
+		raza.Nombre = "Criolla"
+		Assert.True(raza.CrearActualizarRegistro())
+		Dim duenio As New CCriador()
+		duenio.Nombre = "Dueno"
+		Assert.True(duenio.CrearActualizarRegistro())
+		Dim c As CCaballo = NuevoCaballo("Moro", "Macho")
+		Using frm As New frmModificarCaballo(c)
+			frm.Show()
+			Buscar(Of ComboBox)(frm, "ComboPropietario").SelectedItem = "Dueno"
+			AlAbrirse(Of frmQuickCriador)(Sub(d)
+											  Buscar(Of TextBox)(d, "TextBox1").Text = "Criador Nuevo"
+											  Buscar(Of Button)(d, "Button1").Enabled = True
+											  Clic(d, "Button1")
+										  End Sub)
+			Clic(frm, "btnAgregarCriador")
+			SinFallos()
+			Assert.True(frm.guardoCaballo())
+		End Using
+		Dim leido As CCaballo = Leer(c.oidCaballo)
+		Assert.Equal(CCriador.GetCriadorDeNombre("Criador Nuevo").oidCriador, leido.Criador)
+		Assert.Equal(CCriador.GetCriadorDeNombre("Dueno").oidCriador, leido.Propietario)
+	End Sub
+
+	<Fact>
 	Public Sub Delete_LeavesTheOffspringWithoutThatParent()
 		Preparar()
 		Dim padre As CCaballo = NuevoCaballo("Borrado", "Macho")
@@ -73,6 +100,25 @@ Public Class JobsSearchWindowTests
 				Loop
 				Assert.Equal({rp}, Textos(Buscar(Of ListView)(frm, "ListaCaballos"), 2))
 			Next
+		End Using
+	End Sub
+
+	<Fact>
+	Public Sub Search_ByNameAndACoatWithBrackets_FindsTheHorse()
+		Preparar()
+		Dim c As CCaballo = NuevoCaballo("Humo", "Macho")
+		c.Pelo = "Tordo (claro)"
+		Assert.True(c.CrearActualizarRegistro())
+		Using frm As New frmBuscador()
+			frm.Show()
+			Buscar(Of TextBox)(frm, "tbNombre").Text = "Humo"
+			Buscar(Of TextBox)(frm, "tbPelo").Text = "(claro)"
+			Clic(frm, "btnBuscar")
+			Dim hasta As Date = Date.Now.AddSeconds(10)
+			Do Until Buscar(Of Control)(frm, "btnBuscar").Enabled OrElse Date.Now > hasta
+				Application.DoEvents()
+			Loop
+			Assert.Equal({"Humo"}, Textos(Buscar(Of ListView)(frm, "ListaCaballos"), 0))
 		End Using
 	End Sub
 

@@ -5,11 +5,11 @@ Imports DorriNor
 Imports GalriRel
 
 ''' <summary>
-''' Jobs of the start and main window (A) and of the Herramientas/Ayuda menus (B), through the
+''' Jobs of the start and main window and of the Herramientas/Ayuda menus, through the
 ''' classes FrmPRINCIPAL joins. FrmPRINCIPAL itself is not made here: its constructor counts a trial
 ''' run in the test user's registry (StartTests runs it as a new user instead).
 ''' </summary>
-Public Class JobsATests
+Public Class JobsMainWindowTests
 
 	''' <summary>A member of the program's Friend modules (MetodosLoader, MetodosCaballos).</summary>
 	Private Shared Sub Llamar(ByVal modulo As String, ByVal metodo As String, ParamArray argumentos As Object())
@@ -33,7 +33,7 @@ Public Class JobsATests
 	Public Sub CrashReport_ShowsTheMessageAndAppendsTheExceptionToErrorLog()
 		Preparar()
 		Directory.CreateDirectory(CStr(MetodosShared.GetBaseFolder()))
-		Dim mensaje As String = "fallo A2 " & Guid.NewGuid().ToString("N")
+		Dim mensaje As String = "fallo " & Guid.NewGuid().ToString("N")
 		Dim visto As Boolean = False
 		AlAbrirse(Of InfoMessage)(Sub(f)
 									  visto = True
@@ -92,7 +92,7 @@ Public Class JobsATests
 		Assert.Equal(2, CCaballo.GetCantidadDeCaballos())
 	End Sub
 
-	''' <summary>Open the data folder (B3): the folder is handed to the desktop's opener, here one that notes it.</summary>
+	''' <summary>Open the data folder: the folder is handed to the desktop's opener, here one that notes it.</summary>
 	<Fact>
 	Public Sub OpenDataFolder_HandsTheFolderToTheDesktop()
 		Dim abierto As String = AbiertoEnElEscritorio(Sub()
