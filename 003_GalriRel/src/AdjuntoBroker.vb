@@ -198,12 +198,7 @@ Public Class AdjuntoBroker
         If filtro Is Nothing Then
             vSelectCommand.CommandText = "SELECT * FROM Adjuntos ORDER BY Fecha ASC"
         Else
-            Dim sentencia As String = filtro.GetSentenciaWHERE()
-            If sentencia.ToUpper().Contains("ORDER BY") Then
-                vSelectCommand.CommandText = "SELECT * FROM Adjuntos " & sentencia
-            Else
-                vSelectCommand.CommandText = "SELECT * FROM Adjuntos " & sentencia & " ORDER BY Fecha ASC"
-            End If
+            vSelectCommand.CommandText = "SELECT * FROM Adjuntos " & filtro.GetSentenciaWHERE("Fecha ASC")
         End If
 
         vDataAdapter.SelectCommand = vSelectCommand

@@ -278,12 +278,7 @@ Public Class EstabloBroker
         If filtro Is Nothing Then
             sqlQ.CommandText = "SELECT idEstablo, Nombre FROM Establos ORDER BY Nombre"
         Else
-            Dim sentencia As String = filtro.GetSentenciaWHERE()
-            If sentencia.ToUpper().Contains("ORDER BY") Then
-                sqlQ.CommandText = "SELECT idEstablo, Nombre FROM Establos " & sentencia
-            Else
-                sqlQ.CommandText = "SELECT idEstablo, Nombre FROM Establos " & sentencia & " ORDER BY Nombre"
-            End If
+            sqlQ.CommandText = "SELECT idEstablo, Nombre FROM Establos " & filtro.GetSentenciaWHERE("Nombre")
         End If
 
         sqlDA.SelectCommand = sqlQ

@@ -177,12 +177,7 @@ Public Class ImagenBroker
         If filtro Is Nothing Then
             command.CommandText = "SELECT * FROM Imagenes ORDER BY oidC, Secuencia ASC"
         Else
-            Dim sentencia As String = filtro.GetSentenciaWHERE()
-            If sentencia.ToUpper().Contains("ORDER BY") Then
-                command.CommandText = "SELECT * FROM Imagenes " & sentencia
-            Else
-                command.CommandText = "SELECT * FROM Imagenes " & sentencia & " ORDER BY Secuencia ASC"
-            End If
+            command.CommandText = "SELECT * FROM Imagenes " & filtro.GetSentenciaWHERE("Secuencia ASC")
         End If
 
 

@@ -209,6 +209,14 @@ Public Class MGFiltro
     End Function
 
     ''' <summary>
+    ''' As GetSentenciaWHERE, ordered by ordenPorDefecto when no ordenarPor was given.
+    ''' </summary>
+    Public Function GetSentenciaWHERE(ByVal ordenPorDefecto As String) As String
+        If vOrderBY <> "" Then Return GetSentenciaWHERE()
+        Return GetSentenciaWHERE() & " ORDER BY " & ordenPorDefecto
+    End Function
+
+    ''' <summary>
     ''' An operator value outside the enum returns Nothing, which concatenates as empty text.
     ''' </summary>
     Private Function GetStringDeOperador(ByVal pOperator As Operador) As String

@@ -156,12 +156,7 @@ Public Class MedidaBroker
         If filtro Is Nothing Then
             command.CommandText = "SELECT * FROM Medidas ORDER BY Fecha DESC"
         Else
-            Dim sentencia As String = filtro.GetSentenciaWHERE()
-            If sentencia.ToUpper().Contains("ORDER BY") Then
-                command.CommandText = "SELECT * FROM Medidas " & sentencia
-            Else
-                command.CommandText = "SELECT * FROM Medidas " & sentencia & " ORDER BY Fecha DESC"
-            End If
+            command.CommandText = "SELECT * FROM Medidas " & filtro.GetSentenciaWHERE("Fecha DESC")
         End If
 
 
