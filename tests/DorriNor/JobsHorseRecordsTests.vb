@@ -21,6 +21,16 @@ Public Class JobsHorseRecordsTests
 		Return Salida("lpstat", "-W completed -o").Split({vbLf}, StringSplitOptions.RemoveEmptyEntries).Select(Function(l) CInt(l.Split(" "c)(0).Split("-"c).Last())).DefaultIfEmpty(0).Max()
 	End Function
 
+	''' <summary>The account window's print button's document, as its preview renders it, draws a page.</summary>
+	Private Shared Sub AssertImprimeLaCuenta(ByVal frm As frmCuentaCaballo, ByVal caballo As CCaballo)
+		Dim filtro As MGFiltro = CType(frm.GetType().GetField("filtroUsado", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(frm), MGFiltro)
+		Dim impresion As New CRIOReporting.PrintingLogic(CRIOReporting.PrintingLogic.TipoImpresion.ResumenDeCuenta, filtro, "_TODOS_", Date.Today.AddYears(-1), Date.Today)
+		impresion.CaballoEncabezadoDeListado = caballo
+		impresion.PrintingDocument.PrintController = New PreviewPrintController()
+		impresion.PrintingDocument.Print()
+		Assert.NotEmpty(CType(impresion.PrintingDocument.PrintController, PreviewPrintController).GetPreviewPageInfo())
+	End Sub
+
 	Private Shared Function Asientos(ByVal caballo As CCaballo) As Collection
 		Dim filtro As New MGFiltro
 		filtro.agregarCondicion("oidCaballo", MGFiltro.Operador.Igual, caballo.oidCaballo)
@@ -440,13 +450,7 @@ Public Class JobsHorseRecordsTests
 			Assert.Equal(1, Buscar(Of ListView)(frm, "ListView1").Items.Count)
 			Assert.Equal("200", Buscar(Of Control)(frm, "lblTotal").Text)
 
-			' The print button's document, as its preview renders it.
-			Dim filtro As MGFiltro = CType(frm.GetType().GetField("filtroUsado", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(frm), MGFiltro)
-			Dim impresion As New CRIOReporting.PrintingLogic(CRIOReporting.PrintingLogic.TipoImpresion.ResumenDeCuenta, filtro, "_TODOS_", Date.Today.AddYears(-1), Date.Today)
-			impresion.CaballoEncabezadoDeListado = caballo
-			impresion.PrintingDocument.PrintController = New PreviewPrintController()
-			impresion.PrintingDocument.Print()
-			Assert.NotEmpty(CType(impresion.PrintingDocument.PrintController, PreviewPrintController).GetPreviewPageInfo())
+			AssertImprimeLaCuenta(frm, caballo)
 
 			Lanzar(frm, "ExportarCuentaDelCaballo", hoja)
 		End Using
@@ -463,13 +467,7 @@ Public Class JobsHorseRecordsTests
 		Using frm As New frmCuentaCaballo(caballo)
 			frm.Show()
 			Lanzar(frm, "ExportarCuentaDelCaballo", hoja)
-			' The print button's document, as its preview renders it.
-			Dim filtro As MGFiltro = CType(frm.GetType().GetField("filtroUsado", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(frm), MGFiltro)
-			Dim impresion As New CRIOReporting.PrintingLogic(CRIOReporting.PrintingLogic.TipoImpresion.ResumenDeCuenta, filtro, "_TODOS_", Date.Today.AddYears(-1), Date.Today)
-			impresion.CaballoEncabezadoDeListado = caballo
-			impresion.PrintingDocument.PrintController = New PreviewPrintController()
-			impresion.PrintingDocument.Print()
-			Assert.NotEmpty(CType(impresion.PrintingDocument.PrintController, PreviewPrintController).GetPreviewPageInfo())
+			AssertImprimeLaCuenta(frm, caballo)
 		End Using
 		File.Delete(hoja)
 	End Sub

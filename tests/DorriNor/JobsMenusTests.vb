@@ -274,9 +274,7 @@ Public Class JobsMenusTests
 		MetodosShared.userConfigSettings.NombreCategoría = "Potranca"
 		MetodosShared.userConfigSettings.FormatoFecha = "MM/dd/yyyy"
 		' The owner the menu gives it, the main window, with its controls only: its constructor counts a trial run.
-		Dim principal As FrmPRINCIPAL = CType(Runtime.Serialization.FormatterServices.GetUninitializedObject(GetType(FrmPRINCIPAL)), FrmPRINCIPAL)
-		GetType(Form).GetConstructor(Type.EmptyTypes).Invoke(principal, Nothing)
-		GetType(FrmPRINCIPAL).GetMethod("InitializeComponent", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(principal, Nothing)
+		Dim principal As FrmPRINCIPAL = PrincipalSinContar()
 		Try
 			Using frm As New frmPreferenciasDeUsuario()
 				frm.Show(principal)
@@ -301,9 +299,7 @@ Public Class JobsMenusTests
 		Preparar()
 		Dim config As String = Environment.GetEnvironmentVariable("XDG_CONFIG_HOME")
 		Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N")))
-		Dim principal As FrmPRINCIPAL = CType(Runtime.Serialization.FormatterServices.GetUninitializedObject(GetType(FrmPRINCIPAL)), FrmPRINCIPAL)
-		GetType(Form).GetConstructor(Type.EmptyTypes).Invoke(principal, Nothing)
-		GetType(FrmPRINCIPAL).GetMethod("InitializeComponent", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(principal, Nothing)
+		Dim principal As FrmPRINCIPAL = PrincipalSinContar()
 		Try
 			Using frm As New frmPreferenciasDeUsuario()
 				frm.Show(principal)
@@ -320,6 +316,14 @@ Public Class JobsMenusTests
 	End Sub
 
 	''' <summary>Saves a feed type of the category through frmABMTipoAlimentacion.</summary>
+	''' <summary>The main window with its controls only: its constructor counts a trial run.</summary>
+	Private Shared Function PrincipalSinContar() As FrmPRINCIPAL
+		Dim principal As FrmPRINCIPAL = CType(Runtime.Serialization.FormatterServices.GetUninitializedObject(GetType(FrmPRINCIPAL)), FrmPRINCIPAL)
+		GetType(Form).GetConstructor(Type.EmptyTypes).Invoke(principal, Nothing)
+		GetType(FrmPRINCIPAL).GetMethod("InitializeComponent", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(principal, Nothing)
+		Return principal
+	End Function
+
 	Private Shared Sub NuevoTipo(ByVal frm As Form, ByVal categoria As Integer, ByVal nombre As String)
 		AlAbrirse(Of frmAltaModTipoAlimentacion)(Sub(d)
 													 Buscar(Of TextBox)(d, "txtNombreTipo").Text = nombre

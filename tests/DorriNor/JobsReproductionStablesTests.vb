@@ -188,6 +188,15 @@ Public Class JobsReproductionStablesTests
 		Assert.Equal(2, CType(boxes(1), Caballeriza).NumeroDeBox)
 	End Sub
 
+	''' <summary>The one box of a new stable, holding the horse.</summary>
+	Private Shared Function BoxCon(ByVal caballo As CCaballo) As Caballeriza
+		NuevoEstablo("Establo", 1)
+		Dim box As Caballeriza = CType(Caballeriza.GetCaballerizas(Nothing)(1), Caballeriza)
+		box.oidCaballo = caballo.oidCaballo
+		box.CrearActualizarRegistro()
+		Return box
+	End Function
+
 	Private Shared Sub ClicEn(ByVal control As Control)
 		control.GetType().GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(control, {EventArgs.Empty})
 	End Sub
@@ -240,10 +249,7 @@ Public Class JobsReproductionStablesTests
 	Public Sub BoxDetail_SavesItsData_AndEmptyingTheBoxRedrawsTheMap()
 		Preparar()
 		Dim caballo As CCaballo = NuevoCaballo("Huesped", "Hembra")
-		NuevoEstablo("Establo", 1)
-		Dim box As Caballeriza = CType(Caballeriza.GetCaballerizas(Nothing)(1), Caballeriza)
-		box.oidCaballo = caballo.oidCaballo
-		box.CrearActualizarRegistro()
+		Dim box As Caballeriza = BoxCon(caballo)
 		Using frm As New frmEstablos()
 			frm.Show()
 			Dim nodo As NodoEstablo = CType(Buscar(Of Panel)(frm, "pnlContenedor").Controls(0), NodoEstablo)
@@ -268,10 +274,7 @@ Public Class JobsReproductionStablesTests
 	Public Sub BoxDetail_AfterAddingADiet_SavesTheHorsesDiet()
 		Preparar()
 		Dim caballo As CCaballo = NuevoCaballo("Huesped", "Macho")
-		NuevoEstablo("Establo", 1)
-		Dim box As Caballeriza = CType(Caballeriza.GetCaballerizas(Nothing)(1), Caballeriza)
-		box.oidCaballo = caballo.oidCaballo
-		box.CrearActualizarRegistro()
+		Dim box As Caballeriza = BoxCon(caballo)
 		Dim dieta As New Alimentacion()
 		dieta.Nombre = "Engorde"
 		dieta.CrearActualizarRegistro()

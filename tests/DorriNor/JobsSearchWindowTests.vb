@@ -18,6 +18,12 @@ Public Class JobsSearchWindowTests
 		Return c
 	End Function
 
+	Private Shared Sub NuevaRaza()
+		Dim raza As New Raza
+		raza.Nombre = "Criolla"
+		Assert.True(raza.CrearActualizarRegistro())
+	End Sub
+
 	Private Shared Function Leer(ByVal oid As String) As CCaballo
 		Dim f As New MGFiltro
 		f.agregarCondicion("oidCaballo", MGFiltro.Operador.igual, oid)
@@ -44,9 +50,7 @@ Public Class JobsSearchWindowTests
 	<Fact>
 	Public Sub Modify_ABreederAddedThere_KeepsTheChosenOwner()
 		Preparar()
-		Dim raza As New Raza
-		raza.Nombre = "Criolla"
-		Assert.True(raza.CrearActualizarRegistro())
+		NuevaRaza()
 		Dim duenio As New CCriador()
 		duenio.Nombre = "Dueno"
 		Assert.True(duenio.CrearActualizarRegistro())
@@ -141,9 +145,7 @@ Public Class JobsSearchWindowTests
 	<Fact>
 	Public Sub Delete_ThenSavingTheListedFoal_KeepsNoSire()
 		Preparar()
-		Dim raza As New Raza
-		raza.Nombre = "Criolla"
-		Assert.True(raza.CrearActualizarRegistro())
+		NuevaRaza()
 		Dim potro As CCaballo = Hijo("Potro", NuevoCaballo("Borrado", "Macho"), Nothing)
 		Using frm As New frmBuscador()
 			frm.Show()
@@ -162,9 +164,7 @@ Public Class JobsSearchWindowTests
 	<Fact>
 	Public Sub RegisterWithoutBirthDate_ThenParents_KeepsNoBirthDate()
 		Preparar()
-		Dim raza As New Raza
-		raza.Nombre = "Criolla"
-		Assert.True(raza.CrearActualizarRegistro())
+		NuevaRaza()
 		Using frm As New frmAgregarCaballo
 			frm.Show()
 			Buscar(Of TextBox)(frm, "TBNombre").Text = "SinFecha"
@@ -185,9 +185,7 @@ Public Class JobsSearchWindowTests
 	<Fact>
 	Public Sub QuickEntry_SavesThePickedCategoryAsTheCategory()
 		Preparar()
-		Dim raza As New Raza
-		raza.Nombre = "Criolla"
-		Assert.True(raza.CrearActualizarRegistro())
+		NuevaRaza()
 		Dim categoria As New Categoria
 		categoria.Nombre = "Potranca"
 		Assert.True(categoria.CrearActualizarRegistro())
