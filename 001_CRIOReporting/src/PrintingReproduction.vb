@@ -758,6 +758,11 @@ Public Class PrintingReproduction : Inherits PrintingBase
             ' Block height is box 40 + notes + table + 30. Example: notes 20 high and 3 doses give
             ' 40 + 20 + 80 + 30 = 170. The table ends at 155, leaving 15 before the next block.
             altTotalC = altura + AltObsColect + altRectDosis + 30
+            ' A collection taller than a whole continuation page is cut to the space left on it.
+            If currentPageNumber > 1 AndAlso ySuperior = 50 AndAlso ySuperior + altTotalC >= yAbajo Then
+                altTotalC = CInt(yAbajo) - ySuperior - 1
+                ev.Graphics.SetClip(New RectangleF(xIzq, ySuperior, anchoPag, altTotalC))
+            End If
             ' Chequeo que no me haya quedado sin espacio en el printer
             If ySuperior + altTotalC < yAbajo Then
                 Dim FechaAux As Date
@@ -888,6 +893,7 @@ Public Class PrintingReproduction : Inherits PrintingBase
                 Exit While
             End If
         End While
+        ev.Graphics.ResetClip()
         ' Imprimo el pie 
         DibujarPieDePaginas(ev.Graphics, yAbajo, CInt(xIzq), CInt(xDer))
 

@@ -105,37 +105,53 @@ Public Class PrintingLogicTests
     End Sub
 
     ''' <summary>
-    ''' A row whose description is taller than a whole page, on an A4 page with margins of 100, is
-    ''' cut to the page and the print ends.
+    ''' A row whose description is taller than a whole page, or a semen collection whose long
+    ''' notes and 60 doses are, on an A4 page with margins of 100, is cut to the page and the print
+    ''' ends.
     ''' </summary>
     <Theory>
-    <InlineData(TI.ListadoCompetenciasCaballo), InlineData(TI.ListadoSanidadCaballo)>
+    <InlineData(TI.ListadoCompetenciasCaballo), InlineData(TI.ListadoSanidadCaballo), InlineData(TI.Reproduccion_ColectasSemen)>
     Public Sub RowTallerThanAPageEndsThePrint(ByVal tipo As TI)
         TestDatabase.Create()
-        Dim yegua As CCaballo = NuevoCaballo("Lucera", "Hembra")
+        Dim caballo As CCaballo = If(tipo = TI.Reproduccion_ColectasSemen, NuevoCaballo("Lucero", "Macho"), NuevoCaballo("Lucera", "Hembra"))
         Dim larga As String = String.Join(" ", Linq.Enumerable.Repeat("descripcion", 800))
         Dim logica As PrintingLogic
         If tipo = TI.ListadoCompetenciasCaballo Then
             Dim competencia As New CCompetencia()
-            competencia.oidC = yegua.oid
+            competencia.oidC = caballo.oid
             competencia.Fecha = #1/2/2020#
             competencia.Descripcion = larga
             competencia.CrearActualizarRegistro()
             Dim lista As New Collection
-            lista.Add(New PrintingHorse(yegua))
+            lista.Add(New PrintingHorse(caballo))
             logica = New PrintingLogic(tipo, lista)
         Else
-            Dim antecedente As New CAntSanitario()
-            antecedente.oidC = yegua.oid
-            antecedente.Fecha = #1/2/2020#
-            antecedente.IdTipoAntecedente = 2
-            antecedente.Descripcion = larga
-            antecedente.CrearActualizarRegistro()
-            Dim deLaYegua As New MGFiltro()
-            deLaYegua.agregarCondicion("oidC", MGFiltro.Operador.Igual, yegua.oid)
-            logica = New PrintingLogic(tipo, deLaYegua)
+            Dim delCaballo As New MGFiltro()
+            delCaballo.agregarCondicion("oidC", MGFiltro.Operador.Igual, caballo.oid)
+            If tipo = TI.ListadoSanidadCaballo Then
+                Dim antecedente As New CAntSanitario()
+                antecedente.oidC = caballo.oid
+                antecedente.Fecha = #1/2/2020#
+                antecedente.IdTipoAntecedente = 2
+                antecedente.Descripcion = larga
+                antecedente.CrearActualizarRegistro()
+            Else
+                Dim colecta As New Colecta()
+                colecta.oidCaballo = caballo.oid
+                colecta.Fecha = #1/2/2020#
+                colecta.Observaciones = larga
+                colecta.CantidadDosis = 60
+                colecta.CrearActualizarRegistro()
+                For numero As Integer = 1 To colecta.CantidadDosis
+                    Dim dosis As New Pajilla()
+                    dosis.idColecta = colecta.idColecta
+                    dosis.Numero = numero
+                    dosis.CrearActualizarRegistro()
+                Next
+            End If
+            logica = New PrintingLogic(tipo, delCaballo)
         End If
-        logica.CaballoEncabezadoDeListado = yegua
+        logica.CaballoEncabezadoDeListado = caballo
 
         Assert.Equal(2, PaginasDibujadas(logica.PrintingDocument, New Rectangle(100, 100, 627, 969)))
     End Sub
