@@ -215,21 +215,20 @@ Public Class HerrajeBroker
             .EsCorreccionAplomos = CBool(pRow("EsCorreccionAplomos"))
             .Herrador = CStr(pRow("Herrador"))
             .Fecha = CDate(pRow("Fecha"))
-            ' The linked task is only loaded when ProximaFecha has a value. A row with a task but
-            ' no next date loads with TareaAsociada left unset.
             If pRow("ProximaFecha") IsNot DBNull.Value Then
                 .ProximaFecha = CDate(pRow("ProximaFecha"))
-                If pRow("oidTareaAsociada") IsNot DBNull.Value Then
-                    oTarea = New CTarea(CStr(pRow("oidTareaAsociada")))
-                    ' This is one extra read for each row that has a task, including every row
-                    ' that Leer returns.
-                    oTarea.LeerRegistro()
-                    .TareaAsociada = oTarea
-                End If
             Else
                 ' This gives back the default Date, which the insert and update write as NULL, so
                 ' the value survives a round trip.
                 .ProximaFecha = Nothing
+            End If
+            ' The linked task is loaded with or without a next date, so an update writes it back.
+            If pRow("oidTareaAsociada") IsNot DBNull.Value Then
+                oTarea = New CTarea(CStr(pRow("oidTareaAsociada")))
+                ' This is one extra read for each row that has a task, including every row
+                ' that Leer returns.
+                oTarea.LeerRegistro()
+                .TareaAsociada = oTarea
             End If
 
         End With

@@ -396,6 +396,35 @@ Public Class JobsHorseRecordsTests
 	End Sub
 
 	<Fact>
+	Public Sub Shoeing_WithATaskButNoNextDate_KeepsTheTaskWhenModified()
+		Preparar()
+		Dim caballo As CCaballo = NuevoCaballo("Atado", "Macho")
+		Dim tarea As New CTarea()
+		tarea.Nombre = "Herrar"
+		tarea.Descripcion = "Herrar a Atado"
+		Assert.True(tarea.CrearActualizarRegistro())
+		Dim herraje As New Herraje()
+		herraje.oidCaballo = caballo.oidCaballo
+		herraje.EsHerrajeAnterior = True
+		herraje.TareaAsociada = tarea
+		Assert.True(herraje.CrearActualizarRegistro())
+		Using frm As New frmHerraje(caballo)
+			frm.Show()
+			AlAbrirse(Of frmAgregarModificarHerrado)(Sub(d)
+														 Buscar(Of TextBox)(d, "txtHerrero").Text = "Gómez"
+														 Clic(d, "btnAceptar")
+													 End Sub)
+			Clic(frm, "btnModificar")
+			SinFallos()
+			Assert.Equal("Gómez", Buscar(Of ListView)(frm, "lvHerrajes").Items(0).SubItems(6).Text)
+		End Using
+		Dim consulta As New OleDb.OleDbCommand
+		consulta.Connection = ManagerBD.GetInstance().GetCONEXION
+		consulta.CommandText = "SELECT oidTareaAsociada FROM Herrajes"
+		Assert.Equal(Of Object)(tarea.oidTarea, consulta.ExecuteScalar())
+	End Sub
+
+	<Fact>
 	Public Sub Shoeing_PreviewsPrintButton_PrintsTheList()
 		Preparar()
 		Dim impresas As Integer = 0
