@@ -130,6 +130,8 @@ Public Class CTarea
     Shared Function GetCantTareasAtrasadasPorPrioridad(ByVal pPrioridad As String) As Integer
         Dim lFiltro As New MGFiltro()
         lFiltro.agregarCondicion("Prioridad", MGFiltro.Operador.Igual, pPrioridad)
+        lFiltro.agregarCondicion("Realizada", MGFiltro.Operador.Igual, False)
+        lFiltro.agregarCondicion("Fecha", MGFiltro.Operador.Menor, Today())
 
         Return BrokerMgr.GetInstance().BrokerTarea.ContarTareas(lFiltro)
     End Function

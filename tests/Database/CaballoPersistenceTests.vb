@@ -74,4 +74,25 @@ Public Class CaballoPersistenceTests
         End Try
     End Sub
 
+    Private Sub NuevaTarea(ByVal prioridad As String, ByVal fecha As Date, ByVal realizada As Boolean)
+        Dim tarea As New CTarea()
+        tarea.Nombre = "Tarea"
+        tarea.Descripcion = prioridad & " " & fecha.ToString("yyyyMMdd") & " " & realizada.ToString()
+        tarea.Prioridad = prioridad
+        tarea.Fecha = fecha
+        tarea.fueRealizada = realizada
+        Assert.True(tarea.CrearActualizarRegistro())
+    End Sub
+
+    <Fact>
+    Public Sub OverdueTasksOfAPriorityAreThePastOnesNotDone()
+        TestDatabase.Create()
+        NuevaTarea("Alta", Today.AddDays(-3), False)
+        NuevaTarea("Alta", Today.AddDays(-2), True)
+        NuevaTarea("Alta", Today, False)
+        NuevaTarea("Alta", Today.AddDays(2), False)
+        NuevaTarea("Baja", Today.AddDays(-3), False)
+        Assert.Equal(1, CTarea.GetCantTareasAtrasadasPorPrioridad("Alta"))
+    End Sub
+
 End Class
