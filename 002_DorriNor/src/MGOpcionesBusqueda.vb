@@ -293,6 +293,7 @@ Public Class MGOpcionesBusqueda
         Me.cbSexo.SelectedItem = ""
         Me.ComboDomado.SelectedItem = ""
         Me.ComboMuerto.SelectedItem = ""
+        Me.ComboActivo.SelectedItem = ""
         Me.ComboPreñadas.SelectedItem = ""
         Me.ComboNacimiento.SelectedItem = ""
         Me.DateTimePicker1.Value = Now.Date
@@ -300,6 +301,8 @@ Public Class MGOpcionesBusqueda
         Me.cbGrupos.SelectedIndex = 0
         Me.cbRaza.SelectedIndex = 0
         Me.cbSexo.SelectedIndex = 0
+        ' Index 0 is the blank category row added first in CargarComboCategorias.
+        Me.ComboCategoria.SelectedIndex = 0
         Me.tbCriadero.Text = ""
     End Sub
 

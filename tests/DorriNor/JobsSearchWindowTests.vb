@@ -300,4 +300,35 @@ Public Class JobsSearchWindowTests
 		Assert.True(pagina.Width > pagina.Height)
 	End Sub
 
+	''' <summary>Clicks Buscar and waits for the search to end.</summary>
+	Private Shared Sub BuscarYEsperar(ByVal frm As frmBuscador)
+		Clic(frm, "btnBuscar")
+		Dim hasta As Date = Date.Now.AddSeconds(10)
+		Do Until Buscar(Of Control)(frm, "btnBuscar").Enabled OrElse Date.Now > hasta
+			Application.DoEvents()
+		Loop
+	End Sub
+
+	<Fact>
+	Public Sub Search_AfterClearingTheFields_ListsEveryHorseAgain()
+		Preparar()
+		Dim categoria As New Categoria
+		categoria.Nombre = "Potranca"
+		Assert.True(categoria.CrearActualizarRegistro())
+		Dim activo As CCaballo = NuevoCaballo("Activo", "Macho")
+		activo.EstaActivo = True
+		Assert.True(activo.CrearActualizarRegistro())
+		NuevoCaballo("Inactivo", "Macho")
+		Using frm As New frmBuscador()
+			frm.Show()
+			Buscar(Of ComboBox)(frm, "ComboActivo").SelectedValue = "No"
+			Buscar(Of ComboBox)(frm, "ComboCategoria").SelectedIndex = 1
+			BuscarYEsperar(frm)
+			Assert.Empty(Buscar(Of ListView)(frm, "ListaCaballos").Items)
+			Clic(frm, "btnLimpiarCampos")
+			BuscarYEsperar(frm)
+			Assert.Equal(2, Buscar(Of ListView)(frm, "ListaCaballos").Items.Count)
+		End Using
+	End Sub
+
 End Class
