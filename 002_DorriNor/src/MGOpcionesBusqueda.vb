@@ -92,7 +92,9 @@ Public Class MGOpcionesBusqueda
 #End Region
 
     Private Sub cbSexo_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbSexo.SelectedIndexChanged
-        ' Any sex other than Hembra disables the pregnancy filter and clears it.
+        ' Any sex other than Hembra disables the pregnancy filter and clears it. A disabled sex
+        ' combo is being cleared by a Si/No pregnancy choice, which must stay as picked.
+        If Not Me.cbSexo.Enabled Then Exit Sub
         If Me.cbSexo.SelectedValue = "Hembra" Or Me.cbSexo.SelectedValue Is Nothing Then
             Me.ComboPreñadas.Enabled = True
             Me.ComboPreñadas.SelectedItem = ""
@@ -103,8 +105,8 @@ Public Class MGOpcionesBusqueda
     End Sub
 
     Private Sub ComboPreñadas_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboPreñadas.SelectedIndexChanged
-        ' Any Si/No choice locks and clears the sex combo. Each of the two handlers resets the
-        ' other's selection, so a reset here can re-enter cbSexo_SelectedIndexChanged.
+        ' Any Si/No choice locks and clears the sex combo. The sex combo is disabled before it is
+        ' cleared, so cbSexo_SelectedIndexChanged leaves this choice alone.
         If Me.ComboPreñadas.SelectedValue Is Nothing Then
             Me.cbSexo.Enabled = True
             Me.cbSexo.SelectedItem = ""

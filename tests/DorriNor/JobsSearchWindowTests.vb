@@ -331,4 +331,18 @@ Public Class JobsSearchWindowTests
 		End Using
 	End Sub
 
+	<Fact>
+	Public Sub SearchOptions_APregnancyPickedAfterASex_StaysPicked()
+		Preparar()
+		Using frm As New frmBuscador()
+			frm.Show()
+			Dim sexo As ComboBox = Buscar(Of ComboBox)(frm, "cbSexo")
+			Dim preñadas As ComboBox = Buscar(Of ComboBox)(frm, "ComboPreñadas")
+			sexo.SelectedValue = "Hembra"
+			preñadas.SelectedValue = "Si"
+			Assert.Equal("Si", preñadas.SelectedValue)
+			Assert.False(sexo.Enabled)
+		End Using
+	End Sub
+
 End Class
