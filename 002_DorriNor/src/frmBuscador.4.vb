@@ -148,26 +148,32 @@ Partial Public Class frmBuscador
     End Sub
 
     Public Sub cargoLista()
-        ListaCaballos.GridLines = False
+        ' The search runs on threadBusqueda, so the window's controls are read and changed on the
+        ' window's own thread through Invoke (straight away when already there, as from Load).
+        Invoke(New MethodInvoker(Sub() ListaCaballos.GridLines = False))
         Dim listaCaballosBuscados As Collection
         Dim items As Integer
         Dim agregando As Boolean = False
 
         ' Sorting is turned off before rows are added, so they keep the order of the result
         ' collection.
-        ListaCaballos.Sorting = SortOrder.None
-        If Not CheckAgregar.Checked Then
-            ListaCaballos.Items.Clear()
-            hashCaballosCargados.Clear()
-        Else : agregando = True
-        End If
-        ListaCaballos.BeginUpdate()
+        Invoke(New MethodInvoker(Sub()
+                                     ListaCaballos.Sorting = SortOrder.None
+                                     If Not CheckAgregar.Checked Then
+                                         ListaCaballos.Items.Clear()
+                                         hashCaballosCargados.Clear()
+                                     Else : agregando = True
+                                     End If
+                                     ListaCaballos.BeginUpdate()
+                                 End Sub))
         items = 0
 
         Dim filtros As GalriRel.MGFiltro
         Dim filtrosGA As String = ""
-        filtros = MgOpcionesBusqueda1.GetFiltros()
-        filtrosGA = MgOpcionesBusqueda1.GetOidsCaballosDelGrupo()
+        Invoke(New MethodInvoker(Sub()
+                                     filtros = MgOpcionesBusqueda1.GetFiltros()
+                                     filtrosGA = MgOpcionesBusqueda1.GetOidsCaballosDelGrupo()
+                                 End Sub))
         ' GetOidsCaballosDelGrupo returns Nothing when no group applies. Otherwise the search is
         ' also restricted to that group's horses.
         If filtrosGA Is Nothing Then
@@ -175,7 +181,7 @@ Partial Public Class frmBuscador
         Else
             listaCaballosBuscados = GalriRel.CCaballo.GetCaballosFiltrados(filtros, filtrosGA)
             ' When adding from a group, the search fields are cleared after the query.
-            If agregando Then MgOpcionesBusqueda1.LimpiarCampos()
+            If agregando Then Invoke(New MethodInvoker(AddressOf MgOpcionesBusqueda1.LimpiarCampos))
         End If
 
         Dim caballoACargar As CCaballo
@@ -225,32 +231,38 @@ Partial Public Class frmBuscador
                 ElseIf caballoACargar.Sexo = "Macho" Then
                     lvi.ImageIndex = 1
                 End If
-                ListaCaballos.Items.Add(lvi)
-                items += 1
-                ' This running counter covers only rows added in this run.
-                Me.Label7.Text = items
+                Invoke(New MethodInvoker(Sub()
+                                             ListaCaballos.Items.Add(lvi)
+                                             items += 1
+                                             ' This running counter covers only rows added in this
+                                             ' run.
+                                             Me.Label7.Text = items
+                                         End Sub))
             End If
         Next
-        IntercalarColoresListView(ListaCaballos, Color.WhiteSmoke, Color.White)
-        Me.PictureBuscando.Visible = False
-        ListaCaballos.EndUpdate()
+        Invoke(New MethodInvoker(Sub()
+                                     IntercalarColoresListView(ListaCaballos, Color.WhiteSmoke, Color.White)
+                                     Me.PictureBuscando.Visible = False
+                                     ListaCaballos.EndUpdate()
 
-        ' Only the first load is sorted by name. Later searches keep the order the results came
-        ' in.
-        If Me.isFirstTime Then
-            ListaCaballos.Sorting = SortOrder.Ascending
-            ListaCaballos.Sort()
-            isFirstTime = False
-        End If
+                                     ' Only the first load is sorted by name. Later searches keep the order
+                                     ' the results came in.
+                                     If Me.isFirstTime Then
+                                         ListaCaballos.Sorting = SortOrder.Ascending
+                                         ListaCaballos.Sort()
+                                         isFirstTime = False
+                                     End If
 
-        btnBuscar.Enabled = True
-        btnCancelarBusqueda.Enabled = False
-        ' The final count is the whole list, not just this run. Example: adding 5 new horses to 10
-        ' already listed, the label counts 1 to 5 while loading and ends at 15.
-        Me.Label7.Text = ListaCaballos.Items.Count
-        ListaCaballos.GridLines = True
+                                     btnBuscar.Enabled = True
+                                     btnCancelarBusqueda.Enabled = False
+                                     ' The final count is the whole list, not just this run. Example: adding 5
+                                     ' new horses to 10 already listed, the label counts 1 to 5 while loading
+                                     ' and ends at 15.
+                                     Me.Label7.Text = ListaCaballos.Items.Count
+                                     ListaCaballos.GridLines = True
 
-        Me.AcceptButton = Me.btnBuscar
+                                     Me.AcceptButton = Me.btnBuscar
+                                 End Sub))
     End Sub
 
     Private Function DeboCargarCaballo(ByVal pCaballo As CCaballo, ByVal pEstoySumando As Boolean) As Boolean

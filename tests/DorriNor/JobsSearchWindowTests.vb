@@ -1,3 +1,4 @@
+Imports System.Collections.Generic
 Imports System.Drawing.Printing
 Imports CommonUI
 Imports CRIOReporting
@@ -342,6 +343,22 @@ Public Class JobsSearchWindowTests
 			preñadas.SelectedValue = "Si"
 			Assert.Equal("Si", preñadas.SelectedValue)
 			Assert.False(sexo.Enabled)
+		End Using
+	End Sub
+
+	<Fact>
+	Public Sub Search_ChangesTheWindowOnItsOwnThreadOnly()
+		Preparar()
+		NuevoCaballo("Uno", "Macho")
+		Using frm As New frmBuscador()
+			frm.Show()
+			Dim hilos As New List(Of Integer)
+			Dim anotar As EventHandler = Sub(s, e) hilos.Add(Threading.Thread.CurrentThread.ManagedThreadId)
+			AddHandler Buscar(Of Control)(frm, "Label7").TextChanged, anotar
+			AddHandler Buscar(Of Control)(frm, "btnBuscar").EnabledChanged, anotar
+			BuscarYEsperar(frm)
+			Assert.NotEmpty(hilos)
+			Assert.All(hilos, Sub(h) Assert.Equal(Threading.Thread.CurrentThread.ManagedThreadId, h))
 		End Using
 	End Sub
 
