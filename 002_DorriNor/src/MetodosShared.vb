@@ -626,12 +626,11 @@ Public Module MetodosShared ' Duplicado en VentasPlugin
             ' The file's own name is passed as the filter, so only that file from its folder goes
             ' into the zip.
             fastZip.CreateZip(nuevoNombre, Path.GetDirectoryName(pPath), False, Path.GetFileName(pPath))
+            ' The source file is deleted only once the zip holds it; a failed zip leaves it.
+            File.Delete(pPath)
             Return True
         Catch ex As Exception
             Return False
-        Finally
-            ' The source file is deleted whether or not the zip was created.
-            File.Delete(pPath)
         End Try
     End Function
 

@@ -124,4 +124,16 @@ Public Class JobsMainWindowTests
 		Assert.Single(CTarea.GetTareas(New MGFiltro()))
 	End Sub
 
+	''' <summary>A zip that can't be made (a folder holds its name): the file it was to hold stays.</summary>
+	<Fact>
+	Public Sub Zip_ThatCannotBeMade_KeepsTheFileItWasToHold()
+		Dim carpeta As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "zip_" & Guid.NewGuid().ToString("N"))).FullName
+		Dim tmp As String = Path.Combine(carpeta, "caballos.crioC.tmp")
+		File.WriteAllText(tmp, "<DataSetXML />")
+		Directory.CreateDirectory(Path.Combine(carpeta, "caballos.crioC"))
+		Assert.False(MetodosShared.ComprimirArchivo(tmp))
+		Assert.True(File.Exists(tmp))
+		Directory.Delete(carpeta, True)
+	End Sub
+
 End Class
