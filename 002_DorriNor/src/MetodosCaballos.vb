@@ -199,7 +199,7 @@ Public Class ImportacionCRIOC
 			'agrego el caballo_imp a la bd
 			oidViejo = caballo.oid
 			If CCaballo.ExisteCaballoDeBU(caballo.BU, caballo.Raza) Then
-				caballo.OidCaballo = CCaballo.GetCaballoDeBU(caballo.BU).OidCaballo
+				caballo.OidCaballo = CCaballo.GetCaballoDeBU(caballo.BU, caballo.Raza).OidCaballo
 				Me.actualizoNuevoOidCaballo(caballo.OidCaballo, oidViejo)
 			Else
 				caballo.OidCaballo = "Caballo" & MetodosShared.getOID
@@ -229,7 +229,7 @@ Public Class ImportacionCRIOC
 			'agrego el caballo_imp a la bd
 			oidViejo = caballo.oid
             If CCaballo.ExisteCaballoDeBU(caballo.BU, caballo.Raza) Then
-                caballoEnBD = CCaballo.GetCaballoDeBU(caballo.BU)
+                caballoEnBD = CCaballo.GetCaballoDeBU(caballo.BU, caballo.Raza)
                 ' cabAIngresar takes the stored OidCaballo and the stored non-blank values, so the
                 ' stored record is updated and keeps its own data.
                 Me.agregoDatosFaltantes(caballoEnBD, caballo)

@@ -209,7 +209,7 @@ Module MetodosLoader
             ' set below overwrites the stored values. Fields whose codes are blank or unknown keep
             ' what was stored.
             If GalriRel.CCaballo.ExisteCaballoDeBU(unCaballo.BU, unCaballo.Raza) Then        'Si ya existe el BU, ya se ingresó el caballo
-                unCaballo = GalriRel.CCaballo.GetCaballoDeBU(unCaballo.BU)
+                unCaballo = GalriRel.CCaballo.GetCaballoDeBU(unCaballo.BU, unCaballo.Raza)
                 returnVal = True '(modifico)
             Else
                 returnVal = False '(nuevo)

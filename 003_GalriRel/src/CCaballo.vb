@@ -748,9 +748,9 @@ Public Class CCaballo
         Return broker.GetCaballoDeOID(pOidCaballo)
     End Function
 
-    Public Shared Function GetCaballoDeBU(ByVal pBUCaballo As String) As CCaballo
+    Public Shared Function GetCaballoDeBU(ByVal pBUCaballo As String, Optional ByVal pRaza As String = Nothing) As CCaballo
         Dim broker As CaballoBroker = BrokerMgr.GetInstance.BrokerCaballo
-        Return broker.GetCaballoDeBU(pBUCaballo)
+        Return broker.GetCaballoDeBU(pBUCaballo, pRaza)
     End Function
 
 

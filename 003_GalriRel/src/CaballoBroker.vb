@@ -623,7 +623,7 @@ Public Class CaballoBroker
         Return objCaballo
     End Function
 
-    Public Function GetCaballoDeBU(ByVal BUCaballo As String) As CCaballo
+    Public Function GetCaballoDeBU(ByVal BUCaballo As String, Optional ByVal pRaza As String = Nothing) As CCaballo
         Dim comm As New OleDbCommand()
         Dim da As New OleDbDataAdapter()
         Dim dt As New DataTable()
@@ -631,6 +631,11 @@ Public Class CaballoBroker
         comm.Connection() = ManagerBD.GetInstance.GetCONEXION()
         comm.CommandText() = "SELECT * FROM Caballos WHERE BU = @BU"
         comm.Parameters.Add("@BU", BUCaballo)
+        ' Horses of different breeds may share a BU; BU and breed together name one horse.
+        If pRaza IsNot Nothing Then
+            comm.CommandText() &= " AND Raza = @Raza"
+            comm.Parameters.Add("@Raza", pRaza)
+        End If
         da.SelectCommand() = comm
         da.Fill(dt)
 

@@ -136,4 +136,49 @@ Public Class JobsMainWindowTests
 		Directory.Delete(carpeta, True)
 	End Sub
 
+	''' <summary>
+	''' A .crioc horse whose BU a stored horse of another breed also carries: keeping and then
+	''' overwriting both reach the stored horse of its own breed, and the other one stays as it was.
+	''' </summary>
+	<Fact>
+	Public Sub ImportCrioc_ABUAnotherBreedAlsoCarries_UpdatesTheHorseOfItsOwnBreed()
+		Preparar()
+		Dim carpeta As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "crioc_" & Guid.NewGuid().ToString("N"))).FullName
+		Dim tmp As String = Path.Combine(carpeta, "caballos.crioC.tmp")
+		ComponentXML.getInstancia.BorrarDataSET()
+		Dim exportado As CCaballo = NuevoCaballo("Importado", "Macho")
+		Llamar("MetodosCaballos", "ExportoArbol", exportado, New Stack)
+		ComponentXML.getInstancia.WriteXML(tmp)
+		ComponentXML.getInstancia.BorrarDataSET()
+		Assert.True(MetodosShared.ComprimirArchivo(tmp))
+		Dim archivo As String = Path.Combine(carpeta, "caballos.crioC")
+
+		Preparar()
+		Dim guardados As New List(Of CCaballo)
+		For Each raza As String In {"Arabe", "Criolla"}
+			Dim c As New CCaballo
+			c.Nombre = "Guardado " & raza
+			c.Sexo = "Macho"
+			c.BU = exportado.BU
+			c.Raza = raza
+			Assert.True(c.CrearActualizarRegistro())
+			guardados.Add(c)
+		Next
+		For Each boton As String In {"ControlMiBoton2", "ControlMiBoton3"}
+			AlAbrirse(Of CRIOLoader)(Sub(f) Clic(f, boton))
+			CerrarAvance()
+			Llamar("MetodosLoader", "CargoCaballosDeArchivoCRIOC", archivo)
+			SinFallos()
+			Dim propio As CCaballo = CCaballo.GetCaballoDeOID(guardados(1).oidCaballo)
+			' Keeping adds the coat the stored horse lacked; overwriting takes the imported name.
+			Assert.Equal("Zaino", propio.Pelo)
+			Assert.Equal(If(boton = "ControlMiBoton2", "Guardado Criolla", "Importado"), propio.Nombre)
+			Dim otro As CCaballo = CCaballo.GetCaballoDeOID(guardados(0).oidCaballo)
+			Assert.Equal("Guardado Arabe", otro.Nombre)
+			Assert.Equal("Arabe", otro.Raza)
+		Next
+		Assert.Equal(2, CCaballo.GetCantidadDeCaballos())
+		Directory.Delete(carpeta, True)
+	End Sub
+
 End Class

@@ -398,4 +398,29 @@ Public Class JobsMenusTests
 		Assert.Equal(1, comidas.Comidas.Rows.Count)
 	End Sub
 
+	<Fact>
+	Public Sub StudbookLoad_ABUAnotherBreedAlsoCarries_UpdatesTheHorseOfItsOwnBreed()
+		Preparar()
+		Dim guardados As New List(Of CCaballo)
+		For Each raza As String In {"Arabe", "Criolla"}
+			Dim c As New CCaballo
+			c.Nombre = "GUARDADO " & raza
+			c.Sexo = "Macho"
+			c.BU = "33A0000001"
+			c.Raza = raza
+			Assert.True(c.CrearActualizarRegistro())
+			guardados.Add(c)
+		Next
+		Dim dir As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N"))).FullName
+		File.WriteAllLines(Path.Combine(dir, "Criadores.txt"), {"0001 HARAS"})
+		File.WriteAllLines(Path.Combine(dir, "Animales.txt"), {LineaRRGG("33A0000001", "M", "PADRILLO", "", "", "")})
+		Cargar(Path.Combine(dir, "Animales.txt"), Path.Combine(dir, "Criadores.txt"), False)
+
+		Assert.Equal("PADRILLO", CCaballo.GetCaballoDeOID(guardados(1).oidCaballo).Nombre)
+		Dim otro As CCaballo = CCaballo.GetCaballoDeOID(guardados(0).oidCaballo)
+		Assert.Equal("GUARDADO Arabe", otro.Nombre)
+		Assert.Equal("Arabe", otro.Raza)
+		Directory.Delete(dir, True)
+	End Sub
+
 End Class
