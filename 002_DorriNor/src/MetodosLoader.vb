@@ -17,7 +17,7 @@ Module MetodosLoader
     Private Dim hashSeñasCabeza As New Collections.Hashtable
     Private Dim hashCriadores As New Collections.Hashtable
     ''' <summary>
-    ''' Key is the horse BU. Value is "sireBU-damBU", filled while reading and resolved afterwards.
+    ''' Key is the horse BU. Value is {sireBU, damBU}, filled while reading and resolved afterwards.
     ''' </summary>
     Private Dim hashPadres As New Collections.Hashtable 'Va a guardar adentro (BU, oid padres)
     ''' <summary>
@@ -334,9 +334,10 @@ Module MetodosLoader
             strPadreBU = linea.Substring(93, 3).Trim() & strPadreBU
             strMadreBU = linea.Substring(103, 3).Trim() & strMadreBU
 
-            ' Stored as "sireBU-damBU", for example "33A1234-33B5678", and split on "-" when
-            ' linking. A BU repeated in the file makes Add throw, which ends the import thread.
-            hashPadres.Add(unCaballo.BU, strPadreBU & "-" & strMadreBU) 'Yo genero el hash, y después recorro el hash buscando los padres y madres
+            ' Stored as the pair {sireBU, damBU}, for example {"33A1234", "33B5678"}, so a BU with
+            ' a dash, such as an unregistered "33A1234-", stays whole. A BU repeated in the file
+            ' makes Add throw, which ends the import thread.
+            hashPadres.Add(unCaballo.BU, New String() {strPadreBU, strMadreBU}) 'Yo genero el hash, y después recorro el hash buscando los padres y madres
             'y hago un update de las tablas CBU y la CCaballo
             'Acá se agrega el caballo al sistema
             unCaballo.CrearActualizarRegistro()
@@ -403,8 +404,7 @@ Module MetodosLoader
         For Each cab In hashPadres.Keys
 
             Dim vector As String()
-            Dim value As String = CStr(hashPadres.Item(cab))
-            vector = value.Split("-")
+            vector = CType(hashPadres.Item(cab), String())
 
             Dim oidPadre As String = "Indefinido"
             Dim oidMadre As String = "Indefinido"

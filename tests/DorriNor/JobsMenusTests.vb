@@ -399,6 +399,23 @@ Public Class JobsMenusTests
 	End Sub
 
 	<Fact>
+	Public Sub StudbookLoad_AnUnregisteredSireEndingInADash_KeepsTheDamAndTakesNoOtherSire()
+		Preparar()
+		Dim dir As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N"))).FullName
+		File.WriteAllLines(Path.Combine(dir, "Criadores.txt"), {"0001 HARAS"})
+		File.WriteAllLines(Path.Combine(dir, "Animales.txt"), {
+			LineaRRGG("33A000001", "M", "OTRO PADRILLO", "", "", ""),
+			LineaRRGG("33B0000002", "H", "YEGUA", "", "", ""),
+			LineaRRGG("33B0000003", "H", "POTRANCA", "33A000001-", "33B0000002", "")})
+		Cargar(Path.Combine(dir, "Animales.txt"), Path.Combine(dir, "Criadores.txt"), False)
+
+		Dim hija As CCaballo = CCaballo.GetCaballoDeBU("33B0000003")
+		Assert.Null(hija.Padre)
+		Assert.Equal(CCaballo.GetCaballoDeBU("33B0000002").oid, hija.Madre.oid)
+		Directory.Delete(dir, True)
+	End Sub
+
+	<Fact>
 	Public Sub StudbookLoad_ABUAnotherBreedAlsoCarries_UpdatesTheHorseOfItsOwnBreed()
 		Preparar()
 		Dim guardados As New List(Of CCaballo)
