@@ -130,9 +130,9 @@ Public Class MGOpcionesBusqueda
         '''''''''''
         Dim _like As String
         If Me.tbNombre.Text.Trim <> "" Then
-            ' Single quotes are doubled for the SQL literal, * becomes %, and a trailing % makes
-            ' it a prefix match. For example, "O'Ne*l" gives "O''Ne%l%".
-            _like = Me.tbNombre.Text.Trim.Replace("'", "''")
+            ' * becomes % and a trailing % makes it a prefix match. For example, "O'Ne*l" gives
+            ' "O'Ne%l%". agregarCondicion doubles the single quotes for the SQL literal.
+            _like = Me.tbNombre.Text.Trim
             _like = _like.Replace("*", "%")
             ' Negation applies only to the name condition.
             If Me.CheckNegacion.Checked Then
@@ -145,19 +145,19 @@ Public Class MGOpcionesBusqueda
 
         Dim tBU As String
         If Me.tbBU.Text.Trim <> "" Then
-            tBU = Me.tbBU.Text.Replace("'", "''")
+            tBU = Me.tbBU.Text
             filtro.agregarCondicion("BU", MGFiltro.Operador.OperadorLike, tBU & "%")
         End If
 
         Dim tRP As String
         If Me.tbRP.Text.Trim <> "" Then
-            tRP = Me.tbRP.Text.Replace("'", "''")
+            tRP = Me.tbRP.Text
             filtro.agregarCondicion("RP", MGFiltro.Operador.OperadorLike, tRP & "%")
         End If
 
         Dim _cabaña As String
         If Me.tbCriadero.Text.Trim <> "" Then
-            _cabaña = Me.tbCriadero.Text.Trim.Replace("'", "''")
+            _cabaña = Me.tbCriadero.Text.Trim
             filtro.agregarCondicion("Cabaña", MGFiltro.Operador.OperadorLike, _cabaña & "%")
         End If
         ''''''''''''
@@ -179,7 +179,7 @@ Public Class MGOpcionesBusqueda
         ''''''''''''''''''''''''
         If Me.tbPelo.Text.Trim <> "" Then
             ' Coat is a substring match (% on both sides), unlike the prefix matches above.
-            filtro.agregarCondicion("Pelo", MGFiltro.Operador.OperadorLike, "%" & Me.tbPelo.Text.Replace("'", "''") & "%")
+            filtro.agregarCondicion("Pelo", MGFiltro.Operador.OperadorLike, "%" & Me.tbPelo.Text & "%")
         End If
 
         Dim criador As CCriador

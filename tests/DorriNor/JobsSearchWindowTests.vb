@@ -362,4 +362,16 @@ Public Class JobsSearchWindowTests
 		End Using
 	End Sub
 
+	<Fact>
+	Public Sub Search_ByANameWithAnApostrophe_FindsTheHorse()
+		Preparar()
+		NuevoCaballo("O'Neil", "Macho")
+		Using frm As New frmBuscador()
+			frm.Show()
+			Buscar(Of TextBox)(frm, "tbNombre").Text = "O'Ne"
+			BuscarYEsperar(frm)
+			Assert.Equal({"O'Neil"}, Textos(Buscar(Of ListView)(frm, "ListaCaballos"), 0))
+		End Using
+	End Sub
+
 End Class
