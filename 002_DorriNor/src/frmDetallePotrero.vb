@@ -119,16 +119,19 @@ Public Class frmDetallePotrero
     Private Sub mnuConfirmarPreñez_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuConfirmarPreñez.Click
         If Me.lvCaballos.SelectedItems.Count > 0 Then
             Dim lvi As ListViewItem = Me.lvCaballos.SelectedItems.Item(0)
-            Dim caballo As GalriRel.CCaballo = CType(lvi.Tag, GalriRel.CCaballo)
+            ' The Tag holds the paddock's DataRow (see CargarListaCaballos), so the horse is read
+            ' from its oid and the Tag is left as it is.
+            Dim caballo As New GalriRel.CCaballo(CType(lvi.Tag, DataRow)("oidCaballo"))
+            caballo.LeerRegistro()
             Dim f As New frmComfirmacionPreñez(caballo)
-            lvi.Tag = caballo
             f.ShowDialog(Me)
         End If
     End Sub
 
     Private Sub mnuEstadoActual_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuEstadoActual.Click
         If Me.lvCaballos.SelectedItems.Count > 0 Then
-            Dim caballo As CCaballo = CType(Me.lvCaballos.SelectedItems.Item(0).Tag, CCaballo)
+            Dim caballo As New CCaballo(CType(Me.lvCaballos.SelectedItems.Item(0).Tag, DataRow)("oidCaballo"))
+            caballo.LeerRegistro()
             Dim f As New frmEstadoActual(caballo)
             f.ShowDialog(Me)
 
@@ -137,7 +140,7 @@ Public Class frmDetallePotrero
 
     Private Sub mnuCuentaDelCaballo_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuCuentaDelCaballo.Click
         If Me.lvCaballos.SelectedItems.Count > 0 Then
-            Dim Caballo As CCaballo = CType(Me.lvCaballos.SelectedItems.Item(0).Tag, CCaballo)
+            Dim Caballo As New CCaballo(CType(Me.lvCaballos.SelectedItems.Item(0).Tag, DataRow)("oidCaballo"))
             Dim f As New frmCuentaCaballo(Caballo)
             f.ShowDialog(Me)
             f.Dispose()
@@ -147,7 +150,7 @@ Public Class frmDetallePotrero
 
     Private Sub mnuGruposDelCaballo_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuGruposDelCaballo.Click
         If Me.lvCaballos.SelectedItems.Count > 0 Then
-            Dim caballo As CCaballo = CType(Me.lvCaballos.SelectedItems.Item(0).Tag, CCaballo)
+            Dim caballo As New CCaballo(CType(Me.lvCaballos.SelectedItems.Item(0).Tag, DataRow)("oidCaballo"))
             Dim grupos As New frmGruposDelCaballo(caballo)
             grupos.ShowDialog(Me)
             grupos.Dispose()

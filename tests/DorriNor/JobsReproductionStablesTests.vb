@@ -395,4 +395,28 @@ Public Class JobsReproductionStablesTests
 		Assert.Null(Potrero.GetPotreroDelCaballo(caballo.oidCaballo))
 	End Sub
 
+	<Fact>
+	Public Sub PaddockDetail_ConfirmPregnancyMenu_FlipsTheSelectedMare()
+		Preparar()
+		Dim yegua As CCaballo = NuevoCaballo("Pastora", "Hembra")
+		Dim p As New Potrero
+		p.Nombre = "Potrero"
+		Assert.True(p.CrearActualizarRegistro())
+		p = CType(Potrero.GetPotreros(New MGFiltro)(1), Potrero)
+		Assert.True(Potrero.AgregarCaballo(p.idPotrero, yegua.oidCaballo, Date.Today, ""))
+		Using d As New frmDetallePotrero(p)
+			d.Show()
+			Dim lista As ListView = Buscar(Of ListView)(d, "lvCaballos")
+			lista.Items(0).Selected = True
+			AlAbrirse(Of frmComfirmacionPreñez)(Sub(c) Clic(c, "btnSi"))
+			CType(d.GetType().GetProperty("mnuConfirmarPreñez", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(d), MenuItem).PerformClick()
+			SinFallos()
+			Assert.IsType(Of DataRow)(lista.Items(0).Tag)
+		End Using
+		Dim leida As New CCaballo(yegua.oidCaballo)
+		leida.LeerRegistro()
+		Assert.True(leida.EstaPreñada)
+		Assert.Equal("Pastora", leida.Nombre)
+	End Sub
+
 End Class
