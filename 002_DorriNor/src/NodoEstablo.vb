@@ -225,8 +225,8 @@ Public Class NodoEstablo
         pictAdd.Hide()
     End Sub
     Private Sub NodoEstablo_MouseEnters(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.MouseEnter
-        picConfig.Show()
-        pictAdd.Show()
+        ' Shown as LayOutControls allows: on an empty stall only.
+        LayOutControls()
     End Sub
 
     Private Sub NodoEstablo_MouseLeaves(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.MouseLeave

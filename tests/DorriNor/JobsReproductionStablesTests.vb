@@ -419,4 +419,23 @@ Public Class JobsReproductionStablesTests
 		Assert.Equal("Pastora", leida.Nombre)
 	End Sub
 
+	<Fact>
+	Public Sub StableMap_HoverShowsTheAddAndConfigureIcons_OnTheEmptyBoxOnly()
+		Preparar()
+		Dim caballo As CCaballo = NuevoCaballo("Huesped", "Macho")
+		NuevoEstablo("Establo", 2)
+		Dim box As Caballeriza = CType(Caballeriza.GetCaballerizas(Nothing)(1), Caballeriza)
+		box.oidCaballo = caballo.oidCaballo
+		box.CrearActualizarRegistro()
+		Using frm As New frmEstablos()
+			frm.Show()
+			For Each nodo As NodoEstablo In Buscar(Of Panel)(frm, "pnlContenedor").Controls
+				nodo.GetType().GetMethod("OnMouseEnter", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(nodo, {EventArgs.Empty})
+				Dim vacio As Boolean = nodo.CaballerizaActual.oidCaballo Is Nothing
+				Assert.Equal(vacio, Buscar(Of PictureBox)(nodo, "pictAdd").Visible)
+				Assert.Equal(vacio, Buscar(Of PictureBox)(nodo, "picConfig").Visible)
+			Next
+		End Using
+	End Sub
+
 End Class
