@@ -83,9 +83,10 @@ Public Class ucDatosAdjuntos
             sinAdjuntos.Dock = DockStyle.Fill
         End If
         Dim alturaControles As Integer
-        ' Panel bottom, plus border thickness (Height minus ClientSize.Height), plus 10; designer
-        ' sizes with no border give 30 + 442 + 0 + 10 = 482.
-        alturaControles = Me.pnlAdjuntos.Location.Y + Me.pnlAdjuntos.Height + (Me.Height - Me.ClientSize.Height) + 10
+        ' Panel bottom, plus border thickness (Height minus ClientSize.Height), plus the bottom
+        ' padding below the fill-docked panel; designer sizes with no border give
+        ' 30 + 442 + 0 + 0 = 472, the height it already has, so a reload keeps it.
+        alturaControles = Me.pnlAdjuntos.Location.Y + Me.pnlAdjuntos.Height + (Me.Height - Me.ClientSize.Height) + Me.DockPadding.Bottom
         Me.Height = alturaControles
     End Sub
 

@@ -165,4 +165,25 @@ Public Class MissingFormsTests
 		Assert.True(e.EstaActivo)
 	End Sub
 
+	<Fact>
+	Public Sub FullRecord_AttachmentsKeepTheirHeight_WhenTheNextHorseIsShown()
+		Preparar()
+		Dim primero As CCaballo = NuevoCaballo("Primero", "Macho")
+		Dim segundo As CCaballo = NuevoCaballo("Segundo", "Hembra")
+		Dim lv As New ListView
+		lv.Items.Add(New ListViewItem(primero.Nombre)).Tag = primero
+		lv.Items.Add(New ListViewItem(segundo.Nombre)).Tag = segundo
+
+		Using frm As New frmDatosCompletos(primero)
+			frm.listaDeCaballos.AddRange(lv.Items)
+			frm.indiceDelCaballo = 0
+			frm.Show()
+			Dim adjuntos As ucDatosAdjuntos = Buscar(Of ucDatosAdjuntos)(frm, "UcDatosAdjuntos1")
+			Dim alto As Integer = adjuntos.Height
+			Clic(frm, "btnSiguiente")
+			Clic(frm, "btnAnterior")
+			Assert.Equal(alto, adjuntos.Height)
+		End Using
+	End Sub
+
 End Class
