@@ -77,6 +77,11 @@ Public Class frmIngresarServicio
             dtpFechaServicioINI.Value = currentServicio.FechaInicial
             dtpFechaServicioFIN.Value = currentServicio.FechaFinal
             tbObservaciones.Text = currentServicio.Descripcion
+            If currentServicio.IdProducto <> "Indefinido" Then
+                currentProducto = New CCaballo(currentServicio.IdProducto)
+                currentProducto.LeerRegistro()
+                lblProducto.Text = currentProducto.Nombre
+            End If
         End If
         ' A horse passed in from its own record is fixed for this service, so its selector and
         ' quick-add link are disabled.
@@ -143,6 +148,8 @@ Public Class frmIngresarServicio
                     currentServicio.Descripcion = tbObservaciones.Text.Trim
                     If Not currentProducto Is Nothing Then
                         currentServicio.IdProducto = currentProducto.oidCaballo
+                    Else
+                        currentServicio.IdProducto = "Indefinido"
                     End If
                     If CheckConfirmacion.Checked Then
                         currentServicio.PreñezConfirmada = True

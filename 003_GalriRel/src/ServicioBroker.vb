@@ -4,7 +4,7 @@ Imports DominioYeguarizo
 
 ''' <summary>
 ''' Persists breeding services: a mare (oidYegua), a stallion (oidPadrillo), the service dates and
-''' type, observations, and an optional idAsiento.
+''' type, observations, an optional idAsiento, and the foal (idProducto, "Indefinido" when none).
 ''' </summary>
 Public Class ServicioBroker
     Inherits Broker
@@ -101,8 +101,8 @@ Public Class ServicioBroker
         cmdServicio.Connection = ManagerBD.GetInstance.GetCONEXION
 
         sql.Append("INSERT INTO Servicios ")
-        sql.Append("          (oidServicio , oidYegua , oidPadrillo , FechaInicial, FechaFinal , TipoServicio , FechaEstimada, Observaciones, idAsiento) ")
-        sql.Append("VALUES    (@oidServicio, @oidYegua, @oidPadrillo, @FechaInicial, @FechaFinal , @TipoServicio, @FechaEstimada, @Observaciones, @idAsiento)")
+        sql.Append("          (oidServicio , oidYegua , oidPadrillo , FechaInicial, FechaFinal , TipoServicio , FechaEstimada, Observaciones, idAsiento, idProducto) ")
+        sql.Append("VALUES    (@oidServicio, @oidYegua, @oidPadrillo, @FechaInicial, @FechaFinal , @TipoServicio, @FechaEstimada, @Observaciones, @idAsiento, @idProducto)")
 
         cmdServicio.CommandText = sql.ToString
         ' The key is built here rather than by the database. For example, if GetOID returns 42,
@@ -140,6 +140,7 @@ Public Class ServicioBroker
                 Else
                     cmdServicio.Parameters.Add("@idAsiento", .IdAsiento)
                 End If
+                cmdServicio.Parameters.Add("@idProducto", .IdProducto)
             End With
 
             cmdServicio.ExecuteNonQuery()
@@ -161,7 +162,7 @@ Public Class ServicioBroker
 
         sql.Append("UPDATE Servicios ")
         sql.Append("SET   oidYegua = @oidYegua, oidPadrillo = @oidPadrillo, FechaInicial = @FechaInicial, FechaFinal = @FechaFinal,")
-        sql.Append("      TipoServicio = @TipoServicio, FechaEstimada = @FechaEstimada, Observaciones = @Observaciones, idAsiento = @idAsiento ")
+        sql.Append("      TipoServicio = @TipoServicio, FechaEstimada = @FechaEstimada, Observaciones = @Observaciones, idAsiento = @idAsiento, idProducto = @idProducto ")
         sql.Append("WHERE oidServicio = @oidServicio ")
 
         cmdServicio.CommandText = sql.ToString
@@ -194,6 +195,7 @@ Public Class ServicioBroker
                 Else
                     cmdServicio.Parameters.Add("@idAsiento", .IdAsiento)
                 End If
+                cmdServicio.Parameters.Add("@idProducto", .IdProducto)
                 cmdServicio.Parameters.Add("@oidServicio", .oid)
 
             End With
@@ -238,6 +240,7 @@ Public Class ServicioBroker
             Else
                 .IdAsiento = pRow("IdAsiento")
             End If
+            If pRow("idProducto") IsNot DBNull.Value Then .IdProducto = pRow("idProducto")
         End With
     End Sub
 

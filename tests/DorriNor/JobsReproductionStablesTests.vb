@@ -84,6 +84,40 @@ Public Class JobsReproductionStablesTests
 	End Sub
 
 	<Fact>
+	Public Sub Service_FoalChosenThenRemoved_IsStoredThenCleared()
+		Preparar()
+		Dim yegua As CCaballo = NuevoCaballo("Yegua", "Hembra")
+		Dim padrillo As CCaballo = NuevoCaballo("Padrillo", "Macho")
+		Dim potranca As CCaballo = NuevoCaballo("Potranca", "Hembra")
+		potranca.Madre = yegua
+		potranca.Padre = padrillo
+		Assert.True(potranca.CrearActualizarRegistro())
+		Using d As New frmIngresarServicio(yegua)
+			d.Show()
+			For Each boton As String In {"btnSeleccionarPadrillo", "btnSeleccionarProducto"}
+				AlAbrirse(Of frmSeleccCaballo)(Sub(s)
+												   Buscar(Of ListView)(s, "lvCaballos").Items(0).Selected = True
+												   Clic(s, "btnAceptar")
+											   End Sub)
+				Clic(d, boton)
+			Next
+			Buscar(Of ComboBox)(d, "cbTipoServicio").SelectedIndex = 1
+			Clic(d, "btnIngresarServicio")
+		End Using
+		Dim servicio As CServicio = CType(CServicio.GetServicios(Filtro("OidYegua", yegua.oidCaballo))(1), CServicio)
+		Assert.Equal(potranca.oidCaballo, servicio.IdProducto)
+		Using d As New frmIngresarServicio(servicio)
+			d.Show()
+			Assert.Equal("Potranca", Buscar(Of Label)(d, "lblProducto").Text)
+			Dim quitar As LinkLabel = Buscar(Of LinkLabel)(d, "lnkQuitarProducto")
+			GetType(LinkLabel).GetMethod("OnLinkClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(quitar, New Object() {New LinkLabelLinkClickedEventArgs(quitar.Links(0))})
+			Clic(d, "btnIngresarServicio")
+		End Using
+		servicio = CType(CServicio.GetServicios(Filtro("OidYegua", yegua.oidCaballo))(1), CServicio)
+		Assert.Equal("Indefinido", servicio.IdProducto)
+	End Sub
+
+	<Fact>
 	Public Sub WaitingListEntry_IsListed_AndTheDoneFilterHidesIt()
 		Preparar()
 		Dim padrillo As CCaballo = NuevoCaballo("Padrillo", "Macho")
