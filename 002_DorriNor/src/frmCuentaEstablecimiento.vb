@@ -56,7 +56,7 @@ Partial Public Class frmCuentaEstablecimiento
         Else
             Me.dtpDesde.Value = _fechaInicial
         End If
-        Me.dtpHasta.Value = Date.Today
+        Me.dtpHasta.Value = _fechaFinal
         Me.dtpDesde.CustomFormat = MetodosShared.userConfigSettings.FormatoFecha
         Me.dtpHasta.CustomFormat = MetodosShared.userConfigSettings.FormatoFecha
 

@@ -140,6 +140,25 @@ Public Class JobsAccountsTrainingTests
 		End Using
 	End Sub
 
+	''' <summary>Opened from the income and expenses window, the account ends on that window's end date.</summary>
+	<Fact>
+	Public Sub EstablishmentAccount_FromIncomeAndExpenses_EndsOnItsEndDate()
+		Preparar()
+		NuevoAsiento("", NuevoRubro("Forraje", False), -200, "Fardos")
+		Using frm As New frmReporteGastosEntradas()
+			frm.Show()
+			Buscar(Of DateTimePicker)(frm, "dtpDesde").Value = Date.Today.AddMonths(-1)
+			Buscar(Of DateTimePicker)(frm, "dtpHasta").Value = Date.Today.AddDays(-1)
+			AlAbrirse(Of frmCuentaEstablecimiento)(Sub(d)
+													   Assert.Equal(Date.Today.AddDays(-1), Buscar(Of DateTimePicker)(d, "dtpHasta").Value.Date)
+													   Assert.Equal(0, Buscar(Of ListView)(d, "ListView1").Items.Count)
+													   d.Close()
+												   End Sub)
+			Clic(frm, "btnCuentaGeneral")
+			SinFallos()
+		End Using
+	End Sub
+
 	''' <summary>The entry window's calculator button, opened from the establishment account, starts the Calc.exe on PATH.</summary>
 	<Fact>
 	Public Sub EntryWindow_CalculatorButton_StartsTheCalcExeOnThePath()
