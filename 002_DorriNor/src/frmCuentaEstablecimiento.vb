@@ -73,11 +73,11 @@ Partial Public Class frmCuentaEstablecimiento
     Private Sub btnNuevo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNuevo.Click
         Me.Cursor = Cursors.WaitCursor
         Dim frmAdd As New frmAddAsiento(Nothing, False)
-        If frmAdd.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
-            CargarCuentaDelEstablecimiento()
-        End If
-        ' The categories are reloaded even when the dialog is cancelled.
+        frmAdd.ShowDialog(Me)
+        ' The categories are reloaded even when the dialog is cancelled. Rebinding selects the
+        ' blank "all" row, so the list is reloaded after it, with any new entry.
         CargarComboRubros()
+        CargarCuentaDelEstablecimiento()
         Me.Cursor = Cursors.Default
     End Sub
 

@@ -159,6 +159,26 @@ Public Class JobsAccountsTrainingTests
 		End Using
 	End Sub
 
+	''' <summary>A new entry cancelled after a category was picked: the combo is back on "all", and so is the list.</summary>
+	<Fact>
+	Public Sub EstablishmentAccount_NewEntryCancelled_ListsAllCategoriesAsTheComboShows()
+		Preparar()
+		NuevoAsiento("", NuevoRubro("Venta", True), 500, "Potrillo")
+		NuevoAsiento("", NuevoRubro("Forraje", False), -200, "Fardos")
+		Using frm As New frmCuentaEstablecimiento()
+			frm.Show()
+			Dim combo As ComboBox = Buscar(Of ComboBox)(frm, "cbRubros")
+			Dim lista As ListView = Buscar(Of ListView)(frm, "ListView1")
+			combo.SelectedIndex = combo.FindStringExact("Forraje")
+			Assert.Equal(New String() {"Fardos"}, Textos(lista, 3).ToArray())
+			AlAbrirse(Of frmAddAsiento)(Sub(d) d.Close())
+			Clic(frm, "btnNuevo")
+			SinFallos()
+			Assert.Equal("", combo.Text)
+			Assert.Equal(New String() {"Potrillo", "Fardos"}, Textos(lista, 3).ToArray())
+		End Using
+	End Sub
+
 	''' <summary>The entry window's calculator button, opened from the establishment account, starts the Calc.exe on PATH.</summary>
 	<Fact>
 	Public Sub EntryWindow_CalculatorButton_StartsTheCalcExeOnThePath()
