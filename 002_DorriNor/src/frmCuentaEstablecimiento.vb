@@ -238,7 +238,7 @@ Partial Public Class frmCuentaEstablecimiento
         If rubro = "" Then
             rubro = MetodosShared.Traductor.GetTextFor("_intl_TODOS_")
         End If
-        Dim lp As New CRIOReporting.PrintingLogic(CRIOReporting.PrintingLogic.TipoImpresion.ResumenDeCuenta, Me.filtroUsado, rubro, CDate(Me.dtpDesde.Value.ToString(MetodosShared.userConfigSettings.FormatoFecha)), CDate(Me.dtpHasta.Value.ToString(MetodosShared.userConfigSettings.FormatoFecha)))
+        Dim lp As New CRIOReporting.PrintingLogic(CRIOReporting.PrintingLogic.TipoImpresion.ResumenDeCuenta, Me.filtroUsado, rubro, Me.dtpDesde.Value.Date, Me.dtpHasta.Value.Date)
         ' With no installed printer, the page setup and preview are skipped and only an error is
         ' shown.
         If System.Drawing.Printing.PrinterSettings.InstalledPrinters.Count > 0 Then

@@ -31,6 +31,27 @@ Public Class JobsAccountsTrainingTests
 		Return e
 	End Function
 
+	''' <summary>Runs accion under the start's culture (day first) with the month-first date format the preferences offer.</summary>
+	Private Shared Sub ConFechasMesPrimero(ByVal accion As Action)
+		Dim cultura As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+		Dim formato As String = MetodosShared.userConfigSettings.FormatoFecha
+		Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-UY", False)
+		MetodosShared.userConfigSettings.FormatoFecha = "MM/dd/yyyy"
+		Try
+			accion()
+		Finally
+			MetodosShared.userConfigSettings.FormatoFecha = formato
+			Threading.Thread.CurrentThread.CurrentCulture = cultura
+		End Try
+	End Sub
+
+	''' <summary>Clicks the window's print button and cancels the page setup it opens.</summary>
+	Private Shared Sub Imprimir(ByVal frm As Form)
+		AlAbrirse(Of Form)(Sub(d) d.CancelButton.PerformClick())
+		Clic(frm, "btnImprimirDetalle")
+		SinFallos()
+	End Sub
+
 	Private Shared Function NuevaDefinicion(ByVal nombre As String) As DefinicionEntrenamiento
 		Dim esquema As New EsquemaEntrenamiento
 		esquema.Ejercicios.AddEjerciciosRow("Ej1", "", "Trote", "", "", 0, True)
@@ -177,6 +198,19 @@ Public Class JobsAccountsTrainingTests
 			Assert.Equal("", combo.Text)
 			Assert.Equal(New String() {"Potrillo", "Fardos"}, Textos(lista, 3).ToArray())
 		End Using
+	End Sub
+
+	''' <summary>Printed with the month-first date format, from a start date past the 12th.</summary>
+	<Fact>
+	Public Sub EstablishmentAccount_Prints_WithAMonthFirstDateFormat()
+		Preparar()
+		ConFechasMesPrimero(Sub()
+								Using frm As New frmCuentaEstablecimiento()
+									frm.Show()
+									Buscar(Of DateTimePicker)(frm, "dtpDesde").Value = New Date(2024, 3, 20)
+									Imprimir(frm)
+								End Using
+							End Sub)
 	End Sub
 
 	''' <summary>The entry window's calculator button, opened from the establishment account, starts the Calc.exe on PATH.</summary>
