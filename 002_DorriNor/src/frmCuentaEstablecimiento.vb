@@ -107,8 +107,8 @@ Partial Public Class frmCuentaEstablecimiento
     Private Sub CargarCuentaDelEstablecimiento()
         Dim oidCaballo As Boolean = True
 
-        ' This filter is kept in filtroUsado because printing reuses it, so a report reflects the
-        ' last loaded filter rather than the current pickers.
+        ' This filter is kept in filtroUsado because printing reuses it, right after reloading the
+        ' list, so a report shows the rows of the current pickers.
         filtroUsado = New GalriRel.MGFiltro
         filtroUsado.agregarCondicion("oidCaballo", oidCaballo)
         filtroUsado.agregarCondicion("Fecha", GalriRel.MGFiltro.Operador.MayorIgual, Me.dtpDesde.Value.Date)
@@ -168,8 +168,8 @@ Partial Public Class frmCuentaEstablecimiento
         Me.Cursor = Cursors.WaitCursor
         Dim oidCaballo As Boolean = True
 
-        ' This overwrites the filter that printing reads. Its column names carry table prefixes,
-        ' unlike the list filter, until the next reload.
+        ' This overwrites filtroUsado with column names that carry table prefixes, unlike the list
+        ' filter. Printing reloads the list first, so it never reads this one.
         filtroUsado = New GalriRel.MGFiltro
         filtroUsado.agregarCondicion("Asientos.oidCaballo", oidCaballo)
         filtroUsado.agregarCondicion("Asientos.Fecha", GalriRel.MGFiltro.Operador.MayorIgual, Me.dtpDesde.Value.Date)
@@ -234,6 +234,8 @@ Partial Public Class frmCuentaEstablecimiento
 
     Private Sub btnImprimirDetalle_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnImprimirDetalle.Click
 
+        ' Reloaded first, so the report shows the rows of the dates and category its heading shows.
+        CargarCuentaDelEstablecimiento()
         Dim rubro As String = Me.cbRubros.Text
         If rubro = "" Then
             rubro = MetodosShared.Traductor.GetTextFor("_intl_TODOS_")

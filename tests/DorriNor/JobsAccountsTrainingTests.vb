@@ -52,6 +52,11 @@ Public Class JobsAccountsTrainingTests
 		SinFallos()
 	End Sub
 
+	''' <summary>The filter the window's report reads its rows with.</summary>
+	Private Shared Function FiltroImpreso(ByVal frm As Form) As MGFiltro
+		Return CType(frm.GetType().GetField("filtroUsado", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(frm), MGFiltro)
+	End Function
+
 	Private Shared Function NuevaDefinicion(ByVal nombre As String) As DefinicionEntrenamiento
 		Dim esquema As New EsquemaEntrenamiento
 		esquema.Ejercicios.AddEjerciciosRow("Ej1", "", "Trote", "", "", 0, True)
@@ -211,6 +216,37 @@ Public Class JobsAccountsTrainingTests
 									Imprimir(frm)
 								End Using
 							End Sub)
+	End Sub
+
+	''' <summary>Printed after the end date was changed, without pressing view: the report takes the rows of the dates its heading shows.</summary>
+	<Fact>
+	Public Sub EstablishmentAccount_PrintedAfterADateChange_ReportsTheRowsOfTheNewDates()
+		Preparar()
+		NuevoAsiento("", NuevoRubro("Forraje", False), -200, "Fardos")
+		Using frm As New frmCuentaEstablecimiento()
+			frm.Show()
+			Buscar(Of DateTimePicker)(frm, "dtpHasta").Value = Date.Today.AddDays(-1)
+			Imprimir(frm)
+			Assert.Equal(0, Asiento.GetAsientos(FiltroImpreso(frm)).Count)
+		End Using
+	End Sub
+
+	''' <summary>Printed after an export of one category: the report reads that category's rows.</summary>
+	<Fact>
+	Public Sub EstablishmentAccount_PrintedAfterAnExportOfOneCategory_ReportsItsRows()
+		Preparar()
+		NuevoAsiento("", NuevoRubro("Venta", True), 500, "Potrillo")
+		NuevoAsiento("", NuevoRubro("Forraje", False), -200, "Fardos")
+		Dim hoja As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".xls")
+		Using frm As New frmCuentaEstablecimiento()
+			frm.Show()
+			Dim combo As ComboBox = Buscar(Of ComboBox)(frm, "cbRubros")
+			combo.SelectedIndex = combo.FindStringExact("Forraje")
+			' The export behind btnExportarExcel, once its save dialog has given the file.
+			frm.GetType().GetMethod("ExportarCuentaDelCaballo", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, New Object() {hoja})
+			Imprimir(frm)
+			Assert.Equal(1, Asiento.GetAsientos(FiltroImpreso(frm)).Count)
+		End Using
 	End Sub
 
 	''' <summary>The entry window's calculator button, opened from the establishment account, starts the Calc.exe on PATH.</summary>
