@@ -113,7 +113,7 @@ Partial Public Class frmDetallesGastosEntradas
         ' Reset here, or each reload would add onto the previous totals.
         entradas = 0.0
         salidas = 0.0
-        ' Kept in a field because printing reuses the last filter built here or by the export.
+        ' Kept in a field because printing reuses it, right after reloading the list.
         filtroUsado = New MGFiltro
         If (Me.tbNombre.Text.Trim.Length > 0) Then
             ' The value passed ends in "%", so the name only has to begin with the typed text.
@@ -171,8 +171,8 @@ Partial Public Class frmDetallesGastosEntradas
 
     Private Sub ExportarDetallesAExcel(ByVal archivo As String)
         Me.Cursor = Cursors.WaitCursor
-        ' Replaces the filter kept for printing, so a later print uses the state the controls were
-        ' in at export.
+        ' Replaces the filter kept for printing. Printing reloads the list first, so it never reads
+        ' this one.
         filtroUsado = New MGFiltro()
         If (Me.tbNombre.Text.Trim.Length > 0) Then
             filtroUsado.agregarCondicion("Caballos.Nombre", MGFiltro.Operador.OperadorLike, (Me.tbNombre.Text & "%"))
@@ -214,6 +214,8 @@ Partial Public Class frmDetallesGastosEntradas
 
     Private Sub btnImprimirDetalle_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnImprimirDetalle.Click
         Dim oPl As CRIOReporting.PrintingLogic
+        ' Reloaded first, so the report shows the rows of the dates its heading shows.
+        cargarGrillaDetalles()
 
         ' agrego el nbre del rubro
         Dim nombreRubro As String = Me.cbRubros.Text
@@ -223,7 +225,7 @@ Partial Public Class frmDetallesGastosEntradas
             nombreRubro = MetodosShared.Traductor.GetTextFor("_intl_TODOS_")
         End If
 
-        oPl = New CRIOReporting.PrintingLogic(Global.CRIOReporting.PrintingLogic.TipoImpresion.DetalleTodasLasCuentas, Me.filtroUsado, nombreRubro, CDate(Me.dtpDesde.Value.ToString(userConfigSettings.FormatoFecha)), CDate(Me.dtpHasta.Value.ToString(userConfigSettings.FormatoFecha)))
+        oPl = New CRIOReporting.PrintingLogic(Global.CRIOReporting.PrintingLogic.TipoImpresion.DetalleTodasLasCuentas, Me.filtroUsado, nombreRubro, Me.dtpDesde.Value.Date, Me.dtpHasta.Value.Date)
         ' Page setup and preview are offered only when at least one printer is installed.
         If System.Drawing.Printing.PrinterSettings.InstalledPrinters.Count > 0 Then
             'esto es para ver si tiene impresora instalada.
@@ -251,7 +253,8 @@ Partial Public Class frmDetallesGastosEntradas
     End Sub
 
     ''' <summary>
-    ''' A category change reloads the list at once, while date and name changes wait for btnVer.
+    ''' A category change reloads the list at once, while date and name changes wait for btnVer or
+    ''' a print.
     ''' </summary>
     Private Sub cbRubros_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbRubros.SelectedIndexChanged
         cargarGrillaDetalles()

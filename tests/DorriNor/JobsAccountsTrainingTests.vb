@@ -289,6 +289,22 @@ Public Class JobsAccountsTrainingTests
 		End Using
 	End Sub
 
+	''' <summary>Printed after the end date was changed, without pressing view, with the month-first date format: the report takes the rows of the dates its heading shows.</summary>
+	<Fact>
+	Public Sub DetailedMovements_PrintedAfterADateChange_ReportsTheRowsOfTheNewDates()
+		Preparar()
+		NuevoAsiento("", NuevoRubro("Forraje", False), -100, "General")
+		ConFechasMesPrimero(Sub()
+								Using frm As New frmDetallesGastosEntradas()
+									frm.Show()
+									Buscar(Of DateTimePicker)(frm, "dtpDesde").Value = New Date(2024, 3, 20)
+									Buscar(Of DateTimePicker)(frm, "dtpHasta").Value = Date.Today.AddDays(-1)
+									Imprimir(frm)
+									Assert.Equal(0, Asiento.GetDetallesAsientos(FiltroImpreso(frm)).Rows.Count)
+								End Using
+							End Sub)
+	End Sub
+
 	' frmAgregarModificarDefinicion --------------------------------------------------------------
 
 	<Fact>
