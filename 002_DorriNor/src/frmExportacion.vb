@@ -171,17 +171,15 @@ Public Class frmExportacion
 
                 End If
             End If
-        Else
-            'they cancelled the save file dialog
-            BtnExportar.Enabled = True
-            btnFiltrar.Enabled = True
-            btnSeleccionarNinguno.Enabled = True
-            btnSeleccionarTodos.Enabled = True
         End If
 
 
-        ' Reached on every path, including when the save dialog is dismissed.
+        ' Reached on every path: the export finished or cancelled, or the save dialog dismissed.
         btnSalir.Enabled = True
+        BtnExportar.Enabled = True
+        btnFiltrar.Enabled = True
+        btnSeleccionarNinguno.Enabled = True
+        btnSeleccionarTodos.Enabled = True
         btnCancelar.Visible = False
 
     End Sub

@@ -1,5 +1,7 @@
+Imports System.Collections.Generic
 Imports System.Drawing.Printing
 Imports System.IO
+Imports System.Linq
 Imports CommonUI
 Imports CRIOReporting
 Imports DorriNor
@@ -224,5 +226,47 @@ Public Class JobsSearchExportsTests
 		End Using
 		Assert.Equal(1, Antecedentes(CType(lista(1), CCaballo)).Count)
 	End Sub
+
+	''' <summary>The export window: a finished export leaves its buttons on, and the next export writes its own file.</summary>
+	<Fact>
+	Public Sub ExportWindow_Finished_LeavesItsButtonsOn_AndExportsAgain()
+		Preparar()
+		NuevoCaballo("Exportable", "Macho")
+		ComponentXML.getInstancia.BorrarDataSET()
+		Using frm As New frmExportacion()
+			frm.Show()
+			Clic(frm, "btnFiltrar")
+			Buscar(Of ListView)(frm, "ListView1").Items(0).Checked = True
+			For Each vez As String In {"primera", "segunda"}
+				Dim archivo As String = Path.Combine(Path.GetTempPath(), vez & Guid.NewGuid().ToString("N") & ".crioC")
+				' The save dialog opens on the window's thread, so a timer of this thread finds it in its loop, types the name and saves.
+				Dim timer As New Timer() With {.Interval = 50}
+				AddHandler timer.Tick, Sub()
+										   For Each f As Form In Application.OpenForms
+											   If f.Owner Is frm Then
+												   timer.Dispose()
+												   Dim nombre As ComboBox = Controles(f).OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown)
+												   nombre.Text = archivo
+												   f.AcceptButton.PerformClick()
+												   Exit Sub
+											   End If
+										   Next
+									   End Sub
+				timer.Start()
+				Clic(frm, "BtnExportar")
+				Do Until frm.threadExp.Join(10)
+					Application.DoEvents()
+				Loop
+				Assert.True(File.Exists(archivo), vez)
+				For Each boton As String In {"btnSalir", "BtnExportar", "btnFiltrar", "btnSeleccionarTodos", "btnSeleccionarNinguno"}
+					Assert.True(Buscar(Of Control)(frm, boton).Enabled, boton)
+				Next
+			Next
+		End Using
+	End Sub
+
+	Private Shared Function Controles(ByVal padre As Control) As IEnumerable(Of Control)
+		Return padre.Controls.Cast(Of Control)().SelectMany(Function(c) {c}.Concat(Controles(c)))
+	End Function
 
 End Class
