@@ -512,8 +512,9 @@ Public Class frmArbolGen
 
         If frmConfigExportImage.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
             dockW = frmConfigExportImage.ImageSize
-            ' FolderBrowserDialog only lets the user browse inside RootFolder, here the desktop.
-            FolderBrowserDialog1.RootFolder = Environment.SpecialFolder.DesktopDirectory
+            ' FolderBrowserDialog only lets the user browse inside RootFolder, here the desktop, which
+            ' holds every drive and folder.
+            FolderBrowserDialog1.RootFolder = Environment.SpecialFolder.Desktop
             FolderBrowserDialog1.ShowNewFolderButton = True
             FolderBrowserDialog1.Description = Traductor.GetTextFor("_intl_SeleccionarLaCarpetaDestino_")
 

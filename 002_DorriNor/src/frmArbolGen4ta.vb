@@ -630,7 +630,7 @@ Public Class frmArbolGen4ta
         Dim selTipo As New frmConfigExportImagen(m)
         If selTipo.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
             'Pregunto donde quiere guardar la imagen
-            Me.FolderBrowserDialog1.RootFolder = Environment.SpecialFolder.DesktopDirectory
+            Me.FolderBrowserDialog1.RootFolder = Environment.SpecialFolder.Desktop
             Me.FolderBrowserDialog1.ShowNewFolderButton = True
 
             Me.FolderBrowserDialog1.Description = MetodosShared.Traductor.GetTextFor("_intl_SeleccionarLaCarpetaDestino_")

@@ -279,7 +279,7 @@ Partial Public Class frmBuscador
                 Dim escala As Single
                 Dim CarpetaASalvaImag As String
                 escala = frmConfig.ImageSize
-                Me.FBDialog.RootFolder = Environment.SpecialFolder.DesktopDirectory
+                Me.FBDialog.RootFolder = Environment.SpecialFolder.Desktop
                 Me.FBDialog.ShowNewFolderButton = True
                 Me.FBDialog.Description = Traductor.GetTextFor("_intl_SeleccionCarpetaParaImagenes_")
                 If Me.FBDialog.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then

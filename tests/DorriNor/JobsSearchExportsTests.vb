@@ -265,6 +265,47 @@ Public Class JobsSearchExportsTests
 		End Using
 	End Sub
 
+	''' <summary>The pedigree image export of both trees and of the search list lets the destination be chosen on the whole machine, not only inside the desktop folder.</summary>
+	<Fact>
+	Public Sub PedigreeImageExport_FolderDialogOffersTheWholeMachine()
+		Preparar()
+		Dim caballo As CCaballo = NuevoCaballo("Retrato", "Macho")
+		caballo.LeerRef()
+		Dim buscador As New frmBuscador()
+		For Each frm As Form In New Form() {New frmArbolGen(caballo), New frmArbolGen4ta(caballo), buscador}
+			Using frm
+				frm.Show()
+				Dim ofrecidas As New List(Of String)
+				AlAbrirse(Of frmConfigExportImagen)(Sub(d) Clic(d, "btnAceptar"))
+				' Mono shows the folder dialog as a CommonDialog.DialogForm; the places under its root are read, then it is cancelled.
+				Dim timer As New Timer With {.Interval = 50}
+				AddHandler timer.Tick, Sub()
+										   For Each f As Form In Application.OpenForms
+											   If f.Visible AndAlso f.GetType().Name = "DialogForm" Then
+												   timer.Stop()
+												   For Each raiz As TreeNode In Controles(f).OfType(Of TreeView)().First().Nodes
+													   For Each lugar As TreeNode In raiz.Nodes
+														   ofrecidas.Add(lugar.Text)
+													   Next
+												   Next
+												   f.DialogResult = DialogResult.Cancel
+												   Exit For
+											   End If
+										   Next
+									   End Sub
+				timer.Start()
+				If frm Is buscador Then
+					Buscar(Of ListView)(frm, "ListaCaballos").Items(0).Checked = True
+					Clic(frm, "btnExportarImagenes")
+				Else
+					Clic(frm, "btnExportarComoImagen")
+				End If
+				SinFallos()
+				Assert.Contains("My Computer", ofrecidas)
+			End Using
+		Next
+	End Sub
+
 	Private Shared Function Controles(ByVal padre As Control) As IEnumerable(Of Control)
 		Return padre.Controls.Cast(Of Control)().SelectMany(Function(c) {c}.Concat(Controles(c)))
 	End Function
