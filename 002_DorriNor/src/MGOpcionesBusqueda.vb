@@ -92,7 +92,9 @@ Public Class MGOpcionesBusqueda
 #End Region
 
     Private Sub cbSexo_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbSexo.SelectedIndexChanged
-        ' Any sex other than Hembra disables the pregnancy filter and clears it.
+        ' Any sex other than Hembra disables the pregnancy filter and clears it. A disabled sex
+        ' combo is being cleared by a Si/No pregnancy choice, which must stay as picked.
+        If Not Me.cbSexo.Enabled Then Exit Sub
         If Me.cbSexo.SelectedValue = "Hembra" Or Me.cbSexo.SelectedValue Is Nothing Then
             Me.ComboPreñadas.Enabled = True
             Me.ComboPreñadas.SelectedItem = ""
@@ -103,8 +105,8 @@ Public Class MGOpcionesBusqueda
     End Sub
 
     Private Sub ComboPreñadas_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboPreñadas.SelectedIndexChanged
-        ' Any Si/No choice locks and clears the sex combo. Each of the two handlers resets the
-        ' other's selection, so a reset here can re-enter cbSexo_SelectedIndexChanged.
+        ' Any Si/No choice locks and clears the sex combo. The sex combo is disabled before it is
+        ' cleared, so cbSexo_SelectedIndexChanged leaves this choice alone.
         If Me.ComboPreñadas.SelectedValue Is Nothing Then
             Me.cbSexo.Enabled = True
             Me.cbSexo.SelectedItem = ""
@@ -128,9 +130,9 @@ Public Class MGOpcionesBusqueda
         '''''''''''
         Dim _like As String
         If Me.tbNombre.Text.Trim <> "" Then
-            ' Single quotes are doubled for the SQL literal, * becomes %, and a trailing % makes
-            ' it a prefix match. For example, "O'Ne*l" gives "O''Ne%l%".
-            _like = Me.tbNombre.Text.Trim.Replace("'", "''")
+            ' * becomes % and a trailing % makes it a prefix match. For example, "O'Ne*l" gives
+            ' "O'Ne%l%". agregarCondicion doubles the single quotes for the SQL literal.
+            _like = Me.tbNombre.Text.Trim
             _like = _like.Replace("*", "%")
             ' Negation applies only to the name condition.
             If Me.CheckNegacion.Checked Then
@@ -143,19 +145,19 @@ Public Class MGOpcionesBusqueda
 
         Dim tBU As String
         If Me.tbBU.Text.Trim <> "" Then
-            tBU = Me.tbBU.Text.Replace("'", "''")
+            tBU = Me.tbBU.Text
             filtro.agregarCondicion("BU", MGFiltro.Operador.OperadorLike, tBU & "%")
         End If
 
         Dim tRP As String
         If Me.tbRP.Text.Trim <> "" Then
-            tRP = Me.tbRP.Text.Replace("'", "''")
+            tRP = Me.tbRP.Text
             filtro.agregarCondicion("RP", MGFiltro.Operador.OperadorLike, tRP & "%")
         End If
 
         Dim _cabaña As String
         If Me.tbCriadero.Text.Trim <> "" Then
-            _cabaña = Me.tbCriadero.Text.Trim.Replace("'", "''")
+            _cabaña = Me.tbCriadero.Text.Trim
             filtro.agregarCondicion("Cabaña", MGFiltro.Operador.OperadorLike, _cabaña & "%")
         End If
         ''''''''''''
@@ -177,7 +179,7 @@ Public Class MGOpcionesBusqueda
         ''''''''''''''''''''''''
         If Me.tbPelo.Text.Trim <> "" Then
             ' Coat is a substring match (% on both sides), unlike the prefix matches above.
-            filtro.agregarCondicion("Pelo", MGFiltro.Operador.OperadorLike, "%" & Me.tbPelo.Text.Replace("'", "''") & "%")
+            filtro.agregarCondicion("Pelo", MGFiltro.Operador.OperadorLike, "%" & Me.tbPelo.Text & "%")
         End If
 
         Dim criador As CCriador
@@ -293,6 +295,7 @@ Public Class MGOpcionesBusqueda
         Me.cbSexo.SelectedItem = ""
         Me.ComboDomado.SelectedItem = ""
         Me.ComboMuerto.SelectedItem = ""
+        Me.ComboActivo.SelectedItem = ""
         Me.ComboPreñadas.SelectedItem = ""
         Me.ComboNacimiento.SelectedItem = ""
         Me.DateTimePicker1.Value = Now.Date
@@ -300,6 +303,8 @@ Public Class MGOpcionesBusqueda
         Me.cbGrupos.SelectedIndex = 0
         Me.cbRaza.SelectedIndex = 0
         Me.cbSexo.SelectedIndex = 0
+        ' Index 0 is the blank category row added first in CargarComboCategorias.
+        Me.ComboCategoria.SelectedIndex = 0
         Me.tbCriadero.Text = ""
     End Sub
 

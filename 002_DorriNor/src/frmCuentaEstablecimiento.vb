@@ -56,7 +56,7 @@ Partial Public Class frmCuentaEstablecimiento
         Else
             Me.dtpDesde.Value = _fechaInicial
         End If
-        Me.dtpHasta.Value = Date.Today
+        Me.dtpHasta.Value = _fechaFinal
         Me.dtpDesde.CustomFormat = MetodosShared.userConfigSettings.FormatoFecha
         Me.dtpHasta.CustomFormat = MetodosShared.userConfigSettings.FormatoFecha
 
@@ -73,11 +73,11 @@ Partial Public Class frmCuentaEstablecimiento
     Private Sub btnNuevo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNuevo.Click
         Me.Cursor = Cursors.WaitCursor
         Dim frmAdd As New frmAddAsiento(Nothing, False)
-        If frmAdd.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
-            CargarCuentaDelEstablecimiento()
-        End If
-        ' The categories are reloaded even when the dialog is cancelled.
+        frmAdd.ShowDialog(Me)
+        ' The categories are reloaded even when the dialog is cancelled. Rebinding selects the
+        ' blank "all" row, so the list is reloaded after it, with any new entry.
         CargarComboRubros()
+        CargarCuentaDelEstablecimiento()
         Me.Cursor = Cursors.Default
     End Sub
 
@@ -107,8 +107,8 @@ Partial Public Class frmCuentaEstablecimiento
     Private Sub CargarCuentaDelEstablecimiento()
         Dim oidCaballo As Boolean = True
 
-        ' This filter is kept in filtroUsado because printing reuses it, so a report reflects the
-        ' last loaded filter rather than the current pickers.
+        ' This filter is kept in filtroUsado because printing reuses it, right after reloading the
+        ' list, so a report shows the rows of the current pickers.
         filtroUsado = New GalriRel.MGFiltro
         filtroUsado.agregarCondicion("oidCaballo", oidCaballo)
         filtroUsado.agregarCondicion("Fecha", GalriRel.MGFiltro.Operador.MayorIgual, Me.dtpDesde.Value.Date)
@@ -168,8 +168,8 @@ Partial Public Class frmCuentaEstablecimiento
         Me.Cursor = Cursors.WaitCursor
         Dim oidCaballo As Boolean = True
 
-        ' This overwrites the filter that printing reads. Its column names carry table prefixes,
-        ' unlike the list filter, until the next reload.
+        ' This overwrites filtroUsado with column names that carry table prefixes, unlike the list
+        ' filter. Printing reloads the list first, so it never reads this one.
         filtroUsado = New GalriRel.MGFiltro
         filtroUsado.agregarCondicion("Asientos.oidCaballo", oidCaballo)
         filtroUsado.agregarCondicion("Asientos.Fecha", GalriRel.MGFiltro.Operador.MayorIgual, Me.dtpDesde.Value.Date)
@@ -234,11 +234,13 @@ Partial Public Class frmCuentaEstablecimiento
 
     Private Sub btnImprimirDetalle_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnImprimirDetalle.Click
 
+        ' Reloaded first, so the report shows the rows of the dates and category its heading shows.
+        CargarCuentaDelEstablecimiento()
         Dim rubro As String = Me.cbRubros.Text
         If rubro = "" Then
             rubro = MetodosShared.Traductor.GetTextFor("_intl_TODOS_")
         End If
-        Dim lp As New CRIOReporting.PrintingLogic(CRIOReporting.PrintingLogic.TipoImpresion.ResumenDeCuenta, Me.filtroUsado, rubro, CDate(Me.dtpDesde.Value.ToString(MetodosShared.userConfigSettings.FormatoFecha)), CDate(Me.dtpHasta.Value.ToString(MetodosShared.userConfigSettings.FormatoFecha)))
+        Dim lp As New CRIOReporting.PrintingLogic(CRIOReporting.PrintingLogic.TipoImpresion.ResumenDeCuenta, Me.filtroUsado, rubro, Me.dtpDesde.Value.Date, Me.dtpHasta.Value.Date)
         ' With no installed printer, the page setup and preview are skipped and only an error is
         ' shown.
         If System.Drawing.Printing.PrinterSettings.InstalledPrinters.Count > 0 Then

@@ -31,6 +31,32 @@ Public Class JobsAccountsTrainingTests
 		Return e
 	End Function
 
+	''' <summary>Runs accion under the start's culture (day first) with the month-first date format the preferences offer.</summary>
+	Private Shared Sub ConFechasMesPrimero(ByVal accion As Action)
+		Dim cultura As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+		Dim formato As String = MetodosShared.userConfigSettings.FormatoFecha
+		Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-UY", False)
+		MetodosShared.userConfigSettings.FormatoFecha = "MM/dd/yyyy"
+		Try
+			accion()
+		Finally
+			MetodosShared.userConfigSettings.FormatoFecha = formato
+			Threading.Thread.CurrentThread.CurrentCulture = cultura
+		End Try
+	End Sub
+
+	''' <summary>Clicks the window's print button and cancels the page setup it opens.</summary>
+	Private Shared Sub Imprimir(ByVal frm As Form)
+		AlAbrirse(Of Form)(Sub(d) d.CancelButton.PerformClick())
+		Clic(frm, "btnImprimirDetalle")
+		SinFallos()
+	End Sub
+
+	''' <summary>The filter the window's report reads its rows with.</summary>
+	Private Shared Function FiltroImpreso(ByVal frm As Form) As MGFiltro
+		Return CType(frm.GetType().GetField("filtroUsado", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(frm), MGFiltro)
+	End Function
+
 	Private Shared Function NuevaDefinicion(ByVal nombre As String) As DefinicionEntrenamiento
 		Dim esquema As New EsquemaEntrenamiento
 		esquema.Ejercicios.AddEjerciciosRow("Ej1", "", "Trote", "", "", 0, True)
@@ -140,6 +166,89 @@ Public Class JobsAccountsTrainingTests
 		End Using
 	End Sub
 
+	''' <summary>Opened from the income and expenses window, the account ends on that window's end date.</summary>
+	<Fact>
+	Public Sub EstablishmentAccount_FromIncomeAndExpenses_EndsOnItsEndDate()
+		Preparar()
+		NuevoAsiento("", NuevoRubro("Forraje", False), -200, "Fardos")
+		Using frm As New frmReporteGastosEntradas()
+			frm.Show()
+			Buscar(Of DateTimePicker)(frm, "dtpDesde").Value = Date.Today.AddMonths(-1)
+			Buscar(Of DateTimePicker)(frm, "dtpHasta").Value = Date.Today.AddDays(-1)
+			AlAbrirse(Of frmCuentaEstablecimiento)(Sub(d)
+													   Assert.Equal(Date.Today.AddDays(-1), Buscar(Of DateTimePicker)(d, "dtpHasta").Value.Date)
+													   Assert.Equal(0, Buscar(Of ListView)(d, "ListView1").Items.Count)
+													   d.Close()
+												   End Sub)
+			Clic(frm, "btnCuentaGeneral")
+			SinFallos()
+		End Using
+	End Sub
+
+	''' <summary>A new entry cancelled after a category was picked: the combo is back on "all", and so is the list.</summary>
+	<Fact>
+	Public Sub EstablishmentAccount_NewEntryCancelled_ListsAllCategoriesAsTheComboShows()
+		Preparar()
+		NuevoAsiento("", NuevoRubro("Venta", True), 500, "Potrillo")
+		NuevoAsiento("", NuevoRubro("Forraje", False), -200, "Fardos")
+		Using frm As New frmCuentaEstablecimiento()
+			frm.Show()
+			Dim combo As ComboBox = Buscar(Of ComboBox)(frm, "cbRubros")
+			Dim lista As ListView = Buscar(Of ListView)(frm, "ListView1")
+			combo.SelectedIndex = combo.FindStringExact("Forraje")
+			Assert.Equal(New String() {"Fardos"}, Textos(lista, 3).ToArray())
+			AlAbrirse(Of frmAddAsiento)(Sub(d) d.Close())
+			Clic(frm, "btnNuevo")
+			SinFallos()
+			Assert.Equal("", combo.Text)
+			Assert.Equal(New String() {"Potrillo", "Fardos"}, Textos(lista, 3).ToArray())
+		End Using
+	End Sub
+
+	''' <summary>Printed with the month-first date format, from a start date past the 12th.</summary>
+	<Fact>
+	Public Sub EstablishmentAccount_Prints_WithAMonthFirstDateFormat()
+		Preparar()
+		ConFechasMesPrimero(Sub()
+								Using frm As New frmCuentaEstablecimiento()
+									frm.Show()
+									Buscar(Of DateTimePicker)(frm, "dtpDesde").Value = New Date(2024, 3, 20)
+									Imprimir(frm)
+								End Using
+							End Sub)
+	End Sub
+
+	''' <summary>Printed after the end date was changed, without pressing view: the report takes the rows of the dates its heading shows.</summary>
+	<Fact>
+	Public Sub EstablishmentAccount_PrintedAfterADateChange_ReportsTheRowsOfTheNewDates()
+		Preparar()
+		NuevoAsiento("", NuevoRubro("Forraje", False), -200, "Fardos")
+		Using frm As New frmCuentaEstablecimiento()
+			frm.Show()
+			Buscar(Of DateTimePicker)(frm, "dtpHasta").Value = Date.Today.AddDays(-1)
+			Imprimir(frm)
+			Assert.Equal(0, Asiento.GetAsientos(FiltroImpreso(frm)).Count)
+		End Using
+	End Sub
+
+	''' <summary>Printed after an export of one category: the report reads that category's rows.</summary>
+	<Fact>
+	Public Sub EstablishmentAccount_PrintedAfterAnExportOfOneCategory_ReportsItsRows()
+		Preparar()
+		NuevoAsiento("", NuevoRubro("Venta", True), 500, "Potrillo")
+		NuevoAsiento("", NuevoRubro("Forraje", False), -200, "Fardos")
+		Dim hoja As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".xls")
+		Using frm As New frmCuentaEstablecimiento()
+			frm.Show()
+			Dim combo As ComboBox = Buscar(Of ComboBox)(frm, "cbRubros")
+			combo.SelectedIndex = combo.FindStringExact("Forraje")
+			' The export behind btnExportarExcel, once its save dialog has given the file.
+			frm.GetType().GetMethod("ExportarCuentaDelCaballo", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, New Object() {hoja})
+			Imprimir(frm)
+			Assert.Equal(1, Asiento.GetAsientos(FiltroImpreso(frm)).Count)
+		End Using
+	End Sub
+
 	''' <summary>The entry window's calculator button, opened from the establishment account, starts the Calc.exe on PATH.</summary>
 	<Fact>
 	Public Sub EntryWindow_CalculatorButton_StartsTheCalcExeOnThePath()
@@ -178,6 +287,22 @@ Public Class JobsAccountsTrainingTests
 			Assert.Equal(New String() {"Lucero"}, Textos(lista, 2).ToArray())
 			Assert.Equal("-40", Buscar(Of Label)(frm, "lblTotalPeriodo").Text)
 		End Using
+	End Sub
+
+	''' <summary>Printed after the end date was changed, without pressing view, with the month-first date format: the report takes the rows of the dates its heading shows.</summary>
+	<Fact>
+	Public Sub DetailedMovements_PrintedAfterADateChange_ReportsTheRowsOfTheNewDates()
+		Preparar()
+		NuevoAsiento("", NuevoRubro("Forraje", False), -100, "General")
+		ConFechasMesPrimero(Sub()
+								Using frm As New frmDetallesGastosEntradas()
+									frm.Show()
+									Buscar(Of DateTimePicker)(frm, "dtpDesde").Value = New Date(2024, 3, 20)
+									Buscar(Of DateTimePicker)(frm, "dtpHasta").Value = Date.Today.AddDays(-1)
+									Imprimir(frm)
+									Assert.Equal(0, Asiento.GetDetallesAsientos(FiltroImpreso(frm)).Rows.Count)
+								End Using
+							End Sub)
 	End Sub
 
 	' frmAgregarModificarDefinicion --------------------------------------------------------------

@@ -84,6 +84,40 @@ Public Class JobsReproductionStablesTests
 	End Sub
 
 	<Fact>
+	Public Sub Service_FoalChosenThenRemoved_IsStoredThenCleared()
+		Preparar()
+		Dim yegua As CCaballo = NuevoCaballo("Yegua", "Hembra")
+		Dim padrillo As CCaballo = NuevoCaballo("Padrillo", "Macho")
+		Dim potranca As CCaballo = NuevoCaballo("Potranca", "Hembra")
+		potranca.Madre = yegua
+		potranca.Padre = padrillo
+		Assert.True(potranca.CrearActualizarRegistro())
+		Using d As New frmIngresarServicio(yegua)
+			d.Show()
+			For Each boton As String In {"btnSeleccionarPadrillo", "btnSeleccionarProducto"}
+				AlAbrirse(Of frmSeleccCaballo)(Sub(s)
+												   Buscar(Of ListView)(s, "lvCaballos").Items(0).Selected = True
+												   Clic(s, "btnAceptar")
+											   End Sub)
+				Clic(d, boton)
+			Next
+			Buscar(Of ComboBox)(d, "cbTipoServicio").SelectedIndex = 1
+			Clic(d, "btnIngresarServicio")
+		End Using
+		Dim servicio As CServicio = CType(CServicio.GetServicios(Filtro("OidYegua", yegua.oidCaballo))(1), CServicio)
+		Assert.Equal(potranca.oidCaballo, servicio.IdProducto)
+		Using d As New frmIngresarServicio(servicio)
+			d.Show()
+			Assert.Equal("Potranca", Buscar(Of Label)(d, "lblProducto").Text)
+			Dim quitar As LinkLabel = Buscar(Of LinkLabel)(d, "lnkQuitarProducto")
+			GetType(LinkLabel).GetMethod("OnLinkClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(quitar, New Object() {New LinkLabelLinkClickedEventArgs(quitar.Links(0))})
+			Clic(d, "btnIngresarServicio")
+		End Using
+		servicio = CType(CServicio.GetServicios(Filtro("OidYegua", yegua.oidCaballo))(1), CServicio)
+		Assert.Equal("Indefinido", servicio.IdProducto)
+	End Sub
+
+	<Fact>
 	Public Sub WaitingListEntry_IsListed_AndTheDoneFilterHidesIt()
 		Preparar()
 		Dim padrillo As CCaballo = NuevoCaballo("Padrillo", "Macho")
@@ -393,6 +427,49 @@ Public Class JobsReproductionStablesTests
 			Assert.Equal(0, Buscar(Of ListView)(d, "lvCaballos").Items.Count)
 		End Using
 		Assert.Null(Potrero.GetPotreroDelCaballo(caballo.oidCaballo))
+	End Sub
+
+	<Fact>
+	Public Sub PaddockDetail_ConfirmPregnancyMenu_FlipsTheSelectedMare()
+		Preparar()
+		Dim yegua As CCaballo = NuevoCaballo("Pastora", "Hembra")
+		Dim p As New Potrero
+		p.Nombre = "Potrero"
+		Assert.True(p.CrearActualizarRegistro())
+		p = CType(Potrero.GetPotreros(New MGFiltro)(1), Potrero)
+		Assert.True(Potrero.AgregarCaballo(p.idPotrero, yegua.oidCaballo, Date.Today, ""))
+		Using d As New frmDetallePotrero(p)
+			d.Show()
+			Dim lista As ListView = Buscar(Of ListView)(d, "lvCaballos")
+			lista.Items(0).Selected = True
+			AlAbrirse(Of frmComfirmacionPreñez)(Sub(c) Clic(c, "btnSi"))
+			CType(d.GetType().GetProperty("mnuConfirmarPreñez", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(d), MenuItem).PerformClick()
+			SinFallos()
+			Assert.IsType(Of DataRow)(lista.Items(0).Tag)
+		End Using
+		Dim leida As New CCaballo(yegua.oidCaballo)
+		leida.LeerRegistro()
+		Assert.True(leida.EstaPreñada)
+		Assert.Equal("Pastora", leida.Nombre)
+	End Sub
+
+	<Fact>
+	Public Sub StableMap_HoverShowsTheAddAndConfigureIcons_OnTheEmptyBoxOnly()
+		Preparar()
+		Dim caballo As CCaballo = NuevoCaballo("Huesped", "Macho")
+		NuevoEstablo("Establo", 2)
+		Dim box As Caballeriza = CType(Caballeriza.GetCaballerizas(Nothing)(1), Caballeriza)
+		box.oidCaballo = caballo.oidCaballo
+		box.CrearActualizarRegistro()
+		Using frm As New frmEstablos()
+			frm.Show()
+			For Each nodo As NodoEstablo In Buscar(Of Panel)(frm, "pnlContenedor").Controls
+				nodo.GetType().GetMethod("OnMouseEnter", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(nodo, {EventArgs.Empty})
+				Dim vacio As Boolean = nodo.CaballerizaActual.oidCaballo Is Nothing
+				Assert.Equal(vacio, Buscar(Of PictureBox)(nodo, "pictAdd").Visible)
+				Assert.Equal(vacio, Buscar(Of PictureBox)(nodo, "picConfig").Visible)
+			Next
+		End Using
 	End Sub
 
 End Class

@@ -1,5 +1,7 @@
+Imports System.Collections.Generic
 Imports System.Drawing.Printing
 Imports System.IO
+Imports System.Linq
 Imports CommonUI
 Imports CRIOReporting
 Imports DorriNor
@@ -224,5 +226,88 @@ Public Class JobsSearchExportsTests
 		End Using
 		Assert.Equal(1, Antecedentes(CType(lista(1), CCaballo)).Count)
 	End Sub
+
+	''' <summary>The export window: a finished export leaves its buttons on, and the next export writes its own file.</summary>
+	<Fact>
+	Public Sub ExportWindow_Finished_LeavesItsButtonsOn_AndExportsAgain()
+		Preparar()
+		NuevoCaballo("Exportable", "Macho")
+		ComponentXML.getInstancia.BorrarDataSET()
+		Using frm As New frmExportacion()
+			frm.Show()
+			Clic(frm, "btnFiltrar")
+			Buscar(Of ListView)(frm, "ListView1").Items(0).Checked = True
+			For Each vez As String In {"primera", "segunda"}
+				Dim archivo As String = Path.Combine(Path.GetTempPath(), vez & Guid.NewGuid().ToString("N") & ".crioC")
+				' The save dialog opens on the window's thread, so a timer of this thread finds it in its loop, types the name and saves.
+				Dim timer As New Timer() With {.Interval = 50}
+				AddHandler timer.Tick, Sub()
+										   For Each f As Form In Application.OpenForms
+											   If f.Owner Is frm Then
+												   timer.Dispose()
+												   Dim nombre As ComboBox = Controles(f).OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown)
+												   nombre.Text = archivo
+												   f.AcceptButton.PerformClick()
+												   Exit Sub
+											   End If
+										   Next
+									   End Sub
+				timer.Start()
+				Clic(frm, "BtnExportar")
+				Do Until frm.threadExp.Join(10)
+					Application.DoEvents()
+				Loop
+				Assert.True(File.Exists(archivo), vez)
+				For Each boton As String In {"btnSalir", "BtnExportar", "btnFiltrar", "btnSeleccionarTodos", "btnSeleccionarNinguno"}
+					Assert.True(Buscar(Of Control)(frm, boton).Enabled, boton)
+				Next
+			Next
+		End Using
+	End Sub
+
+	''' <summary>The pedigree image export of both trees and of the search list lets the destination be chosen on the whole machine, not only inside the desktop folder.</summary>
+	<Fact>
+	Public Sub PedigreeImageExport_FolderDialogOffersTheWholeMachine()
+		Preparar()
+		Dim caballo As CCaballo = NuevoCaballo("Retrato", "Macho")
+		caballo.LeerRef()
+		Dim buscador As New frmBuscador()
+		For Each frm As Form In New Form() {New frmArbolGen(caballo), New frmArbolGen4ta(caballo), buscador}
+			Using frm
+				frm.Show()
+				Dim ofrecidas As New List(Of String)
+				AlAbrirse(Of frmConfigExportImagen)(Sub(d) Clic(d, "btnAceptar"))
+				' Mono shows the folder dialog as a CommonDialog.DialogForm; the places under its root are read, then it is cancelled.
+				Dim timer As New Timer With {.Interval = 50}
+				AddHandler timer.Tick, Sub()
+										   For Each f As Form In Application.OpenForms
+											   If f.Visible AndAlso f.GetType().Name = "DialogForm" Then
+												   timer.Stop()
+												   For Each raiz As TreeNode In Controles(f).OfType(Of TreeView)().First().Nodes
+													   For Each lugar As TreeNode In raiz.Nodes
+														   ofrecidas.Add(lugar.Text)
+													   Next
+												   Next
+												   f.DialogResult = DialogResult.Cancel
+												   Exit For
+											   End If
+										   Next
+									   End Sub
+				timer.Start()
+				If frm Is buscador Then
+					Buscar(Of ListView)(frm, "ListaCaballos").Items(0).Checked = True
+					Clic(frm, "btnExportarImagenes")
+				Else
+					Clic(frm, "btnExportarComoImagen")
+				End If
+				SinFallos()
+				Assert.Contains("My Computer", ofrecidas)
+			End Using
+		Next
+	End Sub
+
+	Private Shared Function Controles(ByVal padre As Control) As IEnumerable(Of Control)
+		Return padre.Controls.Cast(Of Control)().SelectMany(Function(c) {c}.Concat(Controles(c)))
+	End Function
 
 End Class

@@ -1,3 +1,4 @@
+Imports System.Collections.Generic
 Imports System.Drawing.Printing
 Imports CommonUI
 Imports CRIOReporting
@@ -298,6 +299,79 @@ Public Class JobsSearchWindowTests
 		doc.Print()
 		Dim pagina As Size = vista.GetPreviewPageInfo()(0).PhysicalSize
 		Assert.True(pagina.Width > pagina.Height)
+	End Sub
+
+	''' <summary>Clicks Buscar and waits for the search to end.</summary>
+	Private Shared Sub BuscarYEsperar(ByVal frm As frmBuscador)
+		Clic(frm, "btnBuscar")
+		Dim hasta As Date = Date.Now.AddSeconds(10)
+		Do Until Buscar(Of Control)(frm, "btnBuscar").Enabled OrElse Date.Now > hasta
+			Application.DoEvents()
+		Loop
+	End Sub
+
+	<Fact>
+	Public Sub Search_AfterClearingTheFields_ListsEveryHorseAgain()
+		Preparar()
+		Dim categoria As New Categoria
+		categoria.Nombre = "Potranca"
+		Assert.True(categoria.CrearActualizarRegistro())
+		Dim activo As CCaballo = NuevoCaballo("Activo", "Macho")
+		activo.EstaActivo = True
+		Assert.True(activo.CrearActualizarRegistro())
+		NuevoCaballo("Inactivo", "Macho")
+		Using frm As New frmBuscador()
+			frm.Show()
+			Buscar(Of ComboBox)(frm, "ComboActivo").SelectedValue = "No"
+			Buscar(Of ComboBox)(frm, "ComboCategoria").SelectedIndex = 1
+			BuscarYEsperar(frm)
+			Assert.Empty(Buscar(Of ListView)(frm, "ListaCaballos").Items)
+			Clic(frm, "btnLimpiarCampos")
+			BuscarYEsperar(frm)
+			Assert.Equal(2, Buscar(Of ListView)(frm, "ListaCaballos").Items.Count)
+		End Using
+	End Sub
+
+	<Fact>
+	Public Sub SearchOptions_APregnancyPickedAfterASex_StaysPicked()
+		Preparar()
+		Using frm As New frmBuscador()
+			frm.Show()
+			Dim sexo As ComboBox = Buscar(Of ComboBox)(frm, "cbSexo")
+			Dim preñadas As ComboBox = Buscar(Of ComboBox)(frm, "ComboPreñadas")
+			sexo.SelectedValue = "Hembra"
+			preñadas.SelectedValue = "Si"
+			Assert.Equal("Si", preñadas.SelectedValue)
+			Assert.False(sexo.Enabled)
+		End Using
+	End Sub
+
+	<Fact>
+	Public Sub Search_ChangesTheWindowOnItsOwnThreadOnly()
+		Preparar()
+		NuevoCaballo("Uno", "Macho")
+		Using frm As New frmBuscador()
+			frm.Show()
+			Dim hilos As New List(Of Integer)
+			Dim anotar As EventHandler = Sub(s, e) hilos.Add(Threading.Thread.CurrentThread.ManagedThreadId)
+			AddHandler Buscar(Of Control)(frm, "Label7").TextChanged, anotar
+			AddHandler Buscar(Of Control)(frm, "btnBuscar").EnabledChanged, anotar
+			BuscarYEsperar(frm)
+			Assert.NotEmpty(hilos)
+			Assert.All(hilos, Sub(h) Assert.Equal(Threading.Thread.CurrentThread.ManagedThreadId, h))
+		End Using
+	End Sub
+
+	<Fact>
+	Public Sub Search_ByANameWithAnApostrophe_FindsTheHorse()
+		Preparar()
+		NuevoCaballo("O'Neil", "Macho")
+		Using frm As New frmBuscador()
+			frm.Show()
+			Buscar(Of TextBox)(frm, "tbNombre").Text = "O'Ne"
+			BuscarYEsperar(frm)
+			Assert.Equal({"O'Neil"}, Textos(Buscar(Of ListView)(frm, "ListaCaballos"), 0))
+		End Using
 	End Sub
 
 End Class
