@@ -185,22 +185,28 @@ Public Class JobsAccountsTrainingTests
 		End Using
 	End Sub
 
+	''' <summary>The establishment account, with a sale and a forage entry, shown with the forage category picked.</summary>
+	Private Shared Function CuentaEnForraje() As frmCuentaEstablecimiento
+		NuevoAsiento("", NuevoRubro("Venta", True), 500, "Potrillo")
+		NuevoAsiento("", NuevoRubro("Forraje", False), -200, "Fardos")
+		Dim frm As New frmCuentaEstablecimiento()
+		frm.Show()
+		Dim combo As ComboBox = Buscar(Of ComboBox)(frm, "cbRubros")
+		combo.SelectedIndex = combo.FindStringExact("Forraje")
+		Return frm
+	End Function
+
 	''' <summary>A new entry cancelled after a category was picked: the combo is back on "all", and so is the list.</summary>
 	<Fact>
 	Public Sub EstablishmentAccount_NewEntryCancelled_ListsAllCategoriesAsTheComboShows()
 		Preparar()
-		NuevoAsiento("", NuevoRubro("Venta", True), 500, "Potrillo")
-		NuevoAsiento("", NuevoRubro("Forraje", False), -200, "Fardos")
-		Using frm As New frmCuentaEstablecimiento()
-			frm.Show()
-			Dim combo As ComboBox = Buscar(Of ComboBox)(frm, "cbRubros")
+		Using frm As frmCuentaEstablecimiento = CuentaEnForraje()
 			Dim lista As ListView = Buscar(Of ListView)(frm, "ListView1")
-			combo.SelectedIndex = combo.FindStringExact("Forraje")
 			Assert.Equal(New String() {"Fardos"}, Textos(lista, 3).ToArray())
 			AlAbrirse(Of frmAddAsiento)(Sub(d) d.Close())
 			Clic(frm, "btnNuevo")
 			SinFallos()
-			Assert.Equal("", combo.Text)
+			Assert.Equal("", Buscar(Of ComboBox)(frm, "cbRubros").Text)
 			Assert.Equal(New String() {"Potrillo", "Fardos"}, Textos(lista, 3).ToArray())
 		End Using
 	End Sub
@@ -235,13 +241,8 @@ Public Class JobsAccountsTrainingTests
 	<Fact>
 	Public Sub EstablishmentAccount_PrintedAfterAnExportOfOneCategory_ReportsItsRows()
 		Preparar()
-		NuevoAsiento("", NuevoRubro("Venta", True), 500, "Potrillo")
-		NuevoAsiento("", NuevoRubro("Forraje", False), -200, "Fardos")
 		Dim hoja As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".xls")
-		Using frm As New frmCuentaEstablecimiento()
-			frm.Show()
-			Dim combo As ComboBox = Buscar(Of ComboBox)(frm, "cbRubros")
-			combo.SelectedIndex = combo.FindStringExact("Forraje")
+		Using frm As frmCuentaEstablecimiento = CuentaEnForraje()
 			' The export behind btnExportarExcel, once its save dialog has given the file.
 			frm.GetType().GetMethod("ExportarCuentaDelCaballo", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, New Object() {hoja})
 			Imprimir(frm)

@@ -154,16 +154,7 @@ Public Class JobsMainWindowTests
 		Dim archivo As String = Path.Combine(carpeta, "caballos.crioC")
 
 		Preparar()
-		Dim guardados As New List(Of CCaballo)
-		For Each raza As String In {"Arabe", "Criolla"}
-			Dim c As New CCaballo
-			c.Nombre = "Guardado " & raza
-			c.Sexo = "Macho"
-			c.BU = exportado.BU
-			c.Raza = raza
-			Assert.True(c.CrearActualizarRegistro())
-			guardados.Add(c)
-		Next
+		Dim guardados As List(Of CCaballo) = ArabeYCriollo("Guardado", exportado.BU)
 		For Each boton As String In {"ControlMiBoton2", "ControlMiBoton3"}
 			AlAbrirse(Of CRIOLoader)(Sub(f) Clic(f, boton))
 			CerrarAvance()

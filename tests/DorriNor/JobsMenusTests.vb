@@ -418,16 +418,7 @@ Public Class JobsMenusTests
 	<Fact>
 	Public Sub StudbookLoad_ABUAnotherBreedAlsoCarries_UpdatesTheHorseOfItsOwnBreed()
 		Preparar()
-		Dim guardados As New List(Of CCaballo)
-		For Each raza As String In {"Arabe", "Criolla"}
-			Dim c As New CCaballo
-			c.Nombre = "GUARDADO " & raza
-			c.Sexo = "Macho"
-			c.BU = "33A0000001"
-			c.Raza = raza
-			Assert.True(c.CrearActualizarRegistro())
-			guardados.Add(c)
-		Next
+		Dim guardados As List(Of CCaballo) = ArabeYCriollo("GUARDADO", "33A0000001")
 		Dim dir As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N"))).FullName
 		File.WriteAllLines(Path.Combine(dir, "Criadores.txt"), {"0001 HARAS"})
 		File.WriteAllLines(Path.Combine(dir, "Animales.txt"), {LineaRRGG("33A0000001", "M", "PADRILLO", "", "", "")})

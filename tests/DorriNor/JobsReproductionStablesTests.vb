@@ -381,15 +381,20 @@ Public Class JobsReproductionStablesTests
 		Assert.Equal("Llana", CType(Potrero.GetPotreros(New MGFiltro)(1), Potrero).Topografia)
 	End Sub
 
+	''' <summary>A paddock saved with its surface, as the store gives it back (with its id).</summary>
+	Private Shared Function NuevoPotrero(ByVal superficie As Double) As Potrero
+		Dim p As New Potrero
+		p.Nombre = "Potrero"
+		p.Superficie = superficie
+		Assert.True(p.CrearActualizarRegistro())
+		Return CType(Potrero.GetPotreros(New MGFiltro)(1), Potrero)
+	End Function
+
 	<Fact>
 	Public Sub PaddockDetail_ListsTheHorsePutInIt()
 		Preparar()
 		Dim caballo As CCaballo = NuevoCaballo("Pastor", "Macho")
-		Dim p As New Potrero
-		p.Nombre = "Potrero"
-		p.Superficie = 4
-		Assert.True(p.CrearActualizarRegistro())
-		p = CType(Potrero.GetPotreros(New MGFiltro)(1), Potrero)
+		Dim p As Potrero = NuevoPotrero(4)
 		Using d As New frmDetallePotrero(p)
 			d.Show()
 			AlAbrirse(Of frmSeleccCaballo)(Sub(s)
@@ -411,10 +416,7 @@ Public Class JobsReproductionStablesTests
 	Public Sub PaddockDetail_CancelInTheHorseDialog_AddsNoHorse()
 		Preparar()
 		Dim caballo As CCaballo = NuevoCaballo("Pastor", "Macho")
-		Dim p As New Potrero
-		p.Nombre = "Potrero"
-		Assert.True(p.CrearActualizarRegistro())
-		p = CType(Potrero.GetPotreros(New MGFiltro)(1), Potrero)
+		Dim p As Potrero = NuevoPotrero(0)
 		Using d As New frmDetallePotrero(p)
 			d.Show()
 			AlAbrirse(Of frmSeleccCaballo)(Sub(s)
@@ -433,10 +435,7 @@ Public Class JobsReproductionStablesTests
 	Public Sub PaddockDetail_ConfirmPregnancyMenu_FlipsTheSelectedMare()
 		Preparar()
 		Dim yegua As CCaballo = NuevoCaballo("Pastora", "Hembra")
-		Dim p As New Potrero
-		p.Nombre = "Potrero"
-		Assert.True(p.CrearActualizarRegistro())
-		p = CType(Potrero.GetPotreros(New MGFiltro)(1), Potrero)
+		Dim p As Potrero = NuevoPotrero(0)
 		Assert.True(Potrero.AgregarCaballo(p.idPotrero, yegua.oidCaballo, Date.Today, ""))
 		Using d As New frmDetallePotrero(p)
 			d.Show()

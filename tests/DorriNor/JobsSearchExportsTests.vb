@@ -99,27 +99,39 @@ Public Class JobsSearchExportsTests
 			Assert.True(Buscar(Of Control)(frm, "btnSalir").Enabled)
 			Clic(frm, "btnFiltrar")
 			Buscar(Of ListView)(frm, "ListView1").Items(0).Checked = True
-			' The save dialog opens on the window's thread, so a timer of this thread finds it in its loop and cancels it.
 			Dim dialogo As Form = Nothing
-			Dim timer As New Timer() With {.Interval = 50}
-			AddHandler timer.Tick, Sub()
-									   For Each f As Form In Application.OpenForms
-										   If f.Owner Is frm Then dialogo = f
-									   Next
-									   If dialogo Is Nothing Then Exit Sub
-									   timer.Dispose()
-									   dialogo.DialogResult = DialogResult.Cancel
-								   End Sub
-			timer.Start()
-			Clic(frm, "BtnExportar")
-			Do Until frm.threadExp.Join(10)
-				Application.DoEvents()
-			Loop
+			ExportarRespondiendo(frm, Sub(f)
+										  dialogo = f
+										  f.DialogResult = DialogResult.Cancel
+									  End Sub)
 			Assert.False(dialogo.InvokeRequired)
-			For Each boton As String In {"btnSalir", "BtnExportar", "btnFiltrar", "btnSeleccionarTodos", "btnSeleccionarNinguno"}
-				Assert.True(Buscar(Of Control)(frm, boton).Enabled, boton)
-			Next
 		End Using
+	End Sub
+
+	''' <summary>
+	''' Clicks Exportar and answers its save dialog with respuesta, then waits for the export and
+	''' checks that the window's buttons are on again. The dialog opens on the window's thread, so
+	''' a timer of this thread finds it in its loop.
+	''' </summary>
+	Private Shared Sub ExportarRespondiendo(ByVal frm As frmExportacion, ByVal respuesta As Action(Of Form))
+		Dim timer As New Timer() With {.Interval = 50}
+		AddHandler timer.Tick, Sub()
+								   For Each f As Form In Application.OpenForms
+									   If f.Owner Is frm Then
+										   timer.Dispose()
+										   respuesta(f)
+										   Exit Sub
+									   End If
+								   Next
+							   End Sub
+		timer.Start()
+		Clic(frm, "BtnExportar")
+		Do Until frm.threadExp.Join(10)
+			Application.DoEvents()
+		Loop
+		For Each boton As String In {"btnSalir", "BtnExportar", "btnFiltrar", "btnSeleccionarTodos", "btnSeleccionarNinguno"}
+			Assert.True(Buscar(Of Control)(frm, boton).Enabled, boton)
+		Next
 	End Sub
 
 	<Fact>
@@ -239,28 +251,12 @@ Public Class JobsSearchExportsTests
 			Buscar(Of ListView)(frm, "ListView1").Items(0).Checked = True
 			For Each vez As String In {"primera", "segunda"}
 				Dim archivo As String = Path.Combine(Path.GetTempPath(), vez & Guid.NewGuid().ToString("N") & ".crioC")
-				' The save dialog opens on the window's thread, so a timer of this thread finds it in its loop, types the name and saves.
-				Dim timer As New Timer() With {.Interval = 50}
-				AddHandler timer.Tick, Sub()
-										   For Each f As Form In Application.OpenForms
-											   If f.Owner Is frm Then
-												   timer.Dispose()
-												   Dim nombre As ComboBox = Controles(f).OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown)
-												   nombre.Text = archivo
-												   f.AcceptButton.PerformClick()
-												   Exit Sub
-											   End If
-										   Next
-									   End Sub
-				timer.Start()
-				Clic(frm, "BtnExportar")
-				Do Until frm.threadExp.Join(10)
-					Application.DoEvents()
-				Loop
+				' The save dialog gets the file's name and saves.
+				ExportarRespondiendo(frm, Sub(f)
+											  Controles(f).OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = archivo
+											  f.AcceptButton.PerformClick()
+										  End Sub)
 				Assert.True(File.Exists(archivo), vez)
-				For Each boton As String In {"btnSalir", "BtnExportar", "btnFiltrar", "btnSeleccionarTodos", "btnSeleccionarNinguno"}
-					Assert.True(Buscar(Of Control)(frm, boton).Enabled, boton)
-				Next
 			Next
 		End Using
 	End Sub

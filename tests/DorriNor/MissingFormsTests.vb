@@ -37,19 +37,24 @@ Public Class MissingFormsTests
 		End Using
 	End Sub
 
+	''' <summary>The full record of primero, opened from a caller's list that holds primero and segundo.</summary>
+	Private Shared Function DatosCompletosDe(ByVal primero As CCaballo, ByVal segundo As CCaballo) As frmDatosCompletos
+		Dim lv As New ListView
+		lv.Items.Add(New ListViewItem(primero.Nombre)).Tag = primero
+		lv.Items.Add(New ListViewItem(segundo.Nombre)).Tag = segundo
+		Dim frm As New frmDatosCompletos(primero)
+		frm.listaDeCaballos.AddRange(lv.Items)
+		frm.indiceDelCaballo = 0
+		frm.Show()
+		Return frm
+	End Function
+
 	<Fact>
 	Public Sub FullRecord_StepsToTheNextHorseOfTheCallersList()
 		Preparar()
 		Dim primero As CCaballo = NuevoCaballo("Primero", "Macho")
 		Dim segundo As CCaballo = NuevoCaballo("Segundo", "Hembra")
-		Dim lv As New ListView
-		lv.Items.Add(New ListViewItem(primero.Nombre)).Tag = primero
-		lv.Items.Add(New ListViewItem(segundo.Nombre)).Tag = segundo
-
-		Using frm As New frmDatosCompletos(primero)
-			frm.listaDeCaballos.AddRange(lv.Items)
-			frm.indiceDelCaballo = 0
-			frm.Show()
+		Using frm As frmDatosCompletos = DatosCompletosDe(primero, segundo)
 			Dim datos As ucDatosCaballo = Buscar(Of ucDatosCaballo)(frm, "UcDatosCaballo1")
 			Assert.Equal(primero.oid, CType(datos.CaballoAMostrar, CCaballo).oid)
 			Clic(frm, "btnSiguiente")
@@ -168,16 +173,7 @@ Public Class MissingFormsTests
 	<Fact>
 	Public Sub FullRecord_AttachmentsKeepTheirHeight_WhenTheNextHorseIsShown()
 		Preparar()
-		Dim primero As CCaballo = NuevoCaballo("Primero", "Macho")
-		Dim segundo As CCaballo = NuevoCaballo("Segundo", "Hembra")
-		Dim lv As New ListView
-		lv.Items.Add(New ListViewItem(primero.Nombre)).Tag = primero
-		lv.Items.Add(New ListViewItem(segundo.Nombre)).Tag = segundo
-
-		Using frm As New frmDatosCompletos(primero)
-			frm.listaDeCaballos.AddRange(lv.Items)
-			frm.indiceDelCaballo = 0
-			frm.Show()
+		Using frm As frmDatosCompletos = DatosCompletosDe(NuevoCaballo("Primero", "Macho"), NuevoCaballo("Segundo", "Hembra"))
 			Dim adjuntos As ucDatosAdjuntos = Buscar(Of ucDatosAdjuntos)(frm, "UcDatosAdjuntos1")
 			Dim alto As Integer = adjuntos.Height
 			Clic(frm, "btnSiguiente")

@@ -4,8 +4,9 @@ Imports GalriRel
 ''' <summary>
 ''' The program's state as its start sets it up, for the jobs' tests: Preparar() gives a fresh
 ''' database from the schema, the user's settings and the shipped dictionary; NuevoCaballo saves a
-''' horse through CCaballo as the program does; NuevoRubro an account category; Responder answers the
-''' next InfoMessage with the given result (Cancel closes it).
+''' horse through CCaballo as the program does; ArabeYCriollo two horses of one BU and two breeds;
+''' NuevoRubro an account category; Responder answers the next InfoMessage with the given result
+''' (Cancel closes it).
 ''' </summary>
 Public Module Programa
 
@@ -42,6 +43,21 @@ Public Module Programa
         c.Pelo = "Zaino"
         Assert.True(c.CrearActualizarRegistro())
         Return c
+    End Function
+
+    ''' <summary>Two stored horses that carry one BU, an Arabe and a Criolla, named nombre and their breed.</summary>
+    Public Function ArabeYCriollo(ByVal nombre As String, ByVal bu As String) As Collections.Generic.List(Of CCaballo)
+        Dim guardados As New Collections.Generic.List(Of CCaballo)
+        For Each raza As String In {"Arabe", "Criolla"}
+            Dim c As New CCaballo
+            c.Nombre = nombre & " " & raza
+            c.Sexo = "Macho"
+            c.BU = bu
+            c.Raza = raza
+            Assert.True(c.CrearActualizarRegistro())
+            guardados.Add(c)
+        Next
+        Return guardados
     End Function
 
     Public Function NuevoRubro(ByVal nombre As String, ByVal entrada As Boolean) As Rubro
