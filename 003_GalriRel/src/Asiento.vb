@@ -6,10 +6,9 @@ Public Class Asiento
     Inherits ObjetoPersistente
 
     ''' <summary>
-    ''' Defaults to "Indefinido" rather than "", so a check for an empty string will not detect
-    ''' an unset link.
+    ''' Defaults to "", the entry of no horse, which the broker stores as NULL.
     ''' </summary>
-    Private _oidC As String = "Indefinido"
+    Private _oidC As String = ""
     Private _Rubro As Rubro
     Private _descripcion As String
     Private _fecha As Date

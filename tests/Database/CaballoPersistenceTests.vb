@@ -95,4 +95,17 @@ Public Class CaballoPersistenceTests
         Assert.Equal(1, CTarea.GetCantTareasAtrasadasPorPrioridad("Alta"))
     End Sub
 
+    <Fact>
+    Public Sub EntryWhoseHorseWasNeverSetIsStoredForNoHorse()
+        TestDatabase.Create()
+        Dim rubro As New Rubro()
+        rubro.Nombre = "Forraje"
+        rubro.CrearActualizarRegistro()
+        Dim asiento As New Asiento()
+        asiento.RubroAsiento = CType(Rubro.GetRubros(Nothing)(1), Rubro)
+        asiento.Monto = -50
+        Assert.True(asiento.CrearActualizarRegistro())
+        Assert.Equal("", CType(Asiento.GetAsientos(Nothing)(1), Asiento).oidC)
+    End Sub
+
 End Class
