@@ -50,7 +50,18 @@ Module MetodosLoader
 
         ventana = vent
 
-        threadLoader = New Thread(AddressOf LeerArchivoRRGG)
+        ' A line the load can't read (short, with a bad date, or a BU the file repeats) ends the
+        ' load with its message, and the window takes files again, as at the end of a load.
+        threadLoader = New Thread(Sub()
+                                      Try
+                                          LeerArchivoRRGG()
+                                      Catch ex As Exception
+                                          EnVentana(Sub()
+                                                        Dim msg As New InfoMessage(ANCHO_MSG, "CRIO", ex.Message, InfoMessage.ImagenAMostrar.SomethingWrong, False, True)
+                                                        ventana.GroupBox1.Enabled = True
+                                                    End Sub)
+                                      End Try
+                                  End Sub)
         threadLoader.Start()
 
     End Sub

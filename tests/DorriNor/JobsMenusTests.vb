@@ -132,6 +132,24 @@ Public Class JobsMenusTests
 	End Sub
 
 	<Fact>
+	Public Sub StudbookLoad_AShortLine_EndsTheLoadWithItsMessage_AndKeepsTheHorsesBeforeIt()
+		Preparar()
+		Dim dir As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N"))).FullName
+		File.WriteAllLines(Path.Combine(dir, "Criadores.txt"), {"0001 HARAS"})
+		File.WriteAllLines(Path.Combine(dir, "Animales.txt"), {LineaRRGG("33A0000001", "M", "PADRILLO", "", "", ""), "33A0000002 M"})
+		Dim visto As Boolean = False
+		AlAbrirse(Of InfoMessage)(Sub(m)
+									  visto = True
+									  m.Close()
+								  End Sub)
+		Cargar(Path.Combine(dir, "Animales.txt"), Path.Combine(dir, "Criadores.txt"), False)
+		SinFallos()
+		Assert.True(visto)
+		Assert.Equal(1, CCaballo.GetCantidadDeCaballos())
+		Directory.Delete(dir, True)
+	End Sub
+
+	<Fact>
 	Public Sub Stable_CreatedWithItsBoxes_AndShrinkingRemovesThem()
 		Preparar()
 		Using frm As New frmABMEstablos()
