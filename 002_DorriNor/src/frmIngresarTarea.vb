@@ -253,6 +253,7 @@ Public Class frmIngresarTarea
     End Sub
 
     Protected Overrides Sub OnResize(ByVal e As System.EventArgs)
+        MyBase.OnResize(e)
         Invalidate()
     End Sub
 
